@@ -1,0 +1,13 @@
+Imports TormeLio.ET_C_CboTab
+
+
+Namespace MelsaRio
+''' <summary>
+''' Edits a Sys_SSRS row; each control binds its column through P_DBField.
+''' </summary>
+Public Class Sys_SrvReport
+    Private Sub ET_C_CboTab1_Load(sender As Object, e As EventArgs) Handles cbo_Categoria.Load
+
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,96 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Inv_EmitidaEdi
+    Inherits QuaneDex.ET_F_Edit
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents ET_C_PageFrame1 As TormeLio.ET_C_PageFrame
+    Friend WithEvents C1DockingTabPage1 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents C1DockingTabPage2 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents C1DockingTabPage3 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents LblFacturaNumero As TormeLio.ET_C_Label
+    Friend WithEvents LblEmisorNif As TormeLio.ET_C_Label
+    Friend WithEvents TxtReceptorNif As TormeLio.ET_C_TextBox
+    Friend WithEvents LblReceptorNif As TormeLio.ET_C_Label
+    Friend WithEvents TxtReceptorNombre As TormeLio.ET_C_TextBox
+    Friend WithEvents LblReceptorNombre As TormeLio.ET_C_Label
+    Friend WithEvents LblFacturaFecha As TormeLio.ET_C_Label
+    Friend WithEvents TxtFacturaFecha As TormeLio.ET_C_Date
+    Friend WithEvents CboFacturaTipo As TormeLio.ET_C_CboDb
+    Friend WithEvents LblFacturaTipo As TormeLio.ET_C_Label
+    Friend WithEvents LblFacturaImporte As TormeLio.ET_C_Label
+    Friend WithEvents TxtFacturaImporte As TormeLio.ET_C_TextBox
+    Friend WithEvents TxtFacturaConcepto As TormeLio.ET_C_TextBox
+    Friend WithEvents LblFacturaConcepto As TormeLio.ET_C_Label
+    Friend WithEvents TxtEmisorPais As TormeLio.ET_C_DBTextBoxExtended
+    Friend WithEvents LblEmisorPais As TormeLio.ET_C_Label
+    Friend WithEvents LblReceptorPais As TormeLio.ET_C_Label
+    Friend WithEvents TxtReceptorPais As TormeLio.ET_C_DBTextBoxExtended
+    Friend WithEvents LblEmisorTipoDocumentoEx As TormeLio.ET_C_Label
+    Friend WithEvents CboEmisorTipoDocumentoEx As TormeLio.ET_C_CboDb
+    Friend WithEvents LblReceptorTipoDocumentoEx As TormeLio.ET_C_Label
+    Friend WithEvents CboReceptorTipoDocumentoEx As TormeLio.ET_C_CboDb
+    Friend WithEvents GrdIvas As TormeLio.ET_C_GridCmd
+    Friend WithEvents ChkTercero As TormeLio.ET_C_CheckBox
+    Friend WithEvents CboFacturaDesglose As TormeLio.ET_C_CboDb
+    Friend WithEvents LblFacturaDesglose As TormeLio.ET_C_Label
+    Friend WithEvents TxtReceptorRepresentante As TormeLio.ET_C_TextBox
+    Friend WithEvents LblReceptorRepresentante As TormeLio.ET_C_Label
+    Friend WithEvents TxtFacturaNumero As TormeLio.ET_C_TextBox
+    Friend WithEvents TxtEmisorNif As TormeLio.ET_C_TextBox
+    Friend WithEvents pRectificativa As Panel
+    Friend WithEvents LblRectificativaTipo As TormeLio.ET_C_Label
+    Friend WithEvents CboRectificativaTipo As TormeLio.ET_C_CboDb
+    Friend WithEvents TxtRectificativaBase As TormeLio.ET_C_TextBox
+    Friend WithEvents LblRectificativaBase As TormeLio.ET_C_Label
+    Friend WithEvents TxtIncidencias As TormeLio.ET_C_EditBox
+    Friend WithEvents LblIncidencias As TormeLio.ET_C_Label
+    Friend WithEvents ChkConErrores As TormeLio.ET_C_CheckBox
+    Friend WithEvents ChkPendienteEnviar As TormeLio.ET_C_CheckBox
+    Friend WithEvents TxtRectificativaCuota As TormeLio.ET_C_TextBox
+    Friend WithEvents LblRectificativaCuota As TormeLio.ET_C_Label
+    Friend WithEvents LblRectificativaCaption As TormeLio.ET_C_Label
+    Friend WithEvents GrdInmuebles As TormeLio.ET_C_GridCmd
+    Friend WithEvents C1DockingTabPage4 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents lblClaveOp1 As TormeLio.ET_C_Label
+    Friend WithEvents CboClave1 As TormeLio.ET_C_CboDb
+    Friend WithEvents ChkVariosDestinatarios As TormeLio.ET_C_CheckBox
+    Friend WithEvents ChkCupon As TormeLio.ET_C_CheckBox
+    Friend WithEvents GrdRectificativaNumeros As TormeLio.ET_C_GridCmd
+    Friend WithEvents TxtRectificativaCuotaRecargo As TormeLio.ET_C_TextBox
+    Friend WithEvents ET_C_Label1 As TormeLio.ET_C_Label
+    Friend WithEvents TxtFacturaFechaOperacion As TormeLio.ET_C_Date
+    Friend WithEvents LblFacturaFechaOperacion As TormeLio.ET_C_Label
+    Friend WithEvents C1DockingTabPage5 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents GrdCobros As TormeLio.ET_C_GridCmd
+    Friend WithEvents GrdBienInversion As TormeLio.ET_C_GridCmd
+    Friend WithEvents C1DockingTabPage6 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents GrdOpIntracom As TormeLio.ET_C_GridCmd
+    Friend WithEvents C1DockingTabPage7 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents lblClaveOp2 As TormeLio.ET_C_Label
+    Friend WithEvents CboClave2 As TormeLio.ET_C_CboDb
+    Friend WithEvents lblClaveOp3 As TormeLio.ET_C_Label
+    Friend WithEvents CboClave3 As TormeLio.ET_C_CboDb
+    Friend WithEvents C1DockingTabPage8 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents GrdResumenAgrupado As TormeLio.ET_C_GridCmd
+    Friend WithEvents GrdComm As TormeLio.ET_C_GridCmd
+    Friend WithEvents TxtFacturaNumeroFin As TormeLio.ET_C_TextBox
+    Friend WithEvents LblFacturaNumeroFin As TormeLio.ET_C_Label
+    Friend WithEvents TxtEntidadSucedidaNif As TormeLio.ET_C_TextBox
+    Friend WithEvents LblEntidadSucedidaNif As TormeLio.ET_C_Label
+    Friend WithEvents TxtEntidadSucedidaNombre As TormeLio.ET_C_TextBox
+    Friend WithEvents LblEntidadSucedidaNombre As TormeLio.ET_C_Label
+    Friend WithEvents ChkRegPrevioGGEEoREDEMEoCompetencia As TormeLio.ET_C_CheckBox
+    Friend WithEvents ChkFacturacionDispAdiciona As TormeLio.ET_C_CheckBox
+    Friend WithEvents ChkFacturaSimplificadaArticulos72_73 As TormeLio.ET_C_CheckBox
+    Friend WithEvents ChkFacturaSinIdentifDestinatarioAritculo61d As TormeLio.ET_C_CheckBox
+    Friend WithEvents C1DockingTabPage9 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents TxtRefExterna As TormeLio.ET_C_TextBox
+    Friend WithEvents ET_C_Label2 As TormeLio.ET_C_Label
+    Friend WithEvents TxtFacturaEjercicio As TormeLio.ET_C_TextBox
+    Friend WithEvents CboFacturaPeriodo As TormeLio.ET_C_CboTab
+    Friend WithEvents LblFacturaEjercicio As TormeLio.ET_C_Label
+    Friend WithEvents LblFacturaPeriodo As TormeLio.ET_C_Label
+    Friend WithEvents CmdValidaNif As TormeLio.ET_C_Button
+End Class

@@ -1,0 +1,55 @@
+Partial Class Inv_OpIntracomEdi
+    Inherits QuaneDex.ET_F_Edit
+
+    Friend WithEvents ChkPendienteEnviar As TormeLio.ET_C_CheckBox
+    Friend WithEvents ChkConErrores As TormeLio.ET_C_CheckBox
+    Friend WithEvents LblIncidencias As TormeLio.ET_C_Label
+    Friend WithEvents TxtIncidencias As TormeLio.ET_C_EditBox
+    Friend WithEvents LblPartesComunicacion As TormeLio.ET_C_Label
+    Friend WithEvents GrdComm As TormeLio.ET_C_GridCmd
+    Friend WithEvents lblIntracomClaveDeclarado As TormeLio.ET_C_Label
+    Friend WithEvents CboIntracomClaveDeclarado As TormeLio.ET_C_CboDb
+    Friend WithEvents LblIntracomTipoOperacion As TormeLio.ET_C_Label
+    Friend WithEvents CboIntracomTipoOperacion As TormeLio.ET_C_CboDb
+    Friend WithEvents LblIntracomPais As TormeLio.ET_C_Label
+    Friend WithEvents TxtIntracomPais As TormeLio.ET_C_DBTextBoxExtended
+    Friend WithEvents TxtIntracomFacturasDocumentos As TormeLio.ET_C_TextBox
+    Friend WithEvents LblIntracomFacturasDocumentos As TormeLio.ET_C_Label
+    Friend WithEvents TxtIntracomDireccion As TormeLio.ET_C_TextBox
+    Friend WithEvents LblIntracomDireccion As TormeLio.ET_C_Label
+    Friend WithEvents TxtIntracomPlazo As TormeLio.ET_C_TextBox
+    Friend WithEvents LblIntracomPlazo As TormeLio.ET_C_Label
+    Friend WithEvents TxtIntracomDescripcion As TormeLio.ET_C_TextBox
+    Friend WithEvents LblIntracomDescripcion As TormeLio.ET_C_Label
+    Friend WithEvents TxtEmisorNif As TormeLio.ET_C_TextBox
+    Friend WithEvents TxtReceptorRepresentante As TormeLio.ET_C_TextBox
+    Friend WithEvents LblReceptorRepresentante As TormeLio.ET_C_Label
+    Friend WithEvents LblEmisorTipoDocumentoEx As TormeLio.ET_C_Label
+    Friend WithEvents CboEmisorTipoDocumentoEx As TormeLio.ET_C_CboDb
+    Friend WithEvents LblEmisorPais As TormeLio.ET_C_Label
+    Friend WithEvents TxtEmisorPais As TormeLio.ET_C_DBTextBoxExtended
+    Friend WithEvents LblEmisorNif As TormeLio.ET_C_Label
+    Friend WithEvents TxtFacturaNumero As TormeLio.ET_C_TextBox
+    Friend WithEvents TxtFacturaFecha As TormeLio.ET_C_Date
+    Friend WithEvents LblFacturaFecha As TormeLio.ET_C_Label
+    Friend WithEvents LblFacturaNumero As TormeLio.ET_C_Label
+    Friend WithEvents LblReceptorTipoDocumentoEx As TormeLio.ET_C_Label
+    Friend WithEvents CboReceptorTipoDocumentoEx As TormeLio.ET_C_CboDb
+    Friend WithEvents LblReceptorPais As TormeLio.ET_C_Label
+    Friend WithEvents TxtReceptorPais As TormeLio.ET_C_DBTextBoxExtended
+    Friend WithEvents TxtReceptorNombre As TormeLio.ET_C_TextBox
+    Friend WithEvents LblReceptorNombre As TormeLio.ET_C_Label
+    Friend WithEvents TxtReceptorNif As TormeLio.ET_C_TextBox
+    Friend WithEvents LblReceptorNif As TormeLio.ET_C_Label
+    Friend WithEvents ET_C_Label1 As TormeLio.ET_C_Label
+    Friend WithEvents TxtFacturaEmisorNombre As TormeLio.ET_C_TextBox
+    Friend WithEvents CmdFacturaOpen As TormeLio.ET_C_Button
+    Friend WithEvents TxtNumRegistroAcuerdoFacturacion As TormeLio.ET_C_TextBox
+    Friend WithEvents LblNumRegistroAcuerdoFacturacion As TormeLio.ET_C_Label
+    Friend WithEvents TxtRefExterna As TormeLio.ET_C_TextBox
+    Friend WithEvents ET_C_Label2 As TormeLio.ET_C_Label
+    Friend WithEvents TxtEntidadSucedidaNombre As TormeLio.ET_C_TextBox
+    Friend WithEvents LblEntidadSucedidaNif As TormeLio.ET_C_Label
+    Friend WithEvents TxtEntidadSucedidaNif As TormeLio.ET_C_TextBox
+    Friend WithEvents LblEntidadSucedidaNombre As TormeLio.ET_C_Label
+End Class

@@ -1,0 +1,1084 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Inv_PagoRecibidaBus
+    Inherits QuaneDex.ET_F_MultiSearch
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Inv_PagoRecibidaBus))
+        Dim ET_UsrCfg1 As ET_SysCfg.ET_UsrCfg = New ET_SysCfg.ET_UsrCfg()
+        Me.FechaPagoHasta = New TormeLio.ET_C_Date()
+        Me.chk_FechaPagoHasta = New TormeLio.ET_C_CheckBox()
+        Me.FechaPagoDesde = New TormeLio.ET_C_Date()
+        Me.chk_FechaPagoDesde = New TormeLio.ET_C_CheckBox()
+        Me.EstadoAeat = New TormeLio.ET_C_CboTab()
+        Me.chk_EstadoAeat = New TormeLio.ET_C_CheckBox()
+        Me.Estado = New TormeLio.ET_C_CboTab()
+        Me.chk_Estado = New TormeLio.ET_C_CheckBox()
+        Me.TipoFactura = New TormeLio.ET_C_CboDb()
+        Me.chk_TipoFactura = New TormeLio.ET_C_CheckBox()
+        Me.ReceptorNombre = New TormeLio.ET_C_TextBox()
+        Me.chk_EmisorNombre = New TormeLio.ET_C_CheckBox()
+        Me.NumeroFactura = New TormeLio.ET_C_TextBox()
+        Me.chk_NumeroFactura = New TormeLio.ET_C_CheckBox()
+        Me.chk_Enviado = New TormeLio.ET_C_CheckBox()
+        Me.chk_Pendiente = New TormeLio.ET_C_CheckBox()
+        Me.chk_SinIncidencia = New TormeLio.ET_C_CheckBox()
+        Me.chk_ConIncidencia = New TormeLio.ET_C_CheckBox()
+        Me.FechaFacturaHasta = New TormeLio.ET_C_Date()
+        Me.chk_FechaFacturaHasta = New TormeLio.ET_C_CheckBox()
+        Me.FechaFacturaDesde = New TormeLio.ET_C_Date()
+        Me.chk_FechaFacturaDesde = New TormeLio.ET_C_CheckBox()
+        Me.EmisorNif = New TormeLio.ET_C_TextBox()
+        Me.chk_EmisorNif = New TormeLio.ET_C_CheckBox()
+        Me.chk_PagoNumero = New TormeLio.ET_C_CheckBox()
+        Me.PagoNumero = New TormeLio.ET_C_TextBox()
+        Me.SuspendLayout()
+        '
+        'bt_Search
+        '
+        Me.bt_Search.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(234, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.bt_Search.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        Me.bt_Search.Location = New System.Drawing.Point(143, 384)
+        Me.bt_Search.TabIndex = 99
+        Me.bt_Search.UseVisualStyleBackColor = False
+        '
+        'bt_Cancel
+        '
+        Me.bt_Cancel.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(234, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.bt_Cancel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        Me.bt_Cancel.Location = New System.Drawing.Point(464, 384)
+        Me.bt_Cancel.TabIndex = 100
+        Me.bt_Cancel.UseVisualStyleBackColor = False
+        '
+        'FechaPagoHasta
+        '
+        Me.FechaPagoHasta.BackColor = System.Drawing.Color.White
+        Me.FechaPagoHasta.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FechaPagoHasta.Location = New System.Drawing.Point(502, 64)
+        Me.FechaPagoHasta.Name = "FechaPagoHasta"
+        Me.FechaPagoHasta.P_AllowFutureDates = True
+        Me.FechaPagoHasta.P_AllowPastDates = True
+        Me.FechaPagoHasta.P_AsocitedChk = False
+        Me.FechaPagoHasta.P_CurrentValue = New Date(CType(0, Long))
+        Me.FechaPagoHasta.P_DayRangeBackward = 0
+        Me.FechaPagoHasta.P_DayRangeForward = 0
+        Me.FechaPagoHasta.P_DBField = Nothing
+        Me.FechaPagoHasta.P_DBFieldType = 0
+        Me.FechaPagoHasta.P_DBId = 0
+        Me.FechaPagoHasta.P_DbTable = Nothing
+        Me.FechaPagoHasta.P_DefaultValue = New Date(CType(0, Long))
+        Me.FechaPagoHasta.P_Enabled = True
+        Me.FechaPagoHasta.P_FormatType = CType(18, C1.Win.C1Input.FormatTypeEnum)
+        Me.FechaPagoHasta.P_IgnoreUpdates = False
+        Me.FechaPagoHasta.P_IgnoreValidation = False
+        Me.FechaPagoHasta.P_InitialValue = Nothing
+        Me.FechaPagoHasta.P_LanguageId = 0
+        Me.FechaPagoHasta.P_MaxLength = 0
+        Me.FechaPagoHasta.P_NoSaveIfEmpty = False
+        Me.FechaPagoHasta.P_NoSaveIfEmptyCaption = Nothing
+        Me.FechaPagoHasta.P_NotifyErrors = True
+        Me.FechaPagoHasta.P_SecurityId = 0
+        Me.FechaPagoHasta.P_SetCaption = False
+        Me.FechaPagoHasta.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.FechaPagoHasta.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.FechaPagoHasta.P_StrictDayRange = False
+        Me.FechaPagoHasta.P_ValidOk = False
+        Me.FechaPagoHasta.Size = New System.Drawing.Size(85, 20)
+        Me.FechaPagoHasta.TabIndex = 10
+        '
+        'chk_FechaPagoHasta
+        '
+        Me.chk_FechaPagoHasta.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_FechaPagoHasta.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_FechaPagoHasta.Location = New System.Drawing.Point(378, 64)
+        Me.chk_FechaPagoHasta.Name = "chk_FechaPagoHasta"
+        Me.chk_FechaPagoHasta.P_AsocitedChk = False
+        Me.chk_FechaPagoHasta.P_CurrentValue = CType(0, Short)
+        Me.chk_FechaPagoHasta.P_DBField = Nothing
+        Me.chk_FechaPagoHasta.P_DBFieldType = 0
+        Me.chk_FechaPagoHasta.P_DBId = 0
+        Me.chk_FechaPagoHasta.P_DbTable = Nothing
+        Me.chk_FechaPagoHasta.P_DefaultValue = CType(0, Short)
+        Me.chk_FechaPagoHasta.P_Enabled = False
+        Me.chk_FechaPagoHasta.P_IgnoreUpdates = False
+        Me.chk_FechaPagoHasta.P_IgnoreValidation = False
+        Me.chk_FechaPagoHasta.P_InitialValue = CType(0, Short)
+        Me.chk_FechaPagoHasta.P_LanguageId = 0
+        Me.chk_FechaPagoHasta.P_MaxLength = 0
+        Me.chk_FechaPagoHasta.P_NoSaveIfEmpty = False
+        Me.chk_FechaPagoHasta.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_FechaPagoHasta.P_NotifyErrors = True
+        Me.chk_FechaPagoHasta.P_SecurityId = 0
+        Me.chk_FechaPagoHasta.P_SetCaption = False
+        Me.chk_FechaPagoHasta.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_FechaPagoHasta.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_FechaPagoHasta.P_Text = "Fª pago hasta"
+        Me.chk_FechaPagoHasta.P_Transparent = False
+        Me.chk_FechaPagoHasta.P_ValidOk = False
+        Me.chk_FechaPagoHasta.Size = New System.Drawing.Size(118, 20)
+        Me.chk_FechaPagoHasta.TabIndex = 9
+        Me.chk_FechaPagoHasta.TabStop = False
+        '
+        'FechaPagoDesde
+        '
+        Me.FechaPagoDesde.BackColor = System.Drawing.Color.White
+        Me.FechaPagoDesde.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FechaPagoDesde.Location = New System.Drawing.Point(135, 64)
+        Me.FechaPagoDesde.Name = "FechaPagoDesde"
+        Me.FechaPagoDesde.P_AllowFutureDates = True
+        Me.FechaPagoDesde.P_AllowPastDates = True
+        Me.FechaPagoDesde.P_AsocitedChk = False
+        Me.FechaPagoDesde.P_CurrentValue = New Date(CType(0, Long))
+        Me.FechaPagoDesde.P_DayRangeBackward = 0
+        Me.FechaPagoDesde.P_DayRangeForward = 0
+        Me.FechaPagoDesde.P_DBField = Nothing
+        Me.FechaPagoDesde.P_DBFieldType = 0
+        Me.FechaPagoDesde.P_DBId = 0
+        Me.FechaPagoDesde.P_DbTable = Nothing
+        Me.FechaPagoDesde.P_DefaultValue = New Date(CType(0, Long))
+        Me.FechaPagoDesde.P_Enabled = True
+        Me.FechaPagoDesde.P_FormatType = CType(18, C1.Win.C1Input.FormatTypeEnum)
+        Me.FechaPagoDesde.P_IgnoreUpdates = False
+        Me.FechaPagoDesde.P_IgnoreValidation = False
+        Me.FechaPagoDesde.P_InitialValue = Nothing
+        Me.FechaPagoDesde.P_LanguageId = 0
+        Me.FechaPagoDesde.P_MaxLength = 0
+        Me.FechaPagoDesde.P_NoSaveIfEmpty = False
+        Me.FechaPagoDesde.P_NoSaveIfEmptyCaption = Nothing
+        Me.FechaPagoDesde.P_NotifyErrors = True
+        Me.FechaPagoDesde.P_SecurityId = 0
+        Me.FechaPagoDesde.P_SetCaption = False
+        Me.FechaPagoDesde.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.FechaPagoDesde.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.FechaPagoDesde.P_StrictDayRange = False
+        Me.FechaPagoDesde.P_ValidOk = False
+        Me.FechaPagoDesde.Size = New System.Drawing.Size(85, 20)
+        Me.FechaPagoDesde.TabIndex = 8
+        '
+        'chk_FechaPagoDesde
+        '
+        Me.chk_FechaPagoDesde.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_FechaPagoDesde.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_FechaPagoDesde.Location = New System.Drawing.Point(12, 64)
+        Me.chk_FechaPagoDesde.Name = "chk_FechaPagoDesde"
+        Me.chk_FechaPagoDesde.P_AsocitedChk = False
+        Me.chk_FechaPagoDesde.P_CurrentValue = CType(0, Short)
+        Me.chk_FechaPagoDesde.P_DBField = Nothing
+        Me.chk_FechaPagoDesde.P_DBFieldType = 0
+        Me.chk_FechaPagoDesde.P_DBId = 0
+        Me.chk_FechaPagoDesde.P_DbTable = Nothing
+        Me.chk_FechaPagoDesde.P_DefaultValue = CType(0, Short)
+        Me.chk_FechaPagoDesde.P_Enabled = False
+        Me.chk_FechaPagoDesde.P_IgnoreUpdates = False
+        Me.chk_FechaPagoDesde.P_IgnoreValidation = False
+        Me.chk_FechaPagoDesde.P_InitialValue = CType(0, Short)
+        Me.chk_FechaPagoDesde.P_LanguageId = 0
+        Me.chk_FechaPagoDesde.P_MaxLength = 0
+        Me.chk_FechaPagoDesde.P_NoSaveIfEmpty = False
+        Me.chk_FechaPagoDesde.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_FechaPagoDesde.P_NotifyErrors = True
+        Me.chk_FechaPagoDesde.P_SecurityId = 0
+        Me.chk_FechaPagoDesde.P_SetCaption = False
+        Me.chk_FechaPagoDesde.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_FechaPagoDesde.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_FechaPagoDesde.P_Text = "Fª pago desde"
+        Me.chk_FechaPagoDesde.P_Transparent = False
+        Me.chk_FechaPagoDesde.P_ValidOk = False
+        Me.chk_FechaPagoDesde.Size = New System.Drawing.Size(117, 20)
+        Me.chk_FechaPagoDesde.TabIndex = 7
+        Me.chk_FechaPagoDesde.TabStop = False
+        '
+        'EstadoAeat
+        '
+        Me.EstadoAeat.BackColor = System.Drawing.Color.White
+        Me.EstadoAeat.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EstadoAeat.Location = New System.Drawing.Point(502, 117)
+        Me.EstadoAeat.Name = "EstadoAeat"
+        Me.EstadoAeat.P_AsocitedChk = False
+        Me.EstadoAeat.P_CurrentText = Nothing
+        Me.EstadoAeat.P_CurrentValue = Nothing
+        Me.EstadoAeat.P_DBComboTable = Nothing
+        Me.EstadoAeat.P_DBField = Nothing
+        Me.EstadoAeat.P_DBFieldType = 0
+        Me.EstadoAeat.P_DBId = 0
+        Me.EstadoAeat.P_DbTable = Nothing
+        Me.EstadoAeat.P_DefaultValue = Nothing
+        Me.EstadoAeat.P_Enabled = True
+        Me.EstadoAeat.P_FrmResultId = 0
+        Me.EstadoAeat.P_IgnoreUpdates = False
+        Me.EstadoAeat.P_IgnoreValidation = False
+        Me.EstadoAeat.P_InitialValue = Nothing
+        Me.EstadoAeat.P_LanguageId = 0
+        Me.EstadoAeat.P_MaxLength = 0
+        Me.EstadoAeat.P_NoSaveIfEmpty = False
+        Me.EstadoAeat.P_NoSaveIfEmptyCaption = Nothing
+        Me.EstadoAeat.P_NotifyErrors = True
+        Me.EstadoAeat.P_SecurityId = 0
+        Me.EstadoAeat.P_SetCaption = False
+        Me.EstadoAeat.P_SourceFilter = "tb2_code in (1,2,3)"
+        Me.EstadoAeat.P_SourceTab = 1001
+        Me.EstadoAeat.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.EstadoAeat.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.EstadoAeat.P_TmpTable = Nothing
+        Me.EstadoAeat.P_ValidOk = False
+        Me.EstadoAeat.Size = New System.Drawing.Size(264, 21)
+        Me.EstadoAeat.TabIndex = 18
+        '
+        'chk_EstadoAeat
+        '
+        Me.chk_EstadoAeat.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_EstadoAeat.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_EstadoAeat.Location = New System.Drawing.Point(378, 117)
+        Me.chk_EstadoAeat.Name = "chk_EstadoAeat"
+        Me.chk_EstadoAeat.P_AsocitedChk = False
+        Me.chk_EstadoAeat.P_CurrentValue = CType(0, Short)
+        Me.chk_EstadoAeat.P_DBField = Nothing
+        Me.chk_EstadoAeat.P_DBFieldType = 0
+        Me.chk_EstadoAeat.P_DBId = 0
+        Me.chk_EstadoAeat.P_DbTable = Nothing
+        Me.chk_EstadoAeat.P_DefaultValue = CType(0, Short)
+        Me.chk_EstadoAeat.P_Enabled = False
+        Me.chk_EstadoAeat.P_IgnoreUpdates = False
+        Me.chk_EstadoAeat.P_IgnoreValidation = False
+        Me.chk_EstadoAeat.P_InitialValue = CType(0, Short)
+        Me.chk_EstadoAeat.P_LanguageId = 0
+        Me.chk_EstadoAeat.P_MaxLength = 0
+        Me.chk_EstadoAeat.P_NoSaveIfEmpty = False
+        Me.chk_EstadoAeat.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_EstadoAeat.P_NotifyErrors = True
+        Me.chk_EstadoAeat.P_SecurityId = 0
+        Me.chk_EstadoAeat.P_SetCaption = False
+        Me.chk_EstadoAeat.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_EstadoAeat.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_EstadoAeat.P_Text = "Estado AEAT"
+        Me.chk_EstadoAeat.P_Transparent = False
+        Me.chk_EstadoAeat.P_ValidOk = False
+        Me.chk_EstadoAeat.Size = New System.Drawing.Size(118, 20)
+        Me.chk_EstadoAeat.TabIndex = 17
+        Me.chk_EstadoAeat.TabStop = False
+        '
+        'Estado
+        '
+        Me.Estado.BackColor = System.Drawing.Color.White
+        Me.Estado.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Estado.Location = New System.Drawing.Point(135, 116)
+        Me.Estado.Name = "Estado"
+        Me.Estado.P_AsocitedChk = False
+        Me.Estado.P_CurrentText = Nothing
+        Me.Estado.P_CurrentValue = Nothing
+        Me.Estado.P_DBComboTable = Nothing
+        Me.Estado.P_DBField = Nothing
+        Me.Estado.P_DBFieldType = 0
+        Me.Estado.P_DBId = 0
+        Me.Estado.P_DbTable = Nothing
+        Me.Estado.P_DefaultValue = Nothing
+        Me.Estado.P_Enabled = True
+        Me.Estado.P_FrmResultId = 0
+        Me.Estado.P_IgnoreUpdates = False
+        Me.Estado.P_IgnoreValidation = False
+        Me.Estado.P_InitialValue = Nothing
+        Me.Estado.P_LanguageId = 0
+        Me.Estado.P_MaxLength = 0
+        Me.Estado.P_NoSaveIfEmpty = False
+        Me.Estado.P_NoSaveIfEmptyCaption = Nothing
+        Me.Estado.P_NotifyErrors = True
+        Me.Estado.P_SecurityId = 0
+        Me.Estado.P_SetCaption = False
+        Me.Estado.P_SourceFilter = "tb2_code >= 9"
+        Me.Estado.P_SourceTab = 1001
+        Me.Estado.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.Estado.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.Estado.P_TmpTable = Nothing
+        Me.Estado.P_ValidOk = False
+        Me.Estado.Size = New System.Drawing.Size(230, 21)
+        Me.Estado.TabIndex = 16
+        '
+        'chk_Estado
+        '
+        Me.chk_Estado.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_Estado.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_Estado.Location = New System.Drawing.Point(12, 116)
+        Me.chk_Estado.Name = "chk_Estado"
+        Me.chk_Estado.P_AsocitedChk = False
+        Me.chk_Estado.P_CurrentValue = CType(0, Short)
+        Me.chk_Estado.P_DBField = Nothing
+        Me.chk_Estado.P_DBFieldType = 0
+        Me.chk_Estado.P_DBId = 0
+        Me.chk_Estado.P_DbTable = Nothing
+        Me.chk_Estado.P_DefaultValue = CType(0, Short)
+        Me.chk_Estado.P_Enabled = False
+        Me.chk_Estado.P_IgnoreUpdates = False
+        Me.chk_Estado.P_IgnoreValidation = False
+        Me.chk_Estado.P_InitialValue = CType(0, Short)
+        Me.chk_Estado.P_LanguageId = 0
+        Me.chk_Estado.P_MaxLength = 0
+        Me.chk_Estado.P_NoSaveIfEmpty = False
+        Me.chk_Estado.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_Estado.P_NotifyErrors = True
+        Me.chk_Estado.P_SecurityId = 0
+        Me.chk_Estado.P_SetCaption = False
+        Me.chk_Estado.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_Estado.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_Estado.P_Text = "Estado envío"
+        Me.chk_Estado.P_Transparent = False
+        Me.chk_Estado.P_ValidOk = False
+        Me.chk_Estado.Size = New System.Drawing.Size(117, 20)
+        Me.chk_Estado.TabIndex = 15
+        Me.chk_Estado.TabStop = False
+        '
+        'TipoFactura
+        '
+        Me.TipoFactura.BackColor = System.Drawing.Color.White
+        Me.TipoFactura.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TipoFactura.Location = New System.Drawing.Point(502, 90)
+        Me.TipoFactura.Name = "TipoFactura"
+        Me.TipoFactura.P_AddEmptyValue = False
+        Me.TipoFactura.P_AsocitedChk = False
+        Me.TipoFactura.P_CurrentText = Nothing
+        Me.TipoFactura.P_CurrentValue = Nothing
+        Me.TipoFactura.P_DBComboTable = Nothing
+        Me.TipoFactura.P_DBField = ""
+        Me.TipoFactura.P_DBFieldType = 0
+        Me.TipoFactura.P_DBId = 0
+        Me.TipoFactura.P_DbTable = ""
+        Me.TipoFactura.P_DefaultValue = Nothing
+        Me.TipoFactura.P_Enabled = True
+        Me.TipoFactura.P_IgnoreUpdates = False
+        Me.TipoFactura.P_IgnoreValidation = False
+        Me.TipoFactura.P_InitialValue = Nothing
+        Me.TipoFactura.P_LanguageId = 0
+        Me.TipoFactura.P_ManualReset = True
+        Me.TipoFactura.P_MaxLength = 0
+        Me.TipoFactura.P_NoSaveIfEmpty = False
+        Me.TipoFactura.P_NoSaveIfEmptyCaption = Nothing
+        Me.TipoFactura.P_NotifyErrors = True
+        Me.TipoFactura.P_SecurityId = 0
+        Me.TipoFactura.P_SetCaption = False
+        Me.TipoFactura.P_SourceOkToAdd = False
+        Me.TipoFactura.P_SourceSQL = Nothing
+        Me.TipoFactura.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.TipoFactura.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.TipoFactura.P_ValidOk = False
+        Me.TipoFactura.Size = New System.Drawing.Size(264, 21)
+        Me.TipoFactura.TabIndex = 14
+        '
+        'chk_TipoFactura
+        '
+        Me.chk_TipoFactura.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_TipoFactura.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_TipoFactura.Location = New System.Drawing.Point(378, 90)
+        Me.chk_TipoFactura.Name = "chk_TipoFactura"
+        Me.chk_TipoFactura.P_AsocitedChk = False
+        Me.chk_TipoFactura.P_CurrentValue = CType(0, Short)
+        Me.chk_TipoFactura.P_DBField = Nothing
+        Me.chk_TipoFactura.P_DBFieldType = 0
+        Me.chk_TipoFactura.P_DBId = 0
+        Me.chk_TipoFactura.P_DbTable = Nothing
+        Me.chk_TipoFactura.P_DefaultValue = CType(0, Short)
+        Me.chk_TipoFactura.P_Enabled = False
+        Me.chk_TipoFactura.P_IgnoreUpdates = False
+        Me.chk_TipoFactura.P_IgnoreValidation = False
+        Me.chk_TipoFactura.P_InitialValue = CType(0, Short)
+        Me.chk_TipoFactura.P_LanguageId = 0
+        Me.chk_TipoFactura.P_MaxLength = 0
+        Me.chk_TipoFactura.P_NoSaveIfEmpty = False
+        Me.chk_TipoFactura.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_TipoFactura.P_NotifyErrors = True
+        Me.chk_TipoFactura.P_SecurityId = 0
+        Me.chk_TipoFactura.P_SetCaption = False
+        Me.chk_TipoFactura.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_TipoFactura.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_TipoFactura.P_Text = "Tipo factura"
+        Me.chk_TipoFactura.P_Transparent = False
+        Me.chk_TipoFactura.P_ValidOk = False
+        Me.chk_TipoFactura.Size = New System.Drawing.Size(118, 20)
+        Me.chk_TipoFactura.TabIndex = 13
+        Me.chk_TipoFactura.TabStop = False
+        '
+        'ReceptorNombre
+        '
+        Me.ReceptorNombre.BackColor = System.Drawing.Color.White
+        Me.ReceptorNombre.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ReceptorNombre.Location = New System.Drawing.Point(502, 12)
+        Me.ReceptorNombre.Name = "ReceptorNombre"
+        Me.ReceptorNombre.P_AllowDuplicates = True
+        Me.ReceptorNombre.P_AllowedChars = Nothing
+        Me.ReceptorNombre.P_AsocitedChk = False
+        Me.ReceptorNombre.P_CleanValue = CType(0, Short)
+        Me.ReceptorNombre.P_CurrentValue = Nothing
+        Me.ReceptorNombre.P_DBField = Nothing
+        Me.ReceptorNombre.P_DBFieldType = 0
+        Me.ReceptorNombre.P_DBId = 0
+        Me.ReceptorNombre.P_DbTable = Nothing
+        Me.ReceptorNombre.P_Decimals = CType(2, Short)
+        Me.ReceptorNombre.P_DefaultValue = Nothing
+        Me.ReceptorNombre.P_Enabled = True
+        Me.ReceptorNombre.P_Format = CType(1, Short)
+        Me.ReceptorNombre.P_IgnoreUpdates = False
+        Me.ReceptorNombre.P_IgnoreValidation = False
+        Me.ReceptorNombre.P_InitialValue = Nothing
+        Me.ReceptorNombre.P_LanguageId = 0
+        Me.ReceptorNombre.P_MaxLength = 60
+        Me.ReceptorNombre.P_NoSaveIfEmpty = False
+        Me.ReceptorNombre.P_NoSaveIfEmptyCaption = Nothing
+        Me.ReceptorNombre.P_NotifyErrors = True
+        Me.ReceptorNombre.P_Readonly = False
+        Me.ReceptorNombre.P_SecurityId = 0
+        Me.ReceptorNombre.P_SetCaption = False
+        Me.ReceptorNombre.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.ReceptorNombre.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.ReceptorNombre.P_ValidOk = False
+        Me.ReceptorNombre.Size = New System.Drawing.Size(264, 20)
+        Me.ReceptorNombre.TabIndex = 2
+        '
+        'chk_EmisorNombre
+        '
+        Me.chk_EmisorNombre.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_EmisorNombre.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_EmisorNombre.Location = New System.Drawing.Point(378, 12)
+        Me.chk_EmisorNombre.Name = "chk_EmisorNombre"
+        Me.chk_EmisorNombre.P_AsocitedChk = False
+        Me.chk_EmisorNombre.P_CurrentValue = CType(0, Short)
+        Me.chk_EmisorNombre.P_DBField = Nothing
+        Me.chk_EmisorNombre.P_DBFieldType = 0
+        Me.chk_EmisorNombre.P_DBId = 0
+        Me.chk_EmisorNombre.P_DbTable = Nothing
+        Me.chk_EmisorNombre.P_DefaultValue = CType(0, Short)
+        Me.chk_EmisorNombre.P_Enabled = False
+        Me.chk_EmisorNombre.P_IgnoreUpdates = False
+        Me.chk_EmisorNombre.P_IgnoreValidation = False
+        Me.chk_EmisorNombre.P_InitialValue = CType(0, Short)
+        Me.chk_EmisorNombre.P_LanguageId = 0
+        Me.chk_EmisorNombre.P_MaxLength = 0
+        Me.chk_EmisorNombre.P_NoSaveIfEmpty = False
+        Me.chk_EmisorNombre.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_EmisorNombre.P_NotifyErrors = True
+        Me.chk_EmisorNombre.P_SecurityId = 0
+        Me.chk_EmisorNombre.P_SetCaption = False
+        Me.chk_EmisorNombre.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_EmisorNombre.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_EmisorNombre.P_Text = "Nombre emisor"
+        Me.chk_EmisorNombre.P_Transparent = False
+        Me.chk_EmisorNombre.P_ValidOk = False
+        Me.chk_EmisorNombre.Size = New System.Drawing.Size(118, 20)
+        Me.chk_EmisorNombre.TabIndex = 1
+        Me.chk_EmisorNombre.TabStop = False
+        '
+        'NumeroFactura
+        '
+        Me.NumeroFactura.BackColor = System.Drawing.Color.White
+        Me.NumeroFactura.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.NumeroFactura.Location = New System.Drawing.Point(135, 90)
+        Me.NumeroFactura.Name = "NumeroFactura"
+        Me.NumeroFactura.P_AllowDuplicates = True
+        Me.NumeroFactura.P_AllowedChars = Nothing
+        Me.NumeroFactura.P_AsocitedChk = False
+        Me.NumeroFactura.P_CleanValue = CType(0, Short)
+        Me.NumeroFactura.P_CurrentValue = Nothing
+        Me.NumeroFactura.P_DBField = Nothing
+        Me.NumeroFactura.P_DBFieldType = 0
+        Me.NumeroFactura.P_DBId = 0
+        Me.NumeroFactura.P_DbTable = Nothing
+        Me.NumeroFactura.P_Decimals = CType(2, Short)
+        Me.NumeroFactura.P_DefaultValue = Nothing
+        Me.NumeroFactura.P_Enabled = True
+        Me.NumeroFactura.P_Format = CType(1, Short)
+        Me.NumeroFactura.P_IgnoreUpdates = False
+        Me.NumeroFactura.P_IgnoreValidation = False
+        Me.NumeroFactura.P_InitialValue = Nothing
+        Me.NumeroFactura.P_LanguageId = 0
+        Me.NumeroFactura.P_MaxLength = 60
+        Me.NumeroFactura.P_NoSaveIfEmpty = False
+        Me.NumeroFactura.P_NoSaveIfEmptyCaption = Nothing
+        Me.NumeroFactura.P_NotifyErrors = True
+        Me.NumeroFactura.P_Readonly = False
+        Me.NumeroFactura.P_SecurityId = 0
+        Me.NumeroFactura.P_SetCaption = False
+        Me.NumeroFactura.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.NumeroFactura.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.NumeroFactura.P_ValidOk = False
+        Me.NumeroFactura.Size = New System.Drawing.Size(230, 20)
+        Me.NumeroFactura.TabIndex = 12
+        '
+        'chk_NumeroFactura
+        '
+        Me.chk_NumeroFactura.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_NumeroFactura.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_NumeroFactura.Location = New System.Drawing.Point(12, 90)
+        Me.chk_NumeroFactura.Name = "chk_NumeroFactura"
+        Me.chk_NumeroFactura.P_AsocitedChk = False
+        Me.chk_NumeroFactura.P_CurrentValue = CType(0, Short)
+        Me.chk_NumeroFactura.P_DBField = Nothing
+        Me.chk_NumeroFactura.P_DBFieldType = 0
+        Me.chk_NumeroFactura.P_DBId = 0
+        Me.chk_NumeroFactura.P_DbTable = Nothing
+        Me.chk_NumeroFactura.P_DefaultValue = CType(0, Short)
+        Me.chk_NumeroFactura.P_Enabled = False
+        Me.chk_NumeroFactura.P_IgnoreUpdates = False
+        Me.chk_NumeroFactura.P_IgnoreValidation = False
+        Me.chk_NumeroFactura.P_InitialValue = CType(0, Short)
+        Me.chk_NumeroFactura.P_LanguageId = 0
+        Me.chk_NumeroFactura.P_MaxLength = 0
+        Me.chk_NumeroFactura.P_NoSaveIfEmpty = False
+        Me.chk_NumeroFactura.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_NumeroFactura.P_NotifyErrors = True
+        Me.chk_NumeroFactura.P_SecurityId = 0
+        Me.chk_NumeroFactura.P_SetCaption = False
+        Me.chk_NumeroFactura.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_NumeroFactura.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_NumeroFactura.P_Text = "Nº factura"
+        Me.chk_NumeroFactura.P_Transparent = False
+        Me.chk_NumeroFactura.P_ValidOk = False
+        Me.chk_NumeroFactura.Size = New System.Drawing.Size(117, 20)
+        Me.chk_NumeroFactura.TabIndex = 11
+        Me.chk_NumeroFactura.TabStop = False
+        '
+        'chk_Enviado
+        '
+        Me.chk_Enviado.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_Enviado.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_Enviado.Location = New System.Drawing.Point(318, 212)
+        Me.chk_Enviado.Name = "chk_Enviado"
+        Me.chk_Enviado.P_AsocitedChk = False
+        Me.chk_Enviado.P_CurrentValue = CType(0, Short)
+        Me.chk_Enviado.P_DBField = Nothing
+        Me.chk_Enviado.P_DBFieldType = 0
+        Me.chk_Enviado.P_DBId = 0
+        Me.chk_Enviado.P_DbTable = Nothing
+        Me.chk_Enviado.P_DefaultValue = CType(0, Short)
+        Me.chk_Enviado.P_Enabled = True
+        Me.chk_Enviado.P_IgnoreUpdates = False
+        Me.chk_Enviado.P_IgnoreValidation = False
+        Me.chk_Enviado.P_InitialValue = CType(0, Short)
+        Me.chk_Enviado.P_LanguageId = 0
+        Me.chk_Enviado.P_MaxLength = 0
+        Me.chk_Enviado.P_NoSaveIfEmpty = False
+        Me.chk_Enviado.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_Enviado.P_NotifyErrors = True
+        Me.chk_Enviado.P_SecurityId = 0
+        Me.chk_Enviado.P_SetCaption = False
+        Me.chk_Enviado.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_Enviado.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_Enviado.P_Text = "Solo enviado"
+        Me.chk_Enviado.P_Transparent = False
+        Me.chk_Enviado.P_ValidOk = False
+        Me.chk_Enviado.Size = New System.Drawing.Size(179, 20)
+        Me.chk_Enviado.TabIndex = 99
+        '
+        'chk_Pendiente
+        '
+        Me.chk_Pendiente.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_Pendiente.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_Pendiente.Location = New System.Drawing.Point(135, 212)
+        Me.chk_Pendiente.Name = "chk_Pendiente"
+        Me.chk_Pendiente.P_AsocitedChk = False
+        Me.chk_Pendiente.P_CurrentValue = CType(0, Short)
+        Me.chk_Pendiente.P_DBField = Nothing
+        Me.chk_Pendiente.P_DBFieldType = 0
+        Me.chk_Pendiente.P_DBId = 0
+        Me.chk_Pendiente.P_DbTable = Nothing
+        Me.chk_Pendiente.P_DefaultValue = CType(0, Short)
+        Me.chk_Pendiente.P_Enabled = True
+        Me.chk_Pendiente.P_IgnoreUpdates = False
+        Me.chk_Pendiente.P_IgnoreValidation = False
+        Me.chk_Pendiente.P_InitialValue = CType(0, Short)
+        Me.chk_Pendiente.P_LanguageId = 0
+        Me.chk_Pendiente.P_MaxLength = 0
+        Me.chk_Pendiente.P_NoSaveIfEmpty = False
+        Me.chk_Pendiente.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_Pendiente.P_NotifyErrors = True
+        Me.chk_Pendiente.P_SecurityId = 0
+        Me.chk_Pendiente.P_SetCaption = False
+        Me.chk_Pendiente.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_Pendiente.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_Pendiente.P_Text = "Solo pendiente de enviar"
+        Me.chk_Pendiente.P_Transparent = False
+        Me.chk_Pendiente.P_ValidOk = False
+        Me.chk_Pendiente.Size = New System.Drawing.Size(179, 20)
+        Me.chk_Pendiente.TabIndex = 98
+        '
+        'chk_SinIncidencia
+        '
+        Me.chk_SinIncidencia.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_SinIncidencia.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_SinIncidencia.Location = New System.Drawing.Point(318, 186)
+        Me.chk_SinIncidencia.Name = "chk_SinIncidencia"
+        Me.chk_SinIncidencia.P_AsocitedChk = False
+        Me.chk_SinIncidencia.P_CurrentValue = CType(0, Short)
+        Me.chk_SinIncidencia.P_DBField = Nothing
+        Me.chk_SinIncidencia.P_DBFieldType = 0
+        Me.chk_SinIncidencia.P_DBId = 0
+        Me.chk_SinIncidencia.P_DbTable = Nothing
+        Me.chk_SinIncidencia.P_DefaultValue = CType(0, Short)
+        Me.chk_SinIncidencia.P_Enabled = True
+        Me.chk_SinIncidencia.P_IgnoreUpdates = False
+        Me.chk_SinIncidencia.P_IgnoreValidation = False
+        Me.chk_SinIncidencia.P_InitialValue = CType(0, Short)
+        Me.chk_SinIncidencia.P_LanguageId = 0
+        Me.chk_SinIncidencia.P_MaxLength = 0
+        Me.chk_SinIncidencia.P_NoSaveIfEmpty = False
+        Me.chk_SinIncidencia.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_SinIncidencia.P_NotifyErrors = True
+        Me.chk_SinIncidencia.P_SecurityId = 0
+        Me.chk_SinIncidencia.P_SetCaption = False
+        Me.chk_SinIncidencia.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_SinIncidencia.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_SinIncidencia.P_Text = "Solo sin incidencia"
+        Me.chk_SinIncidencia.P_Transparent = False
+        Me.chk_SinIncidencia.P_ValidOk = False
+        Me.chk_SinIncidencia.Size = New System.Drawing.Size(145, 20)
+        Me.chk_SinIncidencia.TabIndex = 97
+        '
+        'chk_ConIncidencia
+        '
+        Me.chk_ConIncidencia.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_ConIncidencia.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_ConIncidencia.Location = New System.Drawing.Point(135, 186)
+        Me.chk_ConIncidencia.Name = "chk_ConIncidencia"
+        Me.chk_ConIncidencia.P_AsocitedChk = False
+        Me.chk_ConIncidencia.P_CurrentValue = CType(0, Short)
+        Me.chk_ConIncidencia.P_DBField = Nothing
+        Me.chk_ConIncidencia.P_DBFieldType = 0
+        Me.chk_ConIncidencia.P_DBId = 0
+        Me.chk_ConIncidencia.P_DbTable = Nothing
+        Me.chk_ConIncidencia.P_DefaultValue = CType(0, Short)
+        Me.chk_ConIncidencia.P_Enabled = True
+        Me.chk_ConIncidencia.P_IgnoreUpdates = False
+        Me.chk_ConIncidencia.P_IgnoreValidation = False
+        Me.chk_ConIncidencia.P_InitialValue = CType(0, Short)
+        Me.chk_ConIncidencia.P_LanguageId = 0
+        Me.chk_ConIncidencia.P_MaxLength = 0
+        Me.chk_ConIncidencia.P_NoSaveIfEmpty = False
+        Me.chk_ConIncidencia.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_ConIncidencia.P_NotifyErrors = True
+        Me.chk_ConIncidencia.P_SecurityId = 0
+        Me.chk_ConIncidencia.P_SetCaption = False
+        Me.chk_ConIncidencia.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_ConIncidencia.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_ConIncidencia.P_Text = "Solo con incidencia"
+        Me.chk_ConIncidencia.P_Transparent = False
+        Me.chk_ConIncidencia.P_ValidOk = False
+        Me.chk_ConIncidencia.Size = New System.Drawing.Size(146, 20)
+        Me.chk_ConIncidencia.TabIndex = 96
+        '
+        'FechaFacturaHasta
+        '
+        Me.FechaFacturaHasta.BackColor = System.Drawing.Color.White
+        Me.FechaFacturaHasta.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FechaFacturaHasta.Location = New System.Drawing.Point(502, 38)
+        Me.FechaFacturaHasta.Name = "FechaFacturaHasta"
+        Me.FechaFacturaHasta.P_AllowFutureDates = True
+        Me.FechaFacturaHasta.P_AllowPastDates = True
+        Me.FechaFacturaHasta.P_AsocitedChk = False
+        Me.FechaFacturaHasta.P_CurrentValue = New Date(CType(0, Long))
+        Me.FechaFacturaHasta.P_DayRangeBackward = 0
+        Me.FechaFacturaHasta.P_DayRangeForward = 0
+        Me.FechaFacturaHasta.P_DBField = Nothing
+        Me.FechaFacturaHasta.P_DBFieldType = 0
+        Me.FechaFacturaHasta.P_DBId = 0
+        Me.FechaFacturaHasta.P_DbTable = Nothing
+        Me.FechaFacturaHasta.P_DefaultValue = New Date(CType(0, Long))
+        Me.FechaFacturaHasta.P_Enabled = True
+        Me.FechaFacturaHasta.P_FormatType = CType(18, C1.Win.C1Input.FormatTypeEnum)
+        Me.FechaFacturaHasta.P_IgnoreUpdates = False
+        Me.FechaFacturaHasta.P_IgnoreValidation = False
+        Me.FechaFacturaHasta.P_InitialValue = Nothing
+        Me.FechaFacturaHasta.P_LanguageId = 0
+        Me.FechaFacturaHasta.P_MaxLength = 0
+        Me.FechaFacturaHasta.P_NoSaveIfEmpty = False
+        Me.FechaFacturaHasta.P_NoSaveIfEmptyCaption = Nothing
+        Me.FechaFacturaHasta.P_NotifyErrors = True
+        Me.FechaFacturaHasta.P_SecurityId = 0
+        Me.FechaFacturaHasta.P_SetCaption = False
+        Me.FechaFacturaHasta.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.FechaFacturaHasta.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.FechaFacturaHasta.P_StrictDayRange = False
+        Me.FechaFacturaHasta.P_ValidOk = False
+        Me.FechaFacturaHasta.Size = New System.Drawing.Size(85, 20)
+        Me.FechaFacturaHasta.TabIndex = 6
+        '
+        'chk_FechaFacturaHasta
+        '
+        Me.chk_FechaFacturaHasta.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_FechaFacturaHasta.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_FechaFacturaHasta.Location = New System.Drawing.Point(378, 38)
+        Me.chk_FechaFacturaHasta.Name = "chk_FechaFacturaHasta"
+        Me.chk_FechaFacturaHasta.P_AsocitedChk = False
+        Me.chk_FechaFacturaHasta.P_CurrentValue = CType(0, Short)
+        Me.chk_FechaFacturaHasta.P_DBField = Nothing
+        Me.chk_FechaFacturaHasta.P_DBFieldType = 0
+        Me.chk_FechaFacturaHasta.P_DBId = 0
+        Me.chk_FechaFacturaHasta.P_DbTable = Nothing
+        Me.chk_FechaFacturaHasta.P_DefaultValue = CType(0, Short)
+        Me.chk_FechaFacturaHasta.P_Enabled = False
+        Me.chk_FechaFacturaHasta.P_IgnoreUpdates = False
+        Me.chk_FechaFacturaHasta.P_IgnoreValidation = False
+        Me.chk_FechaFacturaHasta.P_InitialValue = CType(0, Short)
+        Me.chk_FechaFacturaHasta.P_LanguageId = 0
+        Me.chk_FechaFacturaHasta.P_MaxLength = 0
+        Me.chk_FechaFacturaHasta.P_NoSaveIfEmpty = False
+        Me.chk_FechaFacturaHasta.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_FechaFacturaHasta.P_NotifyErrors = True
+        Me.chk_FechaFacturaHasta.P_SecurityId = 0
+        Me.chk_FechaFacturaHasta.P_SetCaption = False
+        Me.chk_FechaFacturaHasta.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_FechaFacturaHasta.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_FechaFacturaHasta.P_Text = "Fª factura hasta"
+        Me.chk_FechaFacturaHasta.P_Transparent = False
+        Me.chk_FechaFacturaHasta.P_ValidOk = False
+        Me.chk_FechaFacturaHasta.Size = New System.Drawing.Size(118, 20)
+        Me.chk_FechaFacturaHasta.TabIndex = 5
+        Me.chk_FechaFacturaHasta.TabStop = False
+        '
+        'FechaFacturaDesde
+        '
+        Me.FechaFacturaDesde.BackColor = System.Drawing.Color.White
+        Me.FechaFacturaDesde.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FechaFacturaDesde.Location = New System.Drawing.Point(135, 38)
+        Me.FechaFacturaDesde.Name = "FechaFacturaDesde"
+        Me.FechaFacturaDesde.P_AllowFutureDates = True
+        Me.FechaFacturaDesde.P_AllowPastDates = True
+        Me.FechaFacturaDesde.P_AsocitedChk = False
+        Me.FechaFacturaDesde.P_CurrentValue = New Date(CType(0, Long))
+        Me.FechaFacturaDesde.P_DayRangeBackward = 0
+        Me.FechaFacturaDesde.P_DayRangeForward = 0
+        Me.FechaFacturaDesde.P_DBField = Nothing
+        Me.FechaFacturaDesde.P_DBFieldType = 0
+        Me.FechaFacturaDesde.P_DBId = 0
+        Me.FechaFacturaDesde.P_DbTable = Nothing
+        Me.FechaFacturaDesde.P_DefaultValue = New Date(CType(0, Long))
+        Me.FechaFacturaDesde.P_Enabled = True
+        Me.FechaFacturaDesde.P_FormatType = CType(18, C1.Win.C1Input.FormatTypeEnum)
+        Me.FechaFacturaDesde.P_IgnoreUpdates = False
+        Me.FechaFacturaDesde.P_IgnoreValidation = False
+        Me.FechaFacturaDesde.P_InitialValue = Nothing
+        Me.FechaFacturaDesde.P_LanguageId = 0
+        Me.FechaFacturaDesde.P_MaxLength = 0
+        Me.FechaFacturaDesde.P_NoSaveIfEmpty = False
+        Me.FechaFacturaDesde.P_NoSaveIfEmptyCaption = Nothing
+        Me.FechaFacturaDesde.P_NotifyErrors = True
+        Me.FechaFacturaDesde.P_SecurityId = 0
+        Me.FechaFacturaDesde.P_SetCaption = False
+        Me.FechaFacturaDesde.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.FechaFacturaDesde.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.FechaFacturaDesde.P_StrictDayRange = False
+        Me.FechaFacturaDesde.P_ValidOk = False
+        Me.FechaFacturaDesde.Size = New System.Drawing.Size(85, 20)
+        Me.FechaFacturaDesde.TabIndex = 4
+        '
+        'chk_FechaFacturaDesde
+        '
+        Me.chk_FechaFacturaDesde.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_FechaFacturaDesde.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_FechaFacturaDesde.Location = New System.Drawing.Point(12, 38)
+        Me.chk_FechaFacturaDesde.Name = "chk_FechaFacturaDesde"
+        Me.chk_FechaFacturaDesde.P_AsocitedChk = False
+        Me.chk_FechaFacturaDesde.P_CurrentValue = CType(0, Short)
+        Me.chk_FechaFacturaDesde.P_DBField = Nothing
+        Me.chk_FechaFacturaDesde.P_DBFieldType = 0
+        Me.chk_FechaFacturaDesde.P_DBId = 0
+        Me.chk_FechaFacturaDesde.P_DbTable = Nothing
+        Me.chk_FechaFacturaDesde.P_DefaultValue = CType(0, Short)
+        Me.chk_FechaFacturaDesde.P_Enabled = False
+        Me.chk_FechaFacturaDesde.P_IgnoreUpdates = False
+        Me.chk_FechaFacturaDesde.P_IgnoreValidation = False
+        Me.chk_FechaFacturaDesde.P_InitialValue = CType(0, Short)
+        Me.chk_FechaFacturaDesde.P_LanguageId = 0
+        Me.chk_FechaFacturaDesde.P_MaxLength = 0
+        Me.chk_FechaFacturaDesde.P_NoSaveIfEmpty = False
+        Me.chk_FechaFacturaDesde.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_FechaFacturaDesde.P_NotifyErrors = True
+        Me.chk_FechaFacturaDesde.P_SecurityId = 0
+        Me.chk_FechaFacturaDesde.P_SetCaption = False
+        Me.chk_FechaFacturaDesde.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_FechaFacturaDesde.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_FechaFacturaDesde.P_Text = "Fª factura desde"
+        Me.chk_FechaFacturaDesde.P_Transparent = False
+        Me.chk_FechaFacturaDesde.P_ValidOk = False
+        Me.chk_FechaFacturaDesde.Size = New System.Drawing.Size(117, 20)
+        Me.chk_FechaFacturaDesde.TabIndex = 3
+        Me.chk_FechaFacturaDesde.TabStop = False
+        '
+        'EmisorNif
+        '
+        Me.EmisorNif.BackColor = System.Drawing.Color.White
+        Me.EmisorNif.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EmisorNif.Location = New System.Drawing.Point(135, 12)
+        Me.EmisorNif.Name = "EmisorNif"
+        Me.EmisorNif.P_AllowDuplicates = True
+        Me.EmisorNif.P_AllowedChars = Nothing
+        Me.EmisorNif.P_AsocitedChk = False
+        Me.EmisorNif.P_CleanValue = CType(0, Short)
+        Me.EmisorNif.P_CurrentValue = Nothing
+        Me.EmisorNif.P_DBField = Nothing
+        Me.EmisorNif.P_DBFieldType = 0
+        Me.EmisorNif.P_DBId = 0
+        Me.EmisorNif.P_DbTable = Nothing
+        Me.EmisorNif.P_Decimals = CType(2, Short)
+        Me.EmisorNif.P_DefaultValue = Nothing
+        Me.EmisorNif.P_Enabled = True
+        Me.EmisorNif.P_Format = CType(1, Short)
+        Me.EmisorNif.P_IgnoreUpdates = False
+        Me.EmisorNif.P_IgnoreValidation = False
+        Me.EmisorNif.P_InitialValue = Nothing
+        Me.EmisorNif.P_LanguageId = 0
+        Me.EmisorNif.P_MaxLength = 9
+        Me.EmisorNif.P_NoSaveIfEmpty = False
+        Me.EmisorNif.P_NoSaveIfEmptyCaption = Nothing
+        Me.EmisorNif.P_NotifyErrors = True
+        Me.EmisorNif.P_Readonly = False
+        Me.EmisorNif.P_SecurityId = 0
+        Me.EmisorNif.P_SetCaption = False
+        Me.EmisorNif.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.EmisorNif.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.EmisorNif.P_ValidOk = False
+        Me.EmisorNif.Size = New System.Drawing.Size(151, 20)
+        Me.EmisorNif.TabIndex = 0
+        '
+        'chk_EmisorNif
+        '
+        Me.chk_EmisorNif.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_EmisorNif.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_EmisorNif.Location = New System.Drawing.Point(12, 12)
+        Me.chk_EmisorNif.Name = "chk_EmisorNif"
+        Me.chk_EmisorNif.P_AsocitedChk = False
+        Me.chk_EmisorNif.P_CurrentValue = CType(0, Short)
+        Me.chk_EmisorNif.P_DBField = Nothing
+        Me.chk_EmisorNif.P_DBFieldType = 0
+        Me.chk_EmisorNif.P_DBId = 0
+        Me.chk_EmisorNif.P_DbTable = Nothing
+        Me.chk_EmisorNif.P_DefaultValue = CType(0, Short)
+        Me.chk_EmisorNif.P_Enabled = False
+        Me.chk_EmisorNif.P_IgnoreUpdates = False
+        Me.chk_EmisorNif.P_IgnoreValidation = False
+        Me.chk_EmisorNif.P_InitialValue = CType(0, Short)
+        Me.chk_EmisorNif.P_LanguageId = 0
+        Me.chk_EmisorNif.P_MaxLength = 0
+        Me.chk_EmisorNif.P_NoSaveIfEmpty = False
+        Me.chk_EmisorNif.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_EmisorNif.P_NotifyErrors = True
+        Me.chk_EmisorNif.P_SecurityId = 0
+        Me.chk_EmisorNif.P_SetCaption = False
+        Me.chk_EmisorNif.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_EmisorNif.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_EmisorNif.P_Text = "Nif emisor"
+        Me.chk_EmisorNif.P_Transparent = False
+        Me.chk_EmisorNif.P_ValidOk = False
+        Me.chk_EmisorNif.Size = New System.Drawing.Size(117, 20)
+        Me.chk_EmisorNif.TabIndex = 21
+        Me.chk_EmisorNif.TabStop = False
+        '
+        'chk_PagoNumero
+        '
+        Me.chk_PagoNumero.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_PagoNumero.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_PagoNumero.Location = New System.Drawing.Point(12, 142)
+        Me.chk_PagoNumero.Name = "chk_PagoNumero"
+        Me.chk_PagoNumero.P_AsocitedChk = False
+        Me.chk_PagoNumero.P_CurrentValue = CType(0, Short)
+        Me.chk_PagoNumero.P_DBField = Nothing
+        Me.chk_PagoNumero.P_DBFieldType = 0
+        Me.chk_PagoNumero.P_DBId = 0
+        Me.chk_PagoNumero.P_DbTable = Nothing
+        Me.chk_PagoNumero.P_DefaultValue = CType(0, Short)
+        Me.chk_PagoNumero.P_Enabled = False
+        Me.chk_PagoNumero.P_IgnoreUpdates = False
+        Me.chk_PagoNumero.P_IgnoreValidation = False
+        Me.chk_PagoNumero.P_InitialValue = CType(0, Short)
+        Me.chk_PagoNumero.P_LanguageId = 0
+        Me.chk_PagoNumero.P_MaxLength = 0
+        Me.chk_PagoNumero.P_NoSaveIfEmpty = False
+        Me.chk_PagoNumero.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_PagoNumero.P_NotifyErrors = True
+        Me.chk_PagoNumero.P_SecurityId = 0
+        Me.chk_PagoNumero.P_SetCaption = False
+        Me.chk_PagoNumero.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_PagoNumero.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_PagoNumero.P_Text = "Nº pago"
+        Me.chk_PagoNumero.P_Transparent = False
+        Me.chk_PagoNumero.P_ValidOk = False
+        Me.chk_PagoNumero.Size = New System.Drawing.Size(117, 20)
+        Me.chk_PagoNumero.TabIndex = 19
+        Me.chk_PagoNumero.TabStop = False
+        '
+        'PagoNumero
+        '
+        Me.PagoNumero.BackColor = System.Drawing.Color.White
+        Me.PagoNumero.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PagoNumero.Location = New System.Drawing.Point(135, 142)
+        Me.PagoNumero.Name = "PagoNumero"
+        Me.PagoNumero.P_AllowDuplicates = True
+        Me.PagoNumero.P_AllowedChars = Nothing
+        Me.PagoNumero.P_AsocitedChk = False
+        Me.PagoNumero.P_CleanValue = CType(0, Short)
+        Me.PagoNumero.P_CurrentValue = Nothing
+        Me.PagoNumero.P_DBField = Nothing
+        Me.PagoNumero.P_DBFieldType = 0
+        Me.PagoNumero.P_DBId = 0
+        Me.PagoNumero.P_DbTable = Nothing
+        Me.PagoNumero.P_Decimals = CType(2, Short)
+        Me.PagoNumero.P_DefaultValue = Nothing
+        Me.PagoNumero.P_Enabled = True
+        Me.PagoNumero.P_Format = CType(1, Short)
+        Me.PagoNumero.P_IgnoreUpdates = False
+        Me.PagoNumero.P_IgnoreValidation = False
+        Me.PagoNumero.P_InitialValue = Nothing
+        Me.PagoNumero.P_LanguageId = 0
+        Me.PagoNumero.P_MaxLength = 60
+        Me.PagoNumero.P_NoSaveIfEmpty = False
+        Me.PagoNumero.P_NoSaveIfEmptyCaption = Nothing
+        Me.PagoNumero.P_NotifyErrors = True
+        Me.PagoNumero.P_Readonly = False
+        Me.PagoNumero.P_SecurityId = 0
+        Me.PagoNumero.P_SetCaption = False
+        Me.PagoNumero.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.PagoNumero.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.PagoNumero.P_ValidOk = False
+        Me.PagoNumero.Size = New System.Drawing.Size(230, 20)
+        Me.PagoNumero.TabIndex = 20
+        '
+        'Inv_PagoRecibidaBus
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(786, 419)
+        Me.Controls.Add(Me.FechaPagoHasta)
+        Me.Controls.Add(Me.chk_FechaPagoHasta)
+        Me.Controls.Add(Me.FechaPagoDesde)
+        Me.Controls.Add(Me.chk_FechaPagoDesde)
+        Me.Controls.Add(Me.EstadoAeat)
+        Me.Controls.Add(Me.chk_EstadoAeat)
+        Me.Controls.Add(Me.Estado)
+        Me.Controls.Add(Me.chk_Estado)
+        Me.Controls.Add(Me.TipoFactura)
+        Me.Controls.Add(Me.chk_TipoFactura)
+        Me.Controls.Add(Me.ReceptorNombre)
+        Me.Controls.Add(Me.chk_EmisorNombre)
+        Me.Controls.Add(Me.PagoNumero)
+        Me.Controls.Add(Me.chk_PagoNumero)
+        Me.Controls.Add(Me.NumeroFactura)
+        Me.Controls.Add(Me.chk_NumeroFactura)
+        Me.Controls.Add(Me.chk_Enviado)
+        Me.Controls.Add(Me.chk_Pendiente)
+        Me.Controls.Add(Me.chk_SinIncidencia)
+        Me.Controls.Add(Me.chk_ConIncidencia)
+        Me.Controls.Add(Me.FechaFacturaHasta)
+        Me.Controls.Add(Me.chk_FechaFacturaHasta)
+        Me.Controls.Add(Me.FechaFacturaDesde)
+        Me.Controls.Add(Me.chk_FechaFacturaDesde)
+        Me.Controls.Add(Me.EmisorNif)
+        Me.Controls.Add(Me.chk_EmisorNif)
+        Me.Name = "Inv_PagoRecibidaBus"
+        Me.P_EditForm = "Inv_PagoRecibidaEdi"
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields1"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields2"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields3"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields4"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields5"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields6"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields7"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields8"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields9"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields10"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields11"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields12"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields13"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields14"), TormeLio.ET_C_Grid.GrdField))
+        ET_UsrCfg1.P_ColorBCBut = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(234, Byte), Integer), CType(CType(255, Byte), Integer))
+        ET_UsrCfg1.P_ColorBCDis = System.Drawing.Color.White
+        ET_UsrCfg1.P_ColorBCFrm = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        ET_UsrCfg1.P_ColorBCLbl = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        ET_UsrCfg1.P_ColorBCMan = System.Drawing.Color.White
+        ET_UsrCfg1.P_ColorBCScr = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        ET_UsrCfg1.P_ColorBCTxt = System.Drawing.Color.White
+        ET_UsrCfg1.P_ColorFCBut = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        ET_UsrCfg1.P_ColorFCDis = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        ET_UsrCfg1.P_ColorFCLbl = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        ET_UsrCfg1.P_ColorFCMan = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        ET_UsrCfg1.P_ColorFCTxt = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        ET_UsrCfg1.P_Data = Nothing
+        ET_UsrCfg1.P_FlatComboBox = False
+        ET_UsrCfg1.P_FlatComboBoxBackColor = System.Drawing.Color.White
+        ET_UsrCfg1.P_UsrFullName = Nothing
+        ET_UsrCfg1.P_UsrId = 0
+        ET_UsrCfg1.P_UsrName = Nothing
+        Me.P_UsrCgf = ET_UsrCfg1
+        Me.Text = "Buscar pago factura recibida"
+        Me.Controls.SetChildIndex(Me.bt_Search, 0)
+        Me.Controls.SetChildIndex(Me.bt_Cancel, 0)
+        Me.Controls.SetChildIndex(Me.chk_EmisorNif, 0)
+        Me.Controls.SetChildIndex(Me.EmisorNif, 0)
+        Me.Controls.SetChildIndex(Me.chk_FechaFacturaDesde, 0)
+        Me.Controls.SetChildIndex(Me.FechaFacturaDesde, 0)
+        Me.Controls.SetChildIndex(Me.chk_FechaFacturaHasta, 0)
+        Me.Controls.SetChildIndex(Me.FechaFacturaHasta, 0)
+        Me.Controls.SetChildIndex(Me.chk_ConIncidencia, 0)
+        Me.Controls.SetChildIndex(Me.chk_SinIncidencia, 0)
+        Me.Controls.SetChildIndex(Me.chk_Pendiente, 0)
+        Me.Controls.SetChildIndex(Me.chk_Enviado, 0)
+        Me.Controls.SetChildIndex(Me.chk_NumeroFactura, 0)
+        Me.Controls.SetChildIndex(Me.NumeroFactura, 0)
+        Me.Controls.SetChildIndex(Me.chk_PagoNumero, 0)
+        Me.Controls.SetChildIndex(Me.PagoNumero, 0)
+        Me.Controls.SetChildIndex(Me.chk_EmisorNombre, 0)
+        Me.Controls.SetChildIndex(Me.ReceptorNombre, 0)
+        Me.Controls.SetChildIndex(Me.chk_TipoFactura, 0)
+        Me.Controls.SetChildIndex(Me.TipoFactura, 0)
+        Me.Controls.SetChildIndex(Me.chk_Estado, 0)
+        Me.Controls.SetChildIndex(Me.Estado, 0)
+        Me.Controls.SetChildIndex(Me.chk_EstadoAeat, 0)
+        Me.Controls.SetChildIndex(Me.EstadoAeat, 0)
+        Me.Controls.SetChildIndex(Me.chk_FechaPagoDesde, 0)
+        Me.Controls.SetChildIndex(Me.FechaPagoDesde, 0)
+        Me.Controls.SetChildIndex(Me.chk_FechaPagoHasta, 0)
+        Me.Controls.SetChildIndex(Me.FechaPagoHasta, 0)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents FechaPagoHasta As TormeLio.ET_C_Date
+    Friend WithEvents chk_FechaPagoHasta As TormeLio.ET_C_CheckBox
+    Friend WithEvents FechaPagoDesde As TormeLio.ET_C_Date
+    Friend WithEvents chk_FechaPagoDesde As TormeLio.ET_C_CheckBox
+    Friend WithEvents EstadoAeat As TormeLio.ET_C_CboTab
+    Friend WithEvents chk_EstadoAeat As TormeLio.ET_C_CheckBox
+    Friend WithEvents Estado As TormeLio.ET_C_CboTab
+    Friend WithEvents chk_Estado As TormeLio.ET_C_CheckBox
+    Friend WithEvents TipoFactura As TormeLio.ET_C_CboDb
+    Friend WithEvents chk_TipoFactura As TormeLio.ET_C_CheckBox
+    Friend WithEvents ReceptorNombre As TormeLio.ET_C_TextBox
+    Friend WithEvents chk_EmisorNombre As TormeLio.ET_C_CheckBox
+    Friend WithEvents NumeroFactura As TormeLio.ET_C_TextBox
+    Friend WithEvents chk_NumeroFactura As TormeLio.ET_C_CheckBox
+    Friend WithEvents chk_Enviado As TormeLio.ET_C_CheckBox
+    Friend WithEvents chk_Pendiente As TormeLio.ET_C_CheckBox
+    Friend WithEvents chk_SinIncidencia As TormeLio.ET_C_CheckBox
+    Friend WithEvents chk_ConIncidencia As TormeLio.ET_C_CheckBox
+    Friend WithEvents FechaFacturaHasta As TormeLio.ET_C_Date
+    Friend WithEvents chk_FechaFacturaHasta As TormeLio.ET_C_CheckBox
+    Friend WithEvents FechaFacturaDesde As TormeLio.ET_C_Date
+    Friend WithEvents chk_FechaFacturaDesde As TormeLio.ET_C_CheckBox
+    Friend WithEvents EmisorNif As TormeLio.ET_C_TextBox
+    Friend WithEvents chk_EmisorNif As TormeLio.ET_C_CheckBox
+    Friend WithEvents chk_PagoNumero As TormeLio.ET_C_CheckBox
+    Friend WithEvents PagoNumero As TormeLio.ET_C_TextBox
+End Class

@@ -1,0 +1,1023 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Inv_RecibidaBus
+    Inherits QuaneDex.ET_F_MultiSearch
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Inv_RecibidaBus))
+        Dim ET_UsrCfg1 As ET_SysCfg.ET_UsrCfg = New ET_SysCfg.ET_UsrCfg()
+        Me.chk_FechaFacturaDesde = New TormeLio.ET_C_CheckBox()
+        Me.FechaFacturaDesde = New TormeLio.ET_C_Date()
+        Me.FechaFacturaHasta = New TormeLio.ET_C_Date()
+        Me.chk_FechaFacturaHasta = New TormeLio.ET_C_CheckBox()
+        Me.TipoFactura = New TormeLio.ET_C_CboDb()
+        Me.chk_TipoFactura = New TormeLio.ET_C_CheckBox()
+        Me.NumeroFactura = New TormeLio.ET_C_TextBox()
+        Me.chk_NumeroFactura = New TormeLio.ET_C_CheckBox()
+        Me.chk_Enviado = New TormeLio.ET_C_CheckBox()
+        Me.chk_Pendiente = New TormeLio.ET_C_CheckBox()
+        Me.chk_SinIncidencia = New TormeLio.ET_C_CheckBox()
+        Me.chk_ConIncidencia = New TormeLio.ET_C_CheckBox()
+        Me.EmisorNombre = New TormeLio.ET_C_TextBox()
+        Me.chk_EmisorNombre = New TormeLio.ET_C_CheckBox()
+        Me.EmisorNif = New TormeLio.ET_C_TextBox()
+        Me.chk_EmisorNif = New TormeLio.ET_C_CheckBox()
+        Me.chk_NumeroFacturaEmitida = New TormeLio.ET_C_CheckBox()
+        Me.NumeroFacturaEmitida = New TormeLio.ET_C_TextBox()
+        Me.EstadoAeat = New TormeLio.ET_C_CboTab()
+        Me.chk_EstadoAeat = New TormeLio.ET_C_CheckBox()
+        Me.Estado = New TormeLio.ET_C_CboTab()
+        Me.chk_Estado = New TormeLio.ET_C_CheckBox()
+        Me.ClaveOperacion = New TormeLio.ET_C_CboDb()
+        Me.chk_ClaveOperacion = New TormeLio.ET_C_CheckBox()
+        Me.CmdLoadCsv = New TormeLio.ET_C_Button()
+        Me.SuspendLayout()
+        '
+        'bt_Search
+        '
+        Me.bt_Search.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(234, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.bt_Search.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        Me.bt_Search.Location = New System.Drawing.Point(148, 400)
+        Me.bt_Search.TabIndex = 99
+        Me.bt_Search.UseVisualStyleBackColor = False
+        '
+        'bt_Cancel
+        '
+        Me.bt_Cancel.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(234, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.bt_Cancel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        Me.bt_Cancel.Location = New System.Drawing.Point(477, 400)
+        Me.bt_Cancel.TabIndex = 100
+        Me.bt_Cancel.UseVisualStyleBackColor = False
+        '
+        'chk_FechaFacturaDesde
+        '
+        Me.chk_FechaFacturaDesde.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_FechaFacturaDesde.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_FechaFacturaDesde.Location = New System.Drawing.Point(12, 38)
+        Me.chk_FechaFacturaDesde.Name = "chk_FechaFacturaDesde"
+        Me.chk_FechaFacturaDesde.P_AsocitedChk = False
+        Me.chk_FechaFacturaDesde.P_CurrentValue = CType(0, Short)
+        Me.chk_FechaFacturaDesde.P_DBField = Nothing
+        Me.chk_FechaFacturaDesde.P_DBFieldType = 0
+        Me.chk_FechaFacturaDesde.P_DBId = 0
+        Me.chk_FechaFacturaDesde.P_DbTable = Nothing
+        Me.chk_FechaFacturaDesde.P_DefaultValue = CType(0, Short)
+        Me.chk_FechaFacturaDesde.P_Enabled = False
+        Me.chk_FechaFacturaDesde.P_IgnoreUpdates = False
+        Me.chk_FechaFacturaDesde.P_IgnoreValidation = False
+        Me.chk_FechaFacturaDesde.P_InitialValue = CType(0, Short)
+        Me.chk_FechaFacturaDesde.P_LanguageId = 0
+        Me.chk_FechaFacturaDesde.P_MaxLength = 0
+        Me.chk_FechaFacturaDesde.P_NoSaveIfEmpty = False
+        Me.chk_FechaFacturaDesde.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_FechaFacturaDesde.P_NotifyErrors = True
+        Me.chk_FechaFacturaDesde.P_SecurityId = 0
+        Me.chk_FechaFacturaDesde.P_SetCaption = False
+        Me.chk_FechaFacturaDesde.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_FechaFacturaDesde.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_FechaFacturaDesde.P_Text = "Fª factura desde"
+        Me.chk_FechaFacturaDesde.P_Transparent = False
+        Me.chk_FechaFacturaDesde.P_ValidOk = False
+        Me.chk_FechaFacturaDesde.Size = New System.Drawing.Size(124, 20)
+        Me.chk_FechaFacturaDesde.TabIndex = 3
+        Me.chk_FechaFacturaDesde.TabStop = False
+        '
+        'FechaFacturaDesde
+        '
+        Me.FechaFacturaDesde.BackColor = System.Drawing.Color.White
+        Me.FechaFacturaDesde.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FechaFacturaDesde.Location = New System.Drawing.Point(148, 38)
+        Me.FechaFacturaDesde.Name = "FechaFacturaDesde"
+        Me.FechaFacturaDesde.P_AllowFutureDates = True
+        Me.FechaFacturaDesde.P_AllowPastDates = True
+        Me.FechaFacturaDesde.P_AsocitedChk = False
+        Me.FechaFacturaDesde.P_CurrentValue = New Date(CType(0, Long))
+        Me.FechaFacturaDesde.P_DayRangeBackward = 0
+        Me.FechaFacturaDesde.P_DayRangeForward = 0
+        Me.FechaFacturaDesde.P_DBField = Nothing
+        Me.FechaFacturaDesde.P_DBFieldType = 0
+        Me.FechaFacturaDesde.P_DBId = 0
+        Me.FechaFacturaDesde.P_DbTable = Nothing
+        Me.FechaFacturaDesde.P_DefaultValue = New Date(CType(0, Long))
+        Me.FechaFacturaDesde.P_Enabled = True
+        Me.FechaFacturaDesde.P_FormatType = CType(18, C1.Win.C1Input.FormatTypeEnum)
+        Me.FechaFacturaDesde.P_IgnoreUpdates = False
+        Me.FechaFacturaDesde.P_IgnoreValidation = False
+        Me.FechaFacturaDesde.P_InitialValue = Nothing
+        Me.FechaFacturaDesde.P_LanguageId = 0
+        Me.FechaFacturaDesde.P_MaxLength = 0
+        Me.FechaFacturaDesde.P_NoSaveIfEmpty = False
+        Me.FechaFacturaDesde.P_NoSaveIfEmptyCaption = Nothing
+        Me.FechaFacturaDesde.P_NotifyErrors = True
+        Me.FechaFacturaDesde.P_SecurityId = 0
+        Me.FechaFacturaDesde.P_SetCaption = False
+        Me.FechaFacturaDesde.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.FechaFacturaDesde.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.FechaFacturaDesde.P_StrictDayRange = False
+        Me.FechaFacturaDesde.P_ValidOk = False
+        Me.FechaFacturaDesde.Size = New System.Drawing.Size(85, 20)
+        Me.FechaFacturaDesde.TabIndex = 4
+        '
+        'FechaFacturaHasta
+        '
+        Me.FechaFacturaHasta.BackColor = System.Drawing.Color.White
+        Me.FechaFacturaHasta.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FechaFacturaHasta.Location = New System.Drawing.Point(520, 38)
+        Me.FechaFacturaHasta.Name = "FechaFacturaHasta"
+        Me.FechaFacturaHasta.P_AllowFutureDates = True
+        Me.FechaFacturaHasta.P_AllowPastDates = True
+        Me.FechaFacturaHasta.P_AsocitedChk = False
+        Me.FechaFacturaHasta.P_CurrentValue = New Date(CType(0, Long))
+        Me.FechaFacturaHasta.P_DayRangeBackward = 0
+        Me.FechaFacturaHasta.P_DayRangeForward = 0
+        Me.FechaFacturaHasta.P_DBField = Nothing
+        Me.FechaFacturaHasta.P_DBFieldType = 0
+        Me.FechaFacturaHasta.P_DBId = 0
+        Me.FechaFacturaHasta.P_DbTable = Nothing
+        Me.FechaFacturaHasta.P_DefaultValue = New Date(CType(0, Long))
+        Me.FechaFacturaHasta.P_Enabled = True
+        Me.FechaFacturaHasta.P_FormatType = CType(18, C1.Win.C1Input.FormatTypeEnum)
+        Me.FechaFacturaHasta.P_IgnoreUpdates = False
+        Me.FechaFacturaHasta.P_IgnoreValidation = False
+        Me.FechaFacturaHasta.P_InitialValue = Nothing
+        Me.FechaFacturaHasta.P_LanguageId = 0
+        Me.FechaFacturaHasta.P_MaxLength = 0
+        Me.FechaFacturaHasta.P_NoSaveIfEmpty = False
+        Me.FechaFacturaHasta.P_NoSaveIfEmptyCaption = Nothing
+        Me.FechaFacturaHasta.P_NotifyErrors = True
+        Me.FechaFacturaHasta.P_SecurityId = 0
+        Me.FechaFacturaHasta.P_SetCaption = False
+        Me.FechaFacturaHasta.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.FechaFacturaHasta.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.FechaFacturaHasta.P_StrictDayRange = False
+        Me.FechaFacturaHasta.P_ValidOk = False
+        Me.FechaFacturaHasta.Size = New System.Drawing.Size(85, 20)
+        Me.FechaFacturaHasta.TabIndex = 6
+        '
+        'chk_FechaFacturaHasta
+        '
+        Me.chk_FechaFacturaHasta.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_FechaFacturaHasta.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_FechaFacturaHasta.Location = New System.Drawing.Point(393, 38)
+        Me.chk_FechaFacturaHasta.Name = "chk_FechaFacturaHasta"
+        Me.chk_FechaFacturaHasta.P_AsocitedChk = False
+        Me.chk_FechaFacturaHasta.P_CurrentValue = CType(0, Short)
+        Me.chk_FechaFacturaHasta.P_DBField = Nothing
+        Me.chk_FechaFacturaHasta.P_DBFieldType = 0
+        Me.chk_FechaFacturaHasta.P_DBId = 0
+        Me.chk_FechaFacturaHasta.P_DbTable = Nothing
+        Me.chk_FechaFacturaHasta.P_DefaultValue = CType(0, Short)
+        Me.chk_FechaFacturaHasta.P_Enabled = False
+        Me.chk_FechaFacturaHasta.P_IgnoreUpdates = False
+        Me.chk_FechaFacturaHasta.P_IgnoreValidation = False
+        Me.chk_FechaFacturaHasta.P_InitialValue = CType(0, Short)
+        Me.chk_FechaFacturaHasta.P_LanguageId = 0
+        Me.chk_FechaFacturaHasta.P_MaxLength = 0
+        Me.chk_FechaFacturaHasta.P_NoSaveIfEmpty = False
+        Me.chk_FechaFacturaHasta.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_FechaFacturaHasta.P_NotifyErrors = True
+        Me.chk_FechaFacturaHasta.P_SecurityId = 0
+        Me.chk_FechaFacturaHasta.P_SetCaption = False
+        Me.chk_FechaFacturaHasta.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_FechaFacturaHasta.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_FechaFacturaHasta.P_Text = "Fª factura hasta"
+        Me.chk_FechaFacturaHasta.P_Transparent = False
+        Me.chk_FechaFacturaHasta.P_ValidOk = False
+        Me.chk_FechaFacturaHasta.Size = New System.Drawing.Size(124, 20)
+        Me.chk_FechaFacturaHasta.TabIndex = 5
+        Me.chk_FechaFacturaHasta.TabStop = False
+        '
+        'TipoFactura
+        '
+        Me.TipoFactura.BackColor = System.Drawing.Color.White
+        Me.TipoFactura.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TipoFactura.Location = New System.Drawing.Point(520, 64)
+        Me.TipoFactura.Name = "TipoFactura"
+        Me.TipoFactura.P_AddEmptyValue = False
+        Me.TipoFactura.P_AsocitedChk = False
+        Me.TipoFactura.P_CurrentText = Nothing
+        Me.TipoFactura.P_CurrentValue = Nothing
+        Me.TipoFactura.P_DBComboTable = Nothing
+        Me.TipoFactura.P_DBField = ""
+        Me.TipoFactura.P_DBFieldType = 0
+        Me.TipoFactura.P_DBId = 0
+        Me.TipoFactura.P_DbTable = ""
+        Me.TipoFactura.P_DefaultValue = Nothing
+        Me.TipoFactura.P_Enabled = True
+        Me.TipoFactura.P_IgnoreUpdates = False
+        Me.TipoFactura.P_IgnoreValidation = False
+        Me.TipoFactura.P_InitialValue = Nothing
+        Me.TipoFactura.P_LanguageId = 0
+        Me.TipoFactura.P_ManualReset = True
+        Me.TipoFactura.P_MaxLength = 0
+        Me.TipoFactura.P_NoSaveIfEmpty = False
+        Me.TipoFactura.P_NoSaveIfEmptyCaption = Nothing
+        Me.TipoFactura.P_NotifyErrors = True
+        Me.TipoFactura.P_SecurityId = 0
+        Me.TipoFactura.P_SetCaption = False
+        Me.TipoFactura.P_SourceOkToAdd = False
+        Me.TipoFactura.P_SourceSQL = Nothing
+        Me.TipoFactura.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.TipoFactura.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.TipoFactura.P_ValidOk = False
+        Me.TipoFactura.Size = New System.Drawing.Size(264, 21)
+        Me.TipoFactura.TabIndex = 10
+        '
+        'chk_TipoFactura
+        '
+        Me.chk_TipoFactura.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_TipoFactura.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_TipoFactura.Location = New System.Drawing.Point(393, 64)
+        Me.chk_TipoFactura.Name = "chk_TipoFactura"
+        Me.chk_TipoFactura.P_AsocitedChk = False
+        Me.chk_TipoFactura.P_CurrentValue = CType(0, Short)
+        Me.chk_TipoFactura.P_DBField = Nothing
+        Me.chk_TipoFactura.P_DBFieldType = 0
+        Me.chk_TipoFactura.P_DBId = 0
+        Me.chk_TipoFactura.P_DbTable = Nothing
+        Me.chk_TipoFactura.P_DefaultValue = CType(0, Short)
+        Me.chk_TipoFactura.P_Enabled = False
+        Me.chk_TipoFactura.P_IgnoreUpdates = False
+        Me.chk_TipoFactura.P_IgnoreValidation = False
+        Me.chk_TipoFactura.P_InitialValue = CType(0, Short)
+        Me.chk_TipoFactura.P_LanguageId = 0
+        Me.chk_TipoFactura.P_MaxLength = 0
+        Me.chk_TipoFactura.P_NoSaveIfEmpty = False
+        Me.chk_TipoFactura.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_TipoFactura.P_NotifyErrors = True
+        Me.chk_TipoFactura.P_SecurityId = 0
+        Me.chk_TipoFactura.P_SetCaption = False
+        Me.chk_TipoFactura.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_TipoFactura.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_TipoFactura.P_Text = "Tipo factura"
+        Me.chk_TipoFactura.P_Transparent = False
+        Me.chk_TipoFactura.P_ValidOk = False
+        Me.chk_TipoFactura.Size = New System.Drawing.Size(124, 20)
+        Me.chk_TipoFactura.TabIndex = 9
+        Me.chk_TipoFactura.TabStop = False
+        '
+        'NumeroFactura
+        '
+        Me.NumeroFactura.BackColor = System.Drawing.Color.White
+        Me.NumeroFactura.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.NumeroFactura.Location = New System.Drawing.Point(148, 64)
+        Me.NumeroFactura.Name = "NumeroFactura"
+        Me.NumeroFactura.P_AllowDuplicates = True
+        Me.NumeroFactura.P_AllowedChars = Nothing
+        Me.NumeroFactura.P_AsocitedChk = False
+        Me.NumeroFactura.P_CleanValue = CType(0, Short)
+        Me.NumeroFactura.P_CurrentValue = Nothing
+        Me.NumeroFactura.P_DBField = Nothing
+        Me.NumeroFactura.P_DBFieldType = 0
+        Me.NumeroFactura.P_DBId = 0
+        Me.NumeroFactura.P_DbTable = Nothing
+        Me.NumeroFactura.P_Decimals = CType(2, Short)
+        Me.NumeroFactura.P_DefaultValue = Nothing
+        Me.NumeroFactura.P_Enabled = True
+        Me.NumeroFactura.P_Format = CType(1, Short)
+        Me.NumeroFactura.P_IgnoreUpdates = False
+        Me.NumeroFactura.P_IgnoreValidation = False
+        Me.NumeroFactura.P_InitialValue = Nothing
+        Me.NumeroFactura.P_LanguageId = 0
+        Me.NumeroFactura.P_MaxLength = 60
+        Me.NumeroFactura.P_NoSaveIfEmpty = False
+        Me.NumeroFactura.P_NoSaveIfEmptyCaption = Nothing
+        Me.NumeroFactura.P_NotifyErrors = True
+        Me.NumeroFactura.P_Readonly = False
+        Me.NumeroFactura.P_SecurityId = 0
+        Me.NumeroFactura.P_SetCaption = False
+        Me.NumeroFactura.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.NumeroFactura.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.NumeroFactura.P_ValidOk = False
+        Me.NumeroFactura.Size = New System.Drawing.Size(197, 20)
+        Me.NumeroFactura.TabIndex = 8
+        '
+        'chk_NumeroFactura
+        '
+        Me.chk_NumeroFactura.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_NumeroFactura.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_NumeroFactura.Location = New System.Drawing.Point(12, 64)
+        Me.chk_NumeroFactura.Name = "chk_NumeroFactura"
+        Me.chk_NumeroFactura.P_AsocitedChk = False
+        Me.chk_NumeroFactura.P_CurrentValue = CType(0, Short)
+        Me.chk_NumeroFactura.P_DBField = Nothing
+        Me.chk_NumeroFactura.P_DBFieldType = 0
+        Me.chk_NumeroFactura.P_DBId = 0
+        Me.chk_NumeroFactura.P_DbTable = Nothing
+        Me.chk_NumeroFactura.P_DefaultValue = CType(0, Short)
+        Me.chk_NumeroFactura.P_Enabled = False
+        Me.chk_NumeroFactura.P_IgnoreUpdates = False
+        Me.chk_NumeroFactura.P_IgnoreValidation = False
+        Me.chk_NumeroFactura.P_InitialValue = CType(0, Short)
+        Me.chk_NumeroFactura.P_LanguageId = 0
+        Me.chk_NumeroFactura.P_MaxLength = 0
+        Me.chk_NumeroFactura.P_NoSaveIfEmpty = False
+        Me.chk_NumeroFactura.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_NumeroFactura.P_NotifyErrors = True
+        Me.chk_NumeroFactura.P_SecurityId = 0
+        Me.chk_NumeroFactura.P_SetCaption = False
+        Me.chk_NumeroFactura.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_NumeroFactura.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_NumeroFactura.P_Text = "Nº factura"
+        Me.chk_NumeroFactura.P_Transparent = False
+        Me.chk_NumeroFactura.P_ValidOk = False
+        Me.chk_NumeroFactura.Size = New System.Drawing.Size(124, 20)
+        Me.chk_NumeroFactura.TabIndex = 7
+        Me.chk_NumeroFactura.TabStop = False
+        '
+        'chk_Enviado
+        '
+        Me.chk_Enviado.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_Enviado.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_Enviado.Location = New System.Drawing.Point(333, 231)
+        Me.chk_Enviado.Name = "chk_Enviado"
+        Me.chk_Enviado.P_AsocitedChk = False
+        Me.chk_Enviado.P_CurrentValue = CType(0, Short)
+        Me.chk_Enviado.P_DBField = Nothing
+        Me.chk_Enviado.P_DBFieldType = 0
+        Me.chk_Enviado.P_DBId = 0
+        Me.chk_Enviado.P_DbTable = Nothing
+        Me.chk_Enviado.P_DefaultValue = CType(0, Short)
+        Me.chk_Enviado.P_Enabled = True
+        Me.chk_Enviado.P_IgnoreUpdates = False
+        Me.chk_Enviado.P_IgnoreValidation = False
+        Me.chk_Enviado.P_InitialValue = CType(0, Short)
+        Me.chk_Enviado.P_LanguageId = 0
+        Me.chk_Enviado.P_MaxLength = 0
+        Me.chk_Enviado.P_NoSaveIfEmpty = False
+        Me.chk_Enviado.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_Enviado.P_NotifyErrors = True
+        Me.chk_Enviado.P_SecurityId = 0
+        Me.chk_Enviado.P_SetCaption = False
+        Me.chk_Enviado.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_Enviado.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_Enviado.P_Text = "Solo enviado"
+        Me.chk_Enviado.P_Transparent = False
+        Me.chk_Enviado.P_ValidOk = False
+        Me.chk_Enviado.Size = New System.Drawing.Size(179, 20)
+        Me.chk_Enviado.TabIndex = 53
+        '
+        'chk_Pendiente
+        '
+        Me.chk_Pendiente.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_Pendiente.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_Pendiente.Location = New System.Drawing.Point(148, 231)
+        Me.chk_Pendiente.Name = "chk_Pendiente"
+        Me.chk_Pendiente.P_AsocitedChk = False
+        Me.chk_Pendiente.P_CurrentValue = CType(0, Short)
+        Me.chk_Pendiente.P_DBField = Nothing
+        Me.chk_Pendiente.P_DBFieldType = 0
+        Me.chk_Pendiente.P_DBId = 0
+        Me.chk_Pendiente.P_DbTable = Nothing
+        Me.chk_Pendiente.P_DefaultValue = CType(0, Short)
+        Me.chk_Pendiente.P_Enabled = True
+        Me.chk_Pendiente.P_IgnoreUpdates = False
+        Me.chk_Pendiente.P_IgnoreValidation = False
+        Me.chk_Pendiente.P_InitialValue = CType(0, Short)
+        Me.chk_Pendiente.P_LanguageId = 0
+        Me.chk_Pendiente.P_MaxLength = 0
+        Me.chk_Pendiente.P_NoSaveIfEmpty = False
+        Me.chk_Pendiente.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_Pendiente.P_NotifyErrors = True
+        Me.chk_Pendiente.P_SecurityId = 0
+        Me.chk_Pendiente.P_SetCaption = False
+        Me.chk_Pendiente.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_Pendiente.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_Pendiente.P_Text = "Solo pendiente de enviar"
+        Me.chk_Pendiente.P_Transparent = False
+        Me.chk_Pendiente.P_ValidOk = False
+        Me.chk_Pendiente.Size = New System.Drawing.Size(179, 20)
+        Me.chk_Pendiente.TabIndex = 51
+        '
+        'chk_SinIncidencia
+        '
+        Me.chk_SinIncidencia.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_SinIncidencia.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_SinIncidencia.Location = New System.Drawing.Point(333, 205)
+        Me.chk_SinIncidencia.Name = "chk_SinIncidencia"
+        Me.chk_SinIncidencia.P_AsocitedChk = False
+        Me.chk_SinIncidencia.P_CurrentValue = CType(0, Short)
+        Me.chk_SinIncidencia.P_DBField = Nothing
+        Me.chk_SinIncidencia.P_DBFieldType = 0
+        Me.chk_SinIncidencia.P_DBId = 0
+        Me.chk_SinIncidencia.P_DbTable = Nothing
+        Me.chk_SinIncidencia.P_DefaultValue = CType(0, Short)
+        Me.chk_SinIncidencia.P_Enabled = True
+        Me.chk_SinIncidencia.P_IgnoreUpdates = False
+        Me.chk_SinIncidencia.P_IgnoreValidation = False
+        Me.chk_SinIncidencia.P_InitialValue = CType(0, Short)
+        Me.chk_SinIncidencia.P_LanguageId = 0
+        Me.chk_SinIncidencia.P_MaxLength = 0
+        Me.chk_SinIncidencia.P_NoSaveIfEmpty = False
+        Me.chk_SinIncidencia.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_SinIncidencia.P_NotifyErrors = True
+        Me.chk_SinIncidencia.P_SecurityId = 0
+        Me.chk_SinIncidencia.P_SetCaption = False
+        Me.chk_SinIncidencia.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_SinIncidencia.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_SinIncidencia.P_Text = "Solo sin incidencia"
+        Me.chk_SinIncidencia.P_Transparent = False
+        Me.chk_SinIncidencia.P_ValidOk = False
+        Me.chk_SinIncidencia.Size = New System.Drawing.Size(145, 20)
+        Me.chk_SinIncidencia.TabIndex = 52
+        '
+        'chk_ConIncidencia
+        '
+        Me.chk_ConIncidencia.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_ConIncidencia.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_ConIncidencia.Location = New System.Drawing.Point(148, 205)
+        Me.chk_ConIncidencia.Name = "chk_ConIncidencia"
+        Me.chk_ConIncidencia.P_AsocitedChk = False
+        Me.chk_ConIncidencia.P_CurrentValue = CType(0, Short)
+        Me.chk_ConIncidencia.P_DBField = Nothing
+        Me.chk_ConIncidencia.P_DBFieldType = 0
+        Me.chk_ConIncidencia.P_DBId = 0
+        Me.chk_ConIncidencia.P_DbTable = Nothing
+        Me.chk_ConIncidencia.P_DefaultValue = CType(0, Short)
+        Me.chk_ConIncidencia.P_Enabled = True
+        Me.chk_ConIncidencia.P_IgnoreUpdates = False
+        Me.chk_ConIncidencia.P_IgnoreValidation = False
+        Me.chk_ConIncidencia.P_InitialValue = CType(0, Short)
+        Me.chk_ConIncidencia.P_LanguageId = 0
+        Me.chk_ConIncidencia.P_MaxLength = 0
+        Me.chk_ConIncidencia.P_NoSaveIfEmpty = False
+        Me.chk_ConIncidencia.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_ConIncidencia.P_NotifyErrors = True
+        Me.chk_ConIncidencia.P_SecurityId = 0
+        Me.chk_ConIncidencia.P_SetCaption = False
+        Me.chk_ConIncidencia.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_ConIncidencia.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_ConIncidencia.P_Text = "Solo con incidencia"
+        Me.chk_ConIncidencia.P_Transparent = False
+        Me.chk_ConIncidencia.P_ValidOk = False
+        Me.chk_ConIncidencia.Size = New System.Drawing.Size(146, 20)
+        Me.chk_ConIncidencia.TabIndex = 50
+        '
+        'EmisorNombre
+        '
+        Me.EmisorNombre.BackColor = System.Drawing.Color.White
+        Me.EmisorNombre.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EmisorNombre.Location = New System.Drawing.Point(520, 12)
+        Me.EmisorNombre.Name = "EmisorNombre"
+        Me.EmisorNombre.P_AllowDuplicates = True
+        Me.EmisorNombre.P_AllowedChars = Nothing
+        Me.EmisorNombre.P_AsocitedChk = False
+        Me.EmisorNombre.P_CleanValue = CType(0, Short)
+        Me.EmisorNombre.P_CurrentValue = Nothing
+        Me.EmisorNombre.P_DBField = Nothing
+        Me.EmisorNombre.P_DBFieldType = 0
+        Me.EmisorNombre.P_DBId = 0
+        Me.EmisorNombre.P_DbTable = Nothing
+        Me.EmisorNombre.P_Decimals = CType(2, Short)
+        Me.EmisorNombre.P_DefaultValue = Nothing
+        Me.EmisorNombre.P_Enabled = True
+        Me.EmisorNombre.P_Format = CType(1, Short)
+        Me.EmisorNombre.P_IgnoreUpdates = False
+        Me.EmisorNombre.P_IgnoreValidation = False
+        Me.EmisorNombre.P_InitialValue = Nothing
+        Me.EmisorNombre.P_LanguageId = 0
+        Me.EmisorNombre.P_MaxLength = 60
+        Me.EmisorNombre.P_NoSaveIfEmpty = False
+        Me.EmisorNombre.P_NoSaveIfEmptyCaption = Nothing
+        Me.EmisorNombre.P_NotifyErrors = True
+        Me.EmisorNombre.P_Readonly = False
+        Me.EmisorNombre.P_SecurityId = 0
+        Me.EmisorNombre.P_SetCaption = False
+        Me.EmisorNombre.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.EmisorNombre.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.EmisorNombre.P_ValidOk = False
+        Me.EmisorNombre.Size = New System.Drawing.Size(264, 20)
+        Me.EmisorNombre.TabIndex = 2
+        '
+        'chk_EmisorNombre
+        '
+        Me.chk_EmisorNombre.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_EmisorNombre.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_EmisorNombre.Location = New System.Drawing.Point(393, 12)
+        Me.chk_EmisorNombre.Name = "chk_EmisorNombre"
+        Me.chk_EmisorNombre.P_AsocitedChk = False
+        Me.chk_EmisorNombre.P_CurrentValue = CType(0, Short)
+        Me.chk_EmisorNombre.P_DBField = Nothing
+        Me.chk_EmisorNombre.P_DBFieldType = 0
+        Me.chk_EmisorNombre.P_DBId = 0
+        Me.chk_EmisorNombre.P_DbTable = Nothing
+        Me.chk_EmisorNombre.P_DefaultValue = CType(0, Short)
+        Me.chk_EmisorNombre.P_Enabled = False
+        Me.chk_EmisorNombre.P_IgnoreUpdates = False
+        Me.chk_EmisorNombre.P_IgnoreValidation = False
+        Me.chk_EmisorNombre.P_InitialValue = CType(0, Short)
+        Me.chk_EmisorNombre.P_LanguageId = 0
+        Me.chk_EmisorNombre.P_MaxLength = 0
+        Me.chk_EmisorNombre.P_NoSaveIfEmpty = False
+        Me.chk_EmisorNombre.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_EmisorNombre.P_NotifyErrors = True
+        Me.chk_EmisorNombre.P_SecurityId = 0
+        Me.chk_EmisorNombre.P_SetCaption = False
+        Me.chk_EmisorNombre.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_EmisorNombre.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_EmisorNombre.P_Text = "Nombre emisor"
+        Me.chk_EmisorNombre.P_Transparent = False
+        Me.chk_EmisorNombre.P_ValidOk = False
+        Me.chk_EmisorNombre.Size = New System.Drawing.Size(124, 20)
+        Me.chk_EmisorNombre.TabIndex = 1
+        Me.chk_EmisorNombre.TabStop = False
+        '
+        'EmisorNif
+        '
+        Me.EmisorNif.BackColor = System.Drawing.Color.White
+        Me.EmisorNif.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EmisorNif.Location = New System.Drawing.Point(148, 12)
+        Me.EmisorNif.Name = "EmisorNif"
+        Me.EmisorNif.P_AllowDuplicates = True
+        Me.EmisorNif.P_AllowedChars = Nothing
+        Me.EmisorNif.P_AsocitedChk = False
+        Me.EmisorNif.P_CleanValue = CType(0, Short)
+        Me.EmisorNif.P_CurrentValue = Nothing
+        Me.EmisorNif.P_DBField = Nothing
+        Me.EmisorNif.P_DBFieldType = 0
+        Me.EmisorNif.P_DBId = 0
+        Me.EmisorNif.P_DbTable = Nothing
+        Me.EmisorNif.P_Decimals = CType(2, Short)
+        Me.EmisorNif.P_DefaultValue = Nothing
+        Me.EmisorNif.P_Enabled = True
+        Me.EmisorNif.P_Format = CType(1, Short)
+        Me.EmisorNif.P_IgnoreUpdates = False
+        Me.EmisorNif.P_IgnoreValidation = False
+        Me.EmisorNif.P_InitialValue = Nothing
+        Me.EmisorNif.P_LanguageId = 0
+        Me.EmisorNif.P_MaxLength = 20
+        Me.EmisorNif.P_NoSaveIfEmpty = False
+        Me.EmisorNif.P_NoSaveIfEmptyCaption = Nothing
+        Me.EmisorNif.P_NotifyErrors = True
+        Me.EmisorNif.P_Readonly = False
+        Me.EmisorNif.P_SecurityId = 0
+        Me.EmisorNif.P_SetCaption = False
+        Me.EmisorNif.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.EmisorNif.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.EmisorNif.P_ValidOk = False
+        Me.EmisorNif.Size = New System.Drawing.Size(151, 20)
+        Me.EmisorNif.TabIndex = 0
+        '
+        'chk_EmisorNif
+        '
+        Me.chk_EmisorNif.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_EmisorNif.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_EmisorNif.Location = New System.Drawing.Point(12, 12)
+        Me.chk_EmisorNif.Name = "chk_EmisorNif"
+        Me.chk_EmisorNif.P_AsocitedChk = False
+        Me.chk_EmisorNif.P_CurrentValue = CType(0, Short)
+        Me.chk_EmisorNif.P_DBField = Nothing
+        Me.chk_EmisorNif.P_DBFieldType = 0
+        Me.chk_EmisorNif.P_DBId = 0
+        Me.chk_EmisorNif.P_DbTable = Nothing
+        Me.chk_EmisorNif.P_DefaultValue = CType(0, Short)
+        Me.chk_EmisorNif.P_Enabled = False
+        Me.chk_EmisorNif.P_IgnoreUpdates = False
+        Me.chk_EmisorNif.P_IgnoreValidation = False
+        Me.chk_EmisorNif.P_InitialValue = CType(0, Short)
+        Me.chk_EmisorNif.P_LanguageId = 0
+        Me.chk_EmisorNif.P_MaxLength = 0
+        Me.chk_EmisorNif.P_NoSaveIfEmpty = False
+        Me.chk_EmisorNif.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_EmisorNif.P_NotifyErrors = True
+        Me.chk_EmisorNif.P_SecurityId = 0
+        Me.chk_EmisorNif.P_SetCaption = False
+        Me.chk_EmisorNif.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_EmisorNif.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_EmisorNif.P_Text = "Nif emisor"
+        Me.chk_EmisorNif.P_Transparent = False
+        Me.chk_EmisorNif.P_ValidOk = False
+        Me.chk_EmisorNif.Size = New System.Drawing.Size(94, 20)
+        Me.chk_EmisorNif.TabIndex = 19
+        Me.chk_EmisorNif.TabStop = False
+        '
+        'chk_NumeroFacturaEmitida
+        '
+        Me.chk_NumeroFacturaEmitida.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_NumeroFacturaEmitida.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_NumeroFacturaEmitida.Location = New System.Drawing.Point(12, 117)
+        Me.chk_NumeroFacturaEmitida.Name = "chk_NumeroFacturaEmitida"
+        Me.chk_NumeroFacturaEmitida.P_AsocitedChk = False
+        Me.chk_NumeroFacturaEmitida.P_CurrentValue = CType(0, Short)
+        Me.chk_NumeroFacturaEmitida.P_DBField = Nothing
+        Me.chk_NumeroFacturaEmitida.P_DBFieldType = 0
+        Me.chk_NumeroFacturaEmitida.P_DBId = 0
+        Me.chk_NumeroFacturaEmitida.P_DbTable = Nothing
+        Me.chk_NumeroFacturaEmitida.P_DefaultValue = CType(0, Short)
+        Me.chk_NumeroFacturaEmitida.P_Enabled = False
+        Me.chk_NumeroFacturaEmitida.P_IgnoreUpdates = False
+        Me.chk_NumeroFacturaEmitida.P_IgnoreValidation = False
+        Me.chk_NumeroFacturaEmitida.P_InitialValue = CType(0, Short)
+        Me.chk_NumeroFacturaEmitida.P_LanguageId = 0
+        Me.chk_NumeroFacturaEmitida.P_MaxLength = 0
+        Me.chk_NumeroFacturaEmitida.P_NoSaveIfEmpty = False
+        Me.chk_NumeroFacturaEmitida.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_NumeroFacturaEmitida.P_NotifyErrors = True
+        Me.chk_NumeroFacturaEmitida.P_SecurityId = 0
+        Me.chk_NumeroFacturaEmitida.P_SetCaption = False
+        Me.chk_NumeroFacturaEmitida.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_NumeroFacturaEmitida.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_NumeroFacturaEmitida.P_Text = "Nº factura emisor"
+        Me.chk_NumeroFacturaEmitida.P_Transparent = False
+        Me.chk_NumeroFacturaEmitida.P_ValidOk = False
+        Me.chk_NumeroFacturaEmitida.Size = New System.Drawing.Size(127, 20)
+        Me.chk_NumeroFacturaEmitida.TabIndex = 15
+        Me.chk_NumeroFacturaEmitida.TabStop = False
+        '
+        'NumeroFacturaEmitida
+        '
+        Me.NumeroFacturaEmitida.BackColor = System.Drawing.Color.White
+        Me.NumeroFacturaEmitida.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.NumeroFacturaEmitida.Location = New System.Drawing.Point(148, 117)
+        Me.NumeroFacturaEmitida.Name = "NumeroFacturaEmitida"
+        Me.NumeroFacturaEmitida.P_AllowDuplicates = True
+        Me.NumeroFacturaEmitida.P_AllowedChars = Nothing
+        Me.NumeroFacturaEmitida.P_AsocitedChk = False
+        Me.NumeroFacturaEmitida.P_CleanValue = CType(0, Short)
+        Me.NumeroFacturaEmitida.P_CurrentValue = Nothing
+        Me.NumeroFacturaEmitida.P_DBField = Nothing
+        Me.NumeroFacturaEmitida.P_DBFieldType = 0
+        Me.NumeroFacturaEmitida.P_DBId = 0
+        Me.NumeroFacturaEmitida.P_DbTable = Nothing
+        Me.NumeroFacturaEmitida.P_Decimals = CType(2, Short)
+        Me.NumeroFacturaEmitida.P_DefaultValue = Nothing
+        Me.NumeroFacturaEmitida.P_Enabled = True
+        Me.NumeroFacturaEmitida.P_Format = CType(1, Short)
+        Me.NumeroFacturaEmitida.P_IgnoreUpdates = False
+        Me.NumeroFacturaEmitida.P_IgnoreValidation = False
+        Me.NumeroFacturaEmitida.P_InitialValue = Nothing
+        Me.NumeroFacturaEmitida.P_LanguageId = 0
+        Me.NumeroFacturaEmitida.P_MaxLength = 60
+        Me.NumeroFacturaEmitida.P_NoSaveIfEmpty = False
+        Me.NumeroFacturaEmitida.P_NoSaveIfEmptyCaption = Nothing
+        Me.NumeroFacturaEmitida.P_NotifyErrors = True
+        Me.NumeroFacturaEmitida.P_Readonly = False
+        Me.NumeroFacturaEmitida.P_SecurityId = 0
+        Me.NumeroFacturaEmitida.P_SetCaption = False
+        Me.NumeroFacturaEmitida.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.NumeroFacturaEmitida.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.NumeroFacturaEmitida.P_ValidOk = False
+        Me.NumeroFacturaEmitida.Size = New System.Drawing.Size(230, 20)
+        Me.NumeroFacturaEmitida.TabIndex = 16
+        '
+        'EstadoAeat
+        '
+        Me.EstadoAeat.BackColor = System.Drawing.Color.White
+        Me.EstadoAeat.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.EstadoAeat.Location = New System.Drawing.Point(520, 91)
+        Me.EstadoAeat.Name = "EstadoAeat"
+        Me.EstadoAeat.P_AsocitedChk = False
+        Me.EstadoAeat.P_CurrentText = Nothing
+        Me.EstadoAeat.P_CurrentValue = Nothing
+        Me.EstadoAeat.P_DBComboTable = Nothing
+        Me.EstadoAeat.P_DBField = Nothing
+        Me.EstadoAeat.P_DBFieldType = 0
+        Me.EstadoAeat.P_DBId = 0
+        Me.EstadoAeat.P_DbTable = Nothing
+        Me.EstadoAeat.P_DefaultValue = Nothing
+        Me.EstadoAeat.P_Enabled = True
+        Me.EstadoAeat.P_FrmResultId = 0
+        Me.EstadoAeat.P_IgnoreUpdates = False
+        Me.EstadoAeat.P_IgnoreValidation = False
+        Me.EstadoAeat.P_InitialValue = Nothing
+        Me.EstadoAeat.P_LanguageId = 0
+        Me.EstadoAeat.P_MaxLength = 0
+        Me.EstadoAeat.P_NoSaveIfEmpty = False
+        Me.EstadoAeat.P_NoSaveIfEmptyCaption = Nothing
+        Me.EstadoAeat.P_NotifyErrors = True
+        Me.EstadoAeat.P_SecurityId = 0
+        Me.EstadoAeat.P_SetCaption = False
+        Me.EstadoAeat.P_SourceFilter = "tb2_code in (1,2,3)"
+        Me.EstadoAeat.P_SourceTab = 1001
+        Me.EstadoAeat.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.EstadoAeat.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.EstadoAeat.P_TmpTable = Nothing
+        Me.EstadoAeat.P_ValidOk = False
+        Me.EstadoAeat.Size = New System.Drawing.Size(264, 21)
+        Me.EstadoAeat.TabIndex = 14
+        '
+        'chk_EstadoAeat
+        '
+        Me.chk_EstadoAeat.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_EstadoAeat.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_EstadoAeat.Location = New System.Drawing.Point(393, 91)
+        Me.chk_EstadoAeat.Name = "chk_EstadoAeat"
+        Me.chk_EstadoAeat.P_AsocitedChk = False
+        Me.chk_EstadoAeat.P_CurrentValue = CType(0, Short)
+        Me.chk_EstadoAeat.P_DBField = Nothing
+        Me.chk_EstadoAeat.P_DBFieldType = 0
+        Me.chk_EstadoAeat.P_DBId = 0
+        Me.chk_EstadoAeat.P_DbTable = Nothing
+        Me.chk_EstadoAeat.P_DefaultValue = CType(0, Short)
+        Me.chk_EstadoAeat.P_Enabled = False
+        Me.chk_EstadoAeat.P_IgnoreUpdates = False
+        Me.chk_EstadoAeat.P_IgnoreValidation = False
+        Me.chk_EstadoAeat.P_InitialValue = CType(0, Short)
+        Me.chk_EstadoAeat.P_LanguageId = 0
+        Me.chk_EstadoAeat.P_MaxLength = 0
+        Me.chk_EstadoAeat.P_NoSaveIfEmpty = False
+        Me.chk_EstadoAeat.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_EstadoAeat.P_NotifyErrors = True
+        Me.chk_EstadoAeat.P_SecurityId = 0
+        Me.chk_EstadoAeat.P_SetCaption = False
+        Me.chk_EstadoAeat.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_EstadoAeat.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_EstadoAeat.P_Text = "Estado AEAT"
+        Me.chk_EstadoAeat.P_Transparent = False
+        Me.chk_EstadoAeat.P_ValidOk = False
+        Me.chk_EstadoAeat.Size = New System.Drawing.Size(111, 20)
+        Me.chk_EstadoAeat.TabIndex = 13
+        Me.chk_EstadoAeat.TabStop = False
+        '
+        'Estado
+        '
+        Me.Estado.BackColor = System.Drawing.Color.White
+        Me.Estado.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Estado.Location = New System.Drawing.Point(148, 90)
+        Me.Estado.Name = "Estado"
+        Me.Estado.P_AsocitedChk = False
+        Me.Estado.P_CurrentText = Nothing
+        Me.Estado.P_CurrentValue = Nothing
+        Me.Estado.P_DBComboTable = Nothing
+        Me.Estado.P_DBField = Nothing
+        Me.Estado.P_DBFieldType = 0
+        Me.Estado.P_DBId = 0
+        Me.Estado.P_DbTable = Nothing
+        Me.Estado.P_DefaultValue = Nothing
+        Me.Estado.P_Enabled = True
+        Me.Estado.P_FrmResultId = 0
+        Me.Estado.P_IgnoreUpdates = False
+        Me.Estado.P_IgnoreValidation = False
+        Me.Estado.P_InitialValue = Nothing
+        Me.Estado.P_LanguageId = 0
+        Me.Estado.P_MaxLength = 0
+        Me.Estado.P_NoSaveIfEmpty = False
+        Me.Estado.P_NoSaveIfEmptyCaption = Nothing
+        Me.Estado.P_NotifyErrors = True
+        Me.Estado.P_SecurityId = 0
+        Me.Estado.P_SetCaption = False
+        Me.Estado.P_SourceFilter = "tb2_code >= 9"
+        Me.Estado.P_SourceTab = 1001
+        Me.Estado.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.Estado.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.Estado.P_TmpTable = Nothing
+        Me.Estado.P_ValidOk = False
+        Me.Estado.Size = New System.Drawing.Size(230, 21)
+        Me.Estado.TabIndex = 12
+        '
+        'chk_Estado
+        '
+        Me.chk_Estado.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_Estado.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_Estado.Location = New System.Drawing.Point(12, 90)
+        Me.chk_Estado.Name = "chk_Estado"
+        Me.chk_Estado.P_AsocitedChk = False
+        Me.chk_Estado.P_CurrentValue = CType(0, Short)
+        Me.chk_Estado.P_DBField = Nothing
+        Me.chk_Estado.P_DBFieldType = 0
+        Me.chk_Estado.P_DBId = 0
+        Me.chk_Estado.P_DbTable = Nothing
+        Me.chk_Estado.P_DefaultValue = CType(0, Short)
+        Me.chk_Estado.P_Enabled = False
+        Me.chk_Estado.P_IgnoreUpdates = False
+        Me.chk_Estado.P_IgnoreValidation = False
+        Me.chk_Estado.P_InitialValue = CType(0, Short)
+        Me.chk_Estado.P_LanguageId = 0
+        Me.chk_Estado.P_MaxLength = 0
+        Me.chk_Estado.P_NoSaveIfEmpty = False
+        Me.chk_Estado.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_Estado.P_NotifyErrors = True
+        Me.chk_Estado.P_SecurityId = 0
+        Me.chk_Estado.P_SetCaption = False
+        Me.chk_Estado.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_Estado.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_Estado.P_Text = "Estado envío"
+        Me.chk_Estado.P_Transparent = False
+        Me.chk_Estado.P_ValidOk = False
+        Me.chk_Estado.Size = New System.Drawing.Size(111, 20)
+        Me.chk_Estado.TabIndex = 11
+        Me.chk_Estado.TabStop = False
+        '
+        'ClaveOperacion
+        '
+        Me.ClaveOperacion.BackColor = System.Drawing.Color.White
+        Me.ClaveOperacion.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ClaveOperacion.Location = New System.Drawing.Point(520, 119)
+        Me.ClaveOperacion.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.ClaveOperacion.Name = "ClaveOperacion"
+        Me.ClaveOperacion.P_AddEmptyValue = False
+        Me.ClaveOperacion.P_AsocitedChk = False
+        Me.ClaveOperacion.P_CurrentText = Nothing
+        Me.ClaveOperacion.P_CurrentValue = Nothing
+        Me.ClaveOperacion.P_DBComboTable = Nothing
+        Me.ClaveOperacion.P_DBField = ""
+        Me.ClaveOperacion.P_DBFieldType = 0
+        Me.ClaveOperacion.P_DBId = 0
+        Me.ClaveOperacion.P_DbTable = Nothing
+        Me.ClaveOperacion.P_DefaultValue = Nothing
+        Me.ClaveOperacion.P_Enabled = True
+        Me.ClaveOperacion.P_IgnoreUpdates = False
+        Me.ClaveOperacion.P_IgnoreValidation = False
+        Me.ClaveOperacion.P_InitialValue = Nothing
+        Me.ClaveOperacion.P_LanguageId = 0
+        Me.ClaveOperacion.P_ManualReset = True
+        Me.ClaveOperacion.P_MaxLength = 0
+        Me.ClaveOperacion.P_NoSaveIfEmpty = True
+        Me.ClaveOperacion.P_NoSaveIfEmptyCaption = "Clave de operaciones"
+        Me.ClaveOperacion.P_NotifyErrors = True
+        Me.ClaveOperacion.P_SecurityId = 0
+        Me.ClaveOperacion.P_SetCaption = False
+        Me.ClaveOperacion.P_SourceOkToAdd = False
+        Me.ClaveOperacion.P_SourceSQL = ""
+        Me.ClaveOperacion.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.ClaveOperacion.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.ClaveOperacion.P_ValidOk = False
+        Me.ClaveOperacion.Size = New System.Drawing.Size(264, 21)
+        Me.ClaveOperacion.TabIndex = 18
+        '
+        'chk_ClaveOperacion
+        '
+        Me.chk_ClaveOperacion.BackColor = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.chk_ClaveOperacion.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chk_ClaveOperacion.Location = New System.Drawing.Point(393, 117)
+        Me.chk_ClaveOperacion.Name = "chk_ClaveOperacion"
+        Me.chk_ClaveOperacion.P_AsocitedChk = False
+        Me.chk_ClaveOperacion.P_CurrentValue = CType(0, Short)
+        Me.chk_ClaveOperacion.P_DBField = Nothing
+        Me.chk_ClaveOperacion.P_DBFieldType = 0
+        Me.chk_ClaveOperacion.P_DBId = 0
+        Me.chk_ClaveOperacion.P_DbTable = Nothing
+        Me.chk_ClaveOperacion.P_DefaultValue = CType(0, Short)
+        Me.chk_ClaveOperacion.P_Enabled = False
+        Me.chk_ClaveOperacion.P_IgnoreUpdates = False
+        Me.chk_ClaveOperacion.P_IgnoreValidation = False
+        Me.chk_ClaveOperacion.P_InitialValue = CType(0, Short)
+        Me.chk_ClaveOperacion.P_LanguageId = 0
+        Me.chk_ClaveOperacion.P_MaxLength = 0
+        Me.chk_ClaveOperacion.P_NoSaveIfEmpty = False
+        Me.chk_ClaveOperacion.P_NoSaveIfEmptyCaption = Nothing
+        Me.chk_ClaveOperacion.P_NotifyErrors = True
+        Me.chk_ClaveOperacion.P_SecurityId = 0
+        Me.chk_ClaveOperacion.P_SetCaption = False
+        Me.chk_ClaveOperacion.P_StaticBackColor = System.Drawing.Color.Empty
+        Me.chk_ClaveOperacion.P_StaticForeColor = System.Drawing.Color.Empty
+        Me.chk_ClaveOperacion.P_Text = "Clave operación"
+        Me.chk_ClaveOperacion.P_Transparent = False
+        Me.chk_ClaveOperacion.P_ValidOk = False
+        Me.chk_ClaveOperacion.Size = New System.Drawing.Size(120, 20)
+        Me.chk_ClaveOperacion.TabIndex = 17
+        Me.chk_ClaveOperacion.TabStop = False
+        '
+        'CmdLoadCsv
+        '
+        Me.CmdLoadCsv.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(234, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.CmdLoadCsv.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmdLoadCsv.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        Me.CmdLoadCsv.Location = New System.Drawing.Point(351, 61)
+        Me.CmdLoadCsv.Name = "CmdLoadCsv"
+        Me.CmdLoadCsv.P_Cancel = False
+        Me.CmdLoadCsv.P_Enabled = True
+        Me.CmdLoadCsv.P_Image = Nothing
+        Me.CmdLoadCsv.P_ImageIndex = 0
+        Me.CmdLoadCsv.P_ImageNative = CType(resources.GetObject("CmdLoadCsv.P_ImageNative"), System.Drawing.Image)
+        Me.CmdLoadCsv.P_TabStop = False
+        Me.CmdLoadCsv.P_Text = ""
+        Me.CmdLoadCsv.Size = New System.Drawing.Size(27, 24)
+        Me.CmdLoadCsv.TabIndex = 103
+        Me.CmdLoadCsv.TabStop = False
+        '
+        'Inv_RecibidaBus
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(814, 435)
+        Me.Controls.Add(Me.CmdLoadCsv)
+        Me.Controls.Add(Me.ClaveOperacion)
+        Me.Controls.Add(Me.EstadoAeat)
+        Me.Controls.Add(Me.chk_ClaveOperacion)
+        Me.Controls.Add(Me.chk_EstadoAeat)
+        Me.Controls.Add(Me.Estado)
+        Me.Controls.Add(Me.chk_Estado)
+        Me.Controls.Add(Me.EmisorNif)
+        Me.Controls.Add(Me.chk_EmisorNif)
+        Me.Controls.Add(Me.EmisorNombre)
+        Me.Controls.Add(Me.chk_EmisorNombre)
+        Me.Controls.Add(Me.TipoFactura)
+        Me.Controls.Add(Me.chk_TipoFactura)
+        Me.Controls.Add(Me.NumeroFacturaEmitida)
+        Me.Controls.Add(Me.chk_NumeroFacturaEmitida)
+        Me.Controls.Add(Me.NumeroFactura)
+        Me.Controls.Add(Me.chk_NumeroFactura)
+        Me.Controls.Add(Me.chk_Enviado)
+        Me.Controls.Add(Me.chk_Pendiente)
+        Me.Controls.Add(Me.chk_SinIncidencia)
+        Me.Controls.Add(Me.chk_ConIncidencia)
+        Me.Controls.Add(Me.FechaFacturaHasta)
+        Me.Controls.Add(Me.chk_FechaFacturaHasta)
+        Me.Controls.Add(Me.FechaFacturaDesde)
+        Me.Controls.Add(Me.chk_FechaFacturaDesde)
+        Me.Name = "Inv_RecibidaBus"
+        Me.P_EditForm = "Inv_RecibidaEdi"
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields1"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields2"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields3"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields4"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields5"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields6"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields7"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields8"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields9"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields10"), TormeLio.ET_C_Grid.GrdField))
+        Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields11"), TormeLio.ET_C_Grid.GrdField))
+        ET_UsrCfg1.P_ColorBCBut = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(234, Byte), Integer), CType(CType(255, Byte), Integer))
+        ET_UsrCfg1.P_ColorBCDis = System.Drawing.Color.White
+        ET_UsrCfg1.P_ColorBCFrm = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        ET_UsrCfg1.P_ColorBCLbl = System.Drawing.Color.FromArgb(CType(CType(242, Byte), Integer), CType(CType(249, Byte), Integer), CType(CType(255, Byte), Integer))
+        ET_UsrCfg1.P_ColorBCMan = System.Drawing.Color.White
+        ET_UsrCfg1.P_ColorBCScr = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        ET_UsrCfg1.P_ColorBCTxt = System.Drawing.Color.White
+        ET_UsrCfg1.P_ColorFCBut = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        ET_UsrCfg1.P_ColorFCDis = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        ET_UsrCfg1.P_ColorFCLbl = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        ET_UsrCfg1.P_ColorFCMan = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        ET_UsrCfg1.P_ColorFCTxt = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(27, Byte), Integer), CType(CType(53, Byte), Integer))
+        ET_UsrCfg1.P_Data = Nothing
+        ET_UsrCfg1.P_FlatComboBox = False
+        ET_UsrCfg1.P_FlatComboBoxBackColor = System.Drawing.Color.White
+        ET_UsrCfg1.P_UsrFullName = Nothing
+        ET_UsrCfg1.P_UsrId = 0
+        ET_UsrCfg1.P_UsrName = Nothing
+        Me.P_UsrCgf = ET_UsrCfg1
+        Me.Text = "Buscar facturas recibidas"
+        Me.Controls.SetChildIndex(Me.bt_Search, 0)
+        Me.Controls.SetChildIndex(Me.bt_Cancel, 0)
+        Me.Controls.SetChildIndex(Me.chk_FechaFacturaDesde, 0)
+        Me.Controls.SetChildIndex(Me.FechaFacturaDesde, 0)
+        Me.Controls.SetChildIndex(Me.chk_FechaFacturaHasta, 0)
+        Me.Controls.SetChildIndex(Me.FechaFacturaHasta, 0)
+        Me.Controls.SetChildIndex(Me.chk_ConIncidencia, 0)
+        Me.Controls.SetChildIndex(Me.chk_SinIncidencia, 0)
+        Me.Controls.SetChildIndex(Me.chk_Pendiente, 0)
+        Me.Controls.SetChildIndex(Me.chk_Enviado, 0)
+        Me.Controls.SetChildIndex(Me.chk_NumeroFactura, 0)
+        Me.Controls.SetChildIndex(Me.NumeroFactura, 0)
+        Me.Controls.SetChildIndex(Me.chk_NumeroFacturaEmitida, 0)
+        Me.Controls.SetChildIndex(Me.NumeroFacturaEmitida, 0)
+        Me.Controls.SetChildIndex(Me.chk_TipoFactura, 0)
+        Me.Controls.SetChildIndex(Me.TipoFactura, 0)
+        Me.Controls.SetChildIndex(Me.chk_EmisorNombre, 0)
+        Me.Controls.SetChildIndex(Me.EmisorNombre, 0)
+        Me.Controls.SetChildIndex(Me.chk_EmisorNif, 0)
+        Me.Controls.SetChildIndex(Me.EmisorNif, 0)
+        Me.Controls.SetChildIndex(Me.chk_Estado, 0)
+        Me.Controls.SetChildIndex(Me.Estado, 0)
+        Me.Controls.SetChildIndex(Me.chk_EstadoAeat, 0)
+        Me.Controls.SetChildIndex(Me.chk_ClaveOperacion, 0)
+        Me.Controls.SetChildIndex(Me.EstadoAeat, 0)
+        Me.Controls.SetChildIndex(Me.ClaveOperacion, 0)
+        Me.Controls.SetChildIndex(Me.CmdLoadCsv, 0)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents chk_FechaFacturaDesde As TormeLio.ET_C_CheckBox
+    Friend WithEvents FechaFacturaDesde As TormeLio.ET_C_Date
+    Friend WithEvents FechaFacturaHasta As TormeLio.ET_C_Date
+    Friend WithEvents chk_FechaFacturaHasta As TormeLio.ET_C_CheckBox
+    Friend WithEvents TipoFactura As TormeLio.ET_C_CboDb
+    Friend WithEvents chk_TipoFactura As TormeLio.ET_C_CheckBox
+    Friend WithEvents NumeroFactura As TormeLio.ET_C_TextBox
+    Friend WithEvents chk_NumeroFactura As TormeLio.ET_C_CheckBox
+    Friend WithEvents chk_Enviado As TormeLio.ET_C_CheckBox
+    Friend WithEvents chk_Pendiente As TormeLio.ET_C_CheckBox
+    Friend WithEvents chk_SinIncidencia As TormeLio.ET_C_CheckBox
+    Friend WithEvents chk_ConIncidencia As TormeLio.ET_C_CheckBox
+    Friend WithEvents EmisorNombre As TormeLio.ET_C_TextBox
+    Friend WithEvents chk_EmisorNombre As TormeLio.ET_C_CheckBox
+    Friend WithEvents EmisorNif As TormeLio.ET_C_TextBox
+    Friend WithEvents chk_EmisorNif As TormeLio.ET_C_CheckBox
+    Friend WithEvents chk_NumeroFacturaEmitida As TormeLio.ET_C_CheckBox
+    Friend WithEvents NumeroFacturaEmitida As TormeLio.ET_C_TextBox
+    Friend WithEvents EstadoAeat As TormeLio.ET_C_CboTab
+    Friend WithEvents chk_EstadoAeat As TormeLio.ET_C_CheckBox
+    Friend WithEvents Estado As TormeLio.ET_C_CboTab
+    Friend WithEvents chk_Estado As TormeLio.ET_C_CheckBox
+    Friend WithEvents ClaveOperacion As TormeLio.ET_C_CboDb
+    Friend WithEvents chk_ClaveOperacion As TormeLio.ET_C_CheckBox
+    Friend WithEvents CmdLoadCsv As TormeLio.ET_C_Button
+End Class

@@ -1,0 +1,56 @@
+Partial Class Inv_RecibidaEdi
+    Inherits QuaneDex.ET_F_Edit
+
+    Friend WithEvents ET_C_PageFrame1 As TormeLio.ET_C_PageFrame
+    Friend WithEvents C1DockingTabPage1 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents C1DockingTabPage2 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents C1DockingTabPage3 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents LblEmisorNif As TormeLio.ET_C_Label
+    Friend WithEvents TxtReceptorNif As TormeLio.ET_C_TextBox
+    Friend WithEvents LblReceptorNif As TormeLio.ET_C_Label
+    Friend WithEvents TxtEmisorNombre As TormeLio.ET_C_TextBox
+    Friend WithEvents LblEmisorNombre As TormeLio.ET_C_Label
+    Friend WithEvents LblFacturaFecha As TormeLio.ET_C_Label
+    Friend WithEvents TxtFacturaFecha As TormeLio.ET_C_Date
+    Friend WithEvents CboFacturaTipo As TormeLio.ET_C_CboDb
+    Friend WithEvents LblFacturaTipo As TormeLio.ET_C_Label
+    Friend WithEvents LblFacturaImporte As TormeLio.ET_C_Label
+    Friend WithEvents TxtFacturaImporte As TormeLio.ET_C_TextBox
+    Friend WithEvents TxtFacturaConcepto As TormeLio.ET_C_TextBox
+    Friend WithEvents LblFacturaConcepto As TormeLio.ET_C_Label
+    Friend WithEvents TxtEmisorPais As TormeLio.ET_C_DBTextBoxExtended
+    Friend WithEvents LblEmisorPais As TormeLio.ET_C_Label
+    Friend WithEvents LblReceptorPais As TormeLio.ET_C_Label
+    Friend WithEvents TxtReceptorPais As TormeLio.ET_C_DBTextBoxExtended
+    Friend WithEvents LblEmisorTipoDocumentoEx As TormeLio.ET_C_Label
+    Friend WithEvents CboEmisorTipoDocumentoEx As TormeLio.ET_C_CboDb
+    Friend WithEvents LblReceptorTipoDocumentoEx As TormeLio.ET_C_Label
+    Friend WithEvents CboReceptorTipoDocumentoEx As TormeLio.ET_C_CboDb
+    Friend WithEvents GrdIvas As TormeLio.ET_C_GridCmd
+    Friend WithEvents TxtEmisorNif As TormeLio.ET_C_TextBox
+    Friend WithEvents TxtIncidencias As TormeLio.ET_C_EditBox
+    Friend WithEvents LblIncidencias As TormeLio.ET_C_Label
+    Friend WithEvents ChkConErrores As TormeLio.ET_C_CheckBox
+    Friend WithEvents TxtFacturaFechaExpedicion As TormeLio.ET_C_Date
+    Friend WithEvents LblFacturaFechaExpedicion As TormeLio.ET_C_Label
+    Friend WithEvents pDua As Windows.Forms.Panel
+    Friend WithEvents TxtDuaNumero As TormeLio.ET_C_TextBox
+    Friend WithEvents LblDuaNumero As TormeLio.ET_C_Label
+    Friend WithEvents TxtDuaFecha As TormeLio.ET_C_Date
+    Friend WithEvents LblDuaFecha As TormeLio.ET_C_Label
+    Friend WithEvents lblClaveOp1 As TormeLio.ET_C_Label
+    Friend WithEvents CboClave1 As TormeLio.ET_C_CboDb
+    Friend WithEvents TxtFacturaFechaOperacion As TormeLio.ET_C_Date
+    Friend WithEvents LblFacturaFechaOperacion As TormeLio.ET_C_Label
+    Friend WithEvents ChkPendienteEnviar As TormeLio.ET_C_CheckBox
+    Friend WithEvents LblFacturaCuotaDeducible As TormeLio.ET_C_Label
+    Friend WithEvents TxtFacturaCuotaDeducible As TormeLio.ET_C_TextBox
+    Friend WithEvents LblFacturaNumero As TormeLio.ET_C_Label
+    Friend WithEvents TxtFacturaNumero As TormeLio.ET_C_TextBox
+    Friend WithEvents ET_C_Label2 As TormeLio.ET_C_Label
+    Friend WithEvents C1DockingTabPage4 As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents LblRectificativaCaption As TormeLio.ET_C_Label
+    Friend WithEvents pRectificativa As Windows.Forms.Panel
+    Friend WithEvents GrdRectificativaNumeros As TormeLio.ET_C_GridCmd
+    Friend WithEvents LblRectificativaTipo As TormeLio.ET_C_Label
+End Class

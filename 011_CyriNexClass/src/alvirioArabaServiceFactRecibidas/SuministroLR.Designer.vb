@@ -1,0 +1,1132 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.Xml.Serialization
+
+Namespace alvirioArabaServiceFactRecibidas
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LRBajaOperacionIntracomunitariaType
+        Inherits RegistroAlvirio
+        
+        Private iDFacturaField As IDFacturaComunitariaType
+        
+        Private refExternaField As String
+        
+        '''<remarks/>
+        Public Property IDFactura() As IDFacturaComunitariaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LROperacionIntracomunitariaType
+        Inherits RegistroAlvirio
+        
+        Private iDFacturaField As IDFacturaComunitariaType
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        Private operacionIntracomunitariaField As OperacionIntracomunitariaType
+        
+        '''<remarks/>
+        Public Property IDFactura() As IDFacturaComunitariaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property OperacionIntracomunitaria() As OperacionIntracomunitariaType
+            Get
+                Return Me.operacionIntracomunitariaField
+            End Get
+            Set
+                Me.operacionIntracomunitariaField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LRBajaRegistroLROperacionesSegurosType
+        Inherits RegistroAlvirio
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        Private claveOperacionField As ClaveOperacionType
+        
+        '''<remarks/>
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property ClaveOperacion() As ClaveOperacionType
+            Get
+                Return Me.claveOperacionField
+            End Get
+            Set
+                Me.claveOperacionField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LROperacionesSegurosType
+        Inherits RegistroAlvirio
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        Private claveOperacionField As ClaveOperacionType
+        
+        Private importeTotalField As String
+        
+        Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+        
+        '''<remarks/>
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property ClaveOperacion() As ClaveOperacionType
+            Get
+                Return Me.claveOperacionField
+            End Get
+            Set
+                Me.claveOperacionField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property ImporteTotal() As String
+            Get
+                Return Me.importeTotalField
+            End Get
+            Set
+                Me.importeTotalField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+            Get
+                Return Me.entidadSucedidaField
+            End Get
+            Set
+                Me.entidadSucedidaField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LRBajaCobrosMetalicoType
+        Inherits RegistroAlvirio
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        '''<remarks/>
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LRCobrosMetalicoType
+        Inherits RegistroAlvirio
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        Private importeTotalField As String
+        
+        Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+        
+        '''<remarks/>
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property ImporteTotal() As String
+            Get
+                Return Me.importeTotalField
+            End Get
+            Set
+                Me.importeTotalField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+            Get
+                Return Me.entidadSucedidaField
+            End Get
+            Set
+                Me.entidadSucedidaField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LRBajaAgenciasViajesType
+        Inherits RegistroAlvirio
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        '''<remarks/>
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LRAgenciasViajesType
+        Inherits RegistroAlvirio
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        Private importeTotalField As String
+        
+        Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+        
+        '''<remarks/>
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property ImporteTotal() As String
+            Get
+                Return Me.importeTotalField
+            End Get
+            Set
+                Me.importeTotalField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+            Get
+                Return Me.entidadSucedidaField
+            End Get
+            Set
+                Me.entidadSucedidaField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LRBajaBienesInversionType
+        Inherits RegistroAlvirio
+        
+        Private iDFacturaField As IDFacturaComunitariaType
+        
+        Private identificacionBienField As String
+        
+        Private refExternaField As String
+        
+        '''<remarks/>
+        Public Property IDFactura() As IDFacturaComunitariaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property IdentificacionBien() As String
+            Get
+                Return Me.identificacionBienField
+            End Get
+            Set
+                Me.identificacionBienField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LRBienesInversionType
+        Inherits RegistroAlvirio
+        
+        Private iDFacturaField As IDFacturaComunitariaType
+        
+        Private bienesInversionField As BienDeInversionType
+        
+        '''<remarks/>
+        Public Property IDFactura() As IDFacturaComunitariaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property BienesInversion() As BienDeInversionType
+            Get
+                Return Me.bienesInversionField
+            End Get
+            Set
+                Me.bienesInversionField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LRBajaRecibidasType
+        Inherits RegistroAlvirio
+        
+        Private iDFacturaField As IDFacturaRecibidaNombreBCType
+        
+        Private refExternaField As String
+        
+        '''<remarks/>
+        Public Property IDFactura() As IDFacturaRecibidaNombreBCType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LRBajaExpedidasType
+        Inherits RegistroAlvirio
+        
+        Private iDFacturaField As IDFacturaExpedidaBCType
+        
+        Private refExternaField As String
+        
+        '''<remarks/>
+        Public Property IDFactura() As IDFacturaExpedidaBCType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroLR.xsd")>  _
+    Partial Public Class LRfacturasEmitidasType
+        Inherits RegistroAlvirio
+        
+        Private iDFacturaField As IDFacturaExpedidaType
+        
+        Private facturaExpedidaField As FacturaExpedidaType
+        
+        '''<remarks/>
+        Public Property IDFactura() As IDFacturaExpedidaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property FacturaExpedida() As FacturaExpedidaType
+            Get
+                Return Me.facturaExpedidaField
+            End Get
+            Set
+                Me.facturaExpedidaField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroInformacion.xsd")>  _
+    Partial Public Class FacturaExpedidaType
+        Inherits FacturaType
+        
+        Private datosInmuebleField() As DatosInmuebleType
+        
+        Private importeTransmisionInmueblesSujetoAIVAField As String
+        
+        Private emitidaPorTercerosODestinatarioField As EmitidaPorTercerosType
+        
+        Private emitidaPorTercerosODestinatarioFieldSpecified As Boolean
+        
+        Private facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField As EmitidaPorTercerosType
+        
+        Private facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified As Boolean
+        
+        Private variosDestinatariosField As VariosDestinatariosType
+        
+        Private variosDestinatariosFieldSpecified As Boolean
+        
+        Private cuponField As CuponType
+        
+        Private cuponFieldSpecified As Boolean
+        
+        Private facturaSinIdentifDestinatarioAritculo61dField As CompletaSinDestinatarioType
+        
+        Private facturaSinIdentifDestinatarioAritculo61dFieldSpecified As Boolean
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        Private tipoDesgloseField As FacturaExpedidaTypeTipoDesglose
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleInmueble", IsNullable:=false)>  _
+        Public Property DatosInmueble() As DatosInmuebleType()
+            Get
+                Return Me.datosInmuebleField
+            End Get
+            Set
+                Me.datosInmuebleField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property ImporteTransmisionInmueblesSujetoAIVA() As String
+            Get
+                Return Me.importeTransmisionInmueblesSujetoAIVAField
+            End Get
+            Set
+                Me.importeTransmisionInmueblesSujetoAIVAField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property EmitidaPorTercerosODestinatario() As EmitidaPorTercerosType
+            Get
+                Return Me.emitidaPorTercerosODestinatarioField
+            End Get
+            Set
+                Me.emitidaPorTercerosODestinatarioField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property EmitidaPorTercerosODestinatarioSpecified() As Boolean
+            Get
+                Return Me.emitidaPorTercerosODestinatarioFieldSpecified
+            End Get
+            Set
+                Me.emitidaPorTercerosODestinatarioFieldSpecified = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property FacturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGas() As EmitidaPorTercerosType
+            Get
+                Return Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField
+            End Get
+            Set
+                Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property FacturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasSpecified() As Boolean
+            Get
+                Return Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified
+            End Get
+            Set
+                Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property VariosDestinatarios() As VariosDestinatariosType
+            Get
+                Return Me.variosDestinatariosField
+            End Get
+            Set
+                Me.variosDestinatariosField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property VariosDestinatariosSpecified() As Boolean
+            Get
+                Return Me.variosDestinatariosFieldSpecified
+            End Get
+            Set
+                Me.variosDestinatariosFieldSpecified = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property Cupon() As CuponType
+            Get
+                Return Me.cuponField
+            End Get
+            Set
+                Me.cuponField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property CuponSpecified() As Boolean
+            Get
+                Return Me.cuponFieldSpecified
+            End Get
+            Set
+                Me.cuponFieldSpecified = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlElementAttribute("FacturaSinIdentifDestinatarioAritculo6.1.d")>  _
+        Public Property FacturaSinIdentifDestinatarioAritculo61d() As CompletaSinDestinatarioType
+            Get
+                Return Me.facturaSinIdentifDestinatarioAritculo61dField
+            End Get
+            Set
+                Me.facturaSinIdentifDestinatarioAritculo61dField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property FacturaSinIdentifDestinatarioAritculo61dSpecified() As Boolean
+            Get
+                Return Me.facturaSinIdentifDestinatarioAritculo61dFieldSpecified
+            End Get
+            Set
+                Me.facturaSinIdentifDestinatarioAritculo61dFieldSpecified = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property TipoDesglose() As FacturaExpedidaTypeTipoDesglose
+            Get
+                Return Me.tipoDesgloseField
+            End Get
+            Set
+                Me.tipoDesgloseField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="https://alvirio.araba.eus/documentos/SuministroInformacion.xsd")>  _
+    Partial Public Class FacturaExpedidaTypeTipoDesglose
+        
+        Private itemField As Object
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlElementAttribute("DesgloseFactura", GetType(TipoSinDesgloseType)),  _
+         System.Xml.Serialization.XmlElementAttribute("DesgloseTipoOperacion", GetType(TipoConDesgloseType))>  _
+        Public Property Item() As Object
+            Get
+                Return Me.itemField
+            End Get
+            Set
+                Me.itemField = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroInformacion.xsd"),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaExpedidaType)),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRecibidaType))>  _
+    Partial Public Class FacturaType
+        
+        Private tipoFacturaField As ClaveTipoFacturaType
+        
+        Private tipoRectificativaField As ClaveTipoRectificativaType
+        
+        Private tipoRectificativaFieldSpecified As Boolean
+        
+        Private facturasAgrupadasField() As IDFacturaARType
+        
+        Private facturasRectificadasField() As IDFacturaARType
+        
+        Private importeRectificacionField As DesgloseRectificacionType
+        
+        Private fechaOperacionField As String
+        
+        Private claveRegimenEspecialOTrascendenciaField As IdOperacionesTrascendenciaTributariaType
+        
+        Private claveRegimenEspecialOTrascendenciaAdicional1Field As IdOperacionesTrascendenciaTributariaType
+        
+        Private claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified As Boolean
+        
+        Private claveRegimenEspecialOTrascendenciaAdicional2Field As IdOperacionesTrascendenciaTributariaType
+        
+        Private claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified As Boolean
+        
+        Private numRegistroAcuerdoFacturacionField As String
+        
+        Private importeTotalField As String
+        
+        Private baseImponibleACosteField As String
+        
+        Private descripcionOperacionField As String
+        
+        Private refExternaField As String
+        
+        Private facturaSimplificadaArticulos72_73Field As SimplificadaCualificadaType
+        
+        Private facturaSimplificadaArticulos72_73FieldSpecified As Boolean
+        
+        Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+        
+        Private regPrevioGGEEoREDEMEoCompetenciaField As RegPrevioGGEEoREDEMEoCompetenciaType
+        
+        Private regPrevioGGEEoREDEMEoCompetenciaFieldSpecified As Boolean
+        
+        Private macrodatoField As MacrodatoType
+        
+        Private macrodatoFieldSpecified As Boolean
+        
+        '''<remarks/>
+        Public Property TipoFactura() As ClaveTipoFacturaType
+            Get
+                Return Me.tipoFacturaField
+            End Get
+            Set
+                Me.tipoFacturaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property TipoRectificativa() As ClaveTipoRectificativaType
+            Get
+                Return Me.tipoRectificativaField
+            End Get
+            Set
+                Me.tipoRectificativaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property TipoRectificativaSpecified() As Boolean
+            Get
+                Return Me.tipoRectificativaFieldSpecified
+            End Get
+            Set
+                Me.tipoRectificativaFieldSpecified = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlArrayItemAttribute("IDFacturaAgrupada", IsNullable:=false)>  _
+        Public Property FacturasAgrupadas() As IDFacturaARType()
+            Get
+                Return Me.facturasAgrupadasField
+            End Get
+            Set
+                Me.facturasAgrupadasField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlArrayItemAttribute("IDFacturaRectificada", IsNullable:=false)>  _
+        Public Property FacturasRectificadas() As IDFacturaARType()
+            Get
+                Return Me.facturasRectificadasField
+            End Get
+            Set
+                Me.facturasRectificadasField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property ImporteRectificacion() As DesgloseRectificacionType
+            Get
+                Return Me.importeRectificacionField
+            End Get
+            Set
+                Me.importeRectificacionField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property FechaOperacion() As String
+            Get
+                Return Me.fechaOperacionField
+            End Get
+            Set
+                Me.fechaOperacionField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property ClaveRegimenEspecialOTrascendencia() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaField
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional1() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional1Field
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional1Field = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional1Specified() As Boolean
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional2() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional2Field
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional2Field = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional2Specified() As Boolean
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property NumRegistroAcuerdoFacturacion() As String
+            Get
+                Return Me.numRegistroAcuerdoFacturacionField
+            End Get
+            Set
+                Me.numRegistroAcuerdoFacturacionField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property ImporteTotal() As String
+            Get
+                Return Me.importeTotalField
+            End Get
+            Set
+                Me.importeTotalField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property BaseImponibleACoste() As String
+            Get
+                Return Me.baseImponibleACosteField
+            End Get
+            Set
+                Me.baseImponibleACosteField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property DescripcionOperacion() As String
+            Get
+                Return Me.descripcionOperacionField
+            End Get
+            Set
+                Me.descripcionOperacionField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlElementAttribute("FacturaSimplificadaArticulos7.2_7.3")>  _
+        Public Property FacturaSimplificadaArticulos72_73() As SimplificadaCualificadaType
+            Get
+                Return Me.facturaSimplificadaArticulos72_73Field
+            End Get
+            Set
+                Me.facturaSimplificadaArticulos72_73Field = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property FacturaSimplificadaArticulos72_73Specified() As Boolean
+            Get
+                Return Me.facturaSimplificadaArticulos72_73FieldSpecified
+            End Get
+            Set
+                Me.facturaSimplificadaArticulos72_73FieldSpecified = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+            Get
+                Return Me.entidadSucedidaField
+            End Get
+            Set
+                Me.entidadSucedidaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property RegPrevioGGEEoREDEMEoCompetencia() As RegPrevioGGEEoREDEMEoCompetenciaType
+            Get
+                Return Me.regPrevioGGEEoREDEMEoCompetenciaField
+            End Get
+            Set
+                Me.regPrevioGGEEoREDEMEoCompetenciaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property RegPrevioGGEEoREDEMEoCompetenciaSpecified() As Boolean
+            Get
+                Return Me.regPrevioGGEEoREDEMEoCompetenciaFieldSpecified
+            End Get
+            Set
+                Me.regPrevioGGEEoREDEMEoCompetenciaFieldSpecified = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property Macrodato() As MacrodatoType
+            Get
+                Return Me.macrodatoField
+            End Get
+            Set
+                Me.macrodatoField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property MacrodatoSpecified() As Boolean
+            Get
+                Return Me.macrodatoFieldSpecified
+            End Get
+            Set
+                Me.macrodatoFieldSpecified = value
+            End Set
+        End Property
+    End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://alvirio.araba.eus/documentos/SuministroInformacion.xsd")>  _
+    Partial Public Class FacturaRecibidaType
+        Inherits FacturaType
+        
+        Private desgloseFacturaField As DesgloseFacturaRecibidasType
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        Private fechaRegContableField As String
+        
+        Private cuotaDeducibleField As String
+        
+        Private aDeducirEnPeriodoPosteriorField As DeducirEnPeriodoPosteriorType
+        
+        Private aDeducirEnPeriodoPosteriorFieldSpecified As Boolean
+        
+        Private ejercicioDeduccionField As String
+        
+        Private periodoDeduccionField As TipoPeriodoType
+        
+        Private periodoDeduccionFieldSpecified As Boolean
+        
+        '''<remarks/>
+        Public Property DesgloseFactura() As DesgloseFacturaRecibidasType
+            Get
+                Return Me.desgloseFacturaField
+            End Get
+            Set
+                Me.desgloseFacturaField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property FechaRegContable() As String
+            Get
+                Return Me.fechaRegContableField
+            End Get
+            Set
+                Me.fechaRegContableField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property CuotaDeducible() As String
+            Get
+                Return Me.cuotaDeducibleField
+            End Get
+            Set
+                Me.cuotaDeducibleField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property ADeducirEnPeriodoPosterior() As DeducirEnPeriodoPosteriorType
+            Get
+                Return Me.aDeducirEnPeriodoPosteriorField
+            End Get
+            Set
+                Me.aDeducirEnPeriodoPosteriorField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property ADeducirEnPeriodoPosteriorSpecified() As Boolean
+            Get
+                Return Me.aDeducirEnPeriodoPosteriorFieldSpecified
+            End Get
+            Set
+                Me.aDeducirEnPeriodoPosteriorFieldSpecified = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property EjercicioDeduccion() As String
+            Get
+                Return Me.ejercicioDeduccionField
+            End Get
+            Set
+                Me.ejercicioDeduccionField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        Public Property PeriodoDeduccion() As TipoPeriodoType
+            Get
+                Return Me.periodoDeduccionField
+            End Get
+            Set
+                Me.periodoDeduccionField = value
+            End Set
+        End Property
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property PeriodoDeduccionSpecified() As Boolean
+            Get
+                Return Me.periodoDeduccionFieldSpecified
+            End Get
+            Set
+                Me.periodoDeduccionFieldSpecified = value
+            End Set
+        End Property
+    End Class
+End Namespace

@@ -1,0 +1,29 @@
+Imports System.Xml.Serialization
+
+Namespace alvirioArabaServiceOpIntracomunitarias
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://alvirio.araba.eus/documentos/ConsultaLR.xsd")>  _
+Public Class LRConsultaAgenciasViajesType
+    Inherits ConsultaInformacion
+    
+    ''' <summary>
+    ''' Query on the AgenciasViajes register. FiltroConsulta is the only member added to
+    ''' ConsultaInformacion. When it is Nothing, no filter element is written.
+    ''' </summary>
+    Private filtroConsultaField As LRFiltroAgenciasViajesType
+    
+    '''<remarks/>
+    Public Property FiltroConsulta() As LRFiltroAgenciasViajesType
+        Get
+            Return Me.filtroConsultaField
+        End Get
+        Set
+            Me.filtroConsultaField = value
+        End Set
+    End Property
+End Class
+End Namespace

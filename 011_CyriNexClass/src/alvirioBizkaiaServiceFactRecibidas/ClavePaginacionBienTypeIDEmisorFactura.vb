@@ -1,0 +1,42 @@
+Imports CyriNexClass.alvirioBizkaiaServiceFactRecibidas
+Namespace alvirioBizkaiaServiceFactRecibidas
+'''<remarks/>
+<System.SerializableAttribute(),
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),
+ System.Diagnostics.DebuggerStepThroughAttribute(),
+ System.ComponentModel.DesignerCategoryAttribute("code"),
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True, [Namespace]:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>
+Partial Public Class ClavePaginacionBienTypeIDEmisorFactura
+
+    Private nombreRazonField As String
+
+    ''' <summary>
+    ''' Holds either a NIF as String or an IDOtroType, never both, and the runtime type picks the
+    ''' element name. Other types fail at serialization, and Nothing omits the element. On reading,
+    ''' the element name picks the type.
+    ''' </summary>
+    Private itemField As Object
+
+    '''<remarks/>
+    Public Property NombreRazon() As String
+        Get
+            Return Me.nombreRazonField
+        End Get
+        Set(value As String)
+            Me.nombreRazonField = value
+        End Set
+    End Property
+
+    '''<remarks/>
+    <System.Xml.Serialization.XmlElementAttribute("IDOtro", GetType(IDOtroType))>
+    <System.Xml.Serialization.XmlElementAttribute("NIF", GetType(String))>
+    Public Property Item() As Object
+        Get
+            Return Me.itemField
+        End Get
+        Set(value As Object)
+            Me.itemField = value
+        End Set
+    End Property
+End Class
+End Namespace

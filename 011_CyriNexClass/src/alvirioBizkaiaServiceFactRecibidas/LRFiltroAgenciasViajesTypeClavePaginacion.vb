@@ -1,0 +1,27 @@
+Imports CyriNexClass.alvirioBizkaiaServiceFactRecibidas
+Namespace alvirioBizkaiaServiceFactRecibidas
+'''<remarks/>
+<System.SerializableAttribute(),
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),
+ System.Diagnostics.DebuggerStepThroughAttribute(),
+ System.ComponentModel.DesignerCategoryAttribute("code"),
+ System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True, [Namespace]:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/ConsultaLR.xsd")>
+Partial Public Class LRFiltroAgenciasViajesTypeClavePaginacion
+
+    ''' <summary>
+    ''' Declared as an anonymous type, so this class has no named schema type of its own. The
+    ''' Contraparte property name is the serialized element name.
+    ''' </summary>
+    Private contraparteField As PersonaFisicaJuridicaType
+
+    '''<remarks/>
+    Public Property Contraparte() As PersonaFisicaJuridicaType
+        Get
+            Return Me.contraparteField
+        End Get
+        Set(value As PersonaFisicaJuridicaType)
+            Me.contraparteField = value
+        End Set
+    End Property
+End Class
+End Namespace

@@ -1,0 +1,82 @@
+Namespace alvirioBizkaiaServiceFactRecibidas
+    ''' <summary>
+    ''' One record of an issued-invoice query answer. It has the same shape as the received record
+    ''' except for the identifier and invoice data types.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/RespuestaConsultaLR.xsd")>  _
+    Public Class RegistroRespuestaConsultaEmitidasType
+
+        ''' <summary>
+        ''' IDFacturaExpedidaType has only an NIF for the issuer, with no IDOtro choice as in the
+        ''' intra-community identifier.
+        ''' </summary>
+        Private iDFacturaField As IDFacturaExpedidaType
+
+        Private datosFacturaEmitidaField As FacturaRespuestaExpedidaType
+
+        Private datosPresentacionField As DatosPresentacion2Type
+
+        Private estadoFacturaField As EstadoFacturaType
+
+        ''' <summary>
+        ''' This is left Nothing when the answer has no mismatch block. The sums inside are raw
+        ''' element text.
+        ''' </summary>
+        Private datosDescuadreContraparteField As DatosDescuadreContraparteType
+
+        '''<remarks/>
+        Public Property IDFactura() As IDFacturaExpedidaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        '''<remarks/>
+        Public Property DatosFacturaEmitida() As FacturaRespuestaExpedidaType
+            Get
+                Return Me.datosFacturaEmitidaField
+            End Get
+            Set
+                Me.datosFacturaEmitidaField = value
+            End Set
+        End Property
+
+        '''<remarks/>
+        Public Property DatosPresentacion() As DatosPresentacion2Type
+            Get
+                Return Me.datosPresentacionField
+            End Get
+            Set
+                Me.datosPresentacionField = value
+            End Set
+        End Property
+
+        '''<remarks/>
+        Public Property EstadoFactura() As EstadoFacturaType
+            Get
+                Return Me.estadoFacturaField
+            End Get
+            Set
+                Me.estadoFacturaField = value
+            End Set
+        End Property
+
+        '''<remarks/>
+        Public Property DatosDescuadreContraparte() As DatosDescuadreContraparteType
+            Get
+                Return Me.datosDescuadreContraparteField
+            End Get
+            Set
+                Me.datosDescuadreContraparteField = value
+            End Set
+        End Property
+    End Class
+
+End Namespace
