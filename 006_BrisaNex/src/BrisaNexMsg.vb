@@ -7,7 +7,7 @@ Module BrisaNexMsg
     ''' Always returns the text through cError, even in silent mode. aText1 must hold as many items
     ''' as the chosen message reads; only message 4 accepts Nothing.
     ''' </summary>
-    Public Function M_DataMsg(nMessage As Integer, lSilenceMode As Boolean, ByRef cError As String, Optional ByVal aText1() As String = Nothing) As Integer
+    Public Function M_DataMsg(nMessage As Integer, lSilenceMode As Boolean, ByRef cError As String, ByVal ParamArray aText1() As String) As Integer
 
         Dim cMessage As String = String.Empty
         Dim nStyle As MsgBoxStyle = MsgBoxStyle.Critical
