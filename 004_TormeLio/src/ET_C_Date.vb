@@ -429,7 +429,7 @@ Partial Public Class ET_C_Date 'MetaAtributo de componente personalizable
         End Select
 
         P_CurrentValue = dValue
-        M_ControlValidOk(JimmyDateArr, 0, 0, lNoRaiseUpdated)
+        MyBase.M_ControlValidOk(JimmyDateArr, 0, 0, lNoRaiseUpdated)
     End Sub
 
     Private Sub DateTimePicker_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateTimePicker.DropDownOpening

@@ -484,7 +484,7 @@ Partial Public Class ET_F_BaseClass
 
     End Function
     Function M_DBCreate(ByVal cTable As String, ByVal cWhere As String) As DataTable
-        Return P_Data.M_DBCreate(cTable, cWhere, Nothing)
+        Return P_Data.M_DBCreate(cTable, cWhere, CType(Nothing, SqlClient.SqlParameter()))
     End Function
 #End Region
 
@@ -871,7 +871,7 @@ Partial Public Class ET_F_BaseClass
             If oPanel.GetType Is GetType(SplitterPanel) Then
                 For Each oControl As Control In oPanel.Controls
                     If oControl.Controls.Count > 1 Then
-                        M_ContainerRegisterControls(oForm, oControl)
+                        M_ContainerRegisterRecursive(oForm, oControl)
                     ElseIf HasMethod(oControl, "M_InitializeControl") Then
                         _RegisterMyselfInParentForm(oForm, oControl)
                     End If

@@ -365,11 +365,11 @@ Public Class ET_F_MultiSearchResults
 
                     '// Format
                     Select Case _GrdType
-                        Case GrdField.TiposGrid.Number : _cFormat = "##,###,###,##0.00"
-                        Case GrdField.TiposGrid.NumberNoDecimal : _cFormat = "##,###,###,##0"
-                        Case GrdField.TiposGrid.Date : _cFormat = "dd/MM/yyyy"
-                        Case GrdField.TiposGrid.DateShortTime : _cFormat = "dd/MM/yyyy HH:mm"
-                        Case GrdField.TiposGrid.DateTime : _cFormat = "dd/MM/yyyy HH:mm:ss"
+                        Case GrdField.TiposGrid.TipoDecimal : _cFormat = "##,###,###,##0.00"
+                        Case GrdField.TiposGrid.TipoInteger : _cFormat = "##,###,###,##0"
+                        Case GrdField.TiposGrid.TipoDate : _cFormat = "dd/MM/yyyy"
+                        Case GrdField.TiposGrid.TipoDateTime : _cFormat = "dd/MM/yyyy HH:mm"
+                        Case GrdField.TiposGrid.TipoDateTimeSeconds : _cFormat = "dd/MM/yyyy HH:mm:ss"
                         Case Else : _cFormat = String.Empty
                     End Select
 

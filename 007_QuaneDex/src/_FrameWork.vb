@@ -41,7 +41,7 @@ Module _FrameWork
 
             ' Old SQL Server databases keep the version in contador, while all others use
             ' sys_version.
-            If brisanex.P_DDBBType = BrisaNex.BrisaNex.ET_DDDBBType.ET_SQLSERVER_OLD Then lcSQL = K_SELECT_VERSION_BBDD_OLD Else lcSQL = K_SELECT_VERSION_BBDD_NEW
+            If brisanex.P_DDBBType = Global.BrisaNex.BrisaNex.ET_DDDBBType.ET_SQLSERVER_OLD Then lcSQL = K_SELECT_VERSION_BBDD_OLD Else lcSQL = K_SELECT_VERSION_BBDD_NEW
             Dim lListGeneric As List(Of Object) = brisanex.M_DBSQLExecReader(lcSQL, Nothing)
             ' Exactly one value is required; zero or several give an empty string.
             If lListGeneric.Count = 1 Then

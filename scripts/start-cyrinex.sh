@@ -1,0 +1,12 @@
+#!/usr/bin/env bash
+# Starts CyriNex: builds it if needed, brings up the database and the stand-ins, then runs the
+# program under Mono (under Xvfb when there is no display).
+set -euo pipefail
+cd "$(dirname "$0")/.."
+[ -f 010_CyriNex/src/bin/Debug/CyriNex.exe ] || scripts/setup.sh
+scripts/db.sh
+scripts/standins.sh
+cd 010_CyriNex/src/bin/Debug
+export MONO_IOMAP=all
+if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a mono CyriNex.exe "$@"; fi
+exec mono CyriNex.exe "$@"
