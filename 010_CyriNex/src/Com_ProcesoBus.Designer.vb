@@ -60,7 +60,7 @@ Partial Class Com_ProcesoBus
     Me.TipoEnvio.P_CurrentValue = Nothing
     Me.TipoEnvio.P_DBComboTable = Nothing
     Me.TipoEnvio.P_DBField = ""
-    Me.TipoEnvio.P_DBFieldType = TormeLio.BaseControlEnums.DBType.String
+    Me.TipoEnvio.P_DBFieldType = 0
     Me.TipoEnvio.P_DBId = 0
     Me.TipoEnvio.P_DbTable = Nothing
     Me.TipoEnvio.P_DefaultValue = Nothing
@@ -95,7 +95,7 @@ Partial Class Com_ProcesoBus
     Me.chk_TipoEnvio.P_AsocitedChk = False
     Me.chk_TipoEnvio.P_CurrentValue = CType(0, Short)
     Me.chk_TipoEnvio.P_DBField = Nothing
-    Me.chk_TipoEnvio.P_DBFieldType = TormeLio.BaseControlEnums.DBType.String
+    Me.chk_TipoEnvio.P_DBFieldType = 0
     Me.chk_TipoEnvio.P_DBId = 0
     Me.chk_TipoEnvio.P_DbTable = Nothing
     Me.chk_TipoEnvio.P_DefaultValue = CType(0, Short)
@@ -133,7 +133,7 @@ Partial Class Com_ProcesoBus
     Me.FechaProcesoHasta.P_DayRangeBackward = 0
     Me.FechaProcesoHasta.P_DayRangeForward = 0
     Me.FechaProcesoHasta.P_DBField = Nothing
-    Me.FechaProcesoHasta.P_DBFieldType = TormeLio.BaseControlEnums.DBType.String
+    Me.FechaProcesoHasta.P_DBFieldType = 0
     Me.FechaProcesoHasta.P_DBId = 0
     Me.FechaProcesoHasta.P_DbTable = Nothing
     Me.FechaProcesoHasta.P_DefaultValue = New Date(0L)
@@ -166,7 +166,7 @@ Partial Class Com_ProcesoBus
     Me.chk_FechaProcesoHasta.P_AsocitedChk = False
     Me.chk_FechaProcesoHasta.P_CurrentValue = CType(0, Short)
     Me.chk_FechaProcesoHasta.P_DBField = Nothing
-    Me.chk_FechaProcesoHasta.P_DBFieldType = TormeLio.BaseControlEnums.DBType.String
+    Me.chk_FechaProcesoHasta.P_DBFieldType = 0
     Me.chk_FechaProcesoHasta.P_DBId = 0
     Me.chk_FechaProcesoHasta.P_DbTable = Nothing
     Me.chk_FechaProcesoHasta.P_DefaultValue = CType(0, Short)
@@ -204,7 +204,7 @@ Partial Class Com_ProcesoBus
     Me.FechaProcesoDesde.P_DayRangeBackward = 0
     Me.FechaProcesoDesde.P_DayRangeForward = 0
     Me.FechaProcesoDesde.P_DBField = Nothing
-    Me.FechaProcesoDesde.P_DBFieldType = TormeLio.BaseControlEnums.DBType.String
+    Me.FechaProcesoDesde.P_DBFieldType = 0
     Me.FechaProcesoDesde.P_DBId = 0
     Me.FechaProcesoDesde.P_DbTable = Nothing
     Me.FechaProcesoDesde.P_DefaultValue = New Date(0L)
@@ -237,7 +237,7 @@ Partial Class Com_ProcesoBus
     Me.chk_FechaProcesoDesde.P_AsocitedChk = False
     Me.chk_FechaProcesoDesde.P_CurrentValue = CType(0, Short)
     Me.chk_FechaProcesoDesde.P_DBField = Nothing
-    Me.chk_FechaProcesoDesde.P_DBFieldType = TormeLio.BaseControlEnums.DBType.String
+    Me.chk_FechaProcesoDesde.P_DBFieldType = 0
     Me.chk_FechaProcesoDesde.P_DBId = 0
     Me.chk_FechaProcesoDesde.P_DbTable = Nothing
     Me.chk_FechaProcesoDesde.P_DefaultValue = CType(0, Short)
@@ -274,7 +274,7 @@ Partial Class Com_ProcesoBus
     Me.NumeroCsv.P_CleanValue = CType(0, Short)
     Me.NumeroCsv.P_CurrentValue = Nothing
     Me.NumeroCsv.P_DBField = Nothing
-    Me.NumeroCsv.P_DBFieldType = TormeLio.BaseControlEnums.DBType.String
+    Me.NumeroCsv.P_DBFieldType = 0
     Me.NumeroCsv.P_DBId = 0
     Me.NumeroCsv.P_DbTable = Nothing
     Me.NumeroCsv.P_Decimals = CType(2, Short)
@@ -308,7 +308,7 @@ Partial Class Com_ProcesoBus
     Me.chk_NumeroCsv.P_AsocitedChk = False
     Me.chk_NumeroCsv.P_CurrentValue = CType(0, Short)
     Me.chk_NumeroCsv.P_DBField = Nothing
-    Me.chk_NumeroCsv.P_DBFieldType = TormeLio.BaseControlEnums.DBType.String
+    Me.chk_NumeroCsv.P_DBFieldType = 0
     Me.chk_NumeroCsv.P_DBId = 0
     Me.chk_NumeroCsv.P_DbTable = Nothing
     Me.chk_NumeroCsv.P_DefaultValue = CType(0, Short)

@@ -58,7 +58,7 @@ Partial Class Com_ProcesoEdi
         Me.ET_C_Label4.P_AsocitedChk = False
         Me.ET_C_Label4.P_CurrentValue = Nothing
         Me.ET_C_Label4.P_DBField = Nothing
-        Me.ET_C_Label4.P_DBFieldType = Global.TormeLio.ET_FieldTypeEnum.String
+        Me.ET_C_Label4.P_DBFieldType = 0
         Me.ET_C_Label4.P_DBId = 0
         Me.ET_C_Label4.P_DbTable = Nothing
         Me.ET_C_Label4.P_DefaultValue = Nothing
@@ -95,7 +95,7 @@ Partial Class Com_ProcesoEdi
         Me.TxtFechaEnvio.P_DayRangeBackward = 0
         Me.TxtFechaEnvio.P_DayRangeForward = 0
         Me.TxtFechaEnvio.P_DBField = "scm_dat_cr"
-        Me.TxtFechaEnvio.P_DBFieldType = Global.TormeLio.ET_FieldTypeEnum.String
+        Me.TxtFechaEnvio.P_DBFieldType = 0
         Me.TxtFechaEnvio.P_DBId = 0
         Me.TxtFechaEnvio.P_DbTable = Nothing
         Me.TxtFechaEnvio.P_DefaultValue = New Date(CType(0, Long))
@@ -131,7 +131,7 @@ Partial Class Com_ProcesoEdi
         Me.CboTipoEnvio.P_CurrentValue = Nothing
         Me.CboTipoEnvio.P_DBComboTable = Nothing
         Me.CboTipoEnvio.P_DBField = "scm_002001"
-        Me.CboTipoEnvio.P_DBFieldType = Global.TormeLio.ET_FieldTypeEnum.String
+        Me.CboTipoEnvio.P_DBFieldType = 0
         Me.CboTipoEnvio.P_DBId = 0
         Me.CboTipoEnvio.P_DbTable = Nothing
         Me.CboTipoEnvio.P_DefaultValue = Nothing
@@ -167,7 +167,7 @@ Partial Class Com_ProcesoEdi
         Me.ET_C_Label1.P_AsocitedChk = False
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = Global.TormeLio.ET_FieldTypeEnum.String
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing
@@ -200,7 +200,7 @@ Partial Class Com_ProcesoEdi
         Me.ET_C_Label2.P_AsocitedChk = False
         Me.ET_C_Label2.P_CurrentValue = Nothing
         Me.ET_C_Label2.P_DBField = Nothing
-        Me.ET_C_Label2.P_DBFieldType = Global.TormeLio.ET_FieldTypeEnum.String
+        Me.ET_C_Label2.P_DBFieldType = 0
         Me.ET_C_Label2.P_DBId = 0
         Me.ET_C_Label2.P_DbTable = Nothing
         Me.ET_C_Label2.P_DefaultValue = Nothing
@@ -234,7 +234,7 @@ Partial Class Com_ProcesoEdi
         Me.ET_C_Label3.P_AsocitedChk = False
         Me.ET_C_Label3.P_CurrentValue = Nothing
         Me.ET_C_Label3.P_DBField = Nothing
-        Me.ET_C_Label3.P_DBFieldType = Global.TormeLio.ET_FieldTypeEnum.String
+        Me.ET_C_Label3.P_DBFieldType = 0
         Me.ET_C_Label3.P_DBId = 0
         Me.ET_C_Label3.P_DbTable = Nothing
         Me.ET_C_Label3.P_DefaultValue = Nothing
@@ -270,7 +270,7 @@ Partial Class Com_ProcesoEdi
         Me.TxtRequest.P_AsocitedChk = False
         Me.TxtRequest.P_CurrentValue = Nothing
         Me.TxtRequest.P_DBField = "scm_reques"
-        Me.TxtRequest.P_DBFieldType = Global.TormeLio.ET_FieldTypeEnum.String
+        Me.TxtRequest.P_DBFieldType = 0
         Me.TxtRequest.P_DBId = 0
         Me.TxtRequest.P_DbTable = Nothing
         Me.TxtRequest.P_DefaultValue = Nothing
@@ -304,7 +304,7 @@ Partial Class Com_ProcesoEdi
         Me.ET_C_EditBox2.P_AsocitedChk = False
         Me.ET_C_EditBox2.P_CurrentValue = Nothing
         Me.ET_C_EditBox2.P_DBField = "scm_respon"
-        Me.ET_C_EditBox2.P_DBFieldType = Global.TormeLio.ET_FieldTypeEnum.String
+        Me.ET_C_EditBox2.P_DBFieldType = 0
         Me.ET_C_EditBox2.P_DBId = 0
         Me.ET_C_EditBox2.P_DbTable = Nothing
         Me.ET_C_EditBox2.P_DefaultValue = Nothing
@@ -336,7 +336,7 @@ Partial Class Com_ProcesoEdi
         Me.ET_C_Label5.P_AsocitedChk = False
         Me.ET_C_Label5.P_CurrentValue = Nothing
         Me.ET_C_Label5.P_DBField = Nothing
-        Me.ET_C_Label5.P_DBFieldType = Global.TormeLio.ET_FieldTypeEnum.String
+        Me.ET_C_Label5.P_DBFieldType = 0
         Me.ET_C_Label5.P_DBId = 0
         Me.ET_C_Label5.P_DbTable = Nothing
         Me.ET_C_Label5.P_DefaultValue = Nothing
@@ -372,7 +372,7 @@ Partial Class Com_ProcesoEdi
         Me.TxtCsv.P_CleanValue = CType(0, Short)
         Me.TxtCsv.P_CurrentValue = Nothing
         Me.TxtCsv.P_DBField = "scm_csv"
-        Me.TxtCsv.P_DBFieldType = Global.TormeLio.ET_FieldTypeEnum.String
+        Me.TxtCsv.P_DBFieldType = 0
         Me.TxtCsv.P_DBId = 0
         Me.TxtCsv.P_DbTable = Nothing
         Me.TxtCsv.P_Decimals = CType(2, Short)

@@ -208,7 +208,7 @@ Partial Class DW_Consulta
         Me.ChkEstadoFactura.P_AsocitedChk = False
         Me.ChkEstadoFactura.P_CurrentValue = CType(0, Short)
         Me.ChkEstadoFactura.P_DBField = Nothing
-        Me.ChkEstadoFactura.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.ChkEstadoFactura.P_DBFieldType = 0
         Me.ChkEstadoFactura.P_DBId = 0
         Me.ChkEstadoFactura.P_DbTable = Nothing
         Me.ChkEstadoFactura.P_DefaultValue = CType(0, Short)
@@ -286,7 +286,7 @@ Partial Class DW_Consulta
         Me.txt_Config.P_CurrentText = Nothing
         Me.txt_Config.P_CurrentValue = Nothing
         Me.txt_Config.P_DBField = Nothing
-        Me.txt_Config.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.txt_Config.P_DBFieldType = 0
         Me.txt_Config.P_DBId = 0
         Me.txt_Config.P_DbTable = Nothing
         Me.txt_Config.P_Decimals = CType(0, Short)
@@ -353,7 +353,7 @@ Partial Class DW_Consulta
         Me.ET_C_Label3.P_AsocitedChk = False
         Me.ET_C_Label3.P_CurrentValue = Nothing
         Me.ET_C_Label3.P_DBField = Nothing
-        Me.ET_C_Label3.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.ET_C_Label3.P_DBFieldType = 0
         Me.ET_C_Label3.P_DBId = 0
         Me.ET_C_Label3.P_DbTable = Nothing
         Me.ET_C_Label3.P_DefaultValue = Nothing
@@ -461,7 +461,7 @@ Partial Class DW_Consulta
         Me.Chk_12.P_AsocitedChk = False
         Me.Chk_12.P_CurrentValue = CType(0, Short)
         Me.Chk_12.P_DBField = Nothing
-        Me.Chk_12.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.Chk_12.P_DBFieldType = 0
         Me.Chk_12.P_DBId = 0
         Me.Chk_12.P_DbTable = Nothing
         Me.Chk_12.P_DefaultValue = CType(0, Short)
@@ -494,7 +494,7 @@ Partial Class DW_Consulta
         Me.Chk_11.P_AsocitedChk = False
         Me.Chk_11.P_CurrentValue = CType(0, Short)
         Me.Chk_11.P_DBField = Nothing
-        Me.Chk_11.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.Chk_11.P_DBFieldType = 0
         Me.Chk_11.P_DBId = 0
         Me.Chk_11.P_DbTable = Nothing
         Me.Chk_11.P_DefaultValue = CType(0, Short)
@@ -527,7 +527,7 @@ Partial Class DW_Consulta
         Me.Chk_10.P_AsocitedChk = False
         Me.Chk_10.P_CurrentValue = CType(0, Short)
         Me.Chk_10.P_DBField = Nothing
-        Me.Chk_10.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.Chk_10.P_DBFieldType = 0
         Me.Chk_10.P_DBId = 0
         Me.Chk_10.P_DbTable = Nothing
         Me.Chk_10.P_DefaultValue = CType(0, Short)
@@ -560,7 +560,7 @@ Partial Class DW_Consulta
         Me.Chk_9.P_AsocitedChk = False
         Me.Chk_9.P_CurrentValue = CType(0, Short)
         Me.Chk_9.P_DBField = Nothing
-        Me.Chk_9.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.Chk_9.P_DBFieldType = 0
         Me.Chk_9.P_DBId = 0
         Me.Chk_9.P_DbTable = Nothing
         Me.Chk_9.P_DefaultValue = CType(0, Short)
@@ -593,7 +593,7 @@ Partial Class DW_Consulta
         Me.Chk_8.P_AsocitedChk = False
         Me.Chk_8.P_CurrentValue = CType(0, Short)
         Me.Chk_8.P_DBField = Nothing
-        Me.Chk_8.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.Chk_8.P_DBFieldType = 0
         Me.Chk_8.P_DBId = 0
         Me.Chk_8.P_DbTable = Nothing
         Me.Chk_8.P_DefaultValue = CType(0, Short)
@@ -626,7 +626,7 @@ Partial Class DW_Consulta
         Me.Chk_7.P_AsocitedChk = False
         Me.Chk_7.P_CurrentValue = CType(0, Short)
         Me.Chk_7.P_DBField = Nothing
-        Me.Chk_7.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.Chk_7.P_DBFieldType = 0
         Me.Chk_7.P_DBId = 0
         Me.Chk_7.P_DbTable = Nothing
         Me.Chk_7.P_DefaultValue = CType(0, Short)
@@ -659,7 +659,7 @@ Partial Class DW_Consulta
         Me.Chk_6.P_AsocitedChk = False
         Me.Chk_6.P_CurrentValue = CType(0, Short)
         Me.Chk_6.P_DBField = Nothing
-        Me.Chk_6.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.Chk_6.P_DBFieldType = 0
         Me.Chk_6.P_DBId = 0
         Me.Chk_6.P_DbTable = Nothing
         Me.Chk_6.P_DefaultValue = CType(0, Short)
@@ -692,7 +692,7 @@ Partial Class DW_Consulta
         Me.Chk_5.P_AsocitedChk = False
         Me.Chk_5.P_CurrentValue = CType(0, Short)
         Me.Chk_5.P_DBField = Nothing
-        Me.Chk_5.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.Chk_5.P_DBFieldType = 0
         Me.Chk_5.P_DBId = 0
         Me.Chk_5.P_DbTable = Nothing
         Me.Chk_5.P_DefaultValue = CType(0, Short)
@@ -725,7 +725,7 @@ Partial Class DW_Consulta
         Me.Chk_4.P_AsocitedChk = False
         Me.Chk_4.P_CurrentValue = CType(0, Short)
         Me.Chk_4.P_DBField = Nothing
-        Me.Chk_4.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.Chk_4.P_DBFieldType = 0
         Me.Chk_4.P_DBId = 0
         Me.Chk_4.P_DbTable = Nothing
         Me.Chk_4.P_DefaultValue = CType(0, Short)
@@ -758,7 +758,7 @@ Partial Class DW_Consulta
         Me.Chk_3.P_AsocitedChk = False
         Me.Chk_3.P_CurrentValue = CType(0, Short)
         Me.Chk_3.P_DBField = Nothing
-        Me.Chk_3.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.Chk_3.P_DBFieldType = 0
         Me.Chk_3.P_DBId = 0
         Me.Chk_3.P_DbTable = Nothing
         Me.Chk_3.P_DefaultValue = CType(0, Short)
@@ -791,7 +791,7 @@ Partial Class DW_Consulta
         Me.Chk_2.P_AsocitedChk = False
         Me.Chk_2.P_CurrentValue = CType(0, Short)
         Me.Chk_2.P_DBField = Nothing
-        Me.Chk_2.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.Chk_2.P_DBFieldType = 0
         Me.Chk_2.P_DBId = 0
         Me.Chk_2.P_DbTable = Nothing
         Me.Chk_2.P_DefaultValue = CType(0, Short)
@@ -824,7 +824,7 @@ Partial Class DW_Consulta
         Me.Chk_1.P_AsocitedChk = False
         Me.Chk_1.P_CurrentValue = CType(0, Short)
         Me.Chk_1.P_DBField = Nothing
-        Me.Chk_1.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.Chk_1.P_DBFieldType = 0
         Me.Chk_1.P_DBId = 0
         Me.Chk_1.P_DbTable = Nothing
         Me.Chk_1.P_DefaultValue = CType(0, Short)
@@ -857,7 +857,7 @@ Partial Class DW_Consulta
         Me.chk_Meses.P_AsocitedChk = False
         Me.chk_Meses.P_CurrentValue = CType(0, Short)
         Me.chk_Meses.P_DBField = Nothing
-        Me.chk_Meses.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.chk_Meses.P_DBFieldType = 0
         Me.chk_Meses.P_DBId = 0
         Me.chk_Meses.P_DbTable = Nothing
         Me.chk_Meses.P_DefaultValue = CType(0, Short)
@@ -890,7 +890,7 @@ Partial Class DW_Consulta
         Me.ET_C_Label2.P_AsocitedChk = False
         Me.ET_C_Label2.P_CurrentValue = Nothing
         Me.ET_C_Label2.P_DBField = Nothing
-        Me.ET_C_Label2.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.ET_C_Label2.P_DBFieldType = 0
         Me.ET_C_Label2.P_DBId = 0
         Me.ET_C_Label2.P_DbTable = Nothing
         Me.ET_C_Label2.P_DefaultValue = Nothing
@@ -924,7 +924,7 @@ Partial Class DW_Consulta
         Me.ET_C_Label1.P_AsocitedChk = False
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing
@@ -962,7 +962,7 @@ Partial Class DW_Consulta
         Me.txt_Hasta2.P_DayRangeBackward = 0
         Me.txt_Hasta2.P_DayRangeForward = 0
         Me.txt_Hasta2.P_DBField = Nothing
-        Me.txt_Hasta2.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.txt_Hasta2.P_DBFieldType = 0
         Me.txt_Hasta2.P_DBId = 0
         Me.txt_Hasta2.P_DbTable = Nothing
         Me.txt_Hasta2.P_DefaultValue = New Date(CType(0, Long))
@@ -999,7 +999,7 @@ Partial Class DW_Consulta
         Me.txt_Hasta1.P_DayRangeBackward = 0
         Me.txt_Hasta1.P_DayRangeForward = 0
         Me.txt_Hasta1.P_DBField = Nothing
-        Me.txt_Hasta1.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.txt_Hasta1.P_DBFieldType = 0
         Me.txt_Hasta1.P_DBId = 0
         Me.txt_Hasta1.P_DbTable = Nothing
         Me.txt_Hasta1.P_DefaultValue = New Date(CType(0, Long))
@@ -1035,7 +1035,7 @@ Partial Class DW_Consulta
         Me.txt_Annos.P_CleanValue = CType(0, Short)
         Me.txt_Annos.P_CurrentValue = Nothing
         Me.txt_Annos.P_DBField = Nothing
-        Me.txt_Annos.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.txt_Annos.P_DBFieldType = 0
         Me.txt_Annos.P_DBId = 0
         Me.txt_Annos.P_DbTable = Nothing
         Me.txt_Annos.P_Decimals = CType(2, Short)
@@ -1073,7 +1073,7 @@ Partial Class DW_Consulta
         Me.txt_Desde2.P_DayRangeBackward = 0
         Me.txt_Desde2.P_DayRangeForward = 0
         Me.txt_Desde2.P_DBField = Nothing
-        Me.txt_Desde2.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.txt_Desde2.P_DBFieldType = 0
         Me.txt_Desde2.P_DBId = 0
         Me.txt_Desde2.P_DbTable = Nothing
         Me.txt_Desde2.P_DefaultValue = New Date(CType(0, Long))
@@ -1110,7 +1110,7 @@ Partial Class DW_Consulta
         Me.txt_Desde1.P_DayRangeBackward = 0
         Me.txt_Desde1.P_DayRangeForward = 0
         Me.txt_Desde1.P_DBField = Nothing
-        Me.txt_Desde1.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.txt_Desde1.P_DBFieldType = 0
         Me.txt_Desde1.P_DBId = 0
         Me.txt_Desde1.P_DbTable = Nothing
         Me.txt_Desde1.P_DefaultValue = New Date(CType(0, Long))
@@ -1143,7 +1143,7 @@ Partial Class DW_Consulta
         Me.chk_Annos.P_AsocitedChk = False
         Me.chk_Annos.P_CurrentValue = CType(0, Short)
         Me.chk_Annos.P_DBField = Nothing
-        Me.chk_Annos.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.chk_Annos.P_DBFieldType = 0
         Me.chk_Annos.P_DBId = 0
         Me.chk_Annos.P_DbTable = Nothing
         Me.chk_Annos.P_DefaultValue = CType(0, Short)
@@ -1176,7 +1176,7 @@ Partial Class DW_Consulta
         Me.chk_Intervalo2.P_AsocitedChk = False
         Me.chk_Intervalo2.P_CurrentValue = CType(0, Short)
         Me.chk_Intervalo2.P_DBField = Nothing
-        Me.chk_Intervalo2.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.chk_Intervalo2.P_DBFieldType = 0
         Me.chk_Intervalo2.P_DBId = 0
         Me.chk_Intervalo2.P_DbTable = Nothing
         Me.chk_Intervalo2.P_DefaultValue = CType(0, Short)
@@ -1209,7 +1209,7 @@ Partial Class DW_Consulta
         Me.chk_Intervalo1.P_AsocitedChk = False
         Me.chk_Intervalo1.P_CurrentValue = CType(0, Short)
         Me.chk_Intervalo1.P_DBField = Nothing
-        Me.chk_Intervalo1.P_DBFieldType = BrisaNex.FieldType.Normal
+        Me.chk_Intervalo1.P_DBFieldType = 0
         Me.chk_Intervalo1.P_DBId = 0
         Me.chk_Intervalo1.P_DbTable = Nothing
         Me.chk_Intervalo1.P_DefaultValue = CType(0, Short)

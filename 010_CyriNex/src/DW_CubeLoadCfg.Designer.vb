@@ -37,7 +37,7 @@ Partial Class DW_CubeLoadCfg
         Me.chk_Generales.P_AsocitedChk = False
         Me.chk_Generales.P_CurrentValue = CType(0, Short)
         Me.chk_Generales.P_DBField = Nothing
-        Me.chk_Generales.P_DBFieldType = CType(0, TormeLio.ET_Enumeraciones.E_DbFieldType)
+        Me.chk_Generales.P_DBFieldType = 0
         Me.chk_Generales.P_DBId = 0
         Me.chk_Generales.P_DbTable = Nothing
         Me.chk_Generales.P_DefaultValue = CType(0, Short)
@@ -73,7 +73,7 @@ Partial Class DW_CubeLoadCfg
         Me.grd_Cfg.P_CurrentRow = 0
         Me.grd_Cfg.P_CurrentValue = Nothing
         Me.grd_Cfg.P_DBField = Nothing
-        Me.grd_Cfg.P_DBFieldType = CType(0, TormeLio.ET_Enumeraciones.E_DbFieldType)
+        Me.grd_Cfg.P_DBFieldType = 0
         Me.grd_Cfg.P_DBId = 0
         Me.grd_Cfg.P_DbTable = Nothing
         Me.grd_Cfg.P_DefaultValue = Nothing

@@ -73,7 +73,7 @@ Partial Class DW_CubeSaveCfg
         Me.ET_C_Label1.Name = "ET_C_Label1"
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = TormeLio.ET_C_BaseControl.M_DBFieldType.Unknown
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing
@@ -104,7 +104,7 @@ Partial Class DW_CubeSaveCfg
         Me.txt_Nombre.P_CleanValue = CType(0, Short)
         Me.txt_Nombre.P_CurrentValue = Nothing
         Me.txt_Nombre.P_DBField = Nothing
-        Me.txt_Nombre.P_DBFieldType = TormeLio.ET_C_BaseControl.M_DBFieldType.Unknown
+        Me.txt_Nombre.P_DBFieldType = 0
         Me.txt_Nombre.P_DBId = 0
         Me.txt_Nombre.P_DbTable = Nothing
         Me.txt_Nombre.P_DefaultValue = Nothing
@@ -132,7 +132,7 @@ Partial Class DW_CubeSaveCfg
         Me.chk_General.Name = "chk_General"
         Me.chk_General.P_CurrentValue = CType(0, Short)
         Me.chk_General.P_DBField = Nothing
-        Me.chk_General.P_DBFieldType = TormeLio.ET_C_BaseControl.M_DBFieldType.Unknown
+        Me.chk_General.P_DBFieldType = 0
         Me.chk_General.P_DBId = 0
         Me.chk_General.P_DbTable = Nothing
         Me.chk_General.P_DefaultValue = CType(0, Short)

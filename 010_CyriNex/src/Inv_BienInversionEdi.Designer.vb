@@ -66,7 +66,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtBienProrrata.P_CleanValue = CType(0, Short)
         Me.TxtBienProrrata.P_CurrentValue = Nothing
         Me.TxtBienProrrata.P_DBField = "ibi_imppro"
-        Me.TxtBienProrrata.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtBienProrrata.P_DBFieldType = 0
         Me.TxtBienProrrata.P_DBId = 0
         Me.TxtBienProrrata.P_DbTable = Nothing
         Me.TxtBienProrrata.P_Decimals = CType(2, Short)
@@ -100,7 +100,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblBienProrrata.P_AsocitedChk = False
         Me.LblBienProrrata.P_CurrentValue = Nothing
         Me.LblBienProrrata.P_DBField = Nothing
-        Me.LblBienProrrata.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblBienProrrata.P_DBFieldType = 0
         Me.LblBienProrrata.P_DBId = 0
         Me.LblBienProrrata.P_DbTable = Nothing
         Me.LblBienProrrata.P_DefaultValue = Nothing
@@ -134,7 +134,7 @@ Partial Class Inv_BienInversionEdi
         Me.ChkPendienteEnviar.P_AsocitedChk = False
         Me.ChkPendienteEnviar.P_CurrentValue = CType(0, Short)
         Me.ChkPendienteEnviar.P_DBField = "ibi_pencom"
-        Me.ChkPendienteEnviar.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.ChkPendienteEnviar.P_DBFieldType = 0
         Me.ChkPendienteEnviar.P_DBId = 0
         Me.ChkPendienteEnviar.P_DbTable = Nothing
         Me.ChkPendienteEnviar.P_DefaultValue = CType(0, Short)
@@ -168,7 +168,7 @@ Partial Class Inv_BienInversionEdi
         Me.ChkConErrores.P_AsocitedChk = False
         Me.ChkConErrores.P_CurrentValue = CType(0, Short)
         Me.ChkConErrores.P_DBField = "ibi_errfor"
-        Me.ChkConErrores.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.ChkConErrores.P_DBFieldType = 0
         Me.ChkConErrores.P_DBId = 0
         Me.ChkConErrores.P_DbTable = Nothing
         Me.ChkConErrores.P_DefaultValue = CType(0, Short)
@@ -202,7 +202,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblIncidencias.P_AsocitedChk = False
         Me.LblIncidencias.P_CurrentValue = Nothing
         Me.LblIncidencias.P_DBField = Nothing
-        Me.LblIncidencias.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblIncidencias.P_DBFieldType = 0
         Me.LblIncidencias.P_DBId = 0
         Me.LblIncidencias.P_DbTable = Nothing
         Me.LblIncidencias.P_DefaultValue = Nothing
@@ -236,7 +236,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtIncidencias.P_AsocitedChk = False
         Me.TxtIncidencias.P_CurrentValue = Nothing
         Me.TxtIncidencias.P_DBField = Nothing
-        Me.TxtIncidencias.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtIncidencias.P_DBFieldType = 0
         Me.TxtIncidencias.P_DBId = 0
         Me.TxtIncidencias.P_DbTable = Nothing
         Me.TxtIncidencias.P_DefaultValue = Nothing
@@ -268,7 +268,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblPartesComunicacion.P_AsocitedChk = False
         Me.LblPartesComunicacion.P_CurrentValue = Nothing
         Me.LblPartesComunicacion.P_DBField = Nothing
-        Me.LblPartesComunicacion.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblPartesComunicacion.P_DBFieldType = 0
         Me.LblPartesComunicacion.P_DBId = 0
         Me.LblPartesComunicacion.P_DbTable = Nothing
         Me.LblPartesComunicacion.P_DefaultValue = Nothing
@@ -306,7 +306,7 @@ Partial Class Inv_BienInversionEdi
         Me.GrdComm.P_CurrentRow = 0
         Me.GrdComm.P_CurrentValue = Nothing
         Me.GrdComm.P_DBField = Nothing
-        Me.GrdComm.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.GrdComm.P_DBFieldType = 0
         Me.GrdComm.P_DBGrdTableTransac = "Inv_Comm"
         Me.GrdComm.P_DBId = 0
         Me.GrdComm.P_DbTable = Nothing
@@ -365,7 +365,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtBienIdentificacion.P_CleanValue = CType(0, Short)
         Me.TxtBienIdentificacion.P_CurrentValue = Nothing
         Me.TxtBienIdentificacion.P_DBField = "ibi_conbie"
-        Me.TxtBienIdentificacion.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtBienIdentificacion.P_DBFieldType = 0
         Me.TxtBienIdentificacion.P_DBId = 0
         Me.TxtBienIdentificacion.P_DbTable = Nothing
         Me.TxtBienIdentificacion.P_Decimals = CType(0, Short)
@@ -399,7 +399,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblBienIdentificacion.P_AsocitedChk = False
         Me.LblBienIdentificacion.P_CurrentValue = Nothing
         Me.LblBienIdentificacion.P_DBField = Nothing
-        Me.LblBienIdentificacion.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblBienIdentificacion.P_DBFieldType = 0
         Me.LblBienIdentificacion.P_DBId = 0
         Me.LblBienIdentificacion.P_DbTable = Nothing
         Me.LblBienIdentificacion.P_DefaultValue = Nothing
@@ -437,7 +437,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtBienFechaInicio.P_DayRangeBackward = 0
         Me.TxtBienFechaInicio.P_DayRangeForward = 0
         Me.TxtBienFechaInicio.P_DBField = "ibi_datini"
-        Me.TxtBienFechaInicio.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtBienFechaInicio.P_DBFieldType = 0
         Me.TxtBienFechaInicio.P_DBId = 0
         Me.TxtBienFechaInicio.P_DbTable = Nothing
         Me.TxtBienFechaInicio.P_DefaultValue = New Date(CType(0, Long))
@@ -470,7 +470,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblBienFechaInicio.P_AsocitedChk = False
         Me.LblBienFechaInicio.P_CurrentValue = Nothing
         Me.LblBienFechaInicio.P_DBField = Nothing
-        Me.LblBienFechaInicio.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblBienFechaInicio.P_DBFieldType = 0
         Me.LblBienFechaInicio.P_DBId = 0
         Me.LblBienFechaInicio.P_DbTable = Nothing
         Me.LblBienFechaInicio.P_DefaultValue = Nothing
@@ -504,7 +504,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblBienRegularizacionAnual.P_AsocitedChk = False
         Me.LblBienRegularizacionAnual.P_CurrentValue = Nothing
         Me.LblBienRegularizacionAnual.P_DBField = Nothing
-        Me.LblBienRegularizacionAnual.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblBienRegularizacionAnual.P_DBFieldType = 0
         Me.LblBienRegularizacionAnual.P_DBId = 0
         Me.LblBienRegularizacionAnual.P_DbTable = Nothing
         Me.LblBienRegularizacionAnual.P_DefaultValue = Nothing
@@ -541,7 +541,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtBienRegularizacionAnual.P_CleanValue = CType(0, Short)
         Me.TxtBienRegularizacionAnual.P_CurrentValue = Nothing
         Me.TxtBienRegularizacionAnual.P_DBField = "ibi_impanu"
-        Me.TxtBienRegularizacionAnual.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtBienRegularizacionAnual.P_DBFieldType = 0
         Me.TxtBienRegularizacionAnual.P_DBId = 0
         Me.TxtBienRegularizacionAnual.P_DbTable = Nothing
         Me.TxtBienRegularizacionAnual.P_Decimals = CType(2, Short)
@@ -575,7 +575,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblBienEntrega.P_AsocitedChk = False
         Me.LblBienEntrega.P_CurrentValue = Nothing
         Me.LblBienEntrega.P_DBField = Nothing
-        Me.LblBienEntrega.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblBienEntrega.P_DBFieldType = 0
         Me.LblBienEntrega.P_DBId = 0
         Me.LblBienEntrega.P_DbTable = Nothing
         Me.LblBienEntrega.P_DefaultValue = Nothing
@@ -612,7 +612,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtBienEntrega.P_CleanValue = CType(0, Short)
         Me.TxtBienEntrega.P_CurrentValue = Nothing
         Me.TxtBienEntrega.P_DBField = "ibi_conent"
-        Me.TxtBienEntrega.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtBienEntrega.P_DBFieldType = 0
         Me.TxtBienEntrega.P_DBId = 0
         Me.TxtBienEntrega.P_DbTable = Nothing
         Me.TxtBienEntrega.P_Decimals = CType(0, Short)
@@ -646,7 +646,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblBienRegularizacionEfectuada.P_AsocitedChk = False
         Me.LblBienRegularizacionEfectuada.P_CurrentValue = Nothing
         Me.LblBienRegularizacionEfectuada.P_DBField = Nothing
-        Me.LblBienRegularizacionEfectuada.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblBienRegularizacionEfectuada.P_DBFieldType = 0
         Me.LblBienRegularizacionEfectuada.P_DBId = 0
         Me.LblBienRegularizacionEfectuada.P_DbTable = Nothing
         Me.LblBienRegularizacionEfectuada.P_DefaultValue = Nothing
@@ -683,7 +683,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtBienRegularizacionEfectuada.P_CleanValue = CType(0, Short)
         Me.TxtBienRegularizacionEfectuada.P_CurrentValue = Nothing
         Me.TxtBienRegularizacionEfectuada.P_DBField = "ibi_impefe"
-        Me.TxtBienRegularizacionEfectuada.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtBienRegularizacionEfectuada.P_DBFieldType = 0
         Me.TxtBienRegularizacionEfectuada.P_DBId = 0
         Me.TxtBienRegularizacionEfectuada.P_DbTable = Nothing
         Me.TxtBienRegularizacionEfectuada.P_Decimals = CType(2, Short)
@@ -720,7 +720,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtFacturaNumero.P_CleanValue = CType(0, Short)
         Me.TxtFacturaNumero.P_CurrentValue = Nothing
         Me.TxtFacturaNumero.P_DBField = "ibi_eminum"
-        Me.TxtFacturaNumero.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtFacturaNumero.P_DBFieldType = 0
         Me.TxtFacturaNumero.P_DBId = 0
         Me.TxtFacturaNumero.P_DbTable = Nothing
         Me.TxtFacturaNumero.P_Decimals = CType(2, Short)
@@ -758,7 +758,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtFacturaFecha.P_DayRangeBackward = 0
         Me.TxtFacturaFecha.P_DayRangeForward = 0
         Me.TxtFacturaFecha.P_DBField = "ibi_facdat"
-        Me.TxtFacturaFecha.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtFacturaFecha.P_DBFieldType = 0
         Me.TxtFacturaFecha.P_DBId = 0
         Me.TxtFacturaFecha.P_DbTable = Nothing
         Me.TxtFacturaFecha.P_DefaultValue = New Date(CType(0, Long))
@@ -791,7 +791,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblFacturaFecha.P_AsocitedChk = False
         Me.LblFacturaFecha.P_CurrentValue = Nothing
         Me.LblFacturaFecha.P_DBField = Nothing
-        Me.LblFacturaFecha.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblFacturaFecha.P_DBFieldType = 0
         Me.LblFacturaFecha.P_DBId = 0
         Me.LblFacturaFecha.P_DbTable = Nothing
         Me.LblFacturaFecha.P_DefaultValue = Nothing
@@ -825,7 +825,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblFacturaNumero.P_AsocitedChk = False
         Me.LblFacturaNumero.P_CurrentValue = Nothing
         Me.LblFacturaNumero.P_DBField = Nothing
-        Me.LblFacturaNumero.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblFacturaNumero.P_DBFieldType = 0
         Me.LblFacturaNumero.P_DBId = 0
         Me.LblFacturaNumero.P_DbTable = Nothing
         Me.LblFacturaNumero.P_DefaultValue = Nothing
@@ -862,7 +862,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtEmisorNif.P_CleanValue = CType(0, Short)
         Me.TxtEmisorNif.P_CurrentValue = Nothing
         Me.TxtEmisorNif.P_DBField = "ibi_eminif"
-        Me.TxtEmisorNif.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtEmisorNif.P_DBFieldType = 0
         Me.TxtEmisorNif.P_DBId = 0
         Me.TxtEmisorNif.P_DbTable = Nothing
         Me.TxtEmisorNif.P_Decimals = CType(0, Short)
@@ -899,7 +899,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtReceptorRepresentante.P_CleanValue = CType(0, Short)
         Me.TxtReceptorRepresentante.P_CurrentValue = Nothing
         Me.TxtReceptorRepresentante.P_DBField = "ibi_clirep"
-        Me.TxtReceptorRepresentante.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtReceptorRepresentante.P_DBFieldType = 0
         Me.TxtReceptorRepresentante.P_DBId = 0
         Me.TxtReceptorRepresentante.P_DbTable = Nothing
         Me.TxtReceptorRepresentante.P_Decimals = CType(0, Short)
@@ -933,7 +933,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblReceptorRepresentante.P_AsocitedChk = False
         Me.LblReceptorRepresentante.P_CurrentValue = Nothing
         Me.LblReceptorRepresentante.P_DBField = Nothing
-        Me.LblReceptorRepresentante.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblReceptorRepresentante.P_DBFieldType = 0
         Me.LblReceptorRepresentante.P_DBId = 0
         Me.LblReceptorRepresentante.P_DbTable = Nothing
         Me.LblReceptorRepresentante.P_DefaultValue = Nothing
@@ -967,7 +967,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblEmisorTipoDocumentoEx.P_AsocitedChk = False
         Me.LblEmisorTipoDocumentoEx.P_CurrentValue = Nothing
         Me.LblEmisorTipoDocumentoEx.P_DBField = Nothing
-        Me.LblEmisorTipoDocumentoEx.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblEmisorTipoDocumentoEx.P_DBFieldType = 0
         Me.LblEmisorTipoDocumentoEx.P_DBId = 0
         Me.LblEmisorTipoDocumentoEx.P_DbTable = Nothing
         Me.LblEmisorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -1004,7 +1004,7 @@ Partial Class Inv_BienInversionEdi
         Me.CboEmisorTipoDocumentoEx.P_CurrentValue = Nothing
         Me.CboEmisorTipoDocumentoEx.P_DBComboTable = Nothing
         Me.CboEmisorTipoDocumentoEx.P_DBField = "ibi_std_em"
-        Me.CboEmisorTipoDocumentoEx.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.CboEmisorTipoDocumentoEx.P_DBFieldType = 0
         Me.CboEmisorTipoDocumentoEx.P_DBId = 0
         Me.CboEmisorTipoDocumentoEx.P_DbTable = Nothing
         Me.CboEmisorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -1038,7 +1038,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblEmisorPais.P_AsocitedChk = False
         Me.LblEmisorPais.P_CurrentValue = Nothing
         Me.LblEmisorPais.P_DBField = Nothing
-        Me.LblEmisorPais.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblEmisorPais.P_DBFieldType = 0
         Me.LblEmisorPais.P_DBId = 0
         Me.LblEmisorPais.P_DbTable = Nothing
         Me.LblEmisorPais.P_DefaultValue = Nothing
@@ -1076,7 +1076,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtEmisorPais.P_CurrentTextExtended = Nothing
         Me.TxtEmisorPais.P_CurrentValue = Nothing
         Me.TxtEmisorPais.P_DBField = "ibi_ge1_em"
-        Me.TxtEmisorPais.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtEmisorPais.P_DBFieldType = 0
         Me.TxtEmisorPais.P_DBId = 0
         Me.TxtEmisorPais.P_DbTable = Nothing
         Me.TxtEmisorPais.P_Decimals = CType(0, Short)
@@ -1127,7 +1127,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblEmisorNif.P_AsocitedChk = False
         Me.LblEmisorNif.P_CurrentValue = Nothing
         Me.LblEmisorNif.P_DBField = Nothing
-        Me.LblEmisorNif.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblEmisorNif.P_DBFieldType = 0
         Me.LblEmisorNif.P_DBId = 0
         Me.LblEmisorNif.P_DbTable = Nothing
         Me.LblEmisorNif.P_DefaultValue = Nothing
@@ -1164,7 +1164,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtFacturaEmisorNombre.P_CleanValue = CType(0, Short)
         Me.TxtFacturaEmisorNombre.P_CurrentValue = Nothing
         Me.TxtFacturaEmisorNombre.P_DBField = "ibi_eminom"
-        Me.TxtFacturaEmisorNombre.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtFacturaEmisorNombre.P_DBFieldType = 0
         Me.TxtFacturaEmisorNombre.P_DBId = 0
         Me.TxtFacturaEmisorNombre.P_DbTable = Nothing
         Me.TxtFacturaEmisorNombre.P_Decimals = CType(0, Short)
@@ -1198,7 +1198,7 @@ Partial Class Inv_BienInversionEdi
         Me.ET_C_Label1.P_AsocitedChk = False
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing
@@ -1253,7 +1253,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtEntidadSucedidaNombre.P_CleanValue = CType(0, Short)
         Me.TxtEntidadSucedidaNombre.P_CurrentValue = Nothing
         Me.TxtEntidadSucedidaNombre.P_DBField = "ibi_sucnam"
-        Me.TxtEntidadSucedidaNombre.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtEntidadSucedidaNombre.P_DBFieldType = 0
         Me.TxtEntidadSucedidaNombre.P_DBId = 0
         Me.TxtEntidadSucedidaNombre.P_DbTable = Nothing
         Me.TxtEntidadSucedidaNombre.P_Decimals = CType(2, Short)
@@ -1287,7 +1287,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblEntidadSucedidaNif.P_AsocitedChk = False
         Me.LblEntidadSucedidaNif.P_CurrentValue = Nothing
         Me.LblEntidadSucedidaNif.P_DBField = Nothing
-        Me.LblEntidadSucedidaNif.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblEntidadSucedidaNif.P_DBFieldType = 0
         Me.LblEntidadSucedidaNif.P_DBId = 0
         Me.LblEntidadSucedidaNif.P_DbTable = Nothing
         Me.LblEntidadSucedidaNif.P_DefaultValue = Nothing
@@ -1324,7 +1324,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtEntidadSucedidaNif.P_CleanValue = CType(0, Short)
         Me.TxtEntidadSucedidaNif.P_CurrentValue = Nothing
         Me.TxtEntidadSucedidaNif.P_DBField = "ibi_sucnif"
-        Me.TxtEntidadSucedidaNif.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtEntidadSucedidaNif.P_DBFieldType = 0
         Me.TxtEntidadSucedidaNif.P_DBId = 0
         Me.TxtEntidadSucedidaNif.P_DbTable = Nothing
         Me.TxtEntidadSucedidaNif.P_Decimals = CType(0, Short)
@@ -1358,7 +1358,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblEntidadSucedidaNombre.P_AsocitedChk = False
         Me.LblEntidadSucedidaNombre.P_CurrentValue = Nothing
         Me.LblEntidadSucedidaNombre.P_DBField = Nothing
-        Me.LblEntidadSucedidaNombre.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblEntidadSucedidaNombre.P_DBFieldType = 0
         Me.LblEntidadSucedidaNombre.P_DBId = 0
         Me.LblEntidadSucedidaNombre.P_DbTable = Nothing
         Me.LblEntidadSucedidaNombre.P_DefaultValue = Nothing
@@ -1395,7 +1395,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtRefExterna.P_CleanValue = CType(0, Short)
         Me.TxtRefExterna.P_CurrentValue = Nothing
         Me.TxtRefExterna.P_DBField = "ibi_refext"
-        Me.TxtRefExterna.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtRefExterna.P_DBFieldType = 0
         Me.TxtRefExterna.P_DBId = 0
         Me.TxtRefExterna.P_DbTable = Nothing
         Me.TxtRefExterna.P_Decimals = CType(0, Short)
@@ -1429,7 +1429,7 @@ Partial Class Inv_BienInversionEdi
         Me.ET_C_Label2.P_AsocitedChk = False
         Me.ET_C_Label2.P_CurrentValue = Nothing
         Me.ET_C_Label2.P_DBField = Nothing
-        Me.ET_C_Label2.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.ET_C_Label2.P_DBFieldType = 0
         Me.ET_C_Label2.P_DBId = 0
         Me.ET_C_Label2.P_DbTable = Nothing
         Me.ET_C_Label2.P_DefaultValue = Nothing
@@ -1466,7 +1466,7 @@ Partial Class Inv_BienInversionEdi
         Me.TxtNumRegistroAcuerdoFacturacion.P_CleanValue = CType(0, Short)
         Me.TxtNumRegistroAcuerdoFacturacion.P_CurrentValue = Nothing
         Me.TxtNumRegistroAcuerdoFacturacion.P_DBField = "ibi_regfac"
-        Me.TxtNumRegistroAcuerdoFacturacion.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.TxtNumRegistroAcuerdoFacturacion.P_DBFieldType = 0
         Me.TxtNumRegistroAcuerdoFacturacion.P_DBId = 0
         Me.TxtNumRegistroAcuerdoFacturacion.P_DbTable = Nothing
         Me.TxtNumRegistroAcuerdoFacturacion.P_Decimals = CType(0, Short)
@@ -1500,7 +1500,7 @@ Partial Class Inv_BienInversionEdi
         Me.LblNumRegistroAcuerdoFacturacion.P_AsocitedChk = False
         Me.LblNumRegistroAcuerdoFacturacion.P_CurrentValue = Nothing
         Me.LblNumRegistroAcuerdoFacturacion.P_DBField = Nothing
-        Me.LblNumRegistroAcuerdoFacturacion.P_DBFieldType = BrisaNex.BrisaNex.ET_DBFieldType.ET_String
+        Me.LblNumRegistroAcuerdoFacturacion.P_DBFieldType = 0
         Me.LblNumRegistroAcuerdoFacturacion.P_DBId = 0
         Me.LblNumRegistroAcuerdoFacturacion.P_DbTable = Nothing
         Me.LblNumRegistroAcuerdoFacturacion.P_DefaultValue = Nothing

@@ -79,7 +79,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.EstadoAeat.P_CurrentValue = Nothing
         Me.EstadoAeat.P_DBComboTable = Nothing
         Me.EstadoAeat.P_DBField = Nothing
-        Me.EstadoAeat.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.EstadoAeat.P_DBFieldType = 0
         Me.EstadoAeat.P_DBId = 0
         Me.EstadoAeat.P_DbTable = Nothing
         Me.EstadoAeat.P_DefaultValue = Nothing
@@ -113,7 +113,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_EstadoAeat.P_AsocitedChk = False
         Me.chk_EstadoAeat.P_CurrentValue = CType(0, Short)
         Me.chk_EstadoAeat.P_DBField = Nothing
-        Me.chk_EstadoAeat.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_EstadoAeat.P_DBFieldType = 0
         Me.chk_EstadoAeat.P_DBId = 0
         Me.chk_EstadoAeat.P_DbTable = Nothing
         Me.chk_EstadoAeat.P_DefaultValue = CType(0, Short)
@@ -148,7 +148,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.Estado.P_CurrentValue = Nothing
         Me.Estado.P_DBComboTable = Nothing
         Me.Estado.P_DBField = Nothing
-        Me.Estado.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.Estado.P_DBFieldType = 0
         Me.Estado.P_DBId = 0
         Me.Estado.P_DbTable = Nothing
         Me.Estado.P_DefaultValue = Nothing
@@ -182,7 +182,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_Estado.P_AsocitedChk = False
         Me.chk_Estado.P_CurrentValue = CType(0, Short)
         Me.chk_Estado.P_DBField = Nothing
-        Me.chk_Estado.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_Estado.P_DBFieldType = 0
         Me.chk_Estado.P_DBId = 0
         Me.chk_Estado.P_DbTable = Nothing
         Me.chk_Estado.P_DefaultValue = CType(0, Short)
@@ -218,7 +218,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.TipoFactura.P_CurrentValue = Nothing
         Me.TipoFactura.P_DBComboTable = Nothing
         Me.TipoFactura.P_DBField = ""
-        Me.TipoFactura.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.TipoFactura.P_DBFieldType = 0
         Me.TipoFactura.P_DBId = 0
         Me.TipoFactura.P_DbTable = ""
         Me.TipoFactura.P_DefaultValue = Nothing
@@ -251,7 +251,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_TipoFactura.P_AsocitedChk = False
         Me.chk_TipoFactura.P_CurrentValue = CType(0, Short)
         Me.chk_TipoFactura.P_DBField = Nothing
-        Me.chk_TipoFactura.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_TipoFactura.P_DBFieldType = 0
         Me.chk_TipoFactura.P_DBId = 0
         Me.chk_TipoFactura.P_DbTable = Nothing
         Me.chk_TipoFactura.P_DefaultValue = CType(0, Short)
@@ -287,7 +287,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.ReceptorNombre.P_CleanValue = CType(0, Short)
         Me.ReceptorNombre.P_CurrentValue = Nothing
         Me.ReceptorNombre.P_DBField = Nothing
-        Me.ReceptorNombre.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.ReceptorNombre.P_DBFieldType = 0
         Me.ReceptorNombre.P_DBId = 0
         Me.ReceptorNombre.P_DbTable = Nothing
         Me.ReceptorNombre.P_Decimals = CType(2, Short)
@@ -320,7 +320,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_ReceptorNombre.P_AsocitedChk = False
         Me.chk_ReceptorNombre.P_CurrentValue = CType(0, Short)
         Me.chk_ReceptorNombre.P_DBField = Nothing
-        Me.chk_ReceptorNombre.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_ReceptorNombre.P_DBFieldType = 0
         Me.chk_ReceptorNombre.P_DBId = 0
         Me.chk_ReceptorNombre.P_DbTable = Nothing
         Me.chk_ReceptorNombre.P_DefaultValue = CType(0, Short)
@@ -356,7 +356,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.NumeroFactura.P_CleanValue = CType(0, Short)
         Me.NumeroFactura.P_CurrentValue = Nothing
         Me.NumeroFactura.P_DBField = Nothing
-        Me.NumeroFactura.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.NumeroFactura.P_DBFieldType = 0
         Me.NumeroFactura.P_DBId = 0
         Me.NumeroFactura.P_DbTable = Nothing
         Me.NumeroFactura.P_Decimals = CType(2, Short)
@@ -389,7 +389,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_NumeroFactura.P_AsocitedChk = False
         Me.chk_NumeroFactura.P_CurrentValue = CType(0, Short)
         Me.chk_NumeroFactura.P_DBField = Nothing
-        Me.chk_NumeroFactura.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_NumeroFactura.P_DBFieldType = 0
         Me.chk_NumeroFactura.P_DBId = 0
         Me.chk_NumeroFactura.P_DbTable = Nothing
         Me.chk_NumeroFactura.P_DefaultValue = CType(0, Short)
@@ -422,7 +422,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_Enviado.P_AsocitedChk = False
         Me.chk_Enviado.P_CurrentValue = CType(0, Short)
         Me.chk_Enviado.P_DBField = Nothing
-        Me.chk_Enviado.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_Enviado.P_DBFieldType = 0
         Me.chk_Enviado.P_DBId = 0
         Me.chk_Enviado.P_DbTable = Nothing
         Me.chk_Enviado.P_DefaultValue = CType(0, Short)
@@ -454,7 +454,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_Pendiente.P_AsocitedChk = False
         Me.chk_Pendiente.P_CurrentValue = CType(0, Short)
         Me.chk_Pendiente.P_DBField = Nothing
-        Me.chk_Pendiente.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_Pendiente.P_DBFieldType = 0
         Me.chk_Pendiente.P_DBId = 0
         Me.chk_Pendiente.P_DbTable = Nothing
         Me.chk_Pendiente.P_DefaultValue = CType(0, Short)
@@ -486,7 +486,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_SinIncidencia.P_AsocitedChk = False
         Me.chk_SinIncidencia.P_CurrentValue = CType(0, Short)
         Me.chk_SinIncidencia.P_DBField = Nothing
-        Me.chk_SinIncidencia.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_SinIncidencia.P_DBFieldType = 0
         Me.chk_SinIncidencia.P_DBId = 0
         Me.chk_SinIncidencia.P_DbTable = Nothing
         Me.chk_SinIncidencia.P_DefaultValue = CType(0, Short)
@@ -518,7 +518,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_ConIncidencia.P_AsocitedChk = False
         Me.chk_ConIncidencia.P_CurrentValue = CType(0, Short)
         Me.chk_ConIncidencia.P_DBField = Nothing
-        Me.chk_ConIncidencia.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_ConIncidencia.P_DBFieldType = 0
         Me.chk_ConIncidencia.P_DBId = 0
         Me.chk_ConIncidencia.P_DbTable = Nothing
         Me.chk_ConIncidencia.P_DefaultValue = CType(0, Short)
@@ -554,7 +554,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.FechaFacturaHasta.P_DayRangeBackward = 0
         Me.FechaFacturaHasta.P_DayRangeForward = 0
         Me.FechaFacturaHasta.P_DBField = Nothing
-        Me.FechaFacturaHasta.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.FechaFacturaHasta.P_DBFieldType = 0
         Me.FechaFacturaHasta.P_DBId = 0
         Me.FechaFacturaHasta.P_DbTable = Nothing
         Me.FechaFacturaHasta.P_DefaultValue = New Date(CType(0, Long))
@@ -586,7 +586,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_FechaFacturaHasta.P_AsocitedChk = False
         Me.chk_FechaFacturaHasta.P_CurrentValue = CType(0, Short)
         Me.chk_FechaFacturaHasta.P_DBField = Nothing
-        Me.chk_FechaFacturaHasta.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_FechaFacturaHasta.P_DBFieldType = 0
         Me.chk_FechaFacturaHasta.P_DBId = 0
         Me.chk_FechaFacturaHasta.P_DbTable = Nothing
         Me.chk_FechaFacturaHasta.P_DefaultValue = CType(0, Short)
@@ -623,7 +623,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.FechaFacturaDesde.P_DayRangeBackward = 0
         Me.FechaFacturaDesde.P_DayRangeForward = 0
         Me.FechaFacturaDesde.P_DBField = Nothing
-        Me.FechaFacturaDesde.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.FechaFacturaDesde.P_DBFieldType = 0
         Me.FechaFacturaDesde.P_DBId = 0
         Me.FechaFacturaDesde.P_DbTable = Nothing
         Me.FechaFacturaDesde.P_DefaultValue = New Date(CType(0, Long))
@@ -655,7 +655,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_FechaFacturaDesde.P_AsocitedChk = False
         Me.chk_FechaFacturaDesde.P_CurrentValue = CType(0, Short)
         Me.chk_FechaFacturaDesde.P_DBField = Nothing
-        Me.chk_FechaFacturaDesde.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_FechaFacturaDesde.P_DBFieldType = 0
         Me.chk_FechaFacturaDesde.P_DBId = 0
         Me.chk_FechaFacturaDesde.P_DbTable = Nothing
         Me.chk_FechaFacturaDesde.P_DefaultValue = CType(0, Short)
@@ -691,7 +691,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.ReceptorNif.P_CleanValue = CType(0, Short)
         Me.ReceptorNif.P_CurrentValue = Nothing
         Me.ReceptorNif.P_DBField = Nothing
-        Me.ReceptorNif.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.ReceptorNif.P_DBFieldType = 0
         Me.ReceptorNif.P_DBId = 0
         Me.ReceptorNif.P_DbTable = Nothing
         Me.ReceptorNif.P_Decimals = CType(2, Short)
@@ -724,7 +724,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_ReceptorNif.P_AsocitedChk = False
         Me.chk_ReceptorNif.P_CurrentValue = CType(0, Short)
         Me.chk_ReceptorNif.P_DBField = Nothing
-        Me.chk_ReceptorNif.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_ReceptorNif.P_DBFieldType = 0
         Me.chk_ReceptorNif.P_DBId = 0
         Me.chk_ReceptorNif.P_DbTable = Nothing
         Me.chk_ReceptorNif.P_DefaultValue = CType(0, Short)
@@ -761,7 +761,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.FechaCobroHasta.P_DayRangeBackward = 0
         Me.FechaCobroHasta.P_DayRangeForward = 0
         Me.FechaCobroHasta.P_DBField = Nothing
-        Me.FechaCobroHasta.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.FechaCobroHasta.P_DBFieldType = 0
         Me.FechaCobroHasta.P_DBId = 0
         Me.FechaCobroHasta.P_DbTable = Nothing
         Me.FechaCobroHasta.P_DefaultValue = New Date(CType(0, Long))
@@ -793,7 +793,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_FechaCobroHasta.P_AsocitedChk = False
         Me.chk_FechaCobroHasta.P_CurrentValue = CType(0, Short)
         Me.chk_FechaCobroHasta.P_DBField = Nothing
-        Me.chk_FechaCobroHasta.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_FechaCobroHasta.P_DBFieldType = 0
         Me.chk_FechaCobroHasta.P_DBId = 0
         Me.chk_FechaCobroHasta.P_DbTable = Nothing
         Me.chk_FechaCobroHasta.P_DefaultValue = CType(0, Short)
@@ -830,7 +830,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.FechaCobroDesde.P_DayRangeBackward = 0
         Me.FechaCobroDesde.P_DayRangeForward = 0
         Me.FechaCobroDesde.P_DBField = Nothing
-        Me.FechaCobroDesde.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.FechaCobroDesde.P_DBFieldType = 0
         Me.FechaCobroDesde.P_DBId = 0
         Me.FechaCobroDesde.P_DbTable = Nothing
         Me.FechaCobroDesde.P_DefaultValue = New Date(CType(0, Long))
@@ -862,7 +862,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_FechaCobroDesde.P_AsocitedChk = False
         Me.chk_FechaCobroDesde.P_CurrentValue = CType(0, Short)
         Me.chk_FechaCobroDesde.P_DBField = Nothing
-        Me.chk_FechaCobroDesde.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_FechaCobroDesde.P_DBFieldType = 0
         Me.chk_FechaCobroDesde.P_DBId = 0
         Me.chk_FechaCobroDesde.P_DbTable = Nothing
         Me.chk_FechaCobroDesde.P_DefaultValue = CType(0, Short)
@@ -895,7 +895,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.chk_CobroNumero.P_AsocitedChk = False
         Me.chk_CobroNumero.P_CurrentValue = CType(0, Short)
         Me.chk_CobroNumero.P_DBField = Nothing
-        Me.chk_CobroNumero.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.chk_CobroNumero.P_DBFieldType = 0
         Me.chk_CobroNumero.P_DBId = 0
         Me.chk_CobroNumero.P_DbTable = Nothing
         Me.chk_CobroNumero.P_DefaultValue = CType(0, Short)
@@ -931,7 +931,7 @@ Partial Class Inv_CobroEmitidaBus
         Me.CobroNumero.P_CleanValue = CType(0, Short)
         Me.CobroNumero.P_CurrentValue = Nothing
         Me.CobroNumero.P_DBField = Nothing
-        Me.CobroNumero.P_DBFieldType = TormeLio.ET_DBFieldTypes.STR
+        Me.CobroNumero.P_DBFieldType = 0
         Me.CobroNumero.P_DBId = 0
         Me.CobroNumero.P_DbTable = Nothing
         Me.CobroNumero.P_Decimals = CType(2, Short)

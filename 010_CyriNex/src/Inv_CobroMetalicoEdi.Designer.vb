@@ -72,7 +72,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtEmisorNif.P_CleanValue = 0S
         Me.TxtEmisorNif.P_CurrentValue = Nothing
         Me.TxtEmisorNif.P_DBField = "icm_eminif"
-        Me.TxtEmisorNif.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtEmisorNif.P_DBFieldType = 0
         Me.TxtEmisorNif.P_DBId = 0
         Me.TxtEmisorNif.P_DbTable = Nothing
         Me.TxtEmisorNif.P_Decimals = 0S
@@ -109,7 +109,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtReceptorRepresentante.P_CleanValue = 0S
         Me.TxtReceptorRepresentante.P_CurrentValue = Nothing
         Me.TxtReceptorRepresentante.P_DBField = "icm_nifrep"
-        Me.TxtReceptorRepresentante.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtReceptorRepresentante.P_DBFieldType = 0
         Me.TxtReceptorRepresentante.P_DBId = 0
         Me.TxtReceptorRepresentante.P_DbTable = Nothing
         Me.TxtReceptorRepresentante.P_Decimals = 0S
@@ -143,7 +143,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblReceptorRepresentante.P_AsocitedChk = False
         Me.LblReceptorRepresentante.P_CurrentValue = Nothing
         Me.LblReceptorRepresentante.P_DBField = Nothing
-        Me.LblReceptorRepresentante.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblReceptorRepresentante.P_DBFieldType = 0
         Me.LblReceptorRepresentante.P_DBId = 0
         Me.LblReceptorRepresentante.P_DbTable = Nothing
         Me.LblReceptorRepresentante.P_DefaultValue = Nothing
@@ -177,7 +177,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblReceptorTipoDocumentoEx.P_AsocitedChk = False
         Me.LblReceptorTipoDocumentoEx.P_CurrentValue = Nothing
         Me.LblReceptorTipoDocumentoEx.P_DBField = Nothing
-        Me.LblReceptorTipoDocumentoEx.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblReceptorTipoDocumentoEx.P_DBFieldType = 0
         Me.LblReceptorTipoDocumentoEx.P_DBId = 0
         Me.LblReceptorTipoDocumentoEx.P_DbTable = Nothing
         Me.LblReceptorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -214,7 +214,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.CboReceptorTipoDocumentoEx.P_CurrentValue = Nothing
         Me.CboReceptorTipoDocumentoEx.P_DBComboTable = Nothing
         Me.CboReceptorTipoDocumentoEx.P_DBField = "icm_std_re"
-        Me.CboReceptorTipoDocumentoEx.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.CboReceptorTipoDocumentoEx.P_DBFieldType = 0
         Me.CboReceptorTipoDocumentoEx.P_DBId = 0
         Me.CboReceptorTipoDocumentoEx.P_DbTable = Nothing
         Me.CboReceptorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -248,7 +248,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblEmisorTipoDocumentoEx.P_AsocitedChk = False
         Me.LblEmisorTipoDocumentoEx.P_CurrentValue = Nothing
         Me.LblEmisorTipoDocumentoEx.P_DBField = Nothing
-        Me.LblEmisorTipoDocumentoEx.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblEmisorTipoDocumentoEx.P_DBFieldType = 0
         Me.LblEmisorTipoDocumentoEx.P_DBId = 0
         Me.LblEmisorTipoDocumentoEx.P_DbTable = Nothing
         Me.LblEmisorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -285,7 +285,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.CboEmisorTipoDocumentoEx.P_CurrentValue = Nothing
         Me.CboEmisorTipoDocumentoEx.P_DBComboTable = Nothing
         Me.CboEmisorTipoDocumentoEx.P_DBField = "icm_std_em"
-        Me.CboEmisorTipoDocumentoEx.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.CboEmisorTipoDocumentoEx.P_DBFieldType = 0
         Me.CboEmisorTipoDocumentoEx.P_DBId = 0
         Me.CboEmisorTipoDocumentoEx.P_DbTable = Nothing
         Me.CboEmisorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -319,7 +319,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblReceptorPais.P_AsocitedChk = False
         Me.LblReceptorPais.P_CurrentValue = Nothing
         Me.LblReceptorPais.P_DBField = Nothing
-        Me.LblReceptorPais.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblReceptorPais.P_DBFieldType = 0
         Me.LblReceptorPais.P_DBId = 0
         Me.LblReceptorPais.P_DbTable = Nothing
         Me.LblReceptorPais.P_DefaultValue = Nothing
@@ -357,7 +357,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtReceptorPais.P_CurrentTextExtended = Nothing
         Me.TxtReceptorPais.P_CurrentValue = Nothing
         Me.TxtReceptorPais.P_DBField = "icm_ge1_re"
-        Me.TxtReceptorPais.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtReceptorPais.P_DBFieldType = 0
         Me.TxtReceptorPais.P_DBId = 0
         Me.TxtReceptorPais.P_DbTable = Nothing
         Me.TxtReceptorPais.P_Decimals = 0S
@@ -408,7 +408,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblEmisorPais.P_AsocitedChk = False
         Me.LblEmisorPais.P_CurrentValue = Nothing
         Me.LblEmisorPais.P_DBField = Nothing
-        Me.LblEmisorPais.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblEmisorPais.P_DBFieldType = 0
         Me.LblEmisorPais.P_DBId = 0
         Me.LblEmisorPais.P_DbTable = Nothing
         Me.LblEmisorPais.P_DefaultValue = Nothing
@@ -446,7 +446,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtEmisorPais.P_CurrentTextExtended = Nothing
         Me.TxtEmisorPais.P_CurrentValue = Nothing
         Me.TxtEmisorPais.P_DBField = "icm_ge1_em"
-        Me.TxtEmisorPais.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtEmisorPais.P_DBFieldType = 0
         Me.TxtEmisorPais.P_DBId = 0
         Me.TxtEmisorPais.P_DbTable = Nothing
         Me.TxtEmisorPais.P_Decimals = 0S
@@ -500,7 +500,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtReceptorNombre.P_CleanValue = 0S
         Me.TxtReceptorNombre.P_CurrentValue = Nothing
         Me.TxtReceptorNombre.P_DBField = "icm_recnom"
-        Me.TxtReceptorNombre.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtReceptorNombre.P_DBFieldType = 0
         Me.TxtReceptorNombre.P_DBId = 0
         Me.TxtReceptorNombre.P_DbTable = Nothing
         Me.TxtReceptorNombre.P_Decimals = 0S
@@ -534,7 +534,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblReceptorNombre.P_AsocitedChk = False
         Me.LblReceptorNombre.P_CurrentValue = Nothing
         Me.LblReceptorNombre.P_DBField = Nothing
-        Me.LblReceptorNombre.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblReceptorNombre.P_DBFieldType = 0
         Me.LblReceptorNombre.P_DBId = 0
         Me.LblReceptorNombre.P_DbTable = Nothing
         Me.LblReceptorNombre.P_DefaultValue = Nothing
@@ -571,7 +571,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtReceptorNif.P_CleanValue = 0S
         Me.TxtReceptorNif.P_CurrentValue = Nothing
         Me.TxtReceptorNif.P_DBField = "icm_recnif"
-        Me.TxtReceptorNif.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtReceptorNif.P_DBFieldType = 0
         Me.TxtReceptorNif.P_DBId = 0
         Me.TxtReceptorNif.P_DbTable = Nothing
         Me.TxtReceptorNif.P_Decimals = 0S
@@ -605,7 +605,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblReceptorNif.P_AsocitedChk = False
         Me.LblReceptorNif.P_CurrentValue = Nothing
         Me.LblReceptorNif.P_DBField = Nothing
-        Me.LblReceptorNif.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblReceptorNif.P_DBFieldType = 0
         Me.LblReceptorNif.P_DBId = 0
         Me.LblReceptorNif.P_DbTable = Nothing
         Me.LblReceptorNif.P_DefaultValue = Nothing
@@ -639,7 +639,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblEmisorNif.P_AsocitedChk = False
         Me.LblEmisorNif.P_CurrentValue = Nothing
         Me.LblEmisorNif.P_DBField = Nothing
-        Me.LblEmisorNif.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblEmisorNif.P_DBFieldType = 0
         Me.LblEmisorNif.P_DBId = 0
         Me.LblEmisorNif.P_DbTable = Nothing
         Me.LblEmisorNif.P_DefaultValue = Nothing
@@ -676,7 +676,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtFacturaImporte.P_CleanValue = 0S
         Me.TxtFacturaImporte.P_CurrentValue = Nothing
         Me.TxtFacturaImporte.P_DBField = "icm_factot"
-        Me.TxtFacturaImporte.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtFacturaImporte.P_DBFieldType = 0
         Me.TxtFacturaImporte.P_DBId = 0
         Me.TxtFacturaImporte.P_DbTable = Nothing
         Me.TxtFacturaImporte.P_Decimals = 2S
@@ -710,7 +710,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblFacturaImporte.P_AsocitedChk = False
         Me.LblFacturaImporte.P_CurrentValue = Nothing
         Me.LblFacturaImporte.P_DBField = Nothing
-        Me.LblFacturaImporte.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblFacturaImporte.P_DBFieldType = 0
         Me.LblFacturaImporte.P_DBId = 0
         Me.LblFacturaImporte.P_DbTable = Nothing
         Me.LblFacturaImporte.P_DefaultValue = Nothing
@@ -748,7 +748,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.GrdComm.P_CurrentRow = 0
         Me.GrdComm.P_CurrentValue = Nothing
         Me.GrdComm.P_DBField = Nothing
-        Me.GrdComm.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.GrdComm.P_DBFieldType = 0
         Me.GrdComm.P_DBGrdTableTransac = "Inv_Comm"
         Me.GrdComm.P_DBId = 0
         Me.GrdComm.P_DbTable = Nothing
@@ -804,7 +804,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblPartesComunicacion.P_AsocitedChk = False
         Me.LblPartesComunicacion.P_CurrentValue = Nothing
         Me.LblPartesComunicacion.P_DBField = Nothing
-        Me.LblPartesComunicacion.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblPartesComunicacion.P_DBFieldType = 0
         Me.LblPartesComunicacion.P_DBId = 0
         Me.LblPartesComunicacion.P_DbTable = Nothing
         Me.LblPartesComunicacion.P_DefaultValue = Nothing
@@ -838,7 +838,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblEjercicio.P_AsocitedChk = False
         Me.LblEjercicio.P_CurrentValue = Nothing
         Me.LblEjercicio.P_DBField = Nothing
-        Me.LblEjercicio.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblEjercicio.P_DBFieldType = 0
         Me.LblEjercicio.P_DBId = 0
         Me.LblEjercicio.P_DbTable = Nothing
         Me.LblEjercicio.P_DefaultValue = Nothing
@@ -875,7 +875,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtNumero.P_CleanValue = 0S
         Me.TxtNumero.P_CurrentValue = Nothing
         Me.TxtNumero.P_DBField = "icm_id"
-        Me.TxtNumero.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtNumero.P_DBFieldType = 0
         Me.TxtNumero.P_DBId = 0
         Me.TxtNumero.P_DbTable = Nothing
         Me.TxtNumero.P_Decimals = 0S
@@ -910,7 +910,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.ChkPendienteEnviar.P_AsocitedChk = False
         Me.ChkPendienteEnviar.P_CurrentValue = 0S
         Me.ChkPendienteEnviar.P_DBField = "icm_pencom"
-        Me.ChkPendienteEnviar.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.ChkPendienteEnviar.P_DBFieldType = 0
         Me.ChkPendienteEnviar.P_DBId = 0
         Me.ChkPendienteEnviar.P_DbTable = Nothing
         Me.ChkPendienteEnviar.P_DefaultValue = 0S
@@ -944,7 +944,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.ChkConErrores.P_AsocitedChk = False
         Me.ChkConErrores.P_CurrentValue = 0S
         Me.ChkConErrores.P_DBField = "icm_errfor"
-        Me.ChkConErrores.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.ChkConErrores.P_DBFieldType = 0
         Me.ChkConErrores.P_DBId = 0
         Me.ChkConErrores.P_DbTable = Nothing
         Me.ChkConErrores.P_DefaultValue = 0S
@@ -978,7 +978,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblIncidencias.P_AsocitedChk = False
         Me.LblIncidencias.P_CurrentValue = Nothing
         Me.LblIncidencias.P_DBField = Nothing
-        Me.LblIncidencias.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblIncidencias.P_DBFieldType = 0
         Me.LblIncidencias.P_DBId = 0
         Me.LblIncidencias.P_DbTable = Nothing
         Me.LblIncidencias.P_DefaultValue = Nothing
@@ -1012,7 +1012,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtIncidencias.P_AsocitedChk = False
         Me.TxtIncidencias.P_CurrentValue = Nothing
         Me.TxtIncidencias.P_DBField = Nothing
-        Me.TxtIncidencias.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtIncidencias.P_DBFieldType = 0
         Me.TxtIncidencias.P_DBId = 0
         Me.TxtIncidencias.P_DbTable = Nothing
         Me.TxtIncidencias.P_DefaultValue = Nothing
@@ -1047,7 +1047,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtEjercicio.P_CleanValue = 0S
         Me.TxtEjercicio.P_CurrentValue = Nothing
         Me.TxtEjercicio.P_DBField = "icm_year"
-        Me.TxtEjercicio.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtEjercicio.P_DBFieldType = 0
         Me.TxtEjercicio.P_DBId = 0
         Me.TxtEjercicio.P_DbTable = Nothing
         Me.TxtEjercicio.P_Decimals = 0S
@@ -1081,7 +1081,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblFacturaNumero.P_AsocitedChk = False
         Me.LblFacturaNumero.P_CurrentValue = Nothing
         Me.LblFacturaNumero.P_DBField = Nothing
-        Me.LblFacturaNumero.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblFacturaNumero.P_DBFieldType = 0
         Me.LblFacturaNumero.P_DBId = 0
         Me.LblFacturaNumero.P_DbTable = Nothing
         Me.LblFacturaNumero.P_DefaultValue = Nothing
@@ -1118,7 +1118,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtFacturaNumero.P_CleanValue = 0S
         Me.TxtFacturaNumero.P_CurrentValue = Nothing
         Me.TxtFacturaNumero.P_DBField = "icm_eminum"
-        Me.TxtFacturaNumero.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtFacturaNumero.P_DBFieldType = 0
         Me.TxtFacturaNumero.P_DBId = 0
         Me.TxtFacturaNumero.P_DbTable = Nothing
         Me.TxtFacturaNumero.P_Decimals = 0S
@@ -1155,7 +1155,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtEntidadSucedidaNombre.P_CleanValue = 0S
         Me.TxtEntidadSucedidaNombre.P_CurrentValue = Nothing
         Me.TxtEntidadSucedidaNombre.P_DBField = "icm_sucnam"
-        Me.TxtEntidadSucedidaNombre.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtEntidadSucedidaNombre.P_DBFieldType = 0
         Me.TxtEntidadSucedidaNombre.P_DBId = 0
         Me.TxtEntidadSucedidaNombre.P_DbTable = Nothing
         Me.TxtEntidadSucedidaNombre.P_Decimals = 2S
@@ -1189,7 +1189,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblEntidadSucedidaNif.P_AsocitedChk = False
         Me.LblEntidadSucedidaNif.P_CurrentValue = Nothing
         Me.LblEntidadSucedidaNif.P_DBField = Nothing
-        Me.LblEntidadSucedidaNif.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblEntidadSucedidaNif.P_DBFieldType = 0
         Me.LblEntidadSucedidaNif.P_DBId = 0
         Me.LblEntidadSucedidaNif.P_DbTable = Nothing
         Me.LblEntidadSucedidaNif.P_DefaultValue = Nothing
@@ -1226,7 +1226,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.TxtEntidadSucedidaNif.P_CleanValue = 0S
         Me.TxtEntidadSucedidaNif.P_CurrentValue = Nothing
         Me.TxtEntidadSucedidaNif.P_DBField = "icm_sucnif"
-        Me.TxtEntidadSucedidaNif.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.TxtEntidadSucedidaNif.P_DBFieldType = 0
         Me.TxtEntidadSucedidaNif.P_DBId = 0
         Me.TxtEntidadSucedidaNif.P_DbTable = Nothing
         Me.TxtEntidadSucedidaNif.P_Decimals = 0S
@@ -1260,7 +1260,7 @@ Partial Class Inv_CobroMetalicoEdi
         Me.LblEntidadSucedidaNombre.P_AsocitedChk = False
         Me.LblEntidadSucedidaNombre.P_CurrentValue = Nothing
         Me.LblEntidadSucedidaNombre.P_DBField = Nothing
-        Me.LblEntidadSucedidaNombre.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.E_Null
+        Me.LblEntidadSucedidaNombre.P_DBFieldType = 0
         Me.LblEntidadSucedidaNombre.P_DBId = 0
         Me.LblEntidadSucedidaNombre.P_DbTable = Nothing
         Me.LblEntidadSucedidaNombre.P_DefaultValue = Nothing

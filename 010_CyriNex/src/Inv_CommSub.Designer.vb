@@ -50,7 +50,7 @@ Partial Class Inv_CommSub
         Me.TxtFecha.P_DayRangeBackward = 0
         Me.TxtFecha.P_DayRangeForward = 0
         Me.TxtFecha.P_DBField = "ifm_dat_cr"
-        Me.TxtFecha.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldTypesEnum.FT_text
+        Me.TxtFecha.P_DBFieldType = 0
         Me.TxtFecha.P_DBId = 0
         Me.TxtFecha.P_DbTable = Nothing
         Me.TxtFecha.P_DefaultValue = New Date(CType(0, Long))
@@ -84,7 +84,7 @@ Partial Class Inv_CommSub
         Me.ET_C_Label1.P_AsocitedChk = False
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldTypesEnum.FT_text
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing
@@ -119,7 +119,7 @@ Partial Class Inv_CommSub
         Me.CboEstadoPendiente.P_CurrentValue = Nothing
         Me.CboEstadoPendiente.P_DBComboTable = Nothing
         Me.CboEstadoPendiente.P_DBField = "ifm_001001"
-        Me.CboEstadoPendiente.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldTypesEnum.FT_text
+        Me.CboEstadoPendiente.P_DBFieldType = 0
         Me.CboEstadoPendiente.P_DBId = 0
         Me.CboEstadoPendiente.P_DbTable = Nothing
         Me.CboEstadoPendiente.P_DefaultValue = Nothing
@@ -155,7 +155,7 @@ Partial Class Inv_CommSub
         Me.ET_C_Label2.P_AsocitedChk = False
         Me.ET_C_Label2.P_CurrentValue = Nothing
         Me.ET_C_Label2.P_DBField = Nothing
-        Me.ET_C_Label2.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldTypesEnum.FT_text
+        Me.ET_C_Label2.P_DBFieldType = 0
         Me.ET_C_Label2.P_DBId = 0
         Me.ET_C_Label2.P_DbTable = Nothing
         Me.ET_C_Label2.P_DefaultValue = Nothing
@@ -188,7 +188,7 @@ Partial Class Inv_CommSub
         Me.ET_C_Label3.P_AsocitedChk = False
         Me.ET_C_Label3.P_CurrentValue = Nothing
         Me.ET_C_Label3.P_DBField = Nothing
-        Me.ET_C_Label3.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldTypesEnum.FT_text
+        Me.ET_C_Label3.P_DBFieldType = 0
         Me.ET_C_Label3.P_DBId = 0
         Me.ET_C_Label3.P_DbTable = Nothing
         Me.ET_C_Label3.P_DefaultValue = Nothing
@@ -224,7 +224,7 @@ Partial Class Inv_CommSub
         Me.TxtDetalles.P_AsocitedChk = False
         Me.TxtDetalles.P_CurrentValue = Nothing
         Me.TxtDetalles.P_DBField = "ifm_respon"
-        Me.TxtDetalles.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldTypesEnum.FT_text
+        Me.TxtDetalles.P_DBFieldType = 0
         Me.TxtDetalles.P_DBId = 0
         Me.TxtDetalles.P_DbTable = Nothing
         Me.TxtDetalles.P_DefaultValue = Nothing
@@ -275,7 +275,7 @@ Partial Class Inv_CommSub
         Me.ET_C_Label4.P_AsocitedChk = False
         Me.ET_C_Label4.P_CurrentValue = Nothing
         Me.ET_C_Label4.P_DBField = Nothing
-        Me.ET_C_Label4.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldTypesEnum.FT_text
+        Me.ET_C_Label4.P_DBFieldType = 0
         Me.ET_C_Label4.P_DBId = 0
         Me.ET_C_Label4.P_DbTable = Nothing
         Me.ET_C_Label4.P_DefaultValue = Nothing
@@ -312,7 +312,7 @@ Partial Class Inv_CommSub
         Me.TxtFechaEnvio.P_DayRangeBackward = 0
         Me.TxtFechaEnvio.P_DayRangeForward = 0
         Me.TxtFechaEnvio.P_DBField = ""
-        Me.TxtFechaEnvio.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldTypesEnum.FT_text
+        Me.TxtFechaEnvio.P_DBFieldType = 0
         Me.TxtFechaEnvio.P_DBId = 0
         Me.TxtFechaEnvio.P_DbTable = Nothing
         Me.TxtFechaEnvio.P_DefaultValue = New Date(CType(0, Long))
@@ -348,7 +348,7 @@ Partial Class Inv_CommSub
         Me.CboEstadoRespuesta.P_CurrentValue = Nothing
         Me.CboEstadoRespuesta.P_DBComboTable = Nothing
         Me.CboEstadoRespuesta.P_DBField = ""
-        Me.CboEstadoRespuesta.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldTypesEnum.FT_text
+        Me.CboEstadoRespuesta.P_DBFieldType = 0
         Me.CboEstadoRespuesta.P_DBId = 0
         Me.CboEstadoRespuesta.P_DbTable = Nothing
         Me.CboEstadoRespuesta.P_DefaultValue = Nothing
@@ -384,7 +384,7 @@ Partial Class Inv_CommSub
         Me.ET_C_Label5.P_AsocitedChk = False
         Me.ET_C_Label5.P_CurrentValue = Nothing
         Me.ET_C_Label5.P_DBField = Nothing
-        Me.ET_C_Label5.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldTypesEnum.FT_text
+        Me.ET_C_Label5.P_DBFieldType = 0
         Me.ET_C_Label5.P_DBId = 0
         Me.ET_C_Label5.P_DbTable = Nothing
         Me.ET_C_Label5.P_DefaultValue = Nothing

@@ -40,7 +40,7 @@ Partial Class Inv_EmitidaAgrEdi
         Me.TxtFactura.P_CurrentText = Nothing
         Me.TxtFactura.P_CurrentValue = Nothing
         Me.TxtFactura.P_DBField = "ifg_ife_as"
-        Me.TxtFactura.P_DBFieldType = TormeLio.ET_C_BaseControl.E_MyDBFieldType.[Char]
+        Me.TxtFactura.P_DBFieldType = 0
         Me.TxtFactura.P_DBId = 0
         Me.TxtFactura.P_DbTable = Nothing
         Me.TxtFactura.P_Decimals = CType(0, Short)
@@ -87,7 +87,7 @@ Partial Class Inv_EmitidaAgrEdi
         Me.ET_C_Label1.P_AsocitedChk = False
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = TormeLio.ET_C_BaseControl.E_MyDBFieldType.[Char]
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing

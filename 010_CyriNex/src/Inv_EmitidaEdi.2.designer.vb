@@ -160,7 +160,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.GrdIvas.P_CurrentRow = 0
         Me.GrdIvas.P_CurrentValue = Nothing
         Me.GrdIvas.P_DBField = Nothing
-        Me.GrdIvas.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.GrdIvas.P_DBFieldType = 0
         Me.GrdIvas.P_DBGrdTableTransac = "Inv_EmitidaIva"
         Me.GrdIvas.P_DBId = 0
         Me.GrdIvas.P_DbTable = Nothing
@@ -226,7 +226,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.LblRectificativaCaption.P_AsocitedChk = False
         Me.LblRectificativaCaption.P_CurrentValue = Nothing
         Me.LblRectificativaCaption.P_DBField = Nothing
-        Me.LblRectificativaCaption.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.LblRectificativaCaption.P_DBFieldType = 0
         Me.LblRectificativaCaption.P_DBId = 0
         Me.LblRectificativaCaption.P_DbTable = Nothing
         Me.LblRectificativaCaption.P_DefaultValue = Nothing
@@ -282,7 +282,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.GrdRectificativaNumeros.P_CurrentRow = 0
         Me.GrdRectificativaNumeros.P_CurrentValue = Nothing
         Me.GrdRectificativaNumeros.P_DBField = Nothing
-        Me.GrdRectificativaNumeros.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.GrdRectificativaNumeros.P_DBFieldType = 0
         Me.GrdRectificativaNumeros.P_DBGrdTableTransac = ""
         Me.GrdRectificativaNumeros.P_DBId = 0
         Me.GrdRectificativaNumeros.P_DbTable = Nothing
@@ -335,7 +335,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.LblRectificativaTipo.P_AsocitedChk = False
         Me.LblRectificativaTipo.P_CurrentValue = Nothing
         Me.LblRectificativaTipo.P_DBField = Nothing
-        Me.LblRectificativaTipo.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.LblRectificativaTipo.P_DBFieldType = 0
         Me.LblRectificativaTipo.P_DBId = 0
         Me.LblRectificativaTipo.P_DbTable = Nothing
         Me.LblRectificativaTipo.P_DefaultValue = Nothing
@@ -372,7 +372,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.CboRectificativaTipo.P_CurrentValue = Nothing
         Me.CboRectificativaTipo.P_DBComboTable = Nothing
         Me.CboRectificativaTipo.P_DBField = ""
-        Me.CboRectificativaTipo.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.CboRectificativaTipo.P_DBFieldType = 0
         Me.CboRectificativaTipo.P_DBId = 0
         Me.CboRectificativaTipo.P_DbTable = Nothing
         Me.CboRectificativaTipo.P_DefaultValue = Nothing
@@ -409,7 +409,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.TxtRectificativaCuotaRecargo.P_CleanValue = CType(0S, Short)
         Me.TxtRectificativaCuotaRecargo.P_CurrentValue = Nothing
         Me.TxtRectificativaCuotaRecargo.P_DBField = ""
-        Me.TxtRectificativaCuotaRecargo.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.TxtRectificativaCuotaRecargo.P_DBFieldType = 0
         Me.TxtRectificativaCuotaRecargo.P_DBId = 0
         Me.TxtRectificativaCuotaRecargo.P_DbTable = Nothing
         Me.TxtRectificativaCuotaRecargo.P_Decimals = CType(2S, Short)
@@ -443,7 +443,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.ET_C_Label1.P_AsocitedChk = False
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing
@@ -480,7 +480,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.TxtRectificativaCuota.P_CleanValue = CType(0S, Short)
         Me.TxtRectificativaCuota.P_CurrentValue = Nothing
         Me.TxtRectificativaCuota.P_DBField = ""
-        Me.TxtRectificativaCuota.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.TxtRectificativaCuota.P_DBFieldType = 0
         Me.TxtRectificativaCuota.P_DBId = 0
         Me.TxtRectificativaCuota.P_DbTable = Nothing
         Me.TxtRectificativaCuota.P_Decimals = CType(2S, Short)
@@ -514,7 +514,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.LblRectificativaCuota.P_AsocitedChk = False
         Me.LblRectificativaCuota.P_CurrentValue = Nothing
         Me.LblRectificativaCuota.P_DBField = Nothing
-        Me.LblRectificativaCuota.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.LblRectificativaCuota.P_DBFieldType = 0
         Me.LblRectificativaCuota.P_DBId = 0
         Me.LblRectificativaCuota.P_DbTable = Nothing
         Me.LblRectificativaCuota.P_DefaultValue = Nothing
@@ -551,7 +551,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.TxtRectificativaBase.P_CleanValue = CType(0S, Short)
         Me.TxtRectificativaBase.P_CurrentValue = Nothing
         Me.TxtRectificativaBase.P_DBField = ""
-        Me.TxtRectificativaBase.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.TxtRectificativaBase.P_DBFieldType = 0
         Me.TxtRectificativaBase.P_DBId = 0
         Me.TxtRectificativaBase.P_DbTable = Nothing
         Me.TxtRectificativaBase.P_Decimals = CType(2S, Short)
@@ -585,7 +585,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.LblRectificativaBase.P_AsocitedChk = False
         Me.LblRectificativaBase.P_CurrentValue = Nothing
         Me.LblRectificativaBase.P_DBField = Nothing
-        Me.LblRectificativaBase.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.LblRectificativaBase.P_DBFieldType = 0
         Me.LblRectificativaBase.P_DBId = 0
         Me.LblRectificativaBase.P_DbTable = Nothing
         Me.LblRectificativaBase.P_DefaultValue = Nothing
@@ -633,7 +633,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.GrdInmuebles.P_CurrentRow = 0
         Me.GrdInmuebles.P_CurrentValue = Nothing
         Me.GrdInmuebles.P_DBField = Nothing
-        Me.GrdInmuebles.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.GrdInmuebles.P_DBFieldType = 0
         Me.GrdInmuebles.P_DBGrdTableTransac = "Inv_EmitidaInm"
         Me.GrdInmuebles.P_DBId = 0
         Me.GrdInmuebles.P_DbTable = Nothing
@@ -699,7 +699,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.GrdCobros.P_CurrentRow = 0
         Me.GrdCobros.P_CurrentValue = Nothing
         Me.GrdCobros.P_DBField = Nothing
-        Me.GrdCobros.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypeEnum.UseDefault
+        Me.GrdCobros.P_DBFieldType = 0
         Me.GrdCobros.P_DBGrdTableTransac = Nothing
         Me.GrdCobros.P_DBId = 0
         Me.GrdCobros.P_DbTable = Nothing

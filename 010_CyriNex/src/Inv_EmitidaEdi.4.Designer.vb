@@ -39,7 +39,7 @@ Partial Class Inv_EmitidaEdi
         Me.CboFacturaTipo.P_CurrentValue = Nothing
         Me.CboFacturaTipo.P_DBComboTable = Nothing
         Me.CboFacturaTipo.P_DBField = "ife_stf_id"
-        Me.CboFacturaTipo.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.CboFacturaTipo.P_DBFieldType = 0
         Me.CboFacturaTipo.P_DBId = 0
         Me.CboFacturaTipo.P_DbTable = Nothing
         Me.CboFacturaTipo.P_DefaultValue = Nothing
@@ -73,7 +73,7 @@ Partial Class Inv_EmitidaEdi
         Me.LblFacturaTipo.P_AsocitedChk = False
         Me.LblFacturaTipo.P_CurrentValue = Nothing
         Me.LblFacturaTipo.P_DBField = Nothing
-        Me.LblFacturaTipo.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.LblFacturaTipo.P_DBFieldType = 0
         Me.LblFacturaTipo.P_DBId = 0
         Me.LblFacturaTipo.P_DbTable = Nothing
         Me.LblFacturaTipo.P_DefaultValue = Nothing
@@ -107,7 +107,7 @@ Partial Class Inv_EmitidaEdi
         Me.LblFacturaImporte.P_AsocitedChk = False
         Me.LblFacturaImporte.P_CurrentValue = Nothing
         Me.LblFacturaImporte.P_DBField = Nothing
-        Me.LblFacturaImporte.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.LblFacturaImporte.P_DBFieldType = 0
         Me.LblFacturaImporte.P_DBId = 0
         Me.LblFacturaImporte.P_DbTable = Nothing
         Me.LblFacturaImporte.P_DefaultValue = Nothing
@@ -144,7 +144,7 @@ Partial Class Inv_EmitidaEdi
         Me.TxtFacturaImporte.P_CleanValue = CType(0, Short)
         Me.TxtFacturaImporte.P_CurrentValue = Nothing
         Me.TxtFacturaImporte.P_DBField = "ife_factot"
-        Me.TxtFacturaImporte.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.TxtFacturaImporte.P_DBFieldType = 0
         Me.TxtFacturaImporte.P_DBId = 0
         Me.TxtFacturaImporte.P_DbTable = Nothing
         Me.TxtFacturaImporte.P_Decimals = CType(2, Short)
@@ -181,7 +181,7 @@ Partial Class Inv_EmitidaEdi
         Me.TxtFacturaConcepto.P_CleanValue = CType(0, Short)
         Me.TxtFacturaConcepto.P_CurrentValue = Nothing
         Me.TxtFacturaConcepto.P_DBField = "ife_faccon"
-        Me.TxtFacturaConcepto.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.TxtFacturaConcepto.P_DBFieldType = 0
         Me.TxtFacturaConcepto.P_DBId = 0
         Me.TxtFacturaConcepto.P_DbTable = Nothing
         Me.TxtFacturaConcepto.P_Decimals = CType(0, Short)
@@ -215,7 +215,7 @@ Partial Class Inv_EmitidaEdi
         Me.LblFacturaConcepto.P_AsocitedChk = False
         Me.LblFacturaConcepto.P_CurrentValue = Nothing
         Me.LblFacturaConcepto.P_DBField = Nothing
-        Me.LblFacturaConcepto.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.LblFacturaConcepto.P_DBFieldType = 0
         Me.LblFacturaConcepto.P_DBId = 0
         Me.LblFacturaConcepto.P_DbTable = Nothing
         Me.LblFacturaConcepto.P_DefaultValue = Nothing
@@ -253,7 +253,7 @@ Partial Class Inv_EmitidaEdi
         Me.TxtEmisorPais.P_CurrentTextExtended = Nothing
         Me.TxtEmisorPais.P_CurrentValue = Nothing
         Me.TxtEmisorPais.P_DBField = "ife_ge1_em"
-        Me.TxtEmisorPais.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.TxtEmisorPais.P_DBFieldType = 0
         Me.TxtEmisorPais.P_DBId = 0
         Me.TxtEmisorPais.P_DbTable = Nothing
         Me.TxtEmisorPais.P_Decimals = CType(0, Short)
@@ -304,7 +304,7 @@ Partial Class Inv_EmitidaEdi
         Me.LblEmisorPais.P_AsocitedChk = False
         Me.LblEmisorPais.P_CurrentValue = Nothing
         Me.LblEmisorPais.P_DBField = Nothing
-        Me.LblEmisorPais.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.LblEmisorPais.P_DBFieldType = 0
         Me.LblEmisorPais.P_DBId = 0
         Me.LblEmisorPais.P_DbTable = Nothing
         Me.LblEmisorPais.P_DefaultValue = Nothing
@@ -338,7 +338,7 @@ Partial Class Inv_EmitidaEdi
         Me.LblReceptorPais.P_AsocitedChk = False
         Me.LblReceptorPais.P_CurrentValue = Nothing
         Me.LblReceptorPais.P_DBField = Nothing
-        Me.LblReceptorPais.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.LblReceptorPais.P_DBFieldType = 0
         Me.LblReceptorPais.P_DBId = 0
         Me.LblReceptorPais.P_DbTable = Nothing
         Me.LblReceptorPais.P_DefaultValue = Nothing
@@ -376,7 +376,7 @@ Partial Class Inv_EmitidaEdi
         Me.TxtReceptorPais.P_CurrentTextExtended = Nothing
         Me.TxtReceptorPais.P_CurrentValue = Nothing
         Me.TxtReceptorPais.P_DBField = "ife_ge1_re"
-        Me.TxtReceptorPais.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.TxtReceptorPais.P_DBFieldType = 0
         Me.TxtReceptorPais.P_DBId = 0
         Me.TxtReceptorPais.P_DbTable = Nothing
         Me.TxtReceptorPais.P_Decimals = CType(0, Short)
@@ -427,7 +427,7 @@ Partial Class Inv_EmitidaEdi
         Me.LblEmisorTipoDocumentoEx.P_AsocitedChk = False
         Me.LblEmisorTipoDocumentoEx.P_CurrentValue = Nothing
         Me.LblEmisorTipoDocumentoEx.P_DBField = Nothing
-        Me.LblEmisorTipoDocumentoEx.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.LblEmisorTipoDocumentoEx.P_DBFieldType = 0
         Me.LblEmisorTipoDocumentoEx.P_DBId = 0
         Me.LblEmisorTipoDocumentoEx.P_DbTable = Nothing
         Me.LblEmisorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -464,7 +464,7 @@ Partial Class Inv_EmitidaEdi
         Me.CboEmisorTipoDocumentoEx.P_CurrentValue = Nothing
         Me.CboEmisorTipoDocumentoEx.P_DBComboTable = Nothing
         Me.CboEmisorTipoDocumentoEx.P_DBField = "ife_std_em"
-        Me.CboEmisorTipoDocumentoEx.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.CboEmisorTipoDocumentoEx.P_DBFieldType = 0
         Me.CboEmisorTipoDocumentoEx.P_DBId = 0
         Me.CboEmisorTipoDocumentoEx.P_DbTable = Nothing
         Me.CboEmisorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -498,7 +498,7 @@ Partial Class Inv_EmitidaEdi
         Me.LblReceptorTipoDocumentoEx.P_AsocitedChk = False
         Me.LblReceptorTipoDocumentoEx.P_CurrentValue = Nothing
         Me.LblReceptorTipoDocumentoEx.P_DBField = Nothing
-        Me.LblReceptorTipoDocumentoEx.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.LblReceptorTipoDocumentoEx.P_DBFieldType = 0
         Me.LblReceptorTipoDocumentoEx.P_DBId = 0
         Me.LblReceptorTipoDocumentoEx.P_DbTable = Nothing
         Me.LblReceptorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -535,7 +535,7 @@ Partial Class Inv_EmitidaEdi
         Me.CboReceptorTipoDocumentoEx.P_CurrentValue = Nothing
         Me.CboReceptorTipoDocumentoEx.P_DBComboTable = Nothing
         Me.CboReceptorTipoDocumentoEx.P_DBField = "ife_std_re"
-        Me.CboReceptorTipoDocumentoEx.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.CboReceptorTipoDocumentoEx.P_DBFieldType = 0
         Me.CboReceptorTipoDocumentoEx.P_DBId = 0
         Me.CboReceptorTipoDocumentoEx.P_DbTable = Nothing
         Me.CboReceptorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -569,7 +569,7 @@ Partial Class Inv_EmitidaEdi
         Me.ChkTercero.P_AsocitedChk = False
         Me.ChkTercero.P_CurrentValue = CType(0, Short)
         Me.ChkTercero.P_DBField = "ife_emiter"
-        Me.ChkTercero.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.ChkTercero.P_DBFieldType = 0
         Me.ChkTercero.P_DBId = 0
         Me.ChkTercero.P_DbTable = Nothing
         Me.ChkTercero.P_DefaultValue = CType(0, Short)
@@ -605,7 +605,7 @@ Partial Class Inv_EmitidaEdi
         Me.CboFacturaDesglose.P_CurrentValue = Nothing
         Me.CboFacturaDesglose.P_DBComboTable = Nothing
         Me.CboFacturaDesglose.P_DBField = "ife_stg_id"
-        Me.CboFacturaDesglose.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.CboFacturaDesglose.P_DBFieldType = 0
         Me.CboFacturaDesglose.P_DBId = 0
         Me.CboFacturaDesglose.P_DbTable = Nothing
         Me.CboFacturaDesglose.P_DefaultValue = Nothing
@@ -639,7 +639,7 @@ Partial Class Inv_EmitidaEdi
         Me.LblFacturaDesglose.P_AsocitedChk = False
         Me.LblFacturaDesglose.P_CurrentValue = Nothing
         Me.LblFacturaDesglose.P_DBField = Nothing
-        Me.LblFacturaDesglose.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.LblFacturaDesglose.P_DBFieldType = 0
         Me.LblFacturaDesglose.P_DBId = 0
         Me.LblFacturaDesglose.P_DbTable = Nothing
         Me.LblFacturaDesglose.P_DefaultValue = Nothing
@@ -676,7 +676,7 @@ Partial Class Inv_EmitidaEdi
         Me.TxtReceptorRepresentante.P_CleanValue = CType(0, Short)
         Me.TxtReceptorRepresentante.P_CurrentValue = Nothing
         Me.TxtReceptorRepresentante.P_DBField = "ife_clirep"
-        Me.TxtReceptorRepresentante.P_DBFieldType = ET_System.ET_FieldType.FtVoid
+        Me.TxtReceptorRepresentante.P_DBFieldType = 0
         Me.TxtReceptorRepresentante.P_DBId = 0
         Me.TxtReceptorRepresentante.P_DbTable = Nothing
         Me.TxtReceptorRepresentante.P_Decimals = CType(0, Short)

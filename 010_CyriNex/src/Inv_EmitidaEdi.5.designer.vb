@@ -17,7 +17,7 @@ Private Sub InitializeComponentPart5()
     Me.ChkRegPrevioGGEEoREDEMEoCompetencia.P_AsocitedChk = False
     Me.ChkRegPrevioGGEEoREDEMEoCompetencia.P_CurrentValue = CType(0, Short)
     Me.ChkRegPrevioGGEEoREDEMEoCompetencia.P_DBField = "ife_ggered"
-    Me.ChkRegPrevioGGEEoREDEMEoCompetencia.P_DBFieldType = ET_System.ET_Enums.ET_DBFieldTypes.None
+    Me.ChkRegPrevioGGEEoREDEMEoCompetencia.P_DBFieldType = 0
     Me.ChkRegPrevioGGEEoREDEMEoCompetencia.P_DBId = 0
     Me.ChkRegPrevioGGEEoREDEMEoCompetencia.P_DbTable = Nothing
     Me.ChkRegPrevioGGEEoREDEMEoCompetencia.P_DefaultValue = CType(0, Short)
@@ -50,7 +50,7 @@ Private Sub InitializeComponentPart5()
     Me.ChkFacturacionDispAdiciona.P_AsocitedChk = False
     Me.ChkFacturacionDispAdiciona.P_CurrentValue = CType(0, Short)
     Me.ChkFacturacionDispAdiciona.P_DBField = "ife_tergas"
-    Me.ChkFacturacionDispAdiciona.P_DBFieldType = ET_System.ET_Enums.ET_DBFieldTypes.None
+    Me.ChkFacturacionDispAdiciona.P_DBFieldType = 0
     Me.ChkFacturacionDispAdiciona.P_DBId = 0
     Me.ChkFacturacionDispAdiciona.P_DbTable = Nothing
     Me.ChkFacturacionDispAdiciona.P_DefaultValue = CType(0, Short)
@@ -83,7 +83,7 @@ Private Sub InitializeComponentPart5()
     Me.ChkFacturaSimplificadaArticulos72_73.P_AsocitedChk = False
     Me.ChkFacturaSimplificadaArticulos72_73.P_CurrentValue = CType(0, Short)
     Me.ChkFacturaSimplificadaArticulos72_73.P_DBField = "ife_art723"
-    Me.ChkFacturaSimplificadaArticulos72_73.P_DBFieldType = ET_System.ET_Enums.ET_DBFieldTypes.None
+    Me.ChkFacturaSimplificadaArticulos72_73.P_DBFieldType = 0
     Me.ChkFacturaSimplificadaArticulos72_73.P_DBId = 0
     Me.ChkFacturaSimplificadaArticulos72_73.P_DbTable = Nothing
     Me.ChkFacturaSimplificadaArticulos72_73.P_DefaultValue = CType(0, Short)
@@ -116,7 +116,7 @@ Private Sub InitializeComponentPart5()
     Me.ChkFacturaSinIdentifDestinatarioAritculo61d.P_AsocitedChk = False
     Me.ChkFacturaSinIdentifDestinatarioAritculo61d.P_CurrentValue = CType(0, Short)
     Me.ChkFacturaSinIdentifDestinatarioAritculo61d.P_DBField = "ife_art61d"
-    Me.ChkFacturaSinIdentifDestinatarioAritculo61d.P_DBFieldType = ET_System.ET_Enums.ET_DBFieldTypes.None
+    Me.ChkFacturaSinIdentifDestinatarioAritculo61d.P_DBFieldType = 0
     Me.ChkFacturaSinIdentifDestinatarioAritculo61d.P_DBId = 0
     Me.ChkFacturaSinIdentifDestinatarioAritculo61d.P_DbTable = Nothing
     Me.ChkFacturaSinIdentifDestinatarioAritculo61d.P_DefaultValue = CType(0, Short)
@@ -152,7 +152,7 @@ Private Sub InitializeComponentPart5()
     Me.TxtRefExterna.P_CleanValue = CType(0, Short)
     Me.TxtRefExterna.P_CurrentValue = Nothing
     Me.TxtRefExterna.P_DBField = "ife_refext"
-    Me.TxtRefExterna.P_DBFieldType = ET_System.ET_Enums.ET_DBFieldTypes.None
+    Me.TxtRefExterna.P_DBFieldType = 0
     Me.TxtRefExterna.P_DBId = 0
     Me.TxtRefExterna.P_DbTable = Nothing
     Me.TxtRefExterna.P_Decimals = CType(0, Short)
@@ -186,7 +186,7 @@ Private Sub InitializeComponentPart5()
     Me.ET_C_Label2.P_AsocitedChk = False
     Me.ET_C_Label2.P_CurrentValue = Nothing
     Me.ET_C_Label2.P_DBField = Nothing
-    Me.ET_C_Label2.P_DBFieldType = ET_System.ET_Enums.ET_DBFieldTypes.None
+    Me.ET_C_Label2.P_DBFieldType = 0
     Me.ET_C_Label2.P_DBId = 0
     Me.ET_C_Label2.P_DbTable = Nothing
     Me.ET_C_Label2.P_DefaultValue = Nothing
@@ -222,7 +222,7 @@ Private Sub InitializeComponentPart5()
     Me.TxtFacturaEjercicio.P_CleanValue = CType(0, Short)
     Me.TxtFacturaEjercicio.P_CurrentValue = Nothing
     Me.TxtFacturaEjercicio.P_DBField = "ife_ejerci"
-    Me.TxtFacturaEjercicio.P_DBFieldType = ET_System.ET_Enums.ET_DBFieldTypes.None
+    Me.TxtFacturaEjercicio.P_DBFieldType = 0
     Me.TxtFacturaEjercicio.P_DBId = 0
     Me.TxtFacturaEjercicio.P_DbTable = Nothing
     Me.TxtFacturaEjercicio.P_Decimals = CType(0, Short)
@@ -257,7 +257,7 @@ Private Sub InitializeComponentPart5()
     Me.CboFacturaPeriodo.P_CurrentValue = Nothing
     Me.CboFacturaPeriodo.P_DBComboTable = Nothing
     Me.CboFacturaPeriodo.P_DBField = "ife_period"
-    Me.CboFacturaPeriodo.P_DBFieldType = ET_System.ET_Enums.ET_DBFieldTypes.None
+    Me.CboFacturaPeriodo.P_DBFieldType = 0
     Me.CboFacturaPeriodo.P_DBId = 0
     Me.CboFacturaPeriodo.P_DbTable = Nothing
     Me.CboFacturaPeriodo.P_DefaultValue = Nothing
@@ -292,7 +292,7 @@ Private Sub InitializeComponentPart5()
     Me.LblFacturaEjercicio.P_AsocitedChk = False
     Me.LblFacturaEjercicio.P_CurrentValue = Nothing
     Me.LblFacturaEjercicio.P_DBField = ""
-    Me.LblFacturaEjercicio.P_DBFieldType = ET_System.ET_Enums.ET_DBFieldTypes.None
+    Me.LblFacturaEjercicio.P_DBFieldType = 0
     Me.LblFacturaEjercicio.P_DBId = 0
     Me.LblFacturaEjercicio.P_DbTable = Nothing
     Me.LblFacturaEjercicio.P_DefaultValue = Nothing
@@ -326,7 +326,7 @@ Private Sub InitializeComponentPart5()
     Me.LblFacturaPeriodo.P_AsocitedChk = False
     Me.LblFacturaPeriodo.P_CurrentValue = Nothing
     Me.LblFacturaPeriodo.P_DBField = Nothing
-    Me.LblFacturaPeriodo.P_DBFieldType = ET_System.ET_Enums.ET_DBFieldTypes.None
+    Me.LblFacturaPeriodo.P_DBFieldType = 0
     Me.LblFacturaPeriodo.P_DBId = 0
     Me.LblFacturaPeriodo.P_DbTable = Nothing
     Me.LblFacturaPeriodo.P_DefaultValue = Nothing

@@ -41,7 +41,7 @@ Partial Class Inv_EmitidaInmEdi
         Me.LblInmuebleSituacion.P_AsocitedChk = False
         Me.LblInmuebleSituacion.P_CurrentValue = Nothing
         Me.LblInmuebleSituacion.P_DBField = Nothing
-        Me.LblInmuebleSituacion.P_DBFieldType = TormeLio.ET_DBFIELD_TYPE.DBStringField
+        Me.LblInmuebleSituacion.P_DBFieldType = 0
         Me.LblInmuebleSituacion.P_DBId = 0
         Me.LblInmuebleSituacion.P_DbTable = Nothing
         Me.LblInmuebleSituacion.P_DefaultValue = Nothing
@@ -78,7 +78,7 @@ Partial Class Inv_EmitidaInmEdi
         Me.CboInmueblesSituacion.P_CurrentValue = Nothing
         Me.CboInmueblesSituacion.P_DBComboTable = Nothing
         Me.CboInmueblesSituacion.P_DBField = "ifi_sti_id"
-        Me.CboInmueblesSituacion.P_DBFieldType = TormeLio.ET_DBFIELD_TYPE.DBStringField
+        Me.CboInmueblesSituacion.P_DBFieldType = 0
         Me.CboInmueblesSituacion.P_DBId = 0
         Me.CboInmueblesSituacion.P_DbTable = Nothing
         Me.CboInmueblesSituacion.P_DefaultValue = Nothing
@@ -116,7 +116,7 @@ Partial Class Inv_EmitidaInmEdi
         Me.TxtInmueblresReferencia.P_CleanValue = CType(0, Short)
         Me.TxtInmueblresReferencia.P_CurrentValue = Nothing
         Me.TxtInmueblresReferencia.P_DBField = "ifi_inmref"
-        Me.TxtInmueblresReferencia.P_DBFieldType = TormeLio.ET_DBFIELD_TYPE.DBStringField
+        Me.TxtInmueblresReferencia.P_DBFieldType = 0
         Me.TxtInmueblresReferencia.P_DBId = 0
         Me.TxtInmueblresReferencia.P_DbTable = Nothing
         Me.TxtInmueblresReferencia.P_Decimals = CType(0, Short)
@@ -149,7 +149,7 @@ Partial Class Inv_EmitidaInmEdi
         Me.ET_C_Label20.P_AsocitedChk = False
         Me.ET_C_Label20.P_CurrentValue = Nothing
         Me.ET_C_Label20.P_DBField = Nothing
-        Me.ET_C_Label20.P_DBFieldType = TormeLio.ET_DBFIELD_TYPE.DBStringField
+        Me.ET_C_Label20.P_DBFieldType = 0
         Me.ET_C_Label20.P_DBId = 0
         Me.ET_C_Label20.P_DbTable = Nothing
         Me.ET_C_Label20.P_DefaultValue = Nothing

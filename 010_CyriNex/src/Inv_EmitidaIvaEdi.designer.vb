@@ -52,7 +52,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.ET_C_Label18.P_AsocitedChk = False
         Me.ET_C_Label18.P_CurrentValue = Nothing
         Me.ET_C_Label18.P_DBField = Nothing
-        Me.ET_C_Label18.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.ET_C_Label18.P_DBFieldType = 0
         Me.ET_C_Label18.P_DBId = 0
         Me.ET_C_Label18.P_DbTable = Nothing
         Me.ET_C_Label18.P_DefaultValue = Nothing
@@ -87,7 +87,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.CboTipoIva.P_CurrentValue = Nothing
         Me.CboTipoIva.P_DBComboTable = Nothing
         Me.CboTipoIva.P_DBField = "ifv_stt_id"
-        Me.CboTipoIva.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.CboTipoIva.P_DBFieldType = 0
         Me.CboTipoIva.P_DBId = 0
         Me.CboTipoIva.P_DbTable = Nothing
         Me.CboTipoIva.P_DefaultValue = Nothing
@@ -123,7 +123,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.TxtBase.P_CleanValue = CType(0, Short)
         Me.TxtBase.P_CurrentValue = Nothing
         Me.TxtBase.P_DBField = "ifv_base"
-        Me.TxtBase.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.TxtBase.P_DBFieldType = 0
         Me.TxtBase.P_DBId = 0
         Me.TxtBase.P_DbTable = Nothing
         Me.TxtBase.P_Decimals = CType(2, Short)
@@ -156,7 +156,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.ET_C_Label9.P_AsocitedChk = False
         Me.ET_C_Label9.P_CurrentValue = Nothing
         Me.ET_C_Label9.P_DBField = Nothing
-        Me.ET_C_Label9.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.ET_C_Label9.P_DBFieldType = 0
         Me.ET_C_Label9.P_DBId = 0
         Me.ET_C_Label9.P_DbTable = Nothing
         Me.ET_C_Label9.P_DefaultValue = Nothing
@@ -191,7 +191,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.TxtCuota.P_CleanValue = CType(0, Short)
         Me.TxtCuota.P_CurrentValue = Nothing
         Me.TxtCuota.P_DBField = "ifv_cuota"
-        Me.TxtCuota.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.TxtCuota.P_DBFieldType = 0
         Me.TxtCuota.P_DBId = 0
         Me.TxtCuota.P_DbTable = Nothing
         Me.TxtCuota.P_Decimals = CType(2, Short)
@@ -224,7 +224,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.ET_C_Label1.P_AsocitedChk = False
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing
@@ -259,7 +259,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.CboTipoNoSujeto.P_CurrentValue = Nothing
         Me.CboTipoNoSujeto.P_DBComboTable = Nothing
         Me.CboTipoNoSujeto.P_DBField = "ifv_stn_id"
-        Me.CboTipoNoSujeto.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.CboTipoNoSujeto.P_DBFieldType = 0
         Me.CboTipoNoSujeto.P_DBId = 0
         Me.CboTipoNoSujeto.P_DbTable = Nothing
         Me.CboTipoNoSujeto.P_DefaultValue = Nothing
@@ -295,7 +295,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.CboTipoExento.P_CurrentValue = Nothing
         Me.CboTipoExento.P_DBComboTable = Nothing
         Me.CboTipoExento.P_DBField = "ifv_sts_id"
-        Me.CboTipoExento.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.CboTipoExento.P_DBFieldType = 0
         Me.CboTipoExento.P_DBId = 0
         Me.CboTipoExento.P_DbTable = Nothing
         Me.CboTipoExento.P_DefaultValue = Nothing
@@ -328,7 +328,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.ChkExenta.P_AsocitedChk = False
         Me.ChkExenta.P_CurrentValue = CType(0, Short)
         Me.ChkExenta.P_DBField = "ifv_exenta"
-        Me.ChkExenta.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.ChkExenta.P_DBFieldType = 0
         Me.ChkExenta.P_DBId = 0
         Me.ChkExenta.P_DbTable = Nothing
         Me.ChkExenta.P_DefaultValue = CType(0, Short)
@@ -360,7 +360,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.ChkSujeta.P_AsocitedChk = False
         Me.ChkSujeta.P_CurrentValue = CType(0, Short)
         Me.ChkSujeta.P_DBField = "ifv_sujeta"
-        Me.ChkSujeta.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.ChkSujeta.P_DBFieldType = 0
         Me.ChkSujeta.P_DBId = 0
         Me.ChkSujeta.P_DbTable = Nothing
         Me.ChkSujeta.P_DefaultValue = CType(0, Short)
@@ -395,7 +395,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.CboTipoOperacion.P_CurrentValue = Nothing
         Me.CboTipoOperacion.P_DBComboTable = Nothing
         Me.CboTipoOperacion.P_DBField = "ifv_stv_id"
-        Me.CboTipoOperacion.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.CboTipoOperacion.P_DBFieldType = 0
         Me.CboTipoOperacion.P_DBId = 0
         Me.CboTipoOperacion.P_DbTable = Nothing
         Me.CboTipoOperacion.P_DefaultValue = Nothing
@@ -428,7 +428,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.LblTipoOp.P_AsocitedChk = False
         Me.LblTipoOp.P_CurrentValue = Nothing
         Me.LblTipoOp.P_DBField = Nothing
-        Me.LblTipoOp.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.LblTipoOp.P_DBFieldType = 0
         Me.LblTipoOp.P_DBId = 0
         Me.LblTipoOp.P_DbTable = Nothing
         Me.LblTipoOp.P_DefaultValue = Nothing
@@ -463,7 +463,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.TxtIncidencias.P_AsocitedChk = False
         Me.TxtIncidencias.P_CurrentValue = Nothing
         Me.TxtIncidencias.P_DBField = Nothing
-        Me.TxtIncidencias.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.TxtIncidencias.P_DBFieldType = 0
         Me.TxtIncidencias.P_DBId = 0
         Me.TxtIncidencias.P_DbTable = Nothing
         Me.TxtIncidencias.P_DefaultValue = Nothing
@@ -494,7 +494,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.ET_C_Label2.P_AsocitedChk = False
         Me.ET_C_Label2.P_CurrentValue = Nothing
         Me.ET_C_Label2.P_DBField = Nothing
-        Me.ET_C_Label2.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.ET_C_Label2.P_DBFieldType = 0
         Me.ET_C_Label2.P_DBId = 0
         Me.ET_C_Label2.P_DbTable = Nothing
         Me.ET_C_Label2.P_DefaultValue = Nothing
@@ -529,7 +529,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.CboRecargoTipoIva.P_CurrentValue = Nothing
         Me.CboRecargoTipoIva.P_DBComboTable = Nothing
         Me.CboRecargoTipoIva.P_DBField = "ifv_stq_id"
-        Me.CboRecargoTipoIva.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.CboRecargoTipoIva.P_DBFieldType = 0
         Me.CboRecargoTipoIva.P_DBId = 0
         Me.CboRecargoTipoIva.P_DbTable = Nothing
         Me.CboRecargoTipoIva.P_DefaultValue = Nothing
@@ -562,7 +562,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.ET_C_Label3.P_AsocitedChk = False
         Me.ET_C_Label3.P_CurrentValue = Nothing
         Me.ET_C_Label3.P_DBField = Nothing
-        Me.ET_C_Label3.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.ET_C_Label3.P_DBFieldType = 0
         Me.ET_C_Label3.P_DBId = 0
         Me.ET_C_Label3.P_DbTable = Nothing
         Me.ET_C_Label3.P_DefaultValue = Nothing
@@ -594,7 +594,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.ET_C_Label4.P_AsocitedChk = False
         Me.ET_C_Label4.P_CurrentValue = Nothing
         Me.ET_C_Label4.P_DBField = Nothing
-        Me.ET_C_Label4.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.ET_C_Label4.P_DBFieldType = 0
         Me.ET_C_Label4.P_DBId = 0
         Me.ET_C_Label4.P_DbTable = Nothing
         Me.ET_C_Label4.P_DefaultValue = Nothing
@@ -629,7 +629,7 @@ Partial Class Inv_EmitidaIvaEdi
         Me.TxtRecargoCuota.P_CleanValue = CType(0, Short)
         Me.TxtRecargoCuota.P_CurrentValue = Nothing
         Me.TxtRecargoCuota.P_DBField = "ifv_reccuo"
-        Me.TxtRecargoCuota.P_DBFieldType = BrisaNex.BrisaNex.EN_DataTypes.ET_DT_ALL
+        Me.TxtRecargoCuota.P_DBFieldType = 0
         Me.TxtRecargoCuota.P_DBId = 0
         Me.TxtRecargoCuota.P_DbTable = Nothing
         Me.TxtRecargoCuota.P_Decimals = CType(2, Short)

@@ -71,7 +71,7 @@ Partial Class Inv_OpIntracomBus
         Me.EstadoAeat.P_CurrentValue = Nothing
         Me.EstadoAeat.P_DBComboTable = Nothing
         Me.EstadoAeat.P_DBField = Nothing
-        Me.EstadoAeat.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.EstadoAeat.P_DBFieldType = 0
         Me.EstadoAeat.P_DBId = 0
         Me.EstadoAeat.P_DbTable = Nothing
         Me.EstadoAeat.P_DefaultValue = Nothing
@@ -105,7 +105,7 @@ Partial Class Inv_OpIntracomBus
         Me.chk_EstadoAeat.P_AsocitedChk = False
         Me.chk_EstadoAeat.P_CurrentValue = CType(0, Short)
         Me.chk_EstadoAeat.P_DBField = Nothing
-        Me.chk_EstadoAeat.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.chk_EstadoAeat.P_DBFieldType = 0
         Me.chk_EstadoAeat.P_DBId = 0
         Me.chk_EstadoAeat.P_DbTable = Nothing
         Me.chk_EstadoAeat.P_DefaultValue = CType(0, Short)
@@ -140,7 +140,7 @@ Partial Class Inv_OpIntracomBus
         Me.Estado.P_CurrentValue = Nothing
         Me.Estado.P_DBComboTable = Nothing
         Me.Estado.P_DBField = Nothing
-        Me.Estado.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.Estado.P_DBFieldType = 0
         Me.Estado.P_DBId = 0
         Me.Estado.P_DbTable = Nothing
         Me.Estado.P_DefaultValue = Nothing
@@ -174,7 +174,7 @@ Partial Class Inv_OpIntracomBus
         Me.chk_Estado.P_AsocitedChk = False
         Me.chk_Estado.P_CurrentValue = CType(0, Short)
         Me.chk_Estado.P_DBField = Nothing
-        Me.chk_Estado.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.chk_Estado.P_DBFieldType = 0
         Me.chk_Estado.P_DBId = 0
         Me.chk_Estado.P_DbTable = Nothing
         Me.chk_Estado.P_DefaultValue = CType(0, Short)
@@ -210,7 +210,7 @@ Partial Class Inv_OpIntracomBus
         Me.ReceptorNombre.P_CleanValue = CType(0, Short)
         Me.ReceptorNombre.P_CurrentValue = Nothing
         Me.ReceptorNombre.P_DBField = Nothing
-        Me.ReceptorNombre.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.ReceptorNombre.P_DBFieldType = 0
         Me.ReceptorNombre.P_DBId = 0
         Me.ReceptorNombre.P_DbTable = Nothing
         Me.ReceptorNombre.P_Decimals = CType(2, Short)
@@ -243,7 +243,7 @@ Partial Class Inv_OpIntracomBus
         Me.chk_ReceptorNombre.P_AsocitedChk = False
         Me.chk_ReceptorNombre.P_CurrentValue = CType(0, Short)
         Me.chk_ReceptorNombre.P_DBField = Nothing
-        Me.chk_ReceptorNombre.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.chk_ReceptorNombre.P_DBFieldType = 0
         Me.chk_ReceptorNombre.P_DBId = 0
         Me.chk_ReceptorNombre.P_DbTable = Nothing
         Me.chk_ReceptorNombre.P_DefaultValue = CType(0, Short)
@@ -279,7 +279,7 @@ Partial Class Inv_OpIntracomBus
         Me.NumeroFactura.P_CleanValue = CType(0, Short)
         Me.NumeroFactura.P_CurrentValue = Nothing
         Me.NumeroFactura.P_DBField = Nothing
-        Me.NumeroFactura.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.NumeroFactura.P_DBFieldType = 0
         Me.NumeroFactura.P_DBId = 0
         Me.NumeroFactura.P_DbTable = Nothing
         Me.NumeroFactura.P_Decimals = CType(2, Short)
@@ -312,7 +312,7 @@ Partial Class Inv_OpIntracomBus
         Me.chk_NumeroFactura.P_AsocitedChk = False
         Me.chk_NumeroFactura.P_CurrentValue = CType(0, Short)
         Me.chk_NumeroFactura.P_DBField = Nothing
-        Me.chk_NumeroFactura.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.chk_NumeroFactura.P_DBFieldType = 0
         Me.chk_NumeroFactura.P_DBId = 0
         Me.chk_NumeroFactura.P_DbTable = Nothing
         Me.chk_NumeroFactura.P_DefaultValue = CType(0, Short)
@@ -345,7 +345,7 @@ Partial Class Inv_OpIntracomBus
         Me.chk_Enviado.P_AsocitedChk = False
         Me.chk_Enviado.P_CurrentValue = CType(0, Short)
         Me.chk_Enviado.P_DBField = Nothing
-        Me.chk_Enviado.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.chk_Enviado.P_DBFieldType = 0
         Me.chk_Enviado.P_DBId = 0
         Me.chk_Enviado.P_DbTable = Nothing
         Me.chk_Enviado.P_DefaultValue = CType(0, Short)
@@ -377,7 +377,7 @@ Partial Class Inv_OpIntracomBus
         Me.chk_Pendiente.P_AsocitedChk = False
         Me.chk_Pendiente.P_CurrentValue = CType(0, Short)
         Me.chk_Pendiente.P_DBField = Nothing
-        Me.chk_Pendiente.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.chk_Pendiente.P_DBFieldType = 0
         Me.chk_Pendiente.P_DBId = 0
         Me.chk_Pendiente.P_DbTable = Nothing
         Me.chk_Pendiente.P_DefaultValue = CType(0, Short)
@@ -409,7 +409,7 @@ Partial Class Inv_OpIntracomBus
         Me.chk_SinIncidencia.P_AsocitedChk = False
         Me.chk_SinIncidencia.P_CurrentValue = CType(0, Short)
         Me.chk_SinIncidencia.P_DBField = Nothing
-        Me.chk_SinIncidencia.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.chk_SinIncidencia.P_DBFieldType = 0
         Me.chk_SinIncidencia.P_DBId = 0
         Me.chk_SinIncidencia.P_DbTable = Nothing
         Me.chk_SinIncidencia.P_DefaultValue = CType(0, Short)
@@ -441,7 +441,7 @@ Partial Class Inv_OpIntracomBus
         Me.chk_ConIncidencia.P_AsocitedChk = False
         Me.chk_ConIncidencia.P_CurrentValue = CType(0, Short)
         Me.chk_ConIncidencia.P_DBField = Nothing
-        Me.chk_ConIncidencia.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.chk_ConIncidencia.P_DBFieldType = 0
         Me.chk_ConIncidencia.P_DBId = 0
         Me.chk_ConIncidencia.P_DbTable = Nothing
         Me.chk_ConIncidencia.P_DefaultValue = CType(0, Short)
@@ -477,7 +477,7 @@ Partial Class Inv_OpIntracomBus
         Me.FechaFacturaHasta.P_DayRangeBackward = 0
         Me.FechaFacturaHasta.P_DayRangeForward = 0
         Me.FechaFacturaHasta.P_DBField = Nothing
-        Me.FechaFacturaHasta.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.FechaFacturaHasta.P_DBFieldType = 0
         Me.FechaFacturaHasta.P_DBId = 0
         Me.FechaFacturaHasta.P_DbTable = Nothing
         Me.FechaFacturaHasta.P_DefaultValue = New Date(CType(0, Long))
@@ -509,7 +509,7 @@ Partial Class Inv_OpIntracomBus
         Me.chk_FechaFacturaHasta.P_AsocitedChk = False
         Me.chk_FechaFacturaHasta.P_CurrentValue = CType(0, Short)
         Me.chk_FechaFacturaHasta.P_DBField = Nothing
-        Me.chk_FechaFacturaHasta.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.chk_FechaFacturaHasta.P_DBFieldType = 0
         Me.chk_FechaFacturaHasta.P_DBId = 0
         Me.chk_FechaFacturaHasta.P_DbTable = Nothing
         Me.chk_FechaFacturaHasta.P_DefaultValue = CType(0, Short)
@@ -546,7 +546,7 @@ Partial Class Inv_OpIntracomBus
         Me.FechaFacturaDesde.P_DayRangeBackward = 0
         Me.FechaFacturaDesde.P_DayRangeForward = 0
         Me.FechaFacturaDesde.P_DBField = Nothing
-        Me.FechaFacturaDesde.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.FechaFacturaDesde.P_DBFieldType = 0
         Me.FechaFacturaDesde.P_DBId = 0
         Me.FechaFacturaDesde.P_DbTable = Nothing
         Me.FechaFacturaDesde.P_DefaultValue = New Date(CType(0, Long))
@@ -578,7 +578,7 @@ Partial Class Inv_OpIntracomBus
         Me.chk_FechaFacturaDesde.P_AsocitedChk = False
         Me.chk_FechaFacturaDesde.P_CurrentValue = CType(0, Short)
         Me.chk_FechaFacturaDesde.P_DBField = Nothing
-        Me.chk_FechaFacturaDesde.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.chk_FechaFacturaDesde.P_DBFieldType = 0
         Me.chk_FechaFacturaDesde.P_DBId = 0
         Me.chk_FechaFacturaDesde.P_DbTable = Nothing
         Me.chk_FechaFacturaDesde.P_DefaultValue = CType(0, Short)
@@ -614,7 +614,7 @@ Partial Class Inv_OpIntracomBus
         Me.ReceptorNif.P_CleanValue = CType(0, Short)
         Me.ReceptorNif.P_CurrentValue = Nothing
         Me.ReceptorNif.P_DBField = Nothing
-        Me.ReceptorNif.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.ReceptorNif.P_DBFieldType = 0
         Me.ReceptorNif.P_DBId = 0
         Me.ReceptorNif.P_DbTable = Nothing
         Me.ReceptorNif.P_Decimals = CType(2, Short)
@@ -647,7 +647,7 @@ Partial Class Inv_OpIntracomBus
         Me.chk_ReceptorNif.P_AsocitedChk = False
         Me.chk_ReceptorNif.P_CurrentValue = CType(0, Short)
         Me.chk_ReceptorNif.P_DBField = Nothing
-        Me.chk_ReceptorNif.P_DBFieldType = CType(0, TormeLio.P_DBFields)
+        Me.chk_ReceptorNif.P_DBFieldType = 0
         Me.chk_ReceptorNif.P_DBId = 0
         Me.chk_ReceptorNif.P_DbTable = Nothing
         Me.chk_ReceptorNif.P_DefaultValue = CType(0, Short)

@@ -67,7 +67,7 @@ Partial Class Inv_OpSeguroBus
         Me.EstadoAeat.P_CurrentValue = Nothing
         Me.EstadoAeat.P_DBComboTable = Nothing
         Me.EstadoAeat.P_DBField = Nothing
-        Me.EstadoAeat.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.EstadoAeat.P_DBFieldType = 0
         Me.EstadoAeat.P_DBId = 0
         Me.EstadoAeat.P_DbTable = Nothing
         Me.EstadoAeat.P_DefaultValue = Nothing
@@ -101,7 +101,7 @@ Partial Class Inv_OpSeguroBus
         Me.chk_EstadoAeat.P_AsocitedChk = False
         Me.chk_EstadoAeat.P_CurrentValue = CType(0, Short)
         Me.chk_EstadoAeat.P_DBField = Nothing
-        Me.chk_EstadoAeat.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.chk_EstadoAeat.P_DBFieldType = 0
         Me.chk_EstadoAeat.P_DBId = 0
         Me.chk_EstadoAeat.P_DbTable = Nothing
         Me.chk_EstadoAeat.P_DefaultValue = CType(0, Short)
@@ -136,7 +136,7 @@ Partial Class Inv_OpSeguroBus
         Me.Estado.P_CurrentValue = Nothing
         Me.Estado.P_DBComboTable = Nothing
         Me.Estado.P_DBField = Nothing
-        Me.Estado.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.Estado.P_DBFieldType = 0
         Me.Estado.P_DBId = 0
         Me.Estado.P_DbTable = Nothing
         Me.Estado.P_DefaultValue = Nothing
@@ -170,7 +170,7 @@ Partial Class Inv_OpSeguroBus
         Me.chk_Estado.P_AsocitedChk = False
         Me.chk_Estado.P_CurrentValue = CType(0, Short)
         Me.chk_Estado.P_DBField = Nothing
-        Me.chk_Estado.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.chk_Estado.P_DBFieldType = 0
         Me.chk_Estado.P_DBId = 0
         Me.chk_Estado.P_DbTable = Nothing
         Me.chk_Estado.P_DefaultValue = CType(0, Short)
@@ -207,7 +207,7 @@ Partial Class Inv_OpSeguroBus
         Me.YearHasta.P_CleanValue = CType(0, Short)
         Me.YearHasta.P_CurrentValue = Nothing
         Me.YearHasta.P_DBField = ""
-        Me.YearHasta.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.YearHasta.P_DBFieldType = 0
         Me.YearHasta.P_DBId = 0
         Me.YearHasta.P_DbTable = Nothing
         Me.YearHasta.P_Decimals = CType(0, Short)
@@ -244,7 +244,7 @@ Partial Class Inv_OpSeguroBus
         Me.YearDesde.P_CleanValue = CType(0, Short)
         Me.YearDesde.P_CurrentValue = Nothing
         Me.YearDesde.P_DBField = ""
-        Me.YearDesde.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.YearDesde.P_DBFieldType = 0
         Me.YearDesde.P_DBId = 0
         Me.YearDesde.P_DbTable = Nothing
         Me.YearDesde.P_Decimals = CType(0, Short)
@@ -277,7 +277,7 @@ Partial Class Inv_OpSeguroBus
         Me.chk_Enviado.P_AsocitedChk = False
         Me.chk_Enviado.P_CurrentValue = CType(0, Short)
         Me.chk_Enviado.P_DBField = Nothing
-        Me.chk_Enviado.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.chk_Enviado.P_DBFieldType = 0
         Me.chk_Enviado.P_DBId = 0
         Me.chk_Enviado.P_DbTable = Nothing
         Me.chk_Enviado.P_DefaultValue = CType(0, Short)
@@ -309,7 +309,7 @@ Partial Class Inv_OpSeguroBus
         Me.chk_Pendiente.P_AsocitedChk = False
         Me.chk_Pendiente.P_CurrentValue = CType(0, Short)
         Me.chk_Pendiente.P_DBField = Nothing
-        Me.chk_Pendiente.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.chk_Pendiente.P_DBFieldType = 0
         Me.chk_Pendiente.P_DBId = 0
         Me.chk_Pendiente.P_DbTable = Nothing
         Me.chk_Pendiente.P_DefaultValue = CType(0, Short)
@@ -341,7 +341,7 @@ Partial Class Inv_OpSeguroBus
         Me.chk_SinIncidencia.P_AsocitedChk = False
         Me.chk_SinIncidencia.P_CurrentValue = CType(0, Short)
         Me.chk_SinIncidencia.P_DBField = Nothing
-        Me.chk_SinIncidencia.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.chk_SinIncidencia.P_DBFieldType = 0
         Me.chk_SinIncidencia.P_DBId = 0
         Me.chk_SinIncidencia.P_DbTable = Nothing
         Me.chk_SinIncidencia.P_DefaultValue = CType(0, Short)
@@ -373,7 +373,7 @@ Partial Class Inv_OpSeguroBus
         Me.chk_ConIncidencia.P_AsocitedChk = False
         Me.chk_ConIncidencia.P_CurrentValue = CType(0, Short)
         Me.chk_ConIncidencia.P_DBField = Nothing
-        Me.chk_ConIncidencia.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.chk_ConIncidencia.P_DBFieldType = 0
         Me.chk_ConIncidencia.P_DBId = 0
         Me.chk_ConIncidencia.P_DbTable = Nothing
         Me.chk_ConIncidencia.P_DefaultValue = CType(0, Short)
@@ -408,7 +408,7 @@ Partial Class Inv_OpSeguroBus
         Me.ReceptorNombre.P_CleanValue = CType(0, Short)
         Me.ReceptorNombre.P_CurrentValue = Nothing
         Me.ReceptorNombre.P_DBField = Nothing
-        Me.ReceptorNombre.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.ReceptorNombre.P_DBFieldType = 0
         Me.ReceptorNombre.P_DBId = 0
         Me.ReceptorNombre.P_DbTable = Nothing
         Me.ReceptorNombre.P_Decimals = CType(2, Short)
@@ -441,7 +441,7 @@ Partial Class Inv_OpSeguroBus
         Me.chk_ReceptorNombre.P_AsocitedChk = False
         Me.chk_ReceptorNombre.P_CurrentValue = CType(0, Short)
         Me.chk_ReceptorNombre.P_DBField = Nothing
-        Me.chk_ReceptorNombre.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.chk_ReceptorNombre.P_DBFieldType = 0
         Me.chk_ReceptorNombre.P_DBId = 0
         Me.chk_ReceptorNombre.P_DbTable = Nothing
         Me.chk_ReceptorNombre.P_DefaultValue = CType(0, Short)
@@ -474,7 +474,7 @@ Partial Class Inv_OpSeguroBus
         Me.chk_YearHasta.P_AsocitedChk = False
         Me.chk_YearHasta.P_CurrentValue = CType(0, Short)
         Me.chk_YearHasta.P_DBField = Nothing
-        Me.chk_YearHasta.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.chk_YearHasta.P_DBFieldType = 0
         Me.chk_YearHasta.P_DBId = 0
         Me.chk_YearHasta.P_DbTable = Nothing
         Me.chk_YearHasta.P_DefaultValue = CType(0, Short)
@@ -507,7 +507,7 @@ Partial Class Inv_OpSeguroBus
         Me.chk_YearDesde.P_AsocitedChk = False
         Me.chk_YearDesde.P_CurrentValue = CType(0, Short)
         Me.chk_YearDesde.P_DBField = Nothing
-        Me.chk_YearDesde.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.chk_YearDesde.P_DBFieldType = 0
         Me.chk_YearDesde.P_DBId = 0
         Me.chk_YearDesde.P_DbTable = Nothing
         Me.chk_YearDesde.P_DefaultValue = CType(0, Short)
@@ -543,7 +543,7 @@ Partial Class Inv_OpSeguroBus
         Me.ReceptorNif.P_CleanValue = CType(0, Short)
         Me.ReceptorNif.P_CurrentValue = Nothing
         Me.ReceptorNif.P_DBField = Nothing
-        Me.ReceptorNif.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.ReceptorNif.P_DBFieldType = 0
         Me.ReceptorNif.P_DBId = 0
         Me.ReceptorNif.P_DbTable = Nothing
         Me.ReceptorNif.P_Decimals = CType(2, Short)
@@ -576,7 +576,7 @@ Partial Class Inv_OpSeguroBus
         Me.chk_ReceptorNif.P_AsocitedChk = False
         Me.chk_ReceptorNif.P_CurrentValue = CType(0, Short)
         Me.chk_ReceptorNif.P_DBField = Nothing
-        Me.chk_ReceptorNif.P_DBFieldType = CType(0, BrisaNex.ET_DBField.FieldTypeConstants)
+        Me.chk_ReceptorNif.P_DBFieldType = 0
         Me.chk_ReceptorNif.P_DBId = 0
         Me.chk_ReceptorNif.P_DbTable = Nothing
         Me.chk_ReceptorNif.P_DefaultValue = CType(0, Short)

@@ -74,7 +74,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtEjercicio.P_CleanValue = CType(0, Short)
     Me.TxtEjercicio.P_CurrentValue = Nothing
     Me.TxtEjercicio.P_DBField = "ios_year"
-    Me.TxtEjercicio.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtEjercicio.P_DBFieldType = 0
     Me.TxtEjercicio.P_DBId = 0
     Me.TxtEjercicio.P_DbTable = Nothing
     Me.TxtEjercicio.P_Decimals = CType(0, Short)
@@ -108,7 +108,7 @@ Partial Class Inv_OpSeguroEdi
     Me.ChkPendienteEnviar.P_AsocitedChk = False
     Me.ChkPendienteEnviar.P_CurrentValue = CType(0, Short)
     Me.ChkPendienteEnviar.P_DBField = "ios_pencom"
-    Me.ChkPendienteEnviar.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.ChkPendienteEnviar.P_DBFieldType = 0
     Me.ChkPendienteEnviar.P_DBId = 0
     Me.ChkPendienteEnviar.P_DbTable = Nothing
     Me.ChkPendienteEnviar.P_DefaultValue = CType(0, Short)
@@ -142,7 +142,7 @@ Partial Class Inv_OpSeguroEdi
     Me.ChkConErrores.P_AsocitedChk = False
     Me.ChkConErrores.P_CurrentValue = CType(0, Short)
     Me.ChkConErrores.P_DBField = "ios_errfor"
-    Me.ChkConErrores.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.ChkConErrores.P_DBFieldType = 0
     Me.ChkConErrores.P_DBId = 0
     Me.ChkConErrores.P_DbTable = Nothing
     Me.ChkConErrores.P_DefaultValue = CType(0, Short)
@@ -176,7 +176,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblIncidencias.P_AsocitedChk = False
     Me.LblIncidencias.P_CurrentValue = Nothing
     Me.LblIncidencias.P_DBField = Nothing
-    Me.LblIncidencias.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblIncidencias.P_DBFieldType = 0
     Me.LblIncidencias.P_DBId = 0
     Me.LblIncidencias.P_DbTable = Nothing
     Me.LblIncidencias.P_DefaultValue = Nothing
@@ -210,7 +210,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtIncidencias.P_AsocitedChk = False
     Me.TxtIncidencias.P_CurrentValue = Nothing
     Me.TxtIncidencias.P_DBField = Nothing
-    Me.TxtIncidencias.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtIncidencias.P_DBFieldType = 0
     Me.TxtIncidencias.P_DBId = 0
     Me.TxtIncidencias.P_DbTable = Nothing
     Me.TxtIncidencias.P_DefaultValue = Nothing
@@ -245,7 +245,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtNumero.P_CleanValue = CType(0, Short)
     Me.TxtNumero.P_CurrentValue = Nothing
     Me.TxtNumero.P_DBField = "ios_id"
-    Me.TxtNumero.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtNumero.P_DBFieldType = 0
     Me.TxtNumero.P_DBId = 0
     Me.TxtNumero.P_DbTable = Nothing
     Me.TxtNumero.P_Decimals = CType(0, Short)
@@ -280,7 +280,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblEjercicio.P_AsocitedChk = False
     Me.LblEjercicio.P_CurrentValue = Nothing
     Me.LblEjercicio.P_DBField = Nothing
-    Me.LblEjercicio.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblEjercicio.P_DBFieldType = 0
     Me.LblEjercicio.P_DBId = 0
     Me.LblEjercicio.P_DbTable = Nothing
     Me.LblEjercicio.P_DefaultValue = Nothing
@@ -314,7 +314,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblPartesComunicacion.P_AsocitedChk = False
     Me.LblPartesComunicacion.P_CurrentValue = Nothing
     Me.LblPartesComunicacion.P_DBField = Nothing
-    Me.LblPartesComunicacion.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblPartesComunicacion.P_DBFieldType = 0
     Me.LblPartesComunicacion.P_DBId = 0
     Me.LblPartesComunicacion.P_DbTable = Nothing
     Me.LblPartesComunicacion.P_DefaultValue = Nothing
@@ -352,7 +352,7 @@ Partial Class Inv_OpSeguroEdi
     Me.GrdComm.P_CurrentRow = 0
     Me.GrdComm.P_CurrentValue = Nothing
     Me.GrdComm.P_DBField = Nothing
-    Me.GrdComm.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.GrdComm.P_DBFieldType = 0
     Me.GrdComm.P_DBGrdTableTransac = "Inv_Comm"
     Me.GrdComm.P_DBId = 0
     Me.GrdComm.P_DbTable = Nothing
@@ -411,7 +411,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtFacturaImporte.P_CleanValue = CType(0, Short)
     Me.TxtFacturaImporte.P_CurrentValue = Nothing
     Me.TxtFacturaImporte.P_DBField = "ios_factot"
-    Me.TxtFacturaImporte.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtFacturaImporte.P_DBFieldType = 0
     Me.TxtFacturaImporte.P_DBId = 0
     Me.TxtFacturaImporte.P_DbTable = Nothing
     Me.TxtFacturaImporte.P_Decimals = CType(2, Short)
@@ -445,7 +445,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblFacturaImporte.P_AsocitedChk = False
     Me.LblFacturaImporte.P_CurrentValue = Nothing
     Me.LblFacturaImporte.P_DBField = Nothing
-    Me.LblFacturaImporte.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblFacturaImporte.P_DBFieldType = 0
     Me.LblFacturaImporte.P_DBId = 0
     Me.LblFacturaImporte.P_DbTable = Nothing
     Me.LblFacturaImporte.P_DefaultValue = Nothing
@@ -482,7 +482,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtEmisorNif.P_CleanValue = CType(0, Short)
     Me.TxtEmisorNif.P_CurrentValue = Nothing
     Me.TxtEmisorNif.P_DBField = "ios_eminif"
-    Me.TxtEmisorNif.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtEmisorNif.P_DBFieldType = 0
     Me.TxtEmisorNif.P_DBId = 0
     Me.TxtEmisorNif.P_DbTable = Nothing
     Me.TxtEmisorNif.P_Decimals = CType(0, Short)
@@ -519,7 +519,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtReceptorRepresentante.P_CleanValue = CType(0, Short)
     Me.TxtReceptorRepresentante.P_CurrentValue = Nothing
     Me.TxtReceptorRepresentante.P_DBField = "ios_nifrep"
-    Me.TxtReceptorRepresentante.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtReceptorRepresentante.P_DBFieldType = 0
     Me.TxtReceptorRepresentante.P_DBId = 0
     Me.TxtReceptorRepresentante.P_DbTable = Nothing
     Me.TxtReceptorRepresentante.P_Decimals = CType(0, Short)
@@ -553,7 +553,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblReceptorRepresentante.P_AsocitedChk = False
     Me.LblReceptorRepresentante.P_CurrentValue = Nothing
     Me.LblReceptorRepresentante.P_DBField = Nothing
-    Me.LblReceptorRepresentante.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblReceptorRepresentante.P_DBFieldType = 0
     Me.LblReceptorRepresentante.P_DBId = 0
     Me.LblReceptorRepresentante.P_DbTable = Nothing
     Me.LblReceptorRepresentante.P_DefaultValue = Nothing
@@ -587,7 +587,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblReceptorTipoDocumentoEx.P_AsocitedChk = False
     Me.LblReceptorTipoDocumentoEx.P_CurrentValue = Nothing
     Me.LblReceptorTipoDocumentoEx.P_DBField = Nothing
-    Me.LblReceptorTipoDocumentoEx.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblReceptorTipoDocumentoEx.P_DBFieldType = 0
     Me.LblReceptorTipoDocumentoEx.P_DBId = 0
     Me.LblReceptorTipoDocumentoEx.P_DbTable = Nothing
     Me.LblReceptorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -624,7 +624,7 @@ Partial Class Inv_OpSeguroEdi
     Me.CboReceptorTipoDocumentoEx.P_CurrentValue = Nothing
     Me.CboReceptorTipoDocumentoEx.P_DBComboTable = Nothing
     Me.CboReceptorTipoDocumentoEx.P_DBField = "ios_std_re"
-    Me.CboReceptorTipoDocumentoEx.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.CboReceptorTipoDocumentoEx.P_DBFieldType = 0
     Me.CboReceptorTipoDocumentoEx.P_DBId = 0
     Me.CboReceptorTipoDocumentoEx.P_DbTable = Nothing
     Me.CboReceptorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -658,7 +658,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblEmisorTipoDocumentoEx.P_AsocitedChk = False
     Me.LblEmisorTipoDocumentoEx.P_CurrentValue = Nothing
     Me.LblEmisorTipoDocumentoEx.P_DBField = Nothing
-    Me.LblEmisorTipoDocumentoEx.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblEmisorTipoDocumentoEx.P_DBFieldType = 0
     Me.LblEmisorTipoDocumentoEx.P_DBId = 0
     Me.LblEmisorTipoDocumentoEx.P_DbTable = Nothing
     Me.LblEmisorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -695,7 +695,7 @@ Partial Class Inv_OpSeguroEdi
     Me.CboEmisorTipoDocumentoEx.P_CurrentValue = Nothing
     Me.CboEmisorTipoDocumentoEx.P_DBComboTable = Nothing
     Me.CboEmisorTipoDocumentoEx.P_DBField = "ios_std_em"
-    Me.CboEmisorTipoDocumentoEx.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.CboEmisorTipoDocumentoEx.P_DBFieldType = 0
     Me.CboEmisorTipoDocumentoEx.P_DBId = 0
     Me.CboEmisorTipoDocumentoEx.P_DbTable = Nothing
     Me.CboEmisorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -729,7 +729,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblReceptorPais.P_AsocitedChk = False
     Me.LblReceptorPais.P_CurrentValue = Nothing
     Me.LblReceptorPais.P_DBField = Nothing
-    Me.LblReceptorPais.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblReceptorPais.P_DBFieldType = 0
     Me.LblReceptorPais.P_DBId = 0
     Me.LblReceptorPais.P_DbTable = Nothing
     Me.LblReceptorPais.P_DefaultValue = Nothing
@@ -767,7 +767,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtReceptorPais.P_CurrentTextExtended = Nothing
     Me.TxtReceptorPais.P_CurrentValue = Nothing
     Me.TxtReceptorPais.P_DBField = "ios_ge1_re"
-    Me.TxtReceptorPais.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtReceptorPais.P_DBFieldType = 0
     Me.TxtReceptorPais.P_DBId = 0
     Me.TxtReceptorPais.P_DbTable = Nothing
     Me.TxtReceptorPais.P_Decimals = CType(0, Short)
@@ -818,7 +818,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblEmisorPais.P_AsocitedChk = False
     Me.LblEmisorPais.P_CurrentValue = Nothing
     Me.LblEmisorPais.P_DBField = Nothing
-    Me.LblEmisorPais.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblEmisorPais.P_DBFieldType = 0
     Me.LblEmisorPais.P_DBId = 0
     Me.LblEmisorPais.P_DbTable = Nothing
     Me.LblEmisorPais.P_DefaultValue = Nothing
@@ -856,7 +856,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtEmisorPais.P_CurrentTextExtended = Nothing
     Me.TxtEmisorPais.P_CurrentValue = Nothing
     Me.TxtEmisorPais.P_DBField = "ios_ge1_em"
-    Me.TxtEmisorPais.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtEmisorPais.P_DBFieldType = 0
     Me.TxtEmisorPais.P_DBId = 0
     Me.TxtEmisorPais.P_DbTable = Nothing
     Me.TxtEmisorPais.P_Decimals = CType(0, Short)
@@ -910,7 +910,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtReceptorNombre.P_CleanValue = CType(0, Short)
     Me.TxtReceptorNombre.P_CurrentValue = Nothing
     Me.TxtReceptorNombre.P_DBField = "ios_recnom"
-    Me.TxtReceptorNombre.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtReceptorNombre.P_DBFieldType = 0
     Me.TxtReceptorNombre.P_DBId = 0
     Me.TxtReceptorNombre.P_DbTable = Nothing
     Me.TxtReceptorNombre.P_Decimals = CType(0, Short)
@@ -944,7 +944,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblReceptorNombre.P_AsocitedChk = False
     Me.LblReceptorNombre.P_CurrentValue = Nothing
     Me.LblReceptorNombre.P_DBField = Nothing
-    Me.LblReceptorNombre.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblReceptorNombre.P_DBFieldType = 0
     Me.LblReceptorNombre.P_DBId = 0
     Me.LblReceptorNombre.P_DbTable = Nothing
     Me.LblReceptorNombre.P_DefaultValue = Nothing
@@ -981,7 +981,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtReceptorNif.P_CleanValue = CType(0, Short)
     Me.TxtReceptorNif.P_CurrentValue = Nothing
     Me.TxtReceptorNif.P_DBField = "ios_recnif"
-    Me.TxtReceptorNif.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtReceptorNif.P_DBFieldType = 0
     Me.TxtReceptorNif.P_DBId = 0
     Me.TxtReceptorNif.P_DbTable = Nothing
     Me.TxtReceptorNif.P_Decimals = CType(0, Short)
@@ -1015,7 +1015,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblReceptorNif.P_AsocitedChk = False
     Me.LblReceptorNif.P_CurrentValue = Nothing
     Me.LblReceptorNif.P_DBField = Nothing
-    Me.LblReceptorNif.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblReceptorNif.P_DBFieldType = 0
     Me.LblReceptorNif.P_DBId = 0
     Me.LblReceptorNif.P_DbTable = Nothing
     Me.LblReceptorNif.P_DefaultValue = Nothing
@@ -1049,7 +1049,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblEmisorNif.P_AsocitedChk = False
     Me.LblEmisorNif.P_CurrentValue = Nothing
     Me.LblEmisorNif.P_DBField = Nothing
-    Me.LblEmisorNif.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblEmisorNif.P_DBFieldType = 0
     Me.LblEmisorNif.P_DBId = 0
     Me.LblEmisorNif.P_DbTable = Nothing
     Me.LblEmisorNif.P_DefaultValue = Nothing
@@ -1083,7 +1083,7 @@ Partial Class Inv_OpSeguroEdi
     Me.lblClaveOp.P_AsocitedChk = False
     Me.lblClaveOp.P_CurrentValue = Nothing
     Me.lblClaveOp.P_DBField = Nothing
-    Me.lblClaveOp.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.lblClaveOp.P_DBFieldType = 0
     Me.lblClaveOp.P_DBId = 0
     Me.lblClaveOp.P_DbTable = Nothing
     Me.lblClaveOp.P_DefaultValue = Nothing
@@ -1120,7 +1120,7 @@ Partial Class Inv_OpSeguroEdi
     Me.CboClave.P_CurrentValue = Nothing
     Me.CboClave.P_DBComboTable = Nothing
     Me.CboClave.P_DBField = "ios_stu_id"
-    Me.CboClave.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.CboClave.P_DBFieldType = 0
     Me.CboClave.P_DBId = 0
     Me.CboClave.P_DbTable = Nothing
     Me.CboClave.P_DefaultValue = Nothing
@@ -1154,7 +1154,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblFacturaNumero.P_AsocitedChk = False
     Me.LblFacturaNumero.P_CurrentValue = Nothing
     Me.LblFacturaNumero.P_DBField = Nothing
-    Me.LblFacturaNumero.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblFacturaNumero.P_DBFieldType = 0
     Me.LblFacturaNumero.P_DBId = 0
     Me.LblFacturaNumero.P_DbTable = Nothing
     Me.LblFacturaNumero.P_DefaultValue = Nothing
@@ -1191,7 +1191,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtFacturaNumero.P_CleanValue = CType(0, Short)
     Me.TxtFacturaNumero.P_CurrentValue = Nothing
     Me.TxtFacturaNumero.P_DBField = "ios_eminum"
-    Me.TxtFacturaNumero.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtFacturaNumero.P_DBFieldType = 0
     Me.TxtFacturaNumero.P_DBId = 0
     Me.TxtFacturaNumero.P_DbTable = Nothing
     Me.TxtFacturaNumero.P_Decimals = CType(0, Short)
@@ -1228,7 +1228,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtEntidadSucedidaNombre.P_CleanValue = CType(0, Short)
     Me.TxtEntidadSucedidaNombre.P_CurrentValue = Nothing
     Me.TxtEntidadSucedidaNombre.P_DBField = "ios_sucnam"
-    Me.TxtEntidadSucedidaNombre.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtEntidadSucedidaNombre.P_DBFieldType = 0
     Me.TxtEntidadSucedidaNombre.P_DBId = 0
     Me.TxtEntidadSucedidaNombre.P_DbTable = Nothing
     Me.TxtEntidadSucedidaNombre.P_Decimals = CType(2, Short)
@@ -1262,7 +1262,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblEntidadSucedidaNif.P_AsocitedChk = False
     Me.LblEntidadSucedidaNif.P_CurrentValue = Nothing
     Me.LblEntidadSucedidaNif.P_DBField = Nothing
-    Me.LblEntidadSucedidaNif.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblEntidadSucedidaNif.P_DBFieldType = 0
     Me.LblEntidadSucedidaNif.P_DBId = 0
     Me.LblEntidadSucedidaNif.P_DbTable = Nothing
     Me.LblEntidadSucedidaNif.P_DefaultValue = Nothing
@@ -1299,7 +1299,7 @@ Partial Class Inv_OpSeguroEdi
     Me.TxtEntidadSucedidaNif.P_CleanValue = CType(0, Short)
     Me.TxtEntidadSucedidaNif.P_CurrentValue = Nothing
     Me.TxtEntidadSucedidaNif.P_DBField = "ios_sucnif"
-    Me.TxtEntidadSucedidaNif.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.TxtEntidadSucedidaNif.P_DBFieldType = 0
     Me.TxtEntidadSucedidaNif.P_DBId = 0
     Me.TxtEntidadSucedidaNif.P_DbTable = Nothing
     Me.TxtEntidadSucedidaNif.P_Decimals = CType(0, Short)
@@ -1333,7 +1333,7 @@ Partial Class Inv_OpSeguroEdi
     Me.LblEntidadSucedidaNombre.P_AsocitedChk = False
     Me.LblEntidadSucedidaNombre.P_CurrentValue = Nothing
     Me.LblEntidadSucedidaNombre.P_DBField = Nothing
-    Me.LblEntidadSucedidaNombre.P_DBFieldType = TormeLio.ET_C_BaseControl.DBFieldTypes.TypeString
+    Me.LblEntidadSucedidaNombre.P_DBFieldType = 0
     Me.LblEntidadSucedidaNombre.P_DBId = 0
     Me.LblEntidadSucedidaNombre.P_DbTable = Nothing
     Me.LblEntidadSucedidaNombre.P_DefaultValue = Nothing

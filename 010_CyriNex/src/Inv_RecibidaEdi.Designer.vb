@@ -150,7 +150,7 @@ Partial Class Inv_RecibidaEdi
         Me.GrdIvas.P_CurrentRow = 0
         Me.GrdIvas.P_CurrentValue = Nothing
         Me.GrdIvas.P_DBField = Nothing
-        Me.GrdIvas.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.GrdIvas.P_DBFieldType = 0
         Me.GrdIvas.P_DBGrdTableTransac = "Inv_RecibidaIva"
         Me.GrdIvas.P_DBId = 0
         Me.GrdIvas.P_DbTable = Nothing
@@ -214,7 +214,7 @@ Partial Class Inv_RecibidaEdi
         Me.ET_C_Label2.P_AsocitedChk = False
         Me.ET_C_Label2.P_CurrentValue = Nothing
         Me.ET_C_Label2.P_DBField = Nothing
-        Me.ET_C_Label2.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.ET_C_Label2.P_DBFieldType = 0
         Me.ET_C_Label2.P_DBId = 0
         Me.ET_C_Label2.P_DbTable = Nothing
         Me.ET_C_Label2.P_DefaultValue = Nothing
@@ -262,7 +262,7 @@ Partial Class Inv_RecibidaEdi
         Me.TxtDuaNumero.P_CleanValue = 0
         Me.TxtDuaNumero.P_CurrentValue = Nothing
         Me.TxtDuaNumero.P_DBField = ""
-        Me.TxtDuaNumero.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.TxtDuaNumero.P_DBFieldType = 0
         Me.TxtDuaNumero.P_DBId = 0
         Me.TxtDuaNumero.P_DbTable = Nothing
         Me.TxtDuaNumero.P_Decimals = 0
@@ -296,7 +296,7 @@ Partial Class Inv_RecibidaEdi
         Me.LblDuaNumero.P_AsocitedChk = False
         Me.LblDuaNumero.P_CurrentValue = Nothing
         Me.LblDuaNumero.P_DBField = Nothing
-        Me.LblDuaNumero.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.LblDuaNumero.P_DBFieldType = 0
         Me.LblDuaNumero.P_DBId = 0
         Me.LblDuaNumero.P_DbTable = Nothing
         Me.LblDuaNumero.P_DefaultValue = Nothing
@@ -333,7 +333,7 @@ Partial Class Inv_RecibidaEdi
         Me.TxtDuaFecha.P_DayRangeBackward = 0
         Me.TxtDuaFecha.P_DayRangeForward = 0
         Me.TxtDuaFecha.P_DBField = ""
-        Me.TxtDuaFecha.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.TxtDuaFecha.P_DBFieldType = 0
         Me.TxtDuaFecha.P_DBId = 0
         Me.TxtDuaFecha.P_DbTable = Nothing
         Me.TxtDuaFecha.P_DefaultValue = New Date(CType(0, Long))
@@ -366,7 +366,7 @@ Partial Class Inv_RecibidaEdi
         Me.LblDuaFecha.P_AsocitedChk = False
         Me.LblDuaFecha.P_CurrentValue = Nothing
         Me.LblDuaFecha.P_DBField = Nothing
-        Me.LblDuaFecha.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.LblDuaFecha.P_DBFieldType = 0
         Me.LblDuaFecha.P_DBId = 0
         Me.LblDuaFecha.P_DbTable = Nothing
         Me.LblDuaFecha.P_DefaultValue = Nothing
@@ -410,7 +410,7 @@ Partial Class Inv_RecibidaEdi
         Me.LblRectificativaCaption.P_AsocitedChk = False
         Me.LblRectificativaCaption.P_CurrentValue = Nothing
         Me.LblRectificativaCaption.P_DBField = Nothing
-        Me.LblRectificativaCaption.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.LblRectificativaCaption.P_DBFieldType = 0
         Me.LblRectificativaCaption.P_DBId = 0
         Me.LblRectificativaCaption.P_DbTable = Nothing
         Me.LblRectificativaCaption.P_DefaultValue = Nothing
@@ -466,7 +466,7 @@ Partial Class Inv_RecibidaEdi
         Me.GrdRectificativaNumeros.P_CurrentRow = 0
         Me.GrdRectificativaNumeros.P_CurrentValue = Nothing
         Me.GrdRectificativaNumeros.P_DBField = Nothing
-        Me.GrdRectificativaNumeros.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.GrdRectificativaNumeros.P_DBFieldType = 0
         Me.GrdRectificativaNumeros.P_DBGrdTableTransac = ""
         Me.GrdRectificativaNumeros.P_DBId = 0
         Me.GrdRectificativaNumeros.P_DbTable = Nothing
@@ -519,7 +519,7 @@ Partial Class Inv_RecibidaEdi
         Me.LblRectificativaTipo.P_AsocitedChk = False
         Me.LblRectificativaTipo.P_CurrentValue = Nothing
         Me.LblRectificativaTipo.P_DBField = Nothing
-        Me.LblRectificativaTipo.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.LblRectificativaTipo.P_DBFieldType = 0
         Me.LblRectificativaTipo.P_DBId = 0
         Me.LblRectificativaTipo.P_DbTable = Nothing
         Me.LblRectificativaTipo.P_DefaultValue = Nothing
@@ -556,7 +556,7 @@ Partial Class Inv_RecibidaEdi
         Me.CboRectificativaTipo.P_CurrentValue = Nothing
         Me.CboRectificativaTipo.P_DBComboTable = Nothing
         Me.CboRectificativaTipo.P_DBField = ""
-        Me.CboRectificativaTipo.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.CboRectificativaTipo.P_DBFieldType = 0
         Me.CboRectificativaTipo.P_DBId = 0
         Me.CboRectificativaTipo.P_DbTable = Nothing
         Me.CboRectificativaTipo.P_DefaultValue = Nothing
@@ -593,7 +593,7 @@ Partial Class Inv_RecibidaEdi
         Me.TxtRectificativaCuotaRecargo.P_CleanValue = 0
         Me.TxtRectificativaCuotaRecargo.P_CurrentValue = Nothing
         Me.TxtRectificativaCuotaRecargo.P_DBField = ""
-        Me.TxtRectificativaCuotaRecargo.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.TxtRectificativaCuotaRecargo.P_DBFieldType = 0
         Me.TxtRectificativaCuotaRecargo.P_DBId = 0
         Me.TxtRectificativaCuotaRecargo.P_DbTable = Nothing
         Me.TxtRectificativaCuotaRecargo.P_Decimals = CType(2, Short)
@@ -627,7 +627,7 @@ Partial Class Inv_RecibidaEdi
         Me.ET_C_Label3.P_AsocitedChk = False
         Me.ET_C_Label3.P_CurrentValue = Nothing
         Me.ET_C_Label3.P_DBField = Nothing
-        Me.ET_C_Label3.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.ET_C_Label3.P_DBFieldType = 0
         Me.ET_C_Label3.P_DBId = 0
         Me.ET_C_Label3.P_DbTable = Nothing
         Me.ET_C_Label3.P_DefaultValue = Nothing
@@ -664,7 +664,7 @@ Partial Class Inv_RecibidaEdi
         Me.TxtRectificativaCuota.P_CleanValue = 0
         Me.TxtRectificativaCuota.P_CurrentValue = Nothing
         Me.TxtRectificativaCuota.P_DBField = ""
-        Me.TxtRectificativaCuota.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.TxtRectificativaCuota.P_DBFieldType = 0
         Me.TxtRectificativaCuota.P_DBId = 0
         Me.TxtRectificativaCuota.P_DbTable = Nothing
         Me.TxtRectificativaCuota.P_Decimals = CType(2, Short)
@@ -698,7 +698,7 @@ Partial Class Inv_RecibidaEdi
         Me.LblRectificativaCuota.P_AsocitedChk = False
         Me.LblRectificativaCuota.P_CurrentValue = Nothing
         Me.LblRectificativaCuota.P_DBField = Nothing
-        Me.LblRectificativaCuota.P_DBFieldType = TormeLio.ET_C_BaseControl.EnumDBFieldTypeList.DBVarchar
+        Me.LblRectificativaCuota.P_DBFieldType = 0
         Me.LblRectificativaCuota.P_DBId = 0
         Me.LblRectificativaCuota.P_DbTable = Nothing
         Me.LblRectificativaCuota.P_DefaultValue = Nothing

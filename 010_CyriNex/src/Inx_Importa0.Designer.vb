@@ -77,7 +77,7 @@ Partial Class Inx_Importa0
         Me.ChkVelvovexPagos.P_AsocitedChk = False
         Me.ChkVelvovexPagos.P_CurrentValue = CType(0, Short)
         Me.ChkVelvovexPagos.P_DBField = Nothing
-        Me.ChkVelvovexPagos.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.NUM
+        Me.ChkVelvovexPagos.P_DBFieldType = 0
         Me.ChkVelvovexPagos.P_DBId = 0
         Me.ChkVelvovexPagos.P_DbTable = Nothing
         Me.ChkVelvovexPagos.P_DefaultValue = CType(1, Short)
@@ -109,7 +109,7 @@ Partial Class Inx_Importa0
         Me.ChkVelvovexCobros.P_AsocitedChk = False
         Me.ChkVelvovexCobros.P_CurrentValue = CType(0, Short)
         Me.ChkVelvovexCobros.P_DBField = Nothing
-        Me.ChkVelvovexCobros.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.NUM
+        Me.ChkVelvovexCobros.P_DBFieldType = 0
         Me.ChkVelvovexCobros.P_DBId = 0
         Me.ChkVelvovexCobros.P_DbTable = Nothing
         Me.ChkVelvovexCobros.P_DefaultValue = CType(1, Short)
@@ -180,7 +180,7 @@ Partial Class Inx_Importa0
         Me.TxtCsvSelectedFile.P_CleanValue = CType(0, Short)
         Me.TxtCsvSelectedFile.P_CurrentValue = Nothing
         Me.TxtCsvSelectedFile.P_DBField = Nothing
-        Me.TxtCsvSelectedFile.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.NUM
+        Me.TxtCsvSelectedFile.P_DBFieldType = 0
         Me.TxtCsvSelectedFile.P_DBId = 0
         Me.TxtCsvSelectedFile.P_DbTable = Nothing
         Me.TxtCsvSelectedFile.P_Decimals = CType(2, Short)
@@ -213,7 +213,7 @@ Partial Class Inx_Importa0
         Me.ChkVelvovexRecibidas.P_AsocitedChk = False
         Me.ChkVelvovexRecibidas.P_CurrentValue = CType(0, Short)
         Me.ChkVelvovexRecibidas.P_DBField = Nothing
-        Me.ChkVelvovexRecibidas.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.NUM
+        Me.ChkVelvovexRecibidas.P_DBFieldType = 0
         Me.ChkVelvovexRecibidas.P_DBId = 0
         Me.ChkVelvovexRecibidas.P_DbTable = Nothing
         Me.ChkVelvovexRecibidas.P_DefaultValue = CType(1, Short)
@@ -245,7 +245,7 @@ Partial Class Inx_Importa0
         Me.ChkVelvovexEmitidas.P_AsocitedChk = False
         Me.ChkVelvovexEmitidas.P_CurrentValue = CType(0, Short)
         Me.ChkVelvovexEmitidas.P_DBField = Nothing
-        Me.ChkVelvovexEmitidas.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.NUM
+        Me.ChkVelvovexEmitidas.P_DBFieldType = 0
         Me.ChkVelvovexEmitidas.P_DBId = 0
         Me.ChkVelvovexEmitidas.P_DbTable = Nothing
         Me.ChkVelvovexEmitidas.P_DefaultValue = CType(1, Short)
@@ -298,7 +298,7 @@ Partial Class Inx_Importa0
         Me.TxtAeatSelectedFile.P_CleanValue = CType(0, Short)
         Me.TxtAeatSelectedFile.P_CurrentValue = Nothing
         Me.TxtAeatSelectedFile.P_DBField = Nothing
-        Me.TxtAeatSelectedFile.P_DBFieldType = BrisaNex.BrisaNex.E_FieldType.NUM
+        Me.TxtAeatSelectedFile.P_DBFieldType = 0
         Me.TxtAeatSelectedFile.P_DBId = 0
         Me.TxtAeatSelectedFile.P_DbTable = Nothing
         Me.TxtAeatSelectedFile.P_Decimals = CType(2, Short)

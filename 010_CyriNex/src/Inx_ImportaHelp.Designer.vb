@@ -104,7 +104,7 @@ Partial Class Inx_ImportaHelp
         Me.ET_C_Label8.P_AsocitedChk = False
         Me.ET_C_Label8.P_CurrentValue = Nothing
         Me.ET_C_Label8.P_DBField = Nothing
-        Me.ET_C_Label8.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.ET_C_Label8.P_DBFieldType = 0
         Me.ET_C_Label8.P_DBId = 0
         Me.ET_C_Label8.P_DbTable = Nothing
         Me.ET_C_Label8.P_DefaultValue = Nothing
@@ -137,7 +137,7 @@ Partial Class Inx_ImportaHelp
         Me.ET_C_Label7.P_AsocitedChk = False
         Me.ET_C_Label7.P_CurrentValue = Nothing
         Me.ET_C_Label7.P_DBField = Nothing
-        Me.ET_C_Label7.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.ET_C_Label7.P_DBFieldType = 0
         Me.ET_C_Label7.P_DBId = 0
         Me.ET_C_Label7.P_DbTable = Nothing
         Me.ET_C_Label7.P_DefaultValue = Nothing
@@ -171,7 +171,7 @@ Partial Class Inx_ImportaHelp
         Me.ET_C_Label6.P_AsocitedChk = False
         Me.ET_C_Label6.P_CurrentValue = Nothing
         Me.ET_C_Label6.P_DBField = Nothing
-        Me.ET_C_Label6.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.ET_C_Label6.P_DBFieldType = 0
         Me.ET_C_Label6.P_DBId = 0
         Me.ET_C_Label6.P_DbTable = Nothing
         Me.ET_C_Label6.P_DefaultValue = Nothing
@@ -204,7 +204,7 @@ Partial Class Inx_ImportaHelp
         Me.ET_C_Label5.P_AsocitedChk = False
         Me.ET_C_Label5.P_CurrentValue = Nothing
         Me.ET_C_Label5.P_DBField = Nothing
-        Me.ET_C_Label5.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.ET_C_Label5.P_DBFieldType = 0
         Me.ET_C_Label5.P_DBId = 0
         Me.ET_C_Label5.P_DbTable = Nothing
         Me.ET_C_Label5.P_DefaultValue = Nothing
@@ -238,7 +238,7 @@ Partial Class Inx_ImportaHelp
         Me.ET_C_Label4.P_AsocitedChk = False
         Me.ET_C_Label4.P_CurrentValue = Nothing
         Me.ET_C_Label4.P_DBField = Nothing
-        Me.ET_C_Label4.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.ET_C_Label4.P_DBFieldType = 0
         Me.ET_C_Label4.P_DBId = 0
         Me.ET_C_Label4.P_DbTable = Nothing
         Me.ET_C_Label4.P_DefaultValue = Nothing
@@ -271,7 +271,7 @@ Partial Class Inx_ImportaHelp
         Me.ET_C_Label3.P_AsocitedChk = False
         Me.ET_C_Label3.P_CurrentValue = Nothing
         Me.ET_C_Label3.P_DBField = Nothing
-        Me.ET_C_Label3.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.ET_C_Label3.P_DBFieldType = 0
         Me.ET_C_Label3.P_DBId = 0
         Me.ET_C_Label3.P_DbTable = Nothing
         Me.ET_C_Label3.P_DefaultValue = Nothing
@@ -305,7 +305,7 @@ Partial Class Inx_ImportaHelp
         Me.ET_C_Label2.P_AsocitedChk = False
         Me.ET_C_Label2.P_CurrentValue = Nothing
         Me.ET_C_Label2.P_DBField = Nothing
-        Me.ET_C_Label2.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.ET_C_Label2.P_DBFieldType = 0
         Me.ET_C_Label2.P_DBId = 0
         Me.ET_C_Label2.P_DbTable = Nothing
         Me.ET_C_Label2.P_DefaultValue = Nothing
@@ -339,7 +339,7 @@ Partial Class Inx_ImportaHelp
         Me.ET_C_Label1.P_AsocitedChk = False
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing
@@ -386,7 +386,7 @@ Partial Class Inx_ImportaHelp
         Me.GrdEmitidas.P_CurrentRow = 0
         Me.GrdEmitidas.P_CurrentValue = Nothing
         Me.GrdEmitidas.P_DBField = Nothing
-        Me.GrdEmitidas.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.GrdEmitidas.P_DBFieldType = 0
         Me.GrdEmitidas.P_DBId = 0
         Me.GrdEmitidas.P_DbTable = Nothing
         Me.GrdEmitidas.P_DefaultValue = Nothing
@@ -443,7 +443,7 @@ Partial Class Inx_ImportaHelp
         Me.GrdRecibidas.P_CurrentRow = 0
         Me.GrdRecibidas.P_CurrentValue = Nothing
         Me.GrdRecibidas.P_DBField = Nothing
-        Me.GrdRecibidas.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.GrdRecibidas.P_DBFieldType = 0
         Me.GrdRecibidas.P_DBId = 0
         Me.GrdRecibidas.P_DbTable = Nothing
         Me.GrdRecibidas.P_DefaultValue = Nothing
@@ -500,7 +500,7 @@ Partial Class Inx_ImportaHelp
         Me.GrdCobros.P_CurrentRow = 0
         Me.GrdCobros.P_CurrentValue = Nothing
         Me.GrdCobros.P_DBField = Nothing
-        Me.GrdCobros.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.GrdCobros.P_DBFieldType = 0
         Me.GrdCobros.P_DBId = 0
         Me.GrdCobros.P_DbTable = Nothing
         Me.GrdCobros.P_DefaultValue = Nothing
@@ -557,7 +557,7 @@ Partial Class Inx_ImportaHelp
         Me.GrdPagos.P_CurrentRow = 0
         Me.GrdPagos.P_CurrentValue = Nothing
         Me.GrdPagos.P_DBField = Nothing
-        Me.GrdPagos.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.GrdPagos.P_DBFieldType = 0
         Me.GrdPagos.P_DBId = 0
         Me.GrdPagos.P_DbTable = Nothing
         Me.GrdPagos.P_DefaultValue = Nothing
@@ -614,7 +614,7 @@ Partial Class Inx_ImportaHelp
         Me.GrdMetalico.P_CurrentRow = 0
         Me.GrdMetalico.P_CurrentValue = Nothing
         Me.GrdMetalico.P_DBField = Nothing
-        Me.GrdMetalico.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.GrdMetalico.P_DBFieldType = 0
         Me.GrdMetalico.P_DBId = 0
         Me.GrdMetalico.P_DbTable = Nothing
         Me.GrdMetalico.P_DefaultValue = Nothing
@@ -671,7 +671,7 @@ Partial Class Inx_ImportaHelp
         Me.GrdOpSeguro.P_CurrentRow = 0
         Me.GrdOpSeguro.P_CurrentValue = Nothing
         Me.GrdOpSeguro.P_DBField = Nothing
-        Me.GrdOpSeguro.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.GrdOpSeguro.P_DBFieldType = 0
         Me.GrdOpSeguro.P_DBId = 0
         Me.GrdOpSeguro.P_DbTable = Nothing
         Me.GrdOpSeguro.P_DefaultValue = Nothing
@@ -732,7 +732,7 @@ Partial Class Inx_ImportaHelp
         Me.ET_C_Label9.P_AsocitedChk = False
         Me.ET_C_Label9.P_CurrentValue = Nothing
         Me.ET_C_Label9.P_DBField = Nothing
-        Me.ET_C_Label9.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.ET_C_Label9.P_DBFieldType = 0
         Me.ET_C_Label9.P_DBId = 0
         Me.ET_C_Label9.P_DbTable = Nothing
         Me.ET_C_Label9.P_DefaultValue = Nothing
@@ -766,7 +766,7 @@ Partial Class Inx_ImportaHelp
         Me.ET_C_Label10.P_AsocitedChk = False
         Me.ET_C_Label10.P_CurrentValue = Nothing
         Me.ET_C_Label10.P_DBField = Nothing
-        Me.ET_C_Label10.P_DBFieldType = ET_SysCfg.ET_CfgBBDD.ET_DBFieldType.NOT_SET
+        Me.ET_C_Label10.P_DBFieldType = 0
         Me.ET_C_Label10.P_DBId = 0
         Me.ET_C_Label10.P_DbTable = Nothing
         Me.ET_C_Label10.P_DefaultValue = Nothing

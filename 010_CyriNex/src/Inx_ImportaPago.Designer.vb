@@ -64,7 +64,7 @@ Partial Class Inx_ImportaPago
         Me.TxtPagoNumero.P_CleanValue = CType(0, Short)
         Me.TxtPagoNumero.P_CurrentValue = Nothing
         Me.TxtPagoNumero.P_DBField = ""
-        Me.TxtPagoNumero.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.TxtPagoNumero.P_DBFieldType = 0
         Me.TxtPagoNumero.P_DBId = 0
         Me.TxtPagoNumero.P_DbTable = Nothing
         Me.TxtPagoNumero.P_Decimals = CType(2, Short)
@@ -98,7 +98,7 @@ Partial Class Inx_ImportaPago
         Me.LblPagoNumero.P_AsocitedChk = False
         Me.LblPagoNumero.P_CurrentValue = Nothing
         Me.LblPagoNumero.P_DBField = Nothing
-        Me.LblPagoNumero.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.LblPagoNumero.P_DBFieldType = 0
         Me.LblPagoNumero.P_DBId = 0
         Me.LblPagoNumero.P_DbTable = Nothing
         Me.LblPagoNumero.P_DefaultValue = Nothing
@@ -136,7 +136,7 @@ Partial Class Inx_ImportaPago
         Me.TxtPagoFechaOperacion.P_DayRangeBackward = 0
         Me.TxtPagoFechaOperacion.P_DayRangeForward = 0
         Me.TxtPagoFechaOperacion.P_DBField = ""
-        Me.TxtPagoFechaOperacion.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.TxtPagoFechaOperacion.P_DBFieldType = 0
         Me.TxtPagoFechaOperacion.P_DBId = 0
         Me.TxtPagoFechaOperacion.P_DbTable = Nothing
         Me.TxtPagoFechaOperacion.P_DefaultValue = New Date(CType(0, Long))
@@ -169,7 +169,7 @@ Partial Class Inx_ImportaPago
         Me.LblPagoFechaOperacion.P_AsocitedChk = False
         Me.LblPagoFechaOperacion.P_CurrentValue = Nothing
         Me.LblPagoFechaOperacion.P_DBField = Nothing
-        Me.LblPagoFechaOperacion.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.LblPagoFechaOperacion.P_DBFieldType = 0
         Me.LblPagoFechaOperacion.P_DBId = 0
         Me.LblPagoFechaOperacion.P_DbTable = Nothing
         Me.LblPagoFechaOperacion.P_DefaultValue = Nothing
@@ -206,7 +206,7 @@ Partial Class Inx_ImportaPago
         Me.TxtPagoImporte.P_CleanValue = CType(0, Short)
         Me.TxtPagoImporte.P_CurrentValue = Nothing
         Me.TxtPagoImporte.P_DBField = ""
-        Me.TxtPagoImporte.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.TxtPagoImporte.P_DBFieldType = 0
         Me.TxtPagoImporte.P_DBId = 0
         Me.TxtPagoImporte.P_DbTable = Nothing
         Me.TxtPagoImporte.P_Decimals = CType(2, Short)
@@ -240,7 +240,7 @@ Partial Class Inx_ImportaPago
         Me.LblPagoImporte.P_AsocitedChk = False
         Me.LblPagoImporte.P_CurrentValue = Nothing
         Me.LblPagoImporte.P_DBField = Nothing
-        Me.LblPagoImporte.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.LblPagoImporte.P_DBFieldType = 0
         Me.LblPagoImporte.P_DBId = 0
         Me.LblPagoImporte.P_DbTable = Nothing
         Me.LblPagoImporte.P_DefaultValue = Nothing
@@ -277,7 +277,7 @@ Partial Class Inx_ImportaPago
         Me.TxtPagoCuenta.P_CleanValue = CType(0, Short)
         Me.TxtPagoCuenta.P_CurrentValue = Nothing
         Me.TxtPagoCuenta.P_DBField = ""
-        Me.TxtPagoCuenta.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.TxtPagoCuenta.P_DBFieldType = 0
         Me.TxtPagoCuenta.P_DBId = 0
         Me.TxtPagoCuenta.P_DbTable = Nothing
         Me.TxtPagoCuenta.P_Decimals = CType(2, Short)
@@ -311,7 +311,7 @@ Partial Class Inx_ImportaPago
         Me.LblPagoCuenta.P_AsocitedChk = False
         Me.LblPagoCuenta.P_CurrentValue = Nothing
         Me.LblPagoCuenta.P_DBField = Nothing
-        Me.LblPagoCuenta.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.LblPagoCuenta.P_DBFieldType = 0
         Me.LblPagoCuenta.P_DBId = 0
         Me.LblPagoCuenta.P_DbTable = Nothing
         Me.LblPagoCuenta.P_DefaultValue = Nothing
@@ -345,7 +345,7 @@ Partial Class Inx_ImportaPago
         Me.LblPagoMedio.P_AsocitedChk = False
         Me.LblPagoMedio.P_CurrentValue = Nothing
         Me.LblPagoMedio.P_DBField = Nothing
-        Me.LblPagoMedio.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.LblPagoMedio.P_DBFieldType = 0
         Me.LblPagoMedio.P_DBId = 0
         Me.LblPagoMedio.P_DbTable = Nothing
         Me.LblPagoMedio.P_DefaultValue = Nothing
@@ -382,7 +382,7 @@ Partial Class Inx_ImportaPago
         Me.CboPagoMedio.P_CurrentValue = Nothing
         Me.CboPagoMedio.P_DBComboTable = Nothing
         Me.CboPagoMedio.P_DBField = ""
-        Me.CboPagoMedio.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.CboPagoMedio.P_DBFieldType = 0
         Me.CboPagoMedio.P_DBId = 0
         Me.CboPagoMedio.P_DbTable = Nothing
         Me.CboPagoMedio.P_DefaultValue = Nothing
@@ -419,7 +419,7 @@ Partial Class Inx_ImportaPago
         Me.TxtFacturaEmisorNombre.P_CleanValue = CType(0, Short)
         Me.TxtFacturaEmisorNombre.P_CurrentValue = Nothing
         Me.TxtFacturaEmisorNombre.P_DBField = ""
-        Me.TxtFacturaEmisorNombre.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.TxtFacturaEmisorNombre.P_DBFieldType = 0
         Me.TxtFacturaEmisorNombre.P_DBId = 0
         Me.TxtFacturaEmisorNombre.P_DbTable = Nothing
         Me.TxtFacturaEmisorNombre.P_Decimals = CType(0, Short)
@@ -453,7 +453,7 @@ Partial Class Inx_ImportaPago
         Me.ET_C_Label1.P_AsocitedChk = False
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing
@@ -490,7 +490,7 @@ Partial Class Inx_ImportaPago
         Me.TxtEmisorNif.P_CleanValue = CType(0, Short)
         Me.TxtEmisorNif.P_CurrentValue = Nothing
         Me.TxtEmisorNif.P_DBField = ""
-        Me.TxtEmisorNif.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.TxtEmisorNif.P_DBFieldType = 0
         Me.TxtEmisorNif.P_DBId = 0
         Me.TxtEmisorNif.P_DbTable = Nothing
         Me.TxtEmisorNif.P_Decimals = CType(0, Short)
@@ -524,7 +524,7 @@ Partial Class Inx_ImportaPago
         Me.LblEmisorTipoDocumentoEx.P_AsocitedChk = False
         Me.LblEmisorTipoDocumentoEx.P_CurrentValue = Nothing
         Me.LblEmisorTipoDocumentoEx.P_DBField = Nothing
-        Me.LblEmisorTipoDocumentoEx.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.LblEmisorTipoDocumentoEx.P_DBFieldType = 0
         Me.LblEmisorTipoDocumentoEx.P_DBId = 0
         Me.LblEmisorTipoDocumentoEx.P_DbTable = Nothing
         Me.LblEmisorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -561,7 +561,7 @@ Partial Class Inx_ImportaPago
         Me.CboEmisorTipoDocumentoEx.P_CurrentValue = Nothing
         Me.CboEmisorTipoDocumentoEx.P_DBComboTable = Nothing
         Me.CboEmisorTipoDocumentoEx.P_DBField = ""
-        Me.CboEmisorTipoDocumentoEx.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.CboEmisorTipoDocumentoEx.P_DBFieldType = 0
         Me.CboEmisorTipoDocumentoEx.P_DBId = 0
         Me.CboEmisorTipoDocumentoEx.P_DbTable = Nothing
         Me.CboEmisorTipoDocumentoEx.P_DefaultValue = Nothing
@@ -595,7 +595,7 @@ Partial Class Inx_ImportaPago
         Me.LblEmisorPais.P_AsocitedChk = False
         Me.LblEmisorPais.P_CurrentValue = Nothing
         Me.LblEmisorPais.P_DBField = Nothing
-        Me.LblEmisorPais.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.LblEmisorPais.P_DBFieldType = 0
         Me.LblEmisorPais.P_DBId = 0
         Me.LblEmisorPais.P_DbTable = Nothing
         Me.LblEmisorPais.P_DefaultValue = Nothing
@@ -633,7 +633,7 @@ Partial Class Inx_ImportaPago
         Me.TxtEmisorPais.P_CurrentTextExtended = Nothing
         Me.TxtEmisorPais.P_CurrentValue = Nothing
         Me.TxtEmisorPais.P_DBField = ""
-        Me.TxtEmisorPais.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.TxtEmisorPais.P_DBFieldType = 0
         Me.TxtEmisorPais.P_DBId = 0
         Me.TxtEmisorPais.P_DbTable = Nothing
         Me.TxtEmisorPais.P_Decimals = CType(0, Short)
@@ -684,7 +684,7 @@ Partial Class Inx_ImportaPago
         Me.LblEmisorNif.P_AsocitedChk = False
         Me.LblEmisorNif.P_CurrentValue = Nothing
         Me.LblEmisorNif.P_DBField = Nothing
-        Me.LblEmisorNif.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.LblEmisorNif.P_DBFieldType = 0
         Me.LblEmisorNif.P_DBId = 0
         Me.LblEmisorNif.P_DbTable = Nothing
         Me.LblEmisorNif.P_DefaultValue = Nothing
@@ -721,7 +721,7 @@ Partial Class Inx_ImportaPago
         Me.TxtFacturaNumero.P_CleanValue = CType(0, Short)
         Me.TxtFacturaNumero.P_CurrentValue = Nothing
         Me.TxtFacturaNumero.P_DBField = ""
-        Me.TxtFacturaNumero.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.TxtFacturaNumero.P_DBFieldType = 0
         Me.TxtFacturaNumero.P_DBId = 0
         Me.TxtFacturaNumero.P_DbTable = Nothing
         Me.TxtFacturaNumero.P_Decimals = CType(2, Short)
@@ -759,7 +759,7 @@ Partial Class Inx_ImportaPago
         Me.TxtFacturaFecha.P_DayRangeBackward = 0
         Me.TxtFacturaFecha.P_DayRangeForward = 0
         Me.TxtFacturaFecha.P_DBField = ""
-        Me.TxtFacturaFecha.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.TxtFacturaFecha.P_DBFieldType = 0
         Me.TxtFacturaFecha.P_DBId = 0
         Me.TxtFacturaFecha.P_DbTable = Nothing
         Me.TxtFacturaFecha.P_DefaultValue = New Date(CType(0, Long))
@@ -792,7 +792,7 @@ Partial Class Inx_ImportaPago
         Me.LblFacturaFecha.P_AsocitedChk = False
         Me.LblFacturaFecha.P_CurrentValue = Nothing
         Me.LblFacturaFecha.P_DBField = Nothing
-        Me.LblFacturaFecha.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.LblFacturaFecha.P_DBFieldType = 0
         Me.LblFacturaFecha.P_DBId = 0
         Me.LblFacturaFecha.P_DbTable = Nothing
         Me.LblFacturaFecha.P_DefaultValue = Nothing
@@ -826,7 +826,7 @@ Partial Class Inx_ImportaPago
         Me.LblFacturaNumero.P_AsocitedChk = False
         Me.LblFacturaNumero.P_CurrentValue = Nothing
         Me.LblFacturaNumero.P_DBField = Nothing
-        Me.LblFacturaNumero.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.LblFacturaNumero.P_DBFieldType = 0
         Me.LblFacturaNumero.P_DBId = 0
         Me.LblFacturaNumero.P_DbTable = Nothing
         Me.LblFacturaNumero.P_DefaultValue = Nothing
@@ -860,7 +860,7 @@ Partial Class Inx_ImportaPago
         Me.LblIncidencias.P_AsocitedChk = False
         Me.LblIncidencias.P_CurrentValue = Nothing
         Me.LblIncidencias.P_DBField = Nothing
-        Me.LblIncidencias.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.LblIncidencias.P_DBFieldType = 0
         Me.LblIncidencias.P_DBId = 0
         Me.LblIncidencias.P_DbTable = Nothing
         Me.LblIncidencias.P_DefaultValue = Nothing
@@ -894,7 +894,7 @@ Partial Class Inx_ImportaPago
         Me.TxtIncidencias.P_AsocitedChk = False
         Me.TxtIncidencias.P_CurrentValue = Nothing
         Me.TxtIncidencias.P_DBField = Nothing
-        Me.TxtIncidencias.P_DBFieldType = BrisaNex.BrisaNexField.tpText
+        Me.TxtIncidencias.P_DBFieldType = 0
         Me.TxtIncidencias.P_DBId = 0
         Me.TxtIncidencias.P_DbTable = Nothing
         Me.TxtIncidencias.P_DefaultValue = Nothing

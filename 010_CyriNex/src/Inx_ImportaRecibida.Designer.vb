@@ -75,7 +75,7 @@ Partial Class Inx_ImportaRecibida
         Me.TxtFacturaNumero.P_CleanValue = CType(0, Short)
         Me.TxtFacturaNumero.P_CurrentValue = Nothing
         Me.TxtFacturaNumero.P_DBField = ""
-        Me.TxtFacturaNumero.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.TxtFacturaNumero.P_DBFieldType = 0
         Me.TxtFacturaNumero.P_DBId = 0
         Me.TxtFacturaNumero.P_DbTable = Nothing
         Me.TxtFacturaNumero.P_Decimals = CType(2, Short)
@@ -113,7 +113,7 @@ Partial Class Inx_ImportaRecibida
         Me.TxtFacturaFecha.P_DayRangeBackward = 0
         Me.TxtFacturaFecha.P_DayRangeForward = 0
         Me.TxtFacturaFecha.P_DBField = ""
-        Me.TxtFacturaFecha.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.TxtFacturaFecha.P_DBFieldType = 0
         Me.TxtFacturaFecha.P_DBId = 0
         Me.TxtFacturaFecha.P_DbTable = Nothing
         Me.TxtFacturaFecha.P_DefaultValue = New Date(CType(0, Long))
@@ -147,7 +147,7 @@ Partial Class Inx_ImportaRecibida
         Me.LblFacturaFecha.P_AsocitedChk = False
         Me.LblFacturaFecha.P_CurrentValue = Nothing
         Me.LblFacturaFecha.P_DBField = Nothing
-        Me.LblFacturaFecha.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.LblFacturaFecha.P_DBFieldType = 0
         Me.LblFacturaFecha.P_DBId = 0
         Me.LblFacturaFecha.P_DbTable = Nothing
         Me.LblFacturaFecha.P_DefaultValue = Nothing
@@ -181,7 +181,7 @@ Partial Class Inx_ImportaRecibida
         Me.LblFacturaNumero.P_AsocitedChk = False
         Me.LblFacturaNumero.P_CurrentValue = Nothing
         Me.LblFacturaNumero.P_DBField = Nothing
-        Me.LblFacturaNumero.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.LblFacturaNumero.P_DBFieldType = 0
         Me.LblFacturaNumero.P_DBId = 0
         Me.LblFacturaNumero.P_DbTable = Nothing
         Me.LblFacturaNumero.P_DefaultValue = Nothing
@@ -246,7 +246,7 @@ Partial Class Inx_ImportaRecibida
         Me.GrdIvas.P_CurrentRow = 0
         Me.GrdIvas.P_CurrentValue = Nothing
         Me.GrdIvas.P_DBField = Nothing
-        Me.GrdIvas.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.GrdIvas.P_DBFieldType = 0
         Me.GrdIvas.P_DBGrdTableTransac = ""
         Me.GrdIvas.P_DBId = 0
         Me.GrdIvas.P_DbTable = Nothing
@@ -312,7 +312,7 @@ Partial Class Inx_ImportaRecibida
         Me.LblRectificativaCaption.P_AsocitedChk = False
         Me.LblRectificativaCaption.P_CurrentValue = Nothing
         Me.LblRectificativaCaption.P_DBField = Nothing
-        Me.LblRectificativaCaption.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.LblRectificativaCaption.P_DBFieldType = 0
         Me.LblRectificativaCaption.P_DBId = 0
         Me.LblRectificativaCaption.P_DbTable = Nothing
         Me.LblRectificativaCaption.P_DefaultValue = Nothing
@@ -368,7 +368,7 @@ Partial Class Inx_ImportaRecibida
         Me.GrdRectificativaNumeros.P_CurrentRow = 0
         Me.GrdRectificativaNumeros.P_CurrentValue = Nothing
         Me.GrdRectificativaNumeros.P_DBField = Nothing
-        Me.GrdRectificativaNumeros.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.GrdRectificativaNumeros.P_DBFieldType = 0
         Me.GrdRectificativaNumeros.P_DBGrdTableTransac = ""
         Me.GrdRectificativaNumeros.P_DBId = 0
         Me.GrdRectificativaNumeros.P_DbTable = Nothing
@@ -421,7 +421,7 @@ Partial Class Inx_ImportaRecibida
         Me.LblRectificativaTipo.P_AsocitedChk = False
         Me.LblRectificativaTipo.P_CurrentValue = Nothing
         Me.LblRectificativaTipo.P_DBField = Nothing
-        Me.LblRectificativaTipo.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.LblRectificativaTipo.P_DBFieldType = 0
         Me.LblRectificativaTipo.P_DBId = 0
         Me.LblRectificativaTipo.P_DbTable = Nothing
         Me.LblRectificativaTipo.P_DefaultValue = Nothing
@@ -458,7 +458,7 @@ Partial Class Inx_ImportaRecibida
         Me.CboRectificativaTipo.P_CurrentValue = Nothing
         Me.CboRectificativaTipo.P_DBComboTable = Nothing
         Me.CboRectificativaTipo.P_DBField = ""
-        Me.CboRectificativaTipo.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.CboRectificativaTipo.P_DBFieldType = 0
         Me.CboRectificativaTipo.P_DBId = 0
         Me.CboRectificativaTipo.P_DbTable = Nothing
         Me.CboRectificativaTipo.P_DefaultValue = Nothing
@@ -496,7 +496,7 @@ Partial Class Inx_ImportaRecibida
         Me.TxtRectificativaCuotaRecargo.P_CleanValue = CType(0, Short)
         Me.TxtRectificativaCuotaRecargo.P_CurrentValue = Nothing
         Me.TxtRectificativaCuotaRecargo.P_DBField = ""
-        Me.TxtRectificativaCuotaRecargo.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.TxtRectificativaCuotaRecargo.P_DBFieldType = 0
         Me.TxtRectificativaCuotaRecargo.P_DBId = 0
         Me.TxtRectificativaCuotaRecargo.P_DbTable = Nothing
         Me.TxtRectificativaCuotaRecargo.P_Decimals = CType(2, Short)
@@ -531,7 +531,7 @@ Partial Class Inx_ImportaRecibida
         Me.ET_C_Label1.P_AsocitedChk = False
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing
@@ -568,7 +568,7 @@ Partial Class Inx_ImportaRecibida
         Me.TxtRectificativaCuota.P_CleanValue = CType(0, Short)
         Me.TxtRectificativaCuota.P_CurrentValue = Nothing
         Me.TxtRectificativaCuota.P_DBField = ""
-        Me.TxtRectificativaCuota.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.TxtRectificativaCuota.P_DBFieldType = 0
         Me.TxtRectificativaCuota.P_DBId = 0
         Me.TxtRectificativaCuota.P_DbTable = Nothing
         Me.TxtRectificativaCuota.P_Decimals = CType(2, Short)
@@ -603,7 +603,7 @@ Partial Class Inx_ImportaRecibida
         Me.LblRectificativaCuota.P_AsocitedChk = False
         Me.LblRectificativaCuota.P_CurrentValue = Nothing
         Me.LblRectificativaCuota.P_DBField = Nothing
-        Me.LblRectificativaCuota.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.LblRectificativaCuota.P_DBFieldType = 0
         Me.LblRectificativaCuota.P_DBId = 0
         Me.LblRectificativaCuota.P_DbTable = Nothing
         Me.LblRectificativaCuota.P_DefaultValue = Nothing
@@ -640,7 +640,7 @@ Partial Class Inx_ImportaRecibida
         Me.TxtRectificativaBase.P_CleanValue = CType(0, Short)
         Me.TxtRectificativaBase.P_CurrentValue = Nothing
         Me.TxtRectificativaBase.P_DBField = ""
-        Me.TxtRectificativaBase.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.TxtRectificativaBase.P_DBFieldType = 0
         Me.TxtRectificativaBase.P_DBId = 0
         Me.TxtRectificativaBase.P_DbTable = Nothing
         Me.TxtRectificativaBase.P_Decimals = CType(2, Short)
@@ -675,7 +675,7 @@ Partial Class Inx_ImportaRecibida
         Me.LblRectificativaBase.P_AsocitedChk = False
         Me.LblRectificativaBase.P_CurrentValue = Nothing
         Me.LblRectificativaBase.P_DBField = Nothing
-        Me.LblRectificativaBase.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.LblRectificativaBase.P_DBFieldType = 0
         Me.LblRectificativaBase.P_DBId = 0
         Me.LblRectificativaBase.P_DbTable = Nothing
         Me.LblRectificativaBase.P_DefaultValue = Nothing
@@ -723,7 +723,7 @@ Partial Class Inx_ImportaRecibida
         Me.GrdInmuebles.P_CurrentRow = 0
         Me.GrdInmuebles.P_CurrentValue = Nothing
         Me.GrdInmuebles.P_DBField = Nothing
-        Me.GrdInmuebles.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.GrdInmuebles.P_DBFieldType = 0
         Me.GrdInmuebles.P_DBGrdTableTransac = "Inv_EmitidaInm"
         Me.GrdInmuebles.P_DBId = 0
         Me.GrdInmuebles.P_DbTable = Nothing
@@ -796,7 +796,7 @@ Partial Class Inx_ImportaRecibida
         Me.ET_C_Label2.P_AsocitedChk = False
         Me.ET_C_Label2.P_CurrentValue = Nothing
         Me.ET_C_Label2.P_DBField = Nothing
-        Me.ET_C_Label2.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.ET_C_Label2.P_DBFieldType = 0
         Me.ET_C_Label2.P_DBId = 0
         Me.ET_C_Label2.P_DbTable = Nothing
         Me.ET_C_Label2.P_DefaultValue = Nothing
@@ -834,7 +834,7 @@ Partial Class Inx_ImportaRecibida
         Me.TxtFacturaFechaOperacion.P_DayRangeBackward = 0
         Me.TxtFacturaFechaOperacion.P_DayRangeForward = 0
         Me.TxtFacturaFechaOperacion.P_DBField = ""
-        Me.TxtFacturaFechaOperacion.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.TxtFacturaFechaOperacion.P_DBFieldType = 0
         Me.TxtFacturaFechaOperacion.P_DBId = 0
         Me.TxtFacturaFechaOperacion.P_DbTable = Nothing
         Me.TxtFacturaFechaOperacion.P_DefaultValue = New Date(CType(0, Long))
@@ -868,7 +868,7 @@ Partial Class Inx_ImportaRecibida
         Me.ET_C_Label3.P_AsocitedChk = False
         Me.ET_C_Label3.P_CurrentValue = Nothing
         Me.ET_C_Label3.P_DBField = Nothing
-        Me.ET_C_Label3.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.ET_C_Label3.P_DBFieldType = 0
         Me.ET_C_Label3.P_DBId = 0
         Me.ET_C_Label3.P_DbTable = Nothing
         Me.ET_C_Label3.P_DefaultValue = Nothing
@@ -906,7 +906,7 @@ Partial Class Inx_ImportaRecibida
         Me.TxtFacturaFechaExpedicion.P_DayRangeBackward = 0
         Me.TxtFacturaFechaExpedicion.P_DayRangeForward = 0
         Me.TxtFacturaFechaExpedicion.P_DBField = ""
-        Me.TxtFacturaFechaExpedicion.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.TxtFacturaFechaExpedicion.P_DBFieldType = 0
         Me.TxtFacturaFechaExpedicion.P_DBId = 0
         Me.TxtFacturaFechaExpedicion.P_DbTable = Nothing
         Me.TxtFacturaFechaExpedicion.P_DefaultValue = New Date(CType(0, Long))
@@ -942,7 +942,7 @@ Partial Class Inx_ImportaRecibida
         Me.TxtFacturaEjercicio.P_CleanValue = CType(0, Short)
         Me.TxtFacturaEjercicio.P_CurrentValue = Nothing
         Me.TxtFacturaEjercicio.P_DBField = ""
-        Me.TxtFacturaEjercicio.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.TxtFacturaEjercicio.P_DBFieldType = 0
         Me.TxtFacturaEjercicio.P_DBId = 0
         Me.TxtFacturaEjercicio.P_DbTable = Nothing
         Me.TxtFacturaEjercicio.P_Decimals = CType(0, Short)
@@ -977,7 +977,7 @@ Partial Class Inx_ImportaRecibida
         Me.CboFacturaPeriodo.P_CurrentValue = Nothing
         Me.CboFacturaPeriodo.P_DBComboTable = Nothing
         Me.CboFacturaPeriodo.P_DBField = ""
-        Me.CboFacturaPeriodo.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.CboFacturaPeriodo.P_DBFieldType = 0
         Me.CboFacturaPeriodo.P_DBId = 0
         Me.CboFacturaPeriodo.P_DbTable = Nothing
         Me.CboFacturaPeriodo.P_DefaultValue = Nothing
@@ -1012,7 +1012,7 @@ Partial Class Inx_ImportaRecibida
         Me.LblFacturaEjercicio.P_AsocitedChk = False
         Me.LblFacturaEjercicio.P_CurrentValue = Nothing
         Me.LblFacturaEjercicio.P_DBField = ""
-        Me.LblFacturaEjercicio.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.LblFacturaEjercicio.P_DBFieldType = 0
         Me.LblFacturaEjercicio.P_DBId = 0
         Me.LblFacturaEjercicio.P_DbTable = Nothing
         Me.LblFacturaEjercicio.P_DefaultValue = Nothing
@@ -1046,7 +1046,7 @@ Partial Class Inx_ImportaRecibida
         Me.LblFacturaPeriodo.P_AsocitedChk = False
         Me.LblFacturaPeriodo.P_CurrentValue = Nothing
         Me.LblFacturaPeriodo.P_DBField = Nothing
-        Me.LblFacturaPeriodo.P_DBFieldType = BrisaNex.ET_FieldTypeEnum.DAType_UNDEFINED
+        Me.LblFacturaPeriodo.P_DBFieldType = 0
         Me.LblFacturaPeriodo.P_DBId = 0
         Me.LblFacturaPeriodo.P_DbTable = Nothing
         Me.LblFacturaPeriodo.P_DefaultValue = Nothing

@@ -107,7 +107,7 @@ Partial Class Inx_ProcesoEdi
         Me.GrdFacturasEmitidas.P_CurrentRow = 0
         Me.GrdFacturasEmitidas.P_CurrentValue = Nothing
         Me.GrdFacturasEmitidas.P_DBField = Nothing
-        Me.GrdFacturasEmitidas.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldType.T_Char
+        Me.GrdFacturasEmitidas.P_DBFieldType = 0
         Me.GrdFacturasEmitidas.P_DBGrdTableTransac = Nothing
         Me.GrdFacturasEmitidas.P_DBId = 0
         Me.GrdFacturasEmitidas.P_DbTable = Nothing
@@ -199,7 +199,7 @@ Partial Class Inx_ProcesoEdi
         Me.GrdFactRecibidas.P_CurrentRow = 0
         Me.GrdFactRecibidas.P_CurrentValue = Nothing
         Me.GrdFactRecibidas.P_DBField = Nothing
-        Me.GrdFactRecibidas.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldType.T_Char
+        Me.GrdFactRecibidas.P_DBFieldType = 0
         Me.GrdFactRecibidas.P_DBGrdTableTransac = Nothing
         Me.GrdFactRecibidas.P_DBId = 0
         Me.GrdFactRecibidas.P_DbTable = Nothing
@@ -262,7 +262,7 @@ Partial Class Inx_ProcesoEdi
         Me.GrdFacturasRecibidas.P_CurrentRow = 0
         Me.GrdFacturasRecibidas.P_CurrentValue = Nothing
         Me.GrdFacturasRecibidas.P_DBField = Nothing
-        Me.GrdFacturasRecibidas.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldType.T_Char
+        Me.GrdFacturasRecibidas.P_DBFieldType = 0
         Me.GrdFacturasRecibidas.P_DBGrdTableTransac = Nothing
         Me.GrdFacturasRecibidas.P_DBId = 0
         Me.GrdFacturasRecibidas.P_DbTable = Nothing
@@ -334,7 +334,7 @@ Partial Class Inx_ProcesoEdi
         Me.GrdCobros.P_CurrentRow = 0
         Me.GrdCobros.P_CurrentValue = Nothing
         Me.GrdCobros.P_DBField = Nothing
-        Me.GrdCobros.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldType.T_Char
+        Me.GrdCobros.P_DBFieldType = 0
         Me.GrdCobros.P_DBGrdTableTransac = Nothing
         Me.GrdCobros.P_DBId = 0
         Me.GrdCobros.P_DbTable = Nothing
@@ -409,7 +409,7 @@ Partial Class Inx_ProcesoEdi
         Me.GrdPagos.P_CurrentRow = 0
         Me.GrdPagos.P_CurrentValue = Nothing
         Me.GrdPagos.P_DBField = Nothing
-        Me.GrdPagos.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldType.T_Char
+        Me.GrdPagos.P_DBFieldType = 0
         Me.GrdPagos.P_DBGrdTableTransac = Nothing
         Me.GrdPagos.P_DBId = 0
         Me.GrdPagos.P_DbTable = Nothing
@@ -484,7 +484,7 @@ Partial Class Inx_ProcesoEdi
         Me.GrdSeguros.P_CurrentRow = 0
         Me.GrdSeguros.P_CurrentValue = Nothing
         Me.GrdSeguros.P_DBField = Nothing
-        Me.GrdSeguros.P_DBFieldType = TormeLio.ET_C_BaseControl.E_DBFieldType.T_Char
+        Me.GrdSeguros.P_DBFieldType = 0
         Me.GrdSeguros.P_DBGrdTableTransac = Nothing
         Me.GrdSeguros.P_DBId = 0
         Me.GrdSeguros.P_DbTable = Nothing

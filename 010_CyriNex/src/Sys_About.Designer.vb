@@ -39,7 +39,7 @@ Partial Class Sys_About
         Me.ET_C_Label1.P_AsocitedChk = False
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = TormeLio.ET_C_BaseControl.FieldType.TBVARCHAR
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing
@@ -83,7 +83,7 @@ Partial Class Sys_About
         Me.ET_C_Label2.P_AsocitedChk = False
         Me.ET_C_Label2.P_CurrentValue = Nothing
         Me.ET_C_Label2.P_DBField = Nothing
-        Me.ET_C_Label2.P_DBFieldType = TormeLio.ET_C_BaseControl.FieldType.TBVARCHAR
+        Me.ET_C_Label2.P_DBFieldType = 0
         Me.ET_C_Label2.P_DBId = 0
         Me.ET_C_Label2.P_DbTable = Nothing
         Me.ET_C_Label2.P_DefaultValue = Nothing
@@ -116,7 +116,7 @@ Partial Class Sys_About
         Me.lblVersion.P_AsocitedChk = False
         Me.lblVersion.P_CurrentValue = Nothing
         Me.lblVersion.P_DBField = Nothing
-        Me.lblVersion.P_DBFieldType = TormeLio.ET_C_BaseControl.FieldType.TBVARCHAR
+        Me.lblVersion.P_DBFieldType = 0
         Me.lblVersion.P_DBId = 0
         Me.lblVersion.P_DbTable = Nothing
         Me.lblVersion.P_DefaultValue = Nothing
@@ -149,7 +149,7 @@ Partial Class Sys_About
         Me.ET_C_Label4.P_AsocitedChk = False
         Me.ET_C_Label4.P_CurrentValue = Nothing
         Me.ET_C_Label4.P_DBField = Nothing
-        Me.ET_C_Label4.P_DBFieldType = TormeLio.ET_C_BaseControl.FieldType.TBVARCHAR
+        Me.ET_C_Label4.P_DBFieldType = 0
         Me.ET_C_Label4.P_DBId = 0
         Me.ET_C_Label4.P_DbTable = Nothing
         Me.ET_C_Label4.P_DefaultValue = Nothing

@@ -63,7 +63,7 @@ Partial Class Sys_Colors
         Me.lbl_3.Name = "lbl_3"
         Me.lbl_3.P_CurrentValue = Nothing
         Me.lbl_3.P_DBField = Nothing
-        Me.lbl_3.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.lbl_3.P_DBFieldType = 0
         Me.lbl_3.P_DBId = 0
         Me.lbl_3.P_DbTable = Nothing
         Me.lbl_3.P_DefaultValue = Nothing
@@ -93,7 +93,7 @@ Partial Class Sys_Colors
         Me.lbl_2.Name = "lbl_2"
         Me.lbl_2.P_CurrentValue = Nothing
         Me.lbl_2.P_DBField = Nothing
-        Me.lbl_2.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.lbl_2.P_DBFieldType = 0
         Me.lbl_2.P_DBId = 0
         Me.lbl_2.P_DbTable = Nothing
         Me.lbl_2.P_DefaultValue = Nothing
@@ -122,7 +122,7 @@ Partial Class Sys_Colors
         Me.lbl_1.Name = "lbl_1"
         Me.lbl_1.P_CurrentValue = Nothing
         Me.lbl_1.P_DBField = Nothing
-        Me.lbl_1.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.lbl_1.P_DBFieldType = 0
         Me.lbl_1.P_DBId = 0
         Me.lbl_1.P_DbTable = Nothing
         Me.lbl_1.P_DefaultValue = Nothing
@@ -271,7 +271,7 @@ Partial Class Sys_Colors
         Me.Lbl_Color_fcbut.Name = "Lbl_Color_fcbut"
         Me.Lbl_Color_fcbut.P_CurrentValue = Nothing
         Me.Lbl_Color_fcbut.P_DBField = Nothing
-        Me.Lbl_Color_fcbut.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.Lbl_Color_fcbut.P_DBFieldType = 0
         Me.Lbl_Color_fcbut.P_DBId = 0
         Me.Lbl_Color_fcbut.P_DbTable = Nothing
         Me.Lbl_Color_fcbut.P_DefaultValue = Nothing
@@ -300,7 +300,7 @@ Partial Class Sys_Colors
         Me.Lbl_Color_bcbut.Name = "Lbl_Color_bcbut"
         Me.Lbl_Color_bcbut.P_CurrentValue = Nothing
         Me.Lbl_Color_bcbut.P_DBField = Nothing
-        Me.Lbl_Color_bcbut.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.Lbl_Color_bcbut.P_DBFieldType = 0
         Me.Lbl_Color_bcbut.P_DBId = 0
         Me.Lbl_Color_bcbut.P_DbTable = Nothing
         Me.Lbl_Color_bcbut.P_DefaultValue = Nothing
@@ -329,7 +329,7 @@ Partial Class Sys_Colors
         Me.Lbl_Color_fclbl.Name = "Lbl_Color_fclbl"
         Me.Lbl_Color_fclbl.P_CurrentValue = Nothing
         Me.Lbl_Color_fclbl.P_DBField = Nothing
-        Me.Lbl_Color_fclbl.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.Lbl_Color_fclbl.P_DBFieldType = 0
         Me.Lbl_Color_fclbl.P_DBId = 0
         Me.Lbl_Color_fclbl.P_DbTable = Nothing
         Me.Lbl_Color_fclbl.P_DefaultValue = Nothing
@@ -358,7 +358,7 @@ Partial Class Sys_Colors
         Me.Lbl_Color_bclbl.Name = "Lbl_Color_bclbl"
         Me.Lbl_Color_bclbl.P_CurrentValue = Nothing
         Me.Lbl_Color_bclbl.P_DBField = Nothing
-        Me.Lbl_Color_bclbl.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.Lbl_Color_bclbl.P_DBFieldType = 0
         Me.Lbl_Color_bclbl.P_DBId = 0
         Me.Lbl_Color_bclbl.P_DbTable = Nothing
         Me.Lbl_Color_bclbl.P_DefaultValue = Nothing
@@ -387,7 +387,7 @@ Partial Class Sys_Colors
         Me.Lbl_Color_fcdis.Name = "Lbl_Color_fcdis"
         Me.Lbl_Color_fcdis.P_CurrentValue = Nothing
         Me.Lbl_Color_fcdis.P_DBField = Nothing
-        Me.Lbl_Color_fcdis.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.Lbl_Color_fcdis.P_DBFieldType = 0
         Me.Lbl_Color_fcdis.P_DBId = 0
         Me.Lbl_Color_fcdis.P_DbTable = Nothing
         Me.Lbl_Color_fcdis.P_DefaultValue = Nothing
@@ -416,7 +416,7 @@ Partial Class Sys_Colors
         Me.Lbl_Color_bcdis.Name = "Lbl_Color_bcdis"
         Me.Lbl_Color_bcdis.P_CurrentValue = Nothing
         Me.Lbl_Color_bcdis.P_DBField = Nothing
-        Me.Lbl_Color_bcdis.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.Lbl_Color_bcdis.P_DBFieldType = 0
         Me.Lbl_Color_bcdis.P_DBId = 0
         Me.Lbl_Color_bcdis.P_DbTable = Nothing
         Me.Lbl_Color_bcdis.P_DefaultValue = Nothing
@@ -445,7 +445,7 @@ Partial Class Sys_Colors
         Me.Lbl_Color_fcman.Name = "Lbl_Color_fcman"
         Me.Lbl_Color_fcman.P_CurrentValue = Nothing
         Me.Lbl_Color_fcman.P_DBField = Nothing
-        Me.Lbl_Color_fcman.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.Lbl_Color_fcman.P_DBFieldType = 0
         Me.Lbl_Color_fcman.P_DBId = 0
         Me.Lbl_Color_fcman.P_DbTable = Nothing
         Me.Lbl_Color_fcman.P_DefaultValue = Nothing
@@ -474,7 +474,7 @@ Partial Class Sys_Colors
         Me.Lbl_Color_bcman.Name = "Lbl_Color_bcman"
         Me.Lbl_Color_bcman.P_CurrentValue = Nothing
         Me.Lbl_Color_bcman.P_DBField = Nothing
-        Me.Lbl_Color_bcman.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.Lbl_Color_bcman.P_DBFieldType = 0
         Me.Lbl_Color_bcman.P_DBId = 0
         Me.Lbl_Color_bcman.P_DbTable = Nothing
         Me.Lbl_Color_bcman.P_DefaultValue = Nothing
@@ -503,7 +503,7 @@ Partial Class Sys_Colors
         Me.Lbl_Color_fctxt.Name = "Lbl_Color_fctxt"
         Me.Lbl_Color_fctxt.P_CurrentValue = Nothing
         Me.Lbl_Color_fctxt.P_DBField = Nothing
-        Me.Lbl_Color_fctxt.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.Lbl_Color_fctxt.P_DBFieldType = 0
         Me.Lbl_Color_fctxt.P_DBId = 0
         Me.Lbl_Color_fctxt.P_DbTable = Nothing
         Me.Lbl_Color_fctxt.P_DefaultValue = Nothing
@@ -532,7 +532,7 @@ Partial Class Sys_Colors
         Me.Lbl_Color_bctxt.Name = "Lbl_Color_bctxt"
         Me.Lbl_Color_bctxt.P_CurrentValue = Nothing
         Me.Lbl_Color_bctxt.P_DBField = Nothing
-        Me.Lbl_Color_bctxt.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.Lbl_Color_bctxt.P_DBFieldType = 0
         Me.Lbl_Color_bctxt.P_DBId = 0
         Me.Lbl_Color_bctxt.P_DbTable = Nothing
         Me.Lbl_Color_bctxt.P_DefaultValue = Nothing
@@ -561,7 +561,7 @@ Partial Class Sys_Colors
         Me.Lbl_Color_bcfrm.Name = "Lbl_Color_bcfrm"
         Me.Lbl_Color_bcfrm.P_CurrentValue = Nothing
         Me.Lbl_Color_bcfrm.P_DBField = Nothing
-        Me.Lbl_Color_bcfrm.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.Lbl_Color_bcfrm.P_DBFieldType = 0
         Me.Lbl_Color_bcfrm.P_DBId = 0
         Me.Lbl_Color_bcfrm.P_DbTable = Nothing
         Me.Lbl_Color_bcfrm.P_DefaultValue = Nothing
@@ -590,7 +590,7 @@ Partial Class Sys_Colors
         Me.Lbl_Color_bcscr.Name = "Lbl_Color_bcscr"
         Me.Lbl_Color_bcscr.P_CurrentValue = Nothing
         Me.Lbl_Color_bcscr.P_DBField = Nothing
-        Me.Lbl_Color_bcscr.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.Lbl_Color_bcscr.P_DBFieldType = 0
         Me.Lbl_Color_bcscr.P_DBId = 0
         Me.Lbl_Color_bcscr.P_DbTable = Nothing
         Me.Lbl_Color_bcscr.P_DefaultValue = Nothing
@@ -621,7 +621,7 @@ Partial Class Sys_Colors
         Me.cbo_OtroUsuario.P_CurrentValue = Nothing
         Me.cbo_OtroUsuario.P_DBComboTable = Nothing
         Me.cbo_OtroUsuario.P_DBField = Nothing
-        Me.cbo_OtroUsuario.P_DBFieldType = TormeLio.ET_C_BaseControl.ET_C_FieldType.Other
+        Me.cbo_OtroUsuario.P_DBFieldType = 0
         Me.cbo_OtroUsuario.P_DBId = 0
         Me.cbo_OtroUsuario.P_DbTable = Nothing
         Me.cbo_OtroUsuario.P_DefaultValue = Nothing

@@ -35,7 +35,7 @@ Partial Class Sys_ParamEdi
         Me.ET_C_TextBox1.P_CleanValue = CType(0, Short)
         Me.ET_C_TextBox1.P_CurrentValue = Nothing
         Me.ET_C_TextBox1.P_DBField = "spr_descri"
-        Me.ET_C_TextBox1.P_DBFieldType = TormeLio.ET_C_TextBox.Type_DBFieldType_Text
+        Me.ET_C_TextBox1.P_DBFieldType = 0
         Me.ET_C_TextBox1.P_DBId = 0
         Me.ET_C_TextBox1.P_DbTable = Nothing
         Me.ET_C_TextBox1.P_DefaultValue = Nothing
@@ -66,7 +66,7 @@ Partial Class Sys_ParamEdi
         Me.ET_C_TextBox2.P_CleanValue = CType(0, Short)
         Me.ET_C_TextBox2.P_CurrentValue = Nothing
         Me.ET_C_TextBox2.P_DBField = Nothing
-        Me.ET_C_TextBox2.P_DBFieldType = TormeLio.ET_C_TextBox.Type_DBFieldType_Text
+        Me.ET_C_TextBox2.P_DBFieldType = 0
         Me.ET_C_TextBox2.P_DBId = 0
         Me.ET_C_TextBox2.P_DbTable = Nothing
         Me.ET_C_TextBox2.P_DefaultValue = Nothing

@@ -38,7 +38,7 @@ Partial Class Sys_Tab_Edi
         Me.chk_Editable.Name = "chk_Editable"
         Me.chk_Editable.P_CurrentValue = CType(0, Short)
         Me.chk_Editable.P_DBField = "tb1_edit"
-        Me.chk_Editable.P_DBFieldType = TormeLio.ET_C_BaseControl.eFieldType.Undefined
+        Me.chk_Editable.P_DBFieldType = 0
         Me.chk_Editable.P_DBId = 0
         Me.chk_Editable.P_DbTable = Nothing
         Me.chk_Editable.P_DefaultValue = CType(0, Short)
@@ -102,7 +102,7 @@ Partial Class Sys_Tab_Edi
         Me.txt_Tabla.P_CleanValue = CType(0, Short)
         Me.txt_Tabla.P_CurrentValue = Nothing
         Me.txt_Tabla.P_DBField = "tb1_name"
-        Me.txt_Tabla.P_DBFieldType = TormeLio.ET_C_BaseControl.eFieldType.Undefined
+        Me.txt_Tabla.P_DBFieldType = 0
         Me.txt_Tabla.P_DBId = 0
         Me.txt_Tabla.P_DbTable = Nothing
         Me.txt_Tabla.P_DefaultValue = Nothing
@@ -133,7 +133,7 @@ Partial Class Sys_Tab_Edi
         Me.txt_Familia.P_CurrentText = Nothing
         Me.txt_Familia.P_CurrentValue = Nothing
         Me.txt_Familia.P_DBField = "tb1_tb0_id"
-        Me.txt_Familia.P_DBFieldType = TormeLio.ET_C_BaseControl.eFieldType.Undefined
+        Me.txt_Familia.P_DBFieldType = 0
         Me.txt_Familia.P_DBId = 0
         Me.txt_Familia.P_DbTable = ""
         Me.txt_Familia.P_DefaultValue = Nothing
@@ -171,7 +171,7 @@ Partial Class Sys_Tab_Edi
         Me.ET_C_Label2.Name = "ET_C_Label2"
         Me.ET_C_Label2.P_CurrentValue = Nothing
         Me.ET_C_Label2.P_DBField = Nothing
-        Me.ET_C_Label2.P_DBFieldType = TormeLio.ET_C_BaseControl.eFieldType.Undefined
+        Me.ET_C_Label2.P_DBFieldType = 0
         Me.ET_C_Label2.P_DBId = 0
         Me.ET_C_Label2.P_DbTable = Nothing
         Me.ET_C_Label2.P_DefaultValue = Nothing
@@ -200,7 +200,7 @@ Partial Class Sys_Tab_Edi
         Me.ET_C_Label1.Name = "ET_C_Label1"
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = TormeLio.ET_C_BaseControl.eFieldType.Undefined
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing

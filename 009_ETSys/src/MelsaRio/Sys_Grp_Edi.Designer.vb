@@ -55,7 +55,7 @@ Partial Class Sys_Grp_Edi
         Me.grd_Usuarios.P_CurrentRow = 0
         Me.grd_Usuarios.P_CurrentValue = Nothing
         Me.grd_Usuarios.P_DBField = Nothing
-        Me.grd_Usuarios.P_DBFieldType = QuaneDex.ET_F_BaseClass.ET_DDTypes.Default_
+        Me.grd_Usuarios.P_DBFieldType = 0
         Me.grd_Usuarios.P_DBId = 0
         Me.grd_Usuarios.P_DbTable = Nothing
         Me.grd_Usuarios.P_DefaultValue = Nothing
@@ -138,7 +138,7 @@ Partial Class Sys_Grp_Edi
         Me.txt_Nombre.P_CleanValue = CType(0, Short)
         Me.txt_Nombre.P_CurrentValue = Nothing
         Me.txt_Nombre.P_DBField = "syg_name"
-        Me.txt_Nombre.P_DBFieldType = QuaneDex.ET_F_BaseClass.ET_DDTypes.Default_
+        Me.txt_Nombre.P_DBFieldType = 0
         Me.txt_Nombre.P_DBId = 0
         Me.txt_Nombre.P_DbTable = ""
         Me.txt_Nombre.P_Decimals = CType(2, Short)
@@ -173,7 +173,7 @@ Partial Class Sys_Grp_Edi
         Me.ET_C_Label1.P_AsocitedChk = False
         Me.ET_C_Label1.P_CurrentValue = Nothing
         Me.ET_C_Label1.P_DBField = Nothing
-        Me.ET_C_Label1.P_DBFieldType = QuaneDex.ET_F_BaseClass.ET_DDTypes.Default_
+        Me.ET_C_Label1.P_DBFieldType = 0
         Me.ET_C_Label1.P_DBId = 0
         Me.ET_C_Label1.P_DbTable = Nothing
         Me.ET_C_Label1.P_DefaultValue = Nothing
