@@ -1,4 +1,4 @@
-Namespace MelsaRio
+Namespace ET_Sys
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Sys_Grp_Edi
     Inherits QuaneDex.ET_F_Edit
@@ -21,7 +21,7 @@ Partial Class Sys_Grp_Edi
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Sys_Grp_Edi))
-        Dim ET_UsrCfg1 As MelsaRioCfg.ET_UsrCfg = New MelsaRioCfg.ET_UsrCfg()
+        Dim ET_UsrCfg1 As ET_SysCfg.ET_UsrCfg = New ET_SysCfg.ET_UsrCfg()
         Me.grd_Usuarios = New TormeLio.ET_C_Grid()
         Me.grd_Privilegios = New C1.Win.C1FlexGrid.C1FlexGrid()
         Me.grd_PrvInformes = New C1.Win.C1FlexGrid.C1FlexGrid()

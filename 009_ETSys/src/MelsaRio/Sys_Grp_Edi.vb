@@ -1,6 +1,6 @@
 Imports QuaneDex
 
-Namespace MelsaRio
+Namespace ET_Sys
 Public Class Sys_Grp_Edi
 
     Public Sub New()

@@ -1,4 +1,4 @@
-Namespace MelsaRio
+Namespace ET_Sys
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Sys_SrvReport
     Inherits QuaneDex.ET_F_Edit

@@ -1,7 +1,7 @@
 Imports TormeLio.ET_C_CboTab
 
 
-Namespace MelsaRio
+Namespace ET_Sys
 ''' <summary>
 ''' Edits a Sys_SSRS row; each control binds its column through P_DBField.
 ''' </summary>

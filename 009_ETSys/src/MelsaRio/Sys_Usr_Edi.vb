@@ -1,7 +1,7 @@
 Imports QuaneDex
-Imports MelsaRioCfg
+Imports ET_SysCfg
 
-Namespace MelsaRio
+Namespace ET_Sys
 Partial Public Class Sys_Usr_Edi
     Inherits QuaneDex.ET_F_Edit
 
@@ -120,7 +120,7 @@ Partial Public Class Sys_Usr_Edi
         oDtUsr.Item("syu_fcbut") = Drawing.ColorTranslator.ToWin32(ctn_fcbut.BackColor)
         oDtUsr.Item("Q_Updated") = True
 
-        oUsrCfg = New MelsaRioCfg.ET_UsrCfg
+        oUsrCfg = New ET_SysCfg.ET_UsrCfg
         ' This applies only when the user being edited is the one logged in, so the running
         ' session picks up the new colours at once.
         If oUsrCfg.P_UsrId = P_DBId Then
