@@ -228,6 +228,12 @@ Public Class ET_F_Main
     Dim _P_dtDBTables As DataTable
 
     Public Property P_FileStorageSystem As Short = 0
+    ''' <summary>
+    ''' Values of P_FileStorageSystem: how the application keeps its files.
+    ''' </summary>
+    Public Enum FileStorageSystem As Short
+        VirtualObjects
+    End Enum
 
     ''' <summary>
     ''' Indica que si hay versión

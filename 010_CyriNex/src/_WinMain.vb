@@ -12,37 +12,6 @@ Partial Public Class _WinMain
     ''''''''''
     ' Memoria de los informes en Grid (para exportar)
 
-    Public Property P_ExecutePath As String
-
-
-#Region " Tipos de sistema "
-    ''' <summary>
-    ''' Auto-implemented public properties. Each one keeps its type's default value until something
-    ''' assigns it.
-    ''' </summary>
-    Public Property P_SysTipoAib As SysTipos.SysTipoAib
-    Public Property P_SysTipoDec As SysTipos.SysTipoDec
-    Public Property P_SysTipoDesg As SysTipos.SysTipoDesg
-    Public Property P_SysTipoDoc As SysTipos.SysTipoDoc
-    Public Property P_SysTipoEmit As SysTipos.SysTipoEmit
-    Public Property P_SysTipoReci As SysTipos.SysTipoReci
-    Public Property P_SysTipoInm As SysTipos.SysTipoInm
-    Public Property P_SysTipoNoSuj As SysTipos.SysTipoNoSuj
-    Public Property P_SysTipoOp As SysTipos.SysTipoOp
-    Public Property P_SysTipoOpRe As SysTipos.SysTipoOpRe
-    Public Property P_SysTipoRec As SysTipos.SysTipoRec
-    Public Property P_SysTipoServ As SysTipos.SysTipoServ
-
-    Public Property P_SysTipoExen As SysTipos.SysTipoExen
-    Public Property P_SysTipoIva As SysTipos.SysTipoIva
-    Public Property P_SysTipoIvaRec As SysTipos.SysTipoIvaRec
-    Public Property P_SysTipoMedio As SysTipos.SysTipoMedio
-    Public Property P_SysTipoSeg As SysTipos.SysTipoSeg
-    Public Property P_SysTipoOpIn As SysTipos.SysTipoOpIn
-    Public Property P_SysTipoDecl As SysTipos.SysTipoDecl
-
-
-#End Region
 
 #End Region
 
