@@ -37,6 +37,10 @@ Public Class ET_F_Main
         ''' Tiempo máximo de espera al establecer la conexión a base de datos
         ''' </summary>
         Public Property P_DBConnectionTimeOut As Integer
+        ''' <summary>
+        ''' Motor de base de datos (SQL Server si falta)
+        ''' </summary>
+        Public Property P_DBType As BrisaNex.ET_AppCfg.dbType
     End Class
 
 #Region "Properties"
@@ -564,7 +568,7 @@ Public Class ET_F_Main
                         oSQLConfig = serializer.Deserialize(stream)
                     End Using
 
-                    ' All seven settings are overwritten. An element missing from the XML becomes
+                    ' All eight settings are overwritten. An element missing from the XML becomes
                     ' Nothing, False or 0, because XmlSerializer leaves defaults for absent
                     ' elements.
                     With P_App_AppCfg
@@ -575,6 +579,7 @@ Public Class ET_F_Main
                         .P_DBApplicationName = oSQLConfig.P_DBApplicationName
                         .P_DBIntegratedSecurity = oSQLConfig.P_DBIntegratedSecurity
                         .P_DBConnectionTimeOut = oSQLConfig.P_DBConnectionTimeOut
+                        .P_DBType = oSQLConfig.P_DBType
                     End With
                 End If
             Catch
