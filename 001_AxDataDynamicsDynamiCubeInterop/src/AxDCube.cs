@@ -95,7 +95,7 @@ namespace AxDataDynamics.DynamiCube.Interop
                 // GetFontFromIFont turns the control's OLE font into a System.Drawing.Font. The
                 // returned object is separate from the font the control holds, so changing it does
                 // not change the control.
-                return (System.Drawing.Font)GetFontFromIFont(this.ocx.HeadingsFont);
+                return (System.Drawing.Font)GetFontFromIFont(this.ocx.get_HeadingsFont());
             }
             set
             {
@@ -126,7 +126,7 @@ namespace AxDataDynamics.DynamiCube.Interop
                 {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FieldFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
-                return (System.Drawing.Font)GetFontFromIFont(this.ocx.FieldFont);
+                return (System.Drawing.Font)GetFontFromIFont(this.ocx.get_FieldFont());
             }
             set
             {
@@ -631,7 +631,7 @@ namespace AxDataDynamics.DynamiCube.Interop
                 {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TotalsFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
-                return (System.Drawing.Font)GetFontFromIFont(this.ocx.TotalsFont);
+                return (System.Drawing.Font)GetFontFromIFont(this.ocx.get_TotalsFont());
             }
             set
             {
@@ -1123,7 +1123,7 @@ namespace AxDataDynamics.DynamiCube.Interop
             {
                 // Font follows the same fallback as the colour overrides. It uses the base Font
                 // until the control is attached and PropsValid is true.
-                if ((ocx != null) && this.PropsValid()) return (System.Drawing.Font)GetFontFromIFont(this.ocx.Font);
+                if ((ocx != null) && this.PropsValid()) return (System.Drawing.Font)GetFontFromIFont(this.ocx.get_Font());
                 return base.Font;
             }
             set
@@ -1881,7 +1881,7 @@ namespace AxDataDynamics.DynamiCube.Interop
                 {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FilteredFieldFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
-                return (System.Drawing.Font)GetFontFromIFont(this.ocx.FilteredFieldFont);
+                return (System.Drawing.Font)GetFontFromIFont(this.ocx.get_FilteredFieldFont());
             }
             set
             {
@@ -1957,7 +1957,7 @@ namespace AxDataDynamics.DynamiCube.Interop
                 {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("HeaderFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
-                return (System.Drawing.Font)GetFontFromIFont(this.ocx.HeaderFont);
+                return (System.Drawing.Font)GetFontFromIFont(this.ocx.get_HeaderFont());
             }
             set
             {
@@ -2033,7 +2033,7 @@ namespace AxDataDynamics.DynamiCube.Interop
                 {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FooterFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
-                return (System.Drawing.Font)GetFontFromIFont(this.ocx.FooterFont);
+                return (System.Drawing.Font)GetFontFromIFont(this.ocx.get_FooterFont());
             }
             set
             {
@@ -2246,15 +2246,15 @@ namespace AxDataDynamics.DynamiCube.Interop
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="KeyPressEvent"]/*' />
-        public event IDCubeEvents_KeyPressEventHandler KeyPressEvent;
+        public event KeyPressEventHandler KeyPressEvent;
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="KeyDownEvent"]/*' />
-        public event IDCubeEvents_KeyDownEventHandler KeyDownEvent;
+        public event KeyDownEventHandler KeyDownEvent;
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="KeyUpEvent"]/*' />
-        public event IDCubeEvents_KeyUpEventHandler KeyUpEvent;
+        public event KeyUpEventHandler KeyUpEvent;
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="ClickEvent"]/*' />
@@ -2266,23 +2266,23 @@ namespace AxDataDynamics.DynamiCube.Interop
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="MouseDownEvent"]/*' />
-        public event IDCubeEvents_MouseDownEventHandler MouseDownEvent;
+        public event MouseDownEventHandler MouseDownEvent;
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="MouseMoveEvent"]/*' />
-        public event IDCubeEvents_MouseMoveEventHandler MouseMoveEvent;
+        public event MouseMoveEventHandler MouseMoveEvent;
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="MouseUpEvent"]/*' />
-        public event IDCubeEvents_MouseUpEventHandler MouseUpEvent;
+        public event MouseUpEventHandler MouseUpEvent;
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="FetchAttributes"]/*' />
-        public event IDCubeEvents_FetchAttributesEventHandler FetchAttributes;
+        public event FetchAttributesEventHandler FetchAttributes;
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="Error"]/*' />
-        public event IDCubeEvents_ErrorEventHandler Error;
+        public event ErrorEventHandler Error;
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="QueryCompleted"]/*' />
@@ -2306,11 +2306,11 @@ namespace AxDataDynamics.DynamiCube.Interop
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="Expand"]/*' />
-        public event IDCubeEvents_ExpandEventHandler Expand;
+        public event ExpandEventHandler Expand;
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="LoadProgress"]/*' />
-        public event IDCubeEvents_LoadProgressEventHandler LoadProgress;
+        public event LoadProgressEventHandler LoadProgress;
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="InvalidFilter"]/*' />
@@ -2318,7 +2318,7 @@ namespace AxDataDynamics.DynamiCube.Interop
 
 
         /// <include file='doc\axdcube.xml' path='doc/event[@name="BeforeQuery"]/*' />
-        public event IDCubeEvents_BeforeQueryEventHandler BeforeQuery;
+        public event BeforeQueryEventHandler BeforeQuery;
 
 
         /// <include file='doc\axdcube.xml' path='doc/method[@name="Save"]/*' />
@@ -2354,7 +2354,7 @@ namespace AxDataDynamics.DynamiCube.Interop
 
 
         /// <include file='doc\axdcube.xml' path='doc/method[@name="get_ColHeading"]/*' />
-        public virtual object get_ColHeading(int column, int depth)
+        public virtual object ColHeading(int column, int depth)
         {
             if (ocx == null)
             {
@@ -2370,7 +2370,7 @@ namespace AxDataDynamics.DynamiCube.Interop
 
 
         /// <include file='doc\axdcube.xml' path='doc/method[@name="get_RowHeading"]/*' />
-        public virtual object get_RowHeading(int row, int depth)
+        public virtual object RowHeading(int row, int depth)
         {
             if (ocx == null)
             {
@@ -2380,6 +2380,15 @@ namespace AxDataDynamics.DynamiCube.Interop
             object result =this.ocx.get_RowHeading(row, depth);
             return result;
 
+        }
+
+
+        /// <summary>
+        /// Value of the data cell at row and column, as gbrisaNexValue reads it.
+        /// </summary>
+        public virtual object DataValue(int row, int column)
+        {
+            return this.gbrisaNexValue(row, column);
         }
 
 

@@ -233,6 +233,10 @@ namespace DataDynamics.DynamiCube.Interop
         [DispId(6002)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         void set_Picture([In][MarshalAs(UnmanagedType.Interface)] ref StdPicture retval);
+
+        string Name { get; }
+        string Caption { get; set; }
+        bool Visible { get; set; }
     }
 
     /// <summary>
@@ -246,6 +250,10 @@ namespace DataDynamics.DynamiCube.Interop
         DCRow = 2,
         DCData = 3,
         DCPage = 4,
+        ddCubeDetailField = DCHidden,
+        ddCubeColumnField = DCColumn,
+        ddCubeRowField = DCRow,
+        ddCubeDataField = DCData,
     }
 
     public enum RankStyle
@@ -296,6 +304,25 @@ namespace DataDynamics.DynamiCube.Interop
         [TypeLibFunc((short)64)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         void CopyTo([In][MarshalAs(UnmanagedType.Interface)] Field newField);
+
+        /// <summary>
+        /// Properties the program reads and sets. Their DispIds are not in these sources, so they
+        /// are bound through the vtable only (the same holds for IDataItem's).
+        /// </summary>
+        string Name { get; }
+        string VarName { get; }
+        string Caption { get; set; }
+        short Position { get; set; }
+        OrientationConstants Orientation { get; set; }
+        bool Visible { get; set; }
+        int Width { get; set; }
+        string NumberFormat { get; set; }
+        short DataType { get; set; }
+        DisplayTypes DisplayAs { get; set; }
+        short RankOn { get; set; }
+        RankStyle RankStyle { get; set; }
+        bool GroupFooterVisible { get; set; }
+        DataItems DataItems { get; }
     }
 
     [Guid("6D63F741-3688-3000-9C0F-00A0C90F29FC")]

@@ -64,5 +64,10 @@ namespace DataDynamics.DynamiCube.Interop
 		/// six without reaching it.
 		/// </summary>
 		DCCT_UNBOUND = 99,
+		/// <summary>
+		/// The program's name for the connection it sets up: an OLE DB provider string, which the
+		/// control opens through ADO.
+		/// </summary>
+		ddCubeCustom = DCCT_ADO,
 	}
 }

@@ -199,5 +199,181 @@ namespace DataDynamics.DynamiCube.Interop
         [DispId(0x25b)]
         [return: MarshalAs(UnmanagedType.Interface)]
         Field GetDataFieldFromColumn([In] int ColumnIndex);
+
+        /// <summary>
+        /// Properties, with the DispIds the AxDCube wrapper gives them. Colours are OLE_COLOR
+        /// values (uint). Where they stand among the methods in the vtable is not in these
+        /// sources.
+        /// </summary>
+        [DispId(41)]
+        string DataSource { get; set; }
+        [DispId(3)]
+        AlignmentConstants RowAlignment { get; set; }
+        [DispId(4)]
+        AlignmentConstants ColAlignment { get; set; }
+        [DispId(5)]
+        HeadingStyles RowStyle { get; set; }
+        [DispId(6)]
+        HeadingStyles ColStyle { get; set; }
+        [DispId(7)]
+        OutlineIconAlignment OutlineIconAlignment { get; set; }
+        [DispId(8)]
+        uint GridColor { get; set; }
+        [DispId(-501)]
+        uint BackColor { get; set; }
+        [DispId(44)]
+        string DCConnect { get; set; }
+        [DispId(45)]
+        string DCDatabaseName { get; set; }
+        [DispId(46)]
+        int ColCount { get; }
+        [DispId(9)]
+        CursorStyles CursorStyle { get; set; }
+        [DispId(10)]
+        uint FieldsBackColor { get; set; }
+        [DispId(11)]
+        uint FieldsForeColor { get; set; }
+        [DispId(12)]
+        uint HeadingsForeColor { get; set; }
+        [DispId(13)]
+        uint HeadingsBackColor { get; set; }
+        [DispId(47)]
+        int RowCount { get; }
+        [DispId(48)]
+        string DCRecordSource { get; set; }
+        [DispId(14)]
+        uint TotalsBackColor { get; set; }
+        [DispId(15)]
+        uint TotalsForeColor { get; set; }
+        [DispId(50)]
+        string Version { get; }
+        [DispId(16)]
+        GridStyles GridStyle { get; set; }
+        [DispId(-513)]
+        uint ForeColor { get; set; }
+        [DispId(17)]
+        bool AllowFiltering { get; set; }
+        [DispId(1)]
+        bool AllowUserPivotFields { get; set; }
+        [DispId(18)]
+        float LeftMargin { get; set; }
+        [DispId(19)]
+        float RightMargin { get; set; }
+        [DispId(20)]
+        float TopMargin { get; set; }
+        [DispId(21)]
+        float BottomMargin { get; set; }
+        [DispId(22)]
+        float HeaderMargin { get; set; }
+        [DispId(23)]
+        float FooterMargin { get; set; }
+        [DispId(51)]
+        string FooterCaption { get; set; }
+        [DispId(52)]
+        string HeaderCaption { get; set; }
+        [DispId(24)]
+        Justification HeaderJustification { get; set; }
+        [DispId(25)]
+        Justification FooterJustification { get; set; }
+        [DispId(26)]
+        short ColPageBreak { get; set; }
+        [DispId(27)]
+        short RowPageBreak { get; set; }
+        [DispId(28)]
+        bool ColHeadingsOnEveryPage { get; set; }
+        [DispId(29)]
+        bool RowHeadingsOnEveryPage { get; set; }
+        [DispId(53)]
+        object DCOptions { get; set; }
+        [DispId(54)]
+        bool AutoDataRefresh { get; set; }
+        [DispId(6787)]
+        bool PageFieldsWrap { get; set; }
+        [DispId(606)]
+        bool IncludeColorsInPrintout { get; set; }
+        [DispId(30)]
+        float PrinterColumnSpacing { get; set; }
+        [DispId(32)]
+        DCConnectTypes DCConnectType { get; set; }
+        [DispId(2)]
+        int DCQueryTimeOut { get; set; }
+        [DispId(58)]
+        string SQLYearPart { get; set; }
+        [DispId(59)]
+        string SQLQuarterPart { get; set; }
+        [DispId(60)]
+        string SQLMonthPart { get; set; }
+        [DispId(61)]
+        string SQLWeekPart { get; set; }
+        [DispId(-504)]
+        BorderStyleConstants BorderStyle { get; set; }
+        [DispId(62)]
+        int SelStartCol { get; set; }
+        [DispId(63)]
+        int SelStartRow { get; set; }
+        [DispId(64)]
+        int SelEndCol { get; set; }
+        [DispId(65)]
+        int SelEndRow { get; set; }
+        [DispId(33)]
+        bool AllowSplitters { get; set; }
+        [DispId(34)]
+        bool QueryByPass { get; set; }
+        [DispId(66)]
+        string DataPath { get; set; }
+        [DispId(40)]
+        string DataNotAvailableCaption { get; set; }
+        [DispId(200)]
+        Fields Fields { get; }
+        [DispId(201)]
+        Fields RowFields { get; }
+        [DispId(202)]
+        Fields ColFields { get; }
+        [DispId(203)]
+        Fields DataFields { get; }
+        [DispId(205)]
+        Fields HiddenFields { get; }
+        [DispId(531)]
+        Fields PageFields { get; }
+        [DispId(534)]
+        bool PageFieldsVisible { get; set; }
+        [DispId(547)]
+        PrtOrientation PrinterOrientation { get; set; }
+        [DispId(591)]
+        uint CubeBackColor { get; set; }
+        [DispId(592)]
+        uint FilteredFieldBackColor { get; set; }
+        [DispId(593)]
+        uint FilteredFieldForeColor { get; set; }
+        [DispId(595)]
+        uint HeaderBackColor { get; set; }
+        [DispId(596)]
+        uint HeaderForeColor { get; set; }
+        [DispId(598)]
+        uint FooterBackColor { get; set; }
+        [DispId(599)]
+        uint FooterForeColor { get; set; }
+        [DispId(605)]
+        int LoadProgressNotifyDelay { get; set; }
+        [DispId(554)]
+        bool PrintRowFieldNames { get; set; }
+        [DispId(555)]
+        bool PrintColFieldNames { get; set; }
+        [DispId(557)]
+        short DriverPrompt { get; set; }
+        [DispId(571)]
+        string Password { get; set; }
+        [DispId(-521)]
+        MousePointerConstants MousePointer { get; set; }
+        [DispId(574)]
+        bool PrinterSizeToFit { get; set; }
+        [DispId(611)]
+        string PrinterJobName { get; set; }
+        /// <summary>
+        /// Width of a column of the grid, an indexed property read and set through these two
+        /// accessors.
+        /// </summary>
+        float get_ColWidth([In] int Column);
+        void set_ColWidth([In] int Column, [In] float retval);
     }
 }

@@ -1039,9 +1039,31 @@ namespace DataDynamics.DynamiCube.Interop
 			m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer) container;
 		}
 
+		/// <summary>
+		/// Unadvises every sink still connected and releases the connection point.
+		/// </summary>
+		private void Cleanup()
+		{
+			lock (this)
+			{
+				if (m_ConnectionPoint == null)
+					return;
+				foreach (IDCubeEvents_SinkHelper tmp in m_aEventSinkHelpers)
+					m_ConnectionPoint.Unadvise(tmp.m_dwCookie);
+				Marshal.ReleaseComObject(m_ConnectionPoint);
+				m_ConnectionPoint = null;
+				m_aEventSinkHelpers = null;
+			}
+		}
+
+		~IDCubeEvents_EventProvider()
+		{
+			Cleanup();
+		}
+
 		public void Dispose()
 		{
-			this.Finalize();
+			Cleanup();
 			// Runs after the cleanup call so the runtime does not run this object's finalizer
 			// again later.
 			GC.SuppressFinalize(this);
