@@ -73,7 +73,6 @@ Namespace C1.Win.C1Command
             End Get
             Set(value As String)
                 _CaptionText = value
-                ToolTipText = value
             End Set
         End Property
     End Class
