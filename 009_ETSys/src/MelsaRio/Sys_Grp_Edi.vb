@@ -503,7 +503,7 @@ Public Class Sys_Grp_Edi
 
         ' Loads this group's existing links into P_Data under cTable. TabGru below reads that
         ' table by name.
-        Me.P_Data.M_DBCreate(cTable, "syx_syg_id = " & Me.P_DBId.ToString, Nothing)
+        Me.P_Data.M_DBCreate(cTable, "syx_syg_id = " & Me.P_DBId.ToString, CType(Nothing, SqlClient.SqlParameter()))
 
         TabRef = Me.P_Data.Tables("Grd_Usuarios")
         TabGru = Me.P_Data.Tables(cTable)
