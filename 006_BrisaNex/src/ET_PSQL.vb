@@ -1,4 +1,5 @@
 Imports Npgsql
+Imports System.Text.RegularExpressions
 
 ''' <summary>
 ''' PostgreSQL implementation of ET_DB. It hands out the SQL templates for String.Format and
@@ -6,6 +7,14 @@ Imports Npgsql
 ''' </summary>
 Friend Class ET_PSQL
     Implements ET_DB
+
+    ''' <summary>
+    ''' Dates keep SQL Server's datetime meaning: a DateTime of any kind, DbType.DateTime included,
+    ''' is a timestamp without time zone.
+    ''' </summary>
+    Shared Sub New()
+        AppContext.SetSwitch("Npgsql.EnableLegacyTimestampBehavior", True)
+    End Sub
 
     ''' <summary>
     ''' The condition is never true, so this returns no rows but still returns the table's
@@ -206,6 +215,66 @@ Friend Class ET_PSQL
 
 
     ''' <summary>
+    ''' Adapts the SQL Server syntax the application's SQL uses to PostgreSQL, outside string
+    ''' literals: SELECT TOP n (also inside a sub-query) becomes LIMIT n at the end of that SELECT,
+    ''' [name] becomes name (or "name" when it is not a plain identifier) and [dbo]. is dropped,
+    ''' DATEPART(part, x) takes the part as text, and column names holding "@" (syu_@ssl) are
+    ''' quoted; in parameter names (@losyu_@ssl) the inner "@" becomes "_".
+    ''' </summary>
+    Friend Shared Function M_AdaptSql(cSql As String) As String
+        If String.IsNullOrEmpty(cSql) Then Return cSql
+
+        ' String literals are set aside, so nothing inside them is changed.
+        Dim aLiterals As New List(Of String)
+        Dim cText As String = Regex.Replace(cSql, "'(?:[^']|'')*'",
+                                            Function(m)
+                                                aLiterals.Add(m.Value)
+                                                Return ChrW(1) & (aLiterals.Count - 1).ToString() & ChrW(1)
+                                            End Function)
+
+        cText = Regex.Replace(cText, "\[dbo\]\.", String.Empty, RegexOptions.IgnoreCase)
+        cText = Regex.Replace(cText, "\[([^\]]+)\]",
+                              Function(m) If(Regex.IsMatch(m.Groups(1).Value, "^[A-Za-z_]\w*$"), m.Groups(1).Value, """" & m.Groups(1).Value & """"))
+        cText = Regex.Replace(cText, "\b(datepart\s*\(\s*)([A-Za-z]+)(\s*,)", "$1'$2'$3", RegexOptions.IgnoreCase)
+        cText = Regex.Replace(cText, "(?<![\w@""])(@?)([A-Za-z_]\w*(?:@\w+)+)",
+                              Function(m) If(m.Groups(1).Value = "@", "@" & m.Groups(2).Value.Replace("@", "_"), """" & m.Groups(2).Value.ToLowerInvariant() & """"))
+
+        Dim oTop As New Regex("\bselect\s+(distinct\s+)?top\s*\(?\s*(\d+)\s*\)?\s+", RegexOptions.IgnoreCase)
+        Dim oMatch As Match = oTop.Match(cText)
+        While oMatch.Success
+            Dim nStart As Integer = oMatch.Index + oMatch.Length
+            Dim nEnd As Integer = nStart
+            Dim nDepth As Integer = 0
+            ' The SELECT ends at the bracket that closes its sub-query, at ";" or at the end.
+            While nEnd < cText.Length
+                Dim c As Char = cText(nEnd)
+                If c = "("c Then
+                    nDepth += 1
+                ElseIf c = ")"c Then
+                    If nDepth = 0 Then Exit While
+                    nDepth -= 1
+                ElseIf c = ";"c AndAlso nDepth = 0 Then
+                    Exit While
+                End If
+                nEnd += 1
+            End While
+            cText = cText.Substring(0, oMatch.Index) & "select " & oMatch.Groups(1).Value &
+                    cText.Substring(nStart, nEnd - nStart).TrimEnd() & " limit " & oMatch.Groups(2).Value & cText.Substring(nEnd)
+            oMatch = oTop.Match(cText)
+        End While
+
+        Return Regex.Replace(cText, ChrW(1) & "(\d+)" & ChrW(1), Function(m) aLiterals(CInt(m.Groups(1).Value)))
+    End Function
+
+    ''' <summary>
+    ''' Parameter names follow the text: the "@" inside a name (losyu_@ssl) becomes "_".
+    ''' </summary>
+    Friend Shared Function M_AdaptParameterName(cName As String) As String
+        If String.IsNullOrEmpty(cName) OrElse cName.IndexOf("@"c, 1) < 0 Then Return cName
+        Return cName.Substring(0, 1) & cName.Substring(1).Replace("@", "_")
+    End Function
+
+    ''' <summary>
     ''' Owns its NpgsqlConnection. GetConnection hands out that same object, so disposing this
     ''' wrapper also affects the connection given out.
     ''' </summary>
@@ -337,7 +406,7 @@ Friend Class ET_PSQL
                 Return Me.sqlCommand.CommandText
             End Get
             Set(value As String)
-                Me.sqlCommand.CommandText = value
+                Me.sqlCommand.CommandText = M_AdaptSql(value)
             End Set
         End Property
 
@@ -518,7 +587,21 @@ Friend Class ET_PSQL
         ''' interface.
         ''' </summary>
         Private Function Fill(dataTable As DataTable) As Integer Implements ET_DBDataAdapter.Fill
-            Return Me.sqlDataAdapter.Fill(dataTable)
+            If dataTable.Columns.Count > 0 Then Return Me.sqlDataAdapter.Fill(dataTable)
+
+            ' PostgreSQL has no tinyint: the schema keeps SQL Server's tinyint and bit columns as
+            ' smallint, and they come back as Byte, as SqlClient returns tinyint.
+            Dim oRead As New DataTable
+            Dim nRows As Integer = Me.sqlDataAdapter.Fill(oRead)
+            For Each oColumn As DataColumn In oRead.Columns
+                dataTable.Columns.Add(oColumn.ColumnName, If(oColumn.DataType Is GetType(Short), GetType(Byte), oColumn.DataType))
+            Next
+            dataTable.BeginLoadData()
+            For Each oRow As DataRow In oRead.Rows
+                dataTable.LoadDataRow(oRow.ItemArray, True)
+            Next
+            dataTable.EndLoadData()
+            Return nRows
 
         End Function
 
@@ -549,7 +632,7 @@ Friend Class ET_PSQL
         End Sub
 
         Public Sub New(parameterName As String, value As Object)
-            Me.sqlParameter = New NpgsqlParameter(parameterName, value)
+            Me.sqlParameter = New NpgsqlParameter(M_AdaptParameterName(parameterName), value)
         End Sub
 
         Public Property Precision As Byte Implements ET_DBParameter.Precision
@@ -608,7 +691,7 @@ Friend Class ET_PSQL
                 Return Me.sqlParameter.ParameterName
             End Get
             Set(value As String)
-                Me.sqlParameter.ParameterName = value
+                Me.sqlParameter.ParameterName = M_AdaptParameterName(value)
             End Set
         End Property
 
