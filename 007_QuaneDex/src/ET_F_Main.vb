@@ -592,24 +592,38 @@ Public Class ET_F_Main
 #Region "App Events"
 
     Private _oldCaption As String
+    'control de texto con el foco en la ventana activa
+    Public Function M_ActiveTextBox() As TextBoxBase
+        Dim oControl As Control = Me.ActiveMdiChild
+        Do While TypeOf oControl Is ContainerControl AndAlso CType(oControl, ContainerControl).ActiveControl IsNot Nothing
+            oControl = CType(oControl, ContainerControl).ActiveControl
+        Loop
+        Return TryCast(oControl, TextBoxBase)
+    End Function
+
     'evento para cortar
     Public Sub M_App_Cut()
+        M_ActiveTextBox()?.Cut()
     End Sub
 
     'evento para copiar
     Public Sub M_App_Copy()
+        M_ActiveTextBox()?.Copy()
     End Sub
 
     'evento para pegar
     Public Sub M_App_Paste()
+        M_ActiveTextBox()?.Paste()
     End Sub
 
     'desacer
     Public Sub M_App_Undo()
+        M_ActiveTextBox()?.Undo()
     End Sub
 
     'rehacer
     Public Sub M_App_Redo()
+        TryCast(M_ActiveTextBox(), RichTextBox)?.Redo()
     End Sub
 
     'evento para imprimir

@@ -39,6 +39,24 @@ Partial Public Class _WinMain
     Private Sub mn_File_Quit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mn_File_Quit.Click
         M_App_Close()
     End Sub
+    Private Sub mn_Edit_Undo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mn_Edit_Undo.Click
+        M_App_Undo()
+    End Sub
+    Private Sub mn_Edit_Redo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mn_Edit_Redo.Click
+        M_App_Redo()
+    End Sub
+    Private Sub mn_Edit_Cut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mn_Edit_Cut.Click
+        M_App_Cut()
+    End Sub
+    Private Sub mn_Edit_Copy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mn_Edit_Copy.Click
+        M_App_Copy()
+    End Sub
+    Private Sub mn_Edit_Paste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mn_Edit_Paste.Click
+        M_App_Paste()
+    End Sub
+    Private Sub mn_Edit_Select_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mn_Edit_Select.Click
+        M_ActiveTextBox()?.SelectAll()
+    End Sub
 
     Private Sub mn_FacturaEmitidaBuscar_Click(sender As Object, e As EventArgs) Handles mn_FacturaEmitidaBuscar.Click
         ' Search windows open with id 1, so each has a single window with "1" in its id. Editors
@@ -423,6 +441,12 @@ Partial Public Class _WinMain
 
         ' Idioma, formatos y resto de configuraciones globales del sistema
         M_SetLanguage(MenuStrip1, ToolStrip1)
+
+        ' Permisos del usuario sobre el menú y la barra de herramientas
+        If P_App_HasUserControl Then
+            P_App_Security.M_SetSecurityRulesMainMenu(Me, MenuStrip1)
+            P_App_Security.M_SetSecurityRulesToolBar(Me, ToolStrip1)
+        End If
 
         Dim bNuevaEmpresa As Boolean
         If P_EmpresaActiva > 0 Then
