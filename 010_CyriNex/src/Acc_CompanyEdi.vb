@@ -92,9 +92,9 @@ Public Class Acc_CompanyEdi
 
     Private Sub TxtNif_E_ControlValid(ByRef oValue As Object, ByRef cValue As String, oSender As TormeLio.ET_C_TextBox) Handles TxtNif.E_ControlValid
         Dim ETSys As New ET_System.ET_System
-        If Not ETSys.ET_Sys_ValVatNumber(cValue) Then
+        If Not ETSys.ET_Sys_ValVatNumber(cValue, 64) Then
             ' An invalid NIF is accepted if the user answers yes.
-            If Pregunta(1000006, Nothing, P_App.P_ETLanguage) = MsgBoxResult.No Then
+            If Pregunta(6, Nothing, P_App.P_ETLanguage) = MsgBoxResult.No Then
                 TxtNif.P_ValidOk = False
                 Exit Sub
             End If
