@@ -11,3 +11,6 @@ start() { # name exe args...
     fi
 }
 start agencyserver stubs/AgencyServer/bin/Debug/AgencyServer.exe 8095
+if ! pgrep -f "http.server 8096" >/dev/null; then
+    nohup python3 -m http.server 8096 --bind 127.0.0.1 --directory stubs/UpdateServer >/tmp/updateserver.log 2>&1 &
+fi

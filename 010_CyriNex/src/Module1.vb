@@ -366,7 +366,7 @@ Module Module1
     End Sub
 
     Public Function CYRINEX_RemoteVersionFile() As String
-        Return "http://updates.example/CyriNex/version.txt"
+        Return My.Settings.ET_UpdateServer & "version.txt"
     End Function
 
     ''' <summary>

@@ -89,7 +89,7 @@ Public Class Sys_Update
                 If client IsNot Nothing AndAlso client.IsBusy Then
                     client.CancelAsync()
                 Else
-                    DownloadFile("http://updates.example/CyriNex/Actualiza.exe", LocalFileUnzip)
+                    DownloadFile(My.Settings.ET_UpdateServer & "Actualiza.exe", LocalFileUnzip)
                 End If
             End If
         End If

@@ -115,6 +115,15 @@ Namespace My
                 Me("ET_Idioma") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://updates.example/CyriNex/")>  _
+        Public ReadOnly Property ET_UpdateServer() As String
+            Get
+                Return CType(Me("ET_UpdateServer"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
