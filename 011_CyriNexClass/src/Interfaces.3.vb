@@ -39,7 +39,7 @@ Partial Module Interfaces
         Public Overrides Sub M_Start(acy_id As Integer)
             P_Cancel = False
             AcyId = acy_id
-            TipoProceso = TiposProceso.CuentasOperaciones
+            TipoProceso = 1
 
             PreparaConexion(acy_id)
 
@@ -229,27 +229,27 @@ Partial Module Interfaces
         Protected Friend Function GetMedioCobroPago(ByVal n000014 As Short) As Byte
             Select Case n000014
                 Case 1 ' metalico
-                    GetMedioCobroPago = Cobros.Cobro.TipoMedioCobro.eCobMetalico
+                    GetMedioCobroPago = SysTipos.SysTipoMedio.valOtros
                 Case 2 ' cheque
-                    GetMedioCobroPago = Cobros.Cobro.TipoMedioCobro.eCobCheque
+                    GetMedioCobroPago = SysTipos.SysTipoMedio.valCheque
                 Case 3 ' tarjeta
-                    GetMedioCobroPago = Cobros.Cobro.TipoMedioCobro.eCobMetalico
+                    GetMedioCobroPago = SysTipos.SysTipoMedio.valOtros
                 Case 4 ' P.Pendiente
-                    GetMedioCobroPago = Cobros.Cobro.TipoMedioCobro.eCobMetalico
+                    GetMedioCobroPago = SysTipos.SysTipoMedio.valOtros
                 Case 5 ' Título
-                    GetMedioCobroPago = Cobros.Cobro.TipoMedioCobro.eCobMetalico
+                    GetMedioCobroPago = SysTipos.SysTipoMedio.valOtros
                 Case 7 ' Pagaré
-                    GetMedioCobroPago = Cobros.Cobro.TipoMedioCobro.eCobOtros
+                    GetMedioCobroPago = SysTipos.SysTipoMedio.valOtros
                 Case 9 ' REM Anticipo 
-                    GetMedioCobroPago = Cobros.Cobro.TipoMedioCobro.eCobOtros
+                    GetMedioCobroPago = SysTipos.SysTipoMedio.valOtros
                 Case 20 ' Giro bancario
-                    GetMedioCobroPago = Cobros.Cobro.TipoMedioCobro.eCobMetalico
+                    GetMedioCobroPago = SysTipos.SysTipoMedio.valOtros
                 Case 100 ' Compensación B.I. 95.2
-                    GetMedioCobroPago = Cobros.Cobro.TipoMedioCobro.eCobOtros
+                    GetMedioCobroPago = SysTipos.SysTipoMedio.valOtros
             End Select
 
             If GetMedioCobroPago = 0 Then
-                GetMedioCobroPago = Cobros.Cobro.TipoMedioCobro.eCobOtros
+                GetMedioCobroPago = SysTipos.SysTipoMedio.valOtros
             End If
         End Function
 
@@ -325,113 +325,9 @@ Partial Module Interfaces
 
         Const valOneAsByte As Byte = 1
 
-        ''' <summary>
-        ''' Only invoices in batches still pending (eds_siipen = 1, eds_tipo = 0) and with line type
-        ''' 1 are read. Clearing eds_siipen on save keeps them from being read again.
-        ''' </summary>
-        Const sqlFacturasEmitidas As String = "SELECT dbo.fact1.f1f_id, Serie.tb2_texto, dbo.fact1.f1f_numero, dbo.fact1.f1f_fecha, dbo.fact1.f1f_base, " +
-                      "dbo.fact1.f1f_anulad, dbo.Cliente.cli_nombre, dbo.Cliente.cli_nif, dbo.Pais.pai_ccod, dbo.fact1.f1f_f1f_re, dbo.fact1.f1f_rectif, dbo.fact1.f1f_003026, " +
-                      "dbo.fact1.f1f_billin, dbo.fact1.f1f_dcrea, EDI_ENVI_ALVIRIO.eds_id, dbo.cia.cia_numfac, dbo.cia.cia_303tip, dbo.Pais.pai_tipo, dbo.Cliente2.cli_NoRoi, " +
-                      "dbo.fact1.f1f_iva, dbo.fact1.f1f_reclam " +
-                      "FROM dbo.fact1 " +
-                      "INNER JOIN dbo.Cia ON dbo.fact1.f1f_cia_id = dbo.Cia.cia_id " +
-                      "Inner join EDI_ENVI_LIN_ALVIRIO on EDI_ENVI_LIN_ALVIRIO.ds2_x_id = dbo.fact1.f1f_id and EDI_ENVI_LIN_ALVIRIO.ds2_tipo = 1 " +
-                      "Inner join EDI_ENVI_ALVIRIO on EDI_ENVI_LIN_ALVIRIO.ds2_eds_id = EDI_ENVI_ALVIRIO.eds_id and EDI_ENVI_ALVIRIO.eds_siipen = 1 " +
-                      "INNER JOIN dbo.Cliente ON dbo.Fact1.f1f_cli_id = dbo.Cliente.cli_id " +
-                      "INNER JOIN dbo.Cliente2 ON dbo.Cliente.cli_id = dbo.Cliente2.cli_id " +
-                      "INNER JOIN dbo.Pais ON dbo.Cliente.cli_pai_id = dbo.Pais.pai_id " +
-                      "INNER JOIN dbo.tab_2 AS Serie ON dbo.fact1.f1f_q_seri = Serie.tb2_codigo AND Serie.tb2_tb1_id = 3020 " +
-                      "WHERE dbo.cia.cia_nif = @locianif and EDI_ENVI_ALVIRIO.eds_tipo = 0"
-
-        ''' <summary>
-        ''' Lines flagged f1l_excsii are left out. Rows are grouped per invoice and tax combination,
-        ''' with the base summed. The outer join keeps lines with no Q_340_Prop row, whose columns
-        ''' then come back null.
-        ''' </summary>
-        Const sqlFacturasEmitidasIva As String = "SELECT dbo.Faclin1.f1l_f1f_id, dbo.Faclin1.f1l_qiv_id, dbo.Faclin1.f1l_003004, dbo.Fac_Conc.fco_catego, dbo.Faclin1.f1l_003025, " +
-                      "dbo.Faclin1.f1l_003022, dbo.Faclin1.f1l_igic, dbo.fact1.f1f_nBien, dbo.Q_340_Prop.q34_003023, " +
-                      "dbo.Q_340_Prop.q34_nvalsii, dbo.Q_340_Prop.q34_cvalsii, sum(dbo.Faclin1.f1l_base) as base " +
-                      "FROM dbo.Faclin1 " +
-                      "Inner join dbo.Fact1 on dbo.Faclin1.f1l_f1f_id = dbo.Fact1.f1f_id and dbo.Faclin1.f1l_excsii = 0 " +
-                      "Inner join EDI_ENVI_LIN_ALVIRIO on EDI_ENVI_LIN_ALVIRIO.ds2_x_id = dbo.fact1.f1f_id and EDI_ENVI_LIN_ALVIRIO.ds2_tipo = 1 " +
-                      "Inner join EDI_ENVI_ALVIRIO on ds2_eds_id = eds_id and eds_siipen = 1 " +
-                      "inner join dbo.Cia ON dbo.fact1.f1f_cia_id = dbo.Cia.cia_id " +
-                      "inner join dbo.Fac_Conc on dbo.Faclin1.f1l_fco_id = dbo.Fac_Conc.fco_id " +
-                      "left outer join dbo.Q_340_Prop on dbo.Q_340_Prop.q34_x_id = dbo.Faclin1.f1l_id and dbo.Q_340_Prop.q34_001014 = 4 " +
-                      "WHERE dbo.cia.cia_nif = @locianif and EDI_ENVI_ALVIRIO.eds_tipo = 0 " +
-                      "group by dbo.Faclin1.f1l_f1f_id, dbo.Faclin1.f1l_qiv_id, dbo.Faclin1.f1l_003004, dbo.Fac_Conc.fco_catego, dbo.Faclin1.f1l_003025, " +
-                      "dbo.Faclin1.f1l_003022, dbo.Faclin1.f1l_igic, dbo.fact1.f1f_nBien, dbo.Q_340_Prop.q34_003023, " +
-                      "dbo.Q_340_Prop.q34_nvalsii, dbo.Q_340_Prop.q34_cvalsii"
-
-        Const sqlFacturaEmitida As String = "SELECT dbo.fact1.f1f_id, Serie.tb2_texto, dbo.fact1.f1f_numero, dbo.fact1.f1f_fecha, dbo.fact1.f1f_base, " +
-                      "dbo.fact1.f1f_iva, dbo.cia.cia_numfac, dbo.fact1.f1f_dCrea " +
-                      "FROM dbo.fact1 " +
-                      "INNER JOIN dbo.tab_2 AS Serie ON dbo.fact1.f1f_q_seri = Serie.tb2_codigo AND Serie.tb2_tb1_id = 3020 " +
-                      "INNER JOIN dbo.Cia ON dbo.fact1.f1f_cia_id = dbo.Cia.cia_id " +
-                      "where dbo.fact1.f1f_id = @lof1fid"
-
-        ''' <summary>
-        ''' Line types 2 and 3 both select received invoices.
-        ''' </summary>
-        Const sqlFacturasRecibidas As String = "SELECT dbo.fact2.f2f_id, dbo.fact2.f2f_numero, dbo.fact2.f2f_fcfact, dbo.fact2.f2f_fecha, dbo.fact2.f2f_dCrea, dbo.fact2.f2f_total, " +
-                      "dbo.fact2.f2f_anulad, dbo.Proveed.pvd_nombre, dbo.Proveed.pvd_nif, dbo.Pais.pai_ccod, dbo.fact2.f2f_f2f_re, dbo.fact2.f2f_ccaja, dbo.fact2.f2f_003027, " +
-                      "EDI_ENVI_ALVIRIO.eds_id, dbo.fact2.f2f_fcrec, dbo.cia.cia_303tip, dbo.Pais.pai_tipo, dbo.fact2.f2f_autofa " +
-                      "FROM dbo.Fact2 " +
-                      "INNER JOIN dbo.Cia ON dbo.fact2.f2f_cia_id = dbo.Cia.cia_id " +
-                      "Inner join EDI_ENVI_LIN_ALVIRIO on EDI_ENVI_LIN_ALVIRIO.ds2_x_id = dbo.fact2.f2f_id and EDI_ENVI_LIN_ALVIRIO.ds2_tipo in (2,3) " +
-                      "Inner join EDI_ENVI_ALVIRIO on EDI_ENVI_LIN_ALVIRIO.ds2_eds_id = EDI_ENVI_ALVIRIO.eds_id and EDI_ENVI_ALVIRIO.eds_siipen = 1 " +
-                      "INNER JOIN dbo.Proveed ON dbo.fact2.f2f_pvd_id = dbo.Proveed.pvd_id " +
-                      "INNER JOIN dbo.Pais ON dbo.Proveed.pvd_pai_id = dbo.Pais.pai_id " +
-                      "WHERE dbo.cia.cia_nif = @locianif and EDI_ENVI_ALVIRIO.eds_tipo = 0"
-
-        ''' <summary>
-        ''' A line with no Q_340_Prop row gets 1 for q34_003024 instead of null. Base and VAT are
-        ''' summed per group.
-        ''' </summary>
-        Const sqlFacturasRecibidasIva As String = "SELECT dbo.faclin2.f2l_f2f_id, dbo.faclin2.f2l_qiv_id, dbo.faclin2.f2l_qiv_au, " +
-                      "isnull(dbo.Q_340_Prop.q34_003024, 1) as q34_003024, dbo.fact2.f2f_anulad, dbo.Faclin2.f2l_autoEx, sum(f2l_base) as base, sum(f2l_iva) as iva " +
-                      "FROM dbo.Faclin2 " +
-                      "Inner join dbo.Fact2 on dbo.faclin2.f2l_f2f_id = dbo.fact2.f2f_id and dbo.Faclin2.f2l_excsii = 0 " +
-                      "Inner join EDI_ENVI_LIN_ALVIRIO on EDI_ENVI_LIN_ALVIRIO.ds2_x_id = dbo.fact2.f2f_id and EDI_ENVI_LIN_ALVIRIO.ds2_tipo in (2,3) " +
-                      "Inner join EDI_ENVI_ALVIRIO on EDI_ENVI_LIN_ALVIRIO.ds2_eds_id = EDI_ENVI_ALVIRIO.eds_id and EDI_ENVI_ALVIRIO.eds_siipen = 1 " +
-                      "inner join dbo.Cia ON dbo.fact2.f2f_cia_id = dbo.Cia.cia_id " +
-                      "left outer join dbo.Q_340_Prop on dbo.Q_340_Prop.q34_x_id = dbo.faclin2.f2l_id and dbo.Q_340_Prop.q34_001014 = 4 " +
-                      "WHERE dbo.cia.cia_nif = @locianif and EDI_ENVI_ALVIRIO.eds_tipo = 0 " +
-                      "group by dbo.faclin2.f2l_f2f_id, dbo.faclin2.f2l_qiv_id, dbo.faclin2.f2l_qiv_au,  isnull(dbo.Q_340_Prop.q34_003024, 1), dbo.fact2.f2f_anulad, dbo.Faclin2.f2l_autoEx"
 
         Const sqlParamFecha303 As String = "select or2_frCrea from A_Orden2 where or2_id = 1"
 
-        Const sqlCobrosEmitidas As String = "SELECT dbo.Q_CobFac.qcf_id, dbo.fact1.f1f_id, Serie.tb2_texto, dbo.fact1.f1f_numero, " +
-                    "dbo.fact1.f1f_fecha, dbo.fact1.f1f_total, dbo.Cliente.cli_nombre, dbo.Cliente.cli_nif, dbo.Pais.pai_ccod, " +
-                    "dbo.Q_CobFac.qcf_imp, dbo.Q_Cobro.qcb_fecha, dbo.Q_Cobro.qcb_id, EDI_ENVI_ALVIRIO.eds_id " +
-                    "FROM dbo.fact1 " +
-                    "INNER JOIN dbo.Cia ON dbo.fact1.f1f_cia_id = dbo.Cia.cia_id " +
-                    "Inner join dbo.Q_CobFac on dbo.Q_CobFac.qcf_f1f_id = dbo.fact1.f1f_id " +
-                    "Inner join dbo.q_cobro on dbo.Q_CobFac.qcf_qcb_id = dbo.q_cobro.qcb_id " +
-                    "INNER JOIN dbo.Cliente ON dbo.Fact1.f1f_cli_id = dbo.Cliente.cli_id " +
-                    "INNER JOIN dbo.Pais ON dbo.Cliente.cli_pai_id = dbo.Pais.pai_id " +
-                    "INNER JOIN dbo.tab_2 AS Serie ON dbo.fact1.f1f_q_seri = Serie.tb2_codigo AND Serie.tb2_tb1_id = 3020 " +
-                    "Inner join EDI_ENVI_LIN_ALVIRIO on EDI_ENVI_LIN_ALVIRIO.ds2_x_id = dbo.Q_CobFac.qcf_id and EDI_ENVI_LIN_ALVIRIO.ds2_tipo = 3 " +
-                    "Inner join EDI_ENVI_ALVIRIO on ds2_eds_id = EDI_ENVI_ALVIRIO.eds_id and EDI_ENVI_ALVIRIO.eds_siipen = 1 " +
-                    "WHERE dbo.cia.cia_nif = @locianif and EDI_ENVI_ALVIRIO.eds_tipo = 0"
-
-        ''' <summary>
-        ''' Only cash-basis received invoices (f2f_ccaja = 1) are included, giving one row per
-        ''' payment link of line type 4. cba_iban is null when the payment line has no bank account.
-        ''' </summary>
-        Const sqlPagosRecibidas As String = "SELECT dbo.Pagfac.pgf_id, dbo.fact2.f2f_id, dbo.fact2.f2f_numero, dbo.fact2.f2f_fcfact, dbo.fact2.f2f_total, " +
-                      "dbo.Proveed.pvd_nombre, dbo.Proveed.pvd_nif, dbo.Pais.pai_ccod, dbo.Pagfac.pgf_imp, " +
-                      "dbo.Paglin.pg2_numero, dbo.Paglin.pg2_fecha, dbo.Paglin.pg2_q_fpag, dbo.Cuenban.cba_iban, EDI_ENVI_ALVIRIO.eds_id " +
-                      "FROM dbo.Fact2 " +
-                      "Inner Join dbo.Cia ON dbo.fact2.f2f_cia_id = dbo.Cia.cia_id and dbo.fact2.f2f_ccaja = 1 " +
-                      "Inner join dbo.Pagfac on dbo.Pagfac.pgf_x_id = dbo.fact2.f2f_id " +
-                      "Inner join dbo.Paglin on dbo.Paglin.pg2_id = dbo.Pagfac.pgf_pg2_id " +
-                      "INNER JOIN dbo.Proveed ON dbo.fact2.f2f_pvd_id = dbo.Proveed.pvd_id " +
-                      "INNER JOIN dbo.Pais ON dbo.Proveed.pvd_pai_id = dbo.Pais.pai_id " +
-                      "Inner join EDI_ENVI_LIN_ALVIRIO on EDI_ENVI_LIN_ALVIRIO.ds2_x_id = dbo.Pagfac.pgf_id and EDI_ENVI_LIN_ALVIRIO.ds2_tipo = 4 " +
-                      "Inner join EDI_ENVI_ALVIRIO on EDI_ENVI_LIN_ALVIRIO.ds2_eds_id = EDI_ENVI_ALVIRIO.eds_id and EDI_ENVI_ALVIRIO.eds_siipen = 1 " +
-                      "left outer join dbo.Cuenban on dbo.Paglin.pg2_cba_id = dbo.Cuenban.cba_id " +
-                      "WHERE dbo.cia.cia_nif = @locianif and EDI_ENVI_ALVIRIO.eds_tipo = 0"
 
     End Class
 

@@ -18,7 +18,7 @@ Partial Public Module Interfaces
         Private Function alvirioFactura2FacturaEmitida(ByVal oAlvirioFactura As alvirioServiceFactEmitidas.LRfacturasEmitidasType) As Facturas.Emitida
 
             Dim oFactura As New Facturas.Emitida()
-            Dim alvirioPeriodo As alvirioServiceFactEmitidas.PeriodoLiquidacionType
+            Dim alvirioPeriodo As alvirioServiceFactEmitidas.RegistroAlvirioPeriodoLiquidacion
 
             With oFactura
                 .ife_acy_id = oDatosEmpresa.acy_id
@@ -43,7 +43,7 @@ Partial Public Module Interfaces
                 .ife_eminif = oAlvirioFactura.IDFactura.IDEmisorFactura.NIF
                 .ife_ge1_em = 64
 
-                .ife_std_em = P_SysTipoDoc.EN_TIF
+                .ife_std_em = SysTipos.SysTipoDoc.valNIFIva
                 .ife_refext = oAlvirioFactura.FacturaExpedida.RefExterna
 
                 If Not oAlvirioFactura.FacturaExpedida.EntidadSucedida Is Nothing Then
@@ -280,7 +280,7 @@ Partial Public Module Interfaces
                     If Not oAlvirioFactura.FacturaExpedida.Contraparte.Item Is Nothing Then
                         ' Contraparte.Item is either an IDOtroType, which carries an id, a country
                         ' and a document type, or a plain NIF string. The plain string is stored
-                        ' with the fixed 64 code and EN_TIF.
+                        ' with the fixed 64 code and the NIF document type.
                         If oAlvirioFactura.FacturaExpedida.Contraparte.Item.GetType = GetType(alvirioServiceFactEmitidas.IDOtroType) Then
                             Dim otroId As alvirioServiceFactEmitidas.IDOtroType = oAlvirioFactura.FacturaExpedida.Contraparte.Item
                             .ife_recnif = otroId.ID
@@ -290,7 +290,7 @@ Partial Public Module Interfaces
                         Else
                             .ife_recnif = oAlvirioFactura.FacturaExpedida.Contraparte.Item
                             .ife_ge1_re = 64
-                            .ife_std_re = P_SysTipoDoc.EN_TIF
+                            .ife_std_re = SysTipos.SysTipoDoc.valNIFIva
                         End If
                     End If
 
@@ -386,7 +386,7 @@ Partial Public Module Interfaces
 
         Private Function alvirioFactura2FacturaRecibida(ByVal oAlvirioFactura As alvirioServiceFactRecibidas.LRFacturasRecibidasType, ByVal cNifRec As String) As Facturas.Recibida
             Dim oFactura As New Facturas.Recibida()
-            Dim alvirioPeriodo As alvirioServiceFactRecibidas.PeriodoLiquidacionType
+            Dim alvirioPeriodo As alvirioServiceFactRecibidas.RegistroAlvirioPeriodoLiquidacion
 
             With oFactura
                 ' The id is the 1-based position in lstFacturasRecibidas. It depends on the caller
@@ -428,14 +428,14 @@ Partial Public Module Interfaces
                     .ifr_std_em = P_SysTipoDoc.M_GetValue(otroId.IDType)
                 Else
                     .ifr_eminif = oAlvirioFactura.IDFactura.IDEmisorFactura.Item
-                    .ifr_std_em = P_SysTipoDoc.EN_TIF
+                    .ifr_std_em = SysTipos.SysTipoDoc.valNIFIva
                 End If
 
                 ' The recipient is always the file holder, stored with the fixed 64 code and
-                ' EN_TIF.
+                ' the NIF document type.
                 .ifr_recnif = cNifRec
                 .ifr_ge1_re = 64
-                .ifr_std_re = P_SysTipoDoc.EN_TIF
+                .ifr_std_re = SysTipos.SysTipoDoc.valNIFIva
 
                 .ifr_stc_id = oAlvirioFactura.FacturaRecibida.TipoFactura + 1
                 .ifr_stp_1 = oAlvirioFactura.FacturaRecibida.ClaveRegimenEspecialOTrascendencia + 1

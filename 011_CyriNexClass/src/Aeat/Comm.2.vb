@@ -65,7 +65,7 @@ Partial Public Class ETAeat
 
             ' This runs whether the call succeeded or failed. A positive id means the submission
             ' row exists, and every per-record statement below refers to it.
-            Dim intId As Integer = GeneraNuevoEnvio(oParams.acy_id, Facturas.Factura.Accion.AgenciaViajesBaja, oDatosEnvio)
+            Dim intId As Integer = GeneraNuevoEnvio(oParams.acy_id, 9, oDatosEnvio)
             If intId > 0 AndAlso Not oResp Is Nothing Then
                 Dim blnErrors As Boolean
                 Dim datPresentacion As DateTime
@@ -224,7 +224,7 @@ Partial Public Class ETAeat
             End Try
 
             ' The submission is logged under BienesInversionAlta whatever TipoEnvio is.
-            Dim intId As Integer = GeneraNuevoEnvio(oParams.acy_id, Facturas.Factura.Accion.BienesInversionAlta, oDatosEnvio)
+            Dim intId As Integer = GeneraNuevoEnvio(oParams.acy_id, 7, oDatosEnvio)
             If intId > 0 AndAlso Not oResp Is Nothing Then
                 Dim blnErrors As Boolean
                 Dim datPresentacion As DateTime
@@ -320,7 +320,7 @@ Partial Public Class ETAeat
                 oDatosEnvio.XmlResponse = ex.ToString
             End Try
 
-            Dim intId As Integer = GeneraNuevoEnvio(oParams.acy_id, Facturas.Factura.Accion.BienesInversionAnula, oDatosEnvio)
+            Dim intId As Integer = GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
             If intId > 0 AndAlso Not oResp Is Nothing Then
                 Dim blnErrors As Boolean
                 Dim datPresentacion As DateTime

@@ -223,7 +223,7 @@ Partial Public Class ETAeat
             RaiseEvent E_Message("Guardando respuesta de facturas emitidas... ", Diagnostics.EventLogEntryType.Information)
             ' The envio is recorded even when the call failed. In that case oRspFact is Nothing,
             ' so the per-invoice block below is skipped.
-            nIdEnvio = GeneraNuevoEnvio(oParams.acy_id, LibType.alvirioTipoLibro.FacturasEmitidas, oDatosEnvio)
+            nIdEnvio = GeneraNuevoEnvio(oParams.acy_id, 1, oDatosEnvio)
 
             If nIdEnvio > 0 AndAlso oRspFact IsNot Nothing Then
                 Dim oSql As New Text.StringBuilder
@@ -337,7 +337,7 @@ Partial Public Class ETAeat
 
 
             ' Recorded whether or not the call succeeded. Per-invoice updates need a response.
-            nIdEnvio = GeneraNuevoEnvio(oParams.acy_id, LibType.alvirioTipoLibro.FacturasEmitidas, oDatosEnvio)
+            nIdEnvio = GeneraNuevoEnvio(oParams.acy_id, 1, oDatosEnvio)
 
             If nIdEnvio > 0 AndAlso oRspFact IsNot Nothing Then
                 Dim oSql As New Text.StringBuilder

@@ -70,7 +70,7 @@ Partial Public Class ETAeat
                 oDatosEnvio.XmlResponse = ex.ToString
             End Try
 
-            Dim nEnvio As Integer = GeneraNuevoEnvio(oParams.acy_id, TipoEnvioType.AltaModif, oDatosEnvio)
+            Dim nEnvio As Integer = GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
             ' Records are updated only when the send was stored and the service answered. After an
             ' exception the send is still saved with its error, and the records keep their
             ' previous values.
@@ -397,7 +397,7 @@ Partial Public Class ETAeat
             End Try
 
             'Grabar envio
-            Dim nEnvio As Integer = GeneraNuevoEnvio(oParams.acy_id, TipoEnvioType.AltaModif, oDatosEnvio)
+            Dim nEnvio As Integer = GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
             If nEnvio > 0 AndAlso Not oRespuesta Is Nothing Then
                 'Actualizar los registros correctos:
                 Dim fechaPresentacion As Date

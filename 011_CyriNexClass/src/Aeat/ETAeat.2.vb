@@ -18,7 +18,7 @@ Namespace Aeat
             Params(0) = New SqlParameter("loacyid", SqlDbType.Int)
             Params(0).Value = acy_id
             Dim dts As List(Of Object) = P_Data.M_DBSQLExecReader("select scc_mode, scc_agenci from Sys_CommCfg where scc_acy_id = @loacyid", Params)
-            If dts IsNot Nothing Then
+            If dts IsNot Nothing AndAlso dts.Count > 1 Then
                 ' Column 1 is scc_agenci. Codes 2 to 5 pick the regional agencies, and any other
                 ' code, including 0 and 1, falls back to Aeat.
                 Select Case CInt(dts(1))
@@ -113,34 +113,23 @@ Namespace Aeat
             Params(0) = New SqlParameter("loacyid", SqlDbType.Int)
             Params(0).Value = acy_id
             If CargaEndPoints(acy_id) = False Then Return False
-            Dim loCnn As SqlConnection = P_Data.M_DBConnect(True, Nothing)
-            Dim loSqlCmd As New SqlCommand("select acy_code, acy_name, acy_certyp, acy_cerfil, acy_cerdig, acy_cerpas from Acc_Company where acy_id = @loacyid", loCnn)
-            loSqlCmd.Parameters.AddRange(Params)
-
             Dim CertType As Byte
             Dim cerfil As String = String.Empty
             Dim cerpas As String = String.Empty
             Dim cerdig As String = String.Empty
-            Dim loSDR As SqlDataReader = loSqlCmd.ExecuteReader
-            If loSDR IsNot Nothing Then
-                If loSDR.HasRows Then
-                    loSDR.Read()
-                    ' Fields are read only when the company row exists. If it is missing,
-                    ' cTitularNif keeps the value the caller passed in, which every caller in this
-                    ' class sets to empty, so the NIF check below rejects it.
-                    cTitularNif = loSDR.GetString(0).TrimEnd
-                    cTitularNombre = loSDR.GetString(1).TrimEnd
-                    CertType = loSDR.GetByte(2)
-                    cerfil = loSDR.GetString(3)
-                    cerdig = loSDR.GetString(4)
-                    cerpas = loSDR.GetString(5)
-                End If
-                loSDR.Close()
-                loSDR = Nothing
+            Dim loTable As DataTable = P_Data.M_DBSQLExec("select acy_code, acy_name, acy_certyp, acy_cerfil, acy_cerdig, acy_cerpas from Acc_Company where acy_id = @loacyid", "TMP_TITULAR", False, False, Params)
+            If loTable IsNot Nothing AndAlso loTable.Rows.Count > 0 Then
+                ' Fields are read only when the company row exists. If it is missing,
+                ' cTitularNif keeps the value the caller passed in, which every caller in this
+                ' class sets to empty, so the NIF check below rejects it.
+                Dim loRow As DataRow = loTable.Rows(0)
+                cTitularNif = CStr(loRow(0)).TrimEnd
+                cTitularNombre = CStr(loRow(1)).TrimEnd
+                CertType = CByte(loRow(2))
+                cerfil = CStr(loRow(3))
+                cerdig = CStr(loRow(4))
+                cerpas = CStr(loRow(5))
             End If
-            loSqlCmd.Dispose()
-            loCnn.Close()
-            loCnn.Dispose()
             If String.IsNullOrEmpty(cTitularNif) Then
                 RaiseEvent E_Message("Debe indicar el Nif en la ficha de la empresa", EventLogEntryType.Error)
                 Return False
@@ -212,7 +201,6 @@ Namespace Aeat
         End Sub
 #End Region
 
-        Public Property P_PreparaDatos As PreparaDatos
 
 #Region "Agencia de Viajes"
         Public Property P_lstAgenciaViajes As List(Of Facturas.AgenciaViajes)
@@ -234,38 +222,24 @@ Namespace Aeat
             Params(0) = New SqlParameter("loacyid", SqlDbType.Int)
             Params(0).Value = acy_id
 
-            Dim loCnn As SqlConnection = P_Data.M_DBConnect(True, Nothing)
-            Dim loSqlCmd As New SqlCommand(SqlSelectAgenciaViajesPendientes, loCnn)
-            loSqlCmd.Parameters.AddRange(Params)
-
-            Dim ldr As SqlDataReader = loSqlCmd.ExecuteReader
+            Dim loTabla As DataTable = P_Data.M_DBSQLExec(SqlSelectAgenciaViajesPendientes, "TMP_PENDIENTES", False, False, Params)
             P_lstAgenciaViajes = New List(Of Facturas.AgenciaViajes)
-            If ldr IsNot Nothing Then
-                If ldr.HasRows Then
-                    While ldr.Read
-                        ' Each row is loaded in full while the reader is still open on loCnn.
-                        Dim AgenciaViajes As New Facturas.AgenciaViajes(P_Data) With {.iav_id = ldr.GetInt32(0)}
-                        AgenciaViajes.M_Load()
-                        P_lstAgenciaViajes.Add(AgenciaViajes)
-                    End While
-                End If
-                ldr.Close()
-                ldr = Nothing
-            End If
-            loSqlCmd.Dispose()
-            loCnn.Close()
-            loCnn.Dispose()
+            For Each loRow As DataRow In loTabla.Rows
+                Dim AgenciaViajes As New Facturas.AgenciaViajes(P_Data) With {.iav_id = CInt(loRow(0))}
+                AgenciaViajes.M_Load()
+                P_lstAgenciaViajes.Add(AgenciaViajes)
+            Next
 
             ' The list holds every pending record whatever its kind, but a kind that is not
             ' selected counts as zero even when records of that kind are pending.
             If P_PreparaDatos.ViajesAlta Then
-                P_AgenciaViajesAltas = P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = Facturas.ET_Factura.Status_Commum.Pendiente_Alta).Count
+                P_AgenciaViajesAltas = P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = 10).Count
             End If
             If P_PreparaDatos.ViajesModif Then
-                P_AgenciaViajesModif = P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = Facturas.ET_Factura.Status_Commum.Pendiente_Modificación).Count
+                P_AgenciaViajesModif = P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = 11).Count
             End If
             If P_PreparaDatos.ViajesBaja Then
-                P_AgenciaViajesBaja = P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = Facturas.ET_Factura.Status_Commum.Pendiente_Baja).Count
+                P_AgenciaViajesBaja = P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = 12).Count
             End If
         End Sub
 
@@ -344,36 +318,23 @@ Namespace Aeat
             Params(0) = New SqlParameter("loacyid", SqlDbType.Int)
             Params(0).Value = acy_id
 
-            Dim loCnn As SqlConnection = P_Data.M_DBConnect(True, Nothing)
-            Dim loSqlCmd As New SqlCommand(SqlSelectBienesInversionPendientes, loCnn)
-            loSqlCmd.Parameters.AddRange(Params)
-
-            Dim ldr As SqlDataReader = loSqlCmd.ExecuteReader
+            Dim loTabla As DataTable = P_Data.M_DBSQLExec(SqlSelectBienesInversionPendientes, "TMP_PENDIENTES", False, False, Params)
             P_lstBienesInversion = New List(Of Facturas.BienInversion)
-            If ldr IsNot Nothing Then
-                If ldr.HasRows Then
-                    While ldr.Read
-                        Dim BienInversion As New Facturas.BienInversion(P_Data) With {.ibi_id = ldr.GetInt32(0)}
-                        BienInversion.M_Load()
-                        P_lstBienesInversion.Add(BienInversion)
-                    End While
-                End If
-                ldr.Close()
-                ldr = Nothing
-            End If
-            loSqlCmd.Dispose()
-            loCnn.Close()
-            loCnn.Dispose()
+            For Each loRow As DataRow In loTabla.Rows
+                Dim BienInversion As New Facturas.BienInversion(P_Data) With {.ibi_id = CInt(loRow(0))}
+                BienInversion.M_Load()
+                P_lstBienesInversion.Add(BienInversion)
+            Next
 
             ' Only selected kinds are counted, while the list keeps every pending record.
             If P_PreparaDatos.BienesInversionAlta Then
-                P_BienesInversionAltas = P_lstBienesInversion.FindAll(Function(x) x.P_StatusComm = Facturas.ET_Factura.Status_Commum.Pendiente_Alta).Count
+                P_BienesInversionAltas = P_lstBienesInversion.FindAll(Function(x) x.P_StatusComm = 10).Count
             End If
             If P_PreparaDatos.BienesInversionModif Then
-                P_BienesInversionModif = P_lstBienesInversion.FindAll(Function(x) x.P_StatusComm = Facturas.ET_Factura.Status_Commum.Pendiente_Modificación).Count
+                P_BienesInversionModif = P_lstBienesInversion.FindAll(Function(x) x.P_StatusComm = 11).Count
             End If
             If P_PreparaDatos.BienesInversionBaja Then
-                P_BienesInversionBaja = P_lstBienesInversion.FindAll(Function(x) x.P_StatusComm = Facturas.ET_Factura.Status_Commum.Pendiente_Baja).Count
+                P_BienesInversionBaja = P_lstBienesInversion.FindAll(Function(x) x.P_StatusComm = 12).Count
             End If
         End Sub
 
@@ -450,36 +411,23 @@ Namespace Aeat
             Params(0) = New SqlParameter("loacyid", SqlDbType.Int)
             Params(0).Value = acy_id
 
-            Dim loCnn As SqlConnection = P_Data.M_DBConnect(True, Nothing)
-            Dim loSqlCmd As New SqlCommand(SqlSelectCobrosFacturasEmitidasPendientes, loCnn)
-            loSqlCmd.Parameters.AddRange(Params)
-
-            Dim ldr As SqlDataReader = loSqlCmd.ExecuteReader
+            Dim loTabla As DataTable = P_Data.M_DBSQLExec(SqlSelectCobrosFacturasEmitidasPendientes, "TMP_PENDIENTES", False, False, Params)
             P_lstCobrosEmitidas = New List(Of Facturas.CobroEmitida)
-            If ldr IsNot Nothing Then
-                If ldr.HasRows Then
-                    While ldr.Read
-                        Dim CobroEmitida As New Facturas.CobroEmitida(P_Data) With {.ice_id = ldr.GetInt32(0)}
-                        CobroEmitida.M_Load()
-                        P_lstCobrosEmitidas.Add(CobroEmitida)
-                    End While
-                End If
-                ldr.Close()
-                ldr = Nothing
-            End If
-            loSqlCmd.Dispose()
-            loCnn.Close()
-            loCnn.Dispose()
+            For Each loRow As DataRow In loTabla.Rows
+                Dim CobroEmitida As New Facturas.CobroEmitida(P_Data) With {.ice_id = CInt(loRow(0))}
+                CobroEmitida.M_Load()
+                P_lstCobrosEmitidas.Add(CobroEmitida)
+            Next
 
             ' Only selected kinds are counted, while the list keeps every pending collection.
             If P_PreparaDatos.CobrosFacturasEmitidasAlta Then
-                P_CobrosEmitidasAltas = P_lstCobrosEmitidas.FindAll(Function(x) x.P_StatusComm = Facturas.ET_Factura.Status_Commum.Pendiente_Alta).Count
+                P_CobrosEmitidasAltas = P_lstCobrosEmitidas.FindAll(Function(x) x.P_StatusComm = 10).Count
             End If
             If P_PreparaDatos.CobrosFacturasEmitidasModif Then
-                P_CobrosEmitidasModif = P_lstCobrosEmitidas.FindAll(Function(x) x.P_StatusComm = Facturas.ET_Factura.Status_Commum.Pendiente_Modificación).Count
+                P_CobrosEmitidasModif = P_lstCobrosEmitidas.FindAll(Function(x) x.P_StatusComm = 11).Count
             End If
             If P_PreparaDatos.CobrosFacturasEmitidasBaja Then
-                P_CobrosEmitidasBaja = P_lstCobrosEmitidas.FindAll(Function(x) x.P_StatusComm = Facturas.ET_Factura.Status_Commum.Pendiente_Baja).Count
+                P_CobrosEmitidasBaja = P_lstCobrosEmitidas.FindAll(Function(x) x.P_StatusComm = 12).Count
             End If
         End Sub
 

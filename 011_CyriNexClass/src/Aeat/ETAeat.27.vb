@@ -7,7 +7,6 @@ Partial Public Class ETAeat
 
     Partial Private Class Comm
 
-        Public Event E_MessageEvent As E_MessageEventHandler
 
 #Region " Bizkaia "
 
@@ -41,7 +40,7 @@ Partial Public Class ETAeat
                 ' the loop without further calls.
                 bConsultar = False
                 nContador += 1
-                RaiseEvent E_MessageEvent(String.Format("Consultado cobros metalico... (Página {0})", nContador.ToString("N0")), EventLogEntryType.Information)
+                RaiseEvent E_Message(String.Format("Consultado cobros metalico... (Página {0})", nContador.ToString("N0")), EventLogEntryType.Information)
 
                 Dim ws_result As alvirioBizkaiaServiceOpTributarias.RespuestaConsultaLRCobrosMetalicoType
                 Try
@@ -186,7 +185,7 @@ Partial Public Class ETAeat
 
             ' The submission is logged whether the call succeeded or failed. Per-record status is
             ' stored only when the log returned a positive id and a reply exists.
-            Dim ete_id As Integer = GeneraNuevoEnvio(oParams.acy_id, ET_eteEt_CobrosMetalicos.AlvirioEnvio, oDatosEnvio)
+            Dim ete_id As Integer = GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
 
             Dim hayerrores As Boolean = False
             If ((ete_id > 0) AndAlso (resp IsNot Nothing)) Then
@@ -296,7 +295,7 @@ Partial Public Class ETAeat
                 oDatosEnvio.XmlResponse = ex.ToString()
             End Try
 
-            Dim ete_id As Integer = GeneraNuevoEnvio(oParams.acy_id, ET_eteEt_CobrosMetalicos.AlvirioEnvio, oDatosEnvio)
+            Dim ete_id As Integer = GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
 
             Dim hayerrores As Boolean = False
             If ((ete_id > 0) AndAlso (resp IsNot Nothing)) Then

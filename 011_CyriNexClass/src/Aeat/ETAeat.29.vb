@@ -40,7 +40,7 @@ Namespace Aeat
                     }
                 ' A Spanish issuer is sent as a bare NIF string. Any other issuer is sent as
                 ' IDOtro with a country code and a document type.
-                If oFactura.ifr_ge1_em = ES Then
+                If oFactura.ifr_ge1_em = 64 Then
                     LRBajaRecibidas.IDFactura.IDEmisorFactura.Item = (oFactura.ifr_eminif)
                 Else
                     LRBajaRecibidas.IDFactura.IDEmisorFactura.Item = New alvirioBizkaiaServiceFactRecibidas.IDOtroType With {
@@ -184,12 +184,12 @@ Namespace Aeat
                 Else
                     'Resto de casos sin identificador de pais o con codigo de pais ESPAÑA
                     oFactura.ifr_eminif = oAlvirioFactura.IDFactura.IDEmisorFactura.Item
-                    oFactura.ifr_std_em = SysTipoDoc.nifnie
+                    oFactura.ifr_std_em = SysTipos.SysTipoDoc.valNIFIva
                 End If
                 ' The receiver is always stored as a Spanish NIF, namely the presenter's NIF.
                 oFactura.ifr_recnif = oAlvirioFactura.DatosPresentacion.NIFPresentador
-                oFactura.ifr_ge1_re = ES
-                oFactura.ifr_std_re = SysTipoDoc.nifnie
+                oFactura.ifr_ge1_re = 64
+                oFactura.ifr_std_re = SysTipos.SysTipoDoc.valNIFIva
 
                 Date.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, oFactura.aeatFechaPresentacion)
                 Date.TryParse(oAlvirioFactura.EstadoFactura.TimestampUltimaModificacion, oFactura.aeatFechaUltimaModificacion)
@@ -231,7 +231,7 @@ Namespace Aeat
                         Else
                             'Resto de casos sin identificador de pais o con codigo de pais ESPAÑA
                             oFactura.ifr_eminif = oAlvirioFactura.DatosFacturaRecibida.Contraparte.Item
-                            oFactura.ifr_ge1_em = ES
+                            oFactura.ifr_ge1_em = 64
                         End If
                     End If
                     ' The issuer name is set only from the counterparty block.
@@ -348,7 +348,7 @@ Namespace Aeat
                 RaiseEvent E_Message("Guardando respuesta de facturas emitidas... ", EventLogEntryType.Information)
                 ' Called on success and on failure, so every attempt creates a submission record.
                 ' Per-invoice rows need both a positive id and a response.
-                EnvioId = GeneraNuevoEnvio(oParams.acy_id, EtTipoEnvios.general, oDatosEnvio)
+                EnvioId = GeneraNuevoEnvio(oParams.acy_id, 1, oDatosEnvio)
                 If EnvioId > 0 AndAlso Not (oRespuestaEmitidas Is Nothing) Then
                     Dim miStringBuilder As StringBuilder = New StringBuilder()
                     Dim fecha As DateTime
@@ -365,7 +365,7 @@ Namespace Aeat
                         Dim paisEmisor As Short
                         ' The issuer country is fixed to ES. Lines are matched only against
                         ' invoices whose issuer country is ES.
-                        paisEmisor = ES
+                        paisEmisor = 64
                         ' A response line is matched by invoice number, issue date and issuer
                         ' country. Lines without a match are neither updated nor written.
                         Dim oFra As Facturas.Emitida = oParams.lstFacturas.Find(Function(f As Facturas.Emitida)
@@ -449,7 +449,7 @@ Namespace Aeat
 
                 ' The attempt is recorded even when the call failed. Per-invoice rows are written
                 ' only with a response and a positive id.
-                EnvioId = GeneraNuevoEnvio(oParams.acy_id, EtTipoEnvios.general, oDatosEnvio)
+                EnvioId = GeneraNuevoEnvio(oParams.acy_id, 1, oDatosEnvio)
                 If EnvioId > 0 AndAlso Not (oRespuestaEmitidas Is Nothing) Then
                     Dim miStringBuilder As StringBuilder = New StringBuilder()
                     Dim fecha As DateTime
@@ -465,7 +465,7 @@ Namespace Aeat
                         Dim paisEmisor As Short
                         ' As with new invoices, only invoices whose issuer country is ES can match
                         ' a response line.
-                        paisEmisor = ES
+                        paisEmisor = 64
                         Dim oFra As Facturas.Emitida = oParams.lstFacturas.Find(Function(f As Facturas.Emitida)
                                                                                     Return f.ife_faccod = oRespuesta.IDFactura.NumSerieFacturaEmisor AndAlso
                                                                                            f.ifr_facdex = fechaSolicitud AndAlso

@@ -4,7 +4,6 @@ Namespace Aeat
 Partial Public Class ETAeat
     Implements IDisposable
 
-    Public Property P_PreparaDatos As PreparaDatos
     Public Property P_lstInmuebles As List(Of Inmueble)
     Public Property P_InmueblesAltas As Integer
     Public Property P_InmueblesModif As Integer
@@ -173,10 +172,6 @@ Partial Public Class ETAeat
         If Me.P_PreparaDatos.OpIntracomAlta = False AndAlso Me.P_PreparaDatos.OpIntracomModif = False AndAlso Me.P_PreparaDatos.OpIntracomBaja = False Then
             Exit Sub
         End If
-        Dim iReader As SqlClient.SqlDataReader
-        Dim iOrden As SqlClient.SqlCommand
-        Dim iConn As SqlClient.SqlConnection
-
         Dim oparamSql(0) As SqlClient.SqlParameter
         Dim oParam As SqlClient.SqlParameter
         oParam = New SqlClient.SqlParameter("loacyid", SqlDbType.Int)
@@ -185,29 +180,16 @@ Partial Public Class ETAeat
 
         ' Unlike the property load, there is no P_ErrorDescription check here. A record whose
         ' M_Load fails is still added, and only an exception stops the loop.
-        iConn = Me.P_Data.M_DBConnect(True, Nothing)
-        iOrden = New SqlClient.SqlCommand(SqlSelectOpIntracomPendientes, iConn)
-        iOrden.Parameters.AddRange(oparamSql)
-
-        iReader = iOrden.ExecuteReader
-        ' The list is replaced only after ExecuteReader succeeds. If the query throws, the
+        Dim iTabla As DataTable = Me.P_Data.M_DBSQLExec(SqlSelectOpIntracomPendientes, "TMP_PENDIENTES", False, False, oparamSql)
+        ' The list is replaced only after the query has run. If the query throws, the
         ' previous P_lstOpIntracom is kept.
         Me.P_lstOpIntracom = New List(Of OpIntracomunitaria)
-        If iReader IsNot Nothing Then
-            If iReader.HasRows Then
-                Do While iReader.Read
-                    Dim iOpIntra As New OpIntracomunitaria(Me.P_Data)
-                    iOpIntra.iop_id = iReader.GetInt32(0)
-                    CType(iOpIntra, OpIntracomunitaria).M_Load()
-                    Me.P_lstOpIntracom.Add(iOpIntra)
-                Loop
-            End If
-            iReader.Close()
-            iReader = Nothing
-        End If
-        iOrden.Dispose()
-        iConn.Close()
-        iConn.Dispose()
+        For Each iRow As DataRow In iTabla.Rows
+            Dim iOpIntra As New OpIntracomunitaria(Me.P_Data)
+            iOpIntra.iop_id = CInt(iRow(0))
+            CType(iOpIntra, OpIntracomunitaria).M_Load()
+            Me.P_lstOpIntracom.Add(iOpIntra)
+        Next
 
         ' Same status mapping as for properties: 10 for altas, 11 for modifications, 12 for bajas,
         ' each counted only when its kind is requested.
@@ -304,37 +286,20 @@ Partial Public Class ETAeat
         If Me.P_PreparaDatos.PagosFacturasRecibidasAlta = False AndAlso Me.P_PreparaDatos.PagosFacturasRecibidasModif = False AndAlso Me.P_PreparaDatos.PagosFacturasRecibidasBaja = False Then
             Exit Sub
         End If
-        Dim iReader As SqlClient.SqlDataReader
-        Dim iOrden As SqlClient.SqlCommand
-        Dim iConn As SqlClient.SqlConnection
-
         Dim oparamSql(0) As SqlClient.SqlParameter
         Dim oParam As SqlClient.SqlParameter
         oParam = New SqlClient.SqlParameter("loacyid", SqlDbType.Int)
         oParam.Value = acy_id
         oparamSql(0) = oParam
 
-        iConn = Me.P_Data.M_DBConnect(True, Nothing)
-        iOrden = New SqlClient.SqlCommand(SqlSelectPagosFacturasRecibidasPendientes, iConn)
-        iOrden.Parameters.AddRange(oparamSql)
-
-        iReader = iOrden.ExecuteReader
+        Dim iTabla As DataTable = Me.P_Data.M_DBSQLExec(SqlSelectPagosFacturasRecibidasPendientes, "TMP_PENDIENTES", False, False, oparamSql)
         Me.P_lstPagosRecibidas = New List(Of PagoRecibida)
-        If iReader IsNot Nothing Then
-            If iReader.HasRows Then
-                Do While iReader.Read
-                    Dim oPagoGas As New PagoRecibida(Me.P_Data)
-                    oPagoGas.icr_id = iReader.GetInt32(0)
-                    CType(oPagoGas, PagoRecibida).M_Load()
-                    Me.P_lstPagosRecibidas.Add(oPagoGas)
-                Loop
-            End If
-            iReader.Close()
-            iReader = Nothing
-        End If
-        iOrden.Dispose()
-        iConn.Close()
-        iConn.Dispose()
+        For Each iRow As DataRow In iTabla.Rows
+            Dim oPagoGas As New PagoRecibida(Me.P_Data)
+            oPagoGas.icr_id = CInt(iRow(0))
+            CType(oPagoGas, PagoRecibida).M_Load()
+            Me.P_lstPagosRecibidas.Add(oPagoGas)
+        Next
 
         ' Counted as for the other kinds: 10 for altas, 11 for modifications, 12 for bajas.
         If Me.P_PreparaDatos.PagosFacturasRecibidasAlta Then Me.P_PagosRecibidasAltas = Me.P_lstPagosRecibidas.FindAll(Function(x As PagoRecibida) x.P_StatusComm = 10).Count
@@ -428,37 +393,20 @@ Partial Public Class ETAeat
             Exit Sub
         End If
 
-        Dim iReader As SqlClient.SqlDataReader
-        Dim iOrden As SqlClient.SqlCommand
-        Dim iConn As SqlClient.SqlConnection
-
         Dim oparamSql(0) As SqlClient.SqlParameter
         Dim oParam As SqlClient.SqlParameter
         oParam = New SqlClient.SqlParameter("loacyid", SqlDbType.Int)
         oParam.Value = acy_id
         oparamSql(0) = oParam
 
-        iConn = Me.P_Data.M_DBConnect(True, Nothing)
-        iOrden = New SqlClient.SqlCommand(SqlSelectOpSegurosPendientes, iConn)
-        iOrden.Parameters.AddRange(oparamSql)
-
-        iReader = iOrden.ExecuteReader
+        Dim iTabla As DataTable = Me.P_Data.M_DBSQLExec(SqlSelectOpSegurosPendientes, "TMP_PENDIENTES", False, False, oparamSql)
         Me.P_lstOpSeguros = New List(Of OpSeguro)
-        If iReader IsNot Nothing Then
-            If iReader.HasRows Then
-                Do While iReader.Read
-                    Dim oOpSeg As New OpSeguro(Me.P_Data)
-                    oOpSeg.ios_id = iReader.GetInt32(0)
-                    CType(oOpSeg, OpSeguro).M_Load()
-                    Me.P_lstOpSeguros.Add(oOpSeg)
-                Loop
-            End If
-            iReader.Close()
-            iReader = Nothing
-        End If
-        iOrden.Dispose()
-        iConn.Close()
-        iConn.Dispose()
+        For Each iRow As DataRow In iTabla.Rows
+            Dim oOpSeg As New OpSeguro(Me.P_Data)
+            oOpSeg.ios_id = CInt(iRow(0))
+            CType(oOpSeg, OpSeguro).M_Load()
+            Me.P_lstOpSeguros.Add(oOpSeg)
+        Next
 
         ' Counted as for the other kinds: 10 for altas, 11 for modifications, 12 for bajas.
         If Me.P_PreparaDatos.SegurosAlta Then Me.P_OpSegurosAltas = Me.P_lstOpSeguros.FindAll(Function(x As OpSeguro) x.P_StatusComm = 10).Count

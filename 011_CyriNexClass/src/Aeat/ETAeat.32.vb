@@ -220,7 +220,7 @@ Partial Public Class ETAeat
             End Try
             ' The log entry is created before results are applied because its ID tags every
             ' per-record SQL statement.
-            Dim nIdEnvio As Integer = GeneraNuevoEnvio(oParams.acy_id, Facturas.TipoFactura.OpIntracomunitaria, oDatosEnvio)
+            Dim nIdEnvio As Integer = GeneraNuevoEnvio(oParams.acy_id, 5, oDatosEnvio)
             ' Ahora ya podemos saber cual ha sido el resultado de la llamada
             If nIdEnvio > 0 AndAlso oResponse IsNot Nothing Then
                 Dim sIdEmFact As String
@@ -330,7 +330,7 @@ Partial Public Class ETAeat
                 oDatosEnvio.Csv = String.Empty
                 oDatosEnvio.XmlResponse = ex.ToString
             End Try
-            Dim nIdEnvio As Integer = GeneraNuevoEnvio(oParams.acy_id, Facturas.TipoFactura.OpIntracomunitaria, oDatosEnvio)
+            Dim nIdEnvio As Integer = GeneraNuevoEnvio(oParams.acy_id, 5, oDatosEnvio)
             ' Ahora ya podemos saber cual ha sido el resultado de la llamada
             If nIdEnvio > 0 AndAlso oResponse IsNot Nothing Then
                 Dim sIdEmFact As String

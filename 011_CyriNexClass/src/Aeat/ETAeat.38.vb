@@ -42,9 +42,9 @@ Namespace Aeat
                 ' Item holds either a plain string, which is taken as a Spanish company NIF, or an
                 ' IDOtroType carrying a foreign country and id type.
                 If Not oAlvirioFactura.IDFactura.IDEmisorFactura.Item.GetType Is GetType(alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType) Then
-                    nPaisNif = ETGeoCountryId.ESP
+                    nPaisNif = 64
                     sNumFactura = oAlvirioFactura.IDFactura.IDEmisorFactura.Item
-                    nTipoNif = Facturas.NifType.NIF_ES_EMPRESA
+                    nTipoNif = SysTipos.SysTipoDoc.valNIFIva
                 Else
                     oNumFactura = oAlvirioFactura.IDFactura.IDEmisorFactura.Item
                     sNumFactura = oNumFactura.ID
@@ -65,9 +65,9 @@ Namespace Aeat
 
                 oFra.iop_recnom = oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.NombreRazon
                 If Not oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.Item.GetType Is GetType(alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType) Then
-                    nPaisNif = ETGeoCountryId.ESP
+                    nPaisNif = 64
                     sNumFactura = oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.Item
-                    nTipoNif = Facturas.NifType.NIF_ES_EMPRESA
+                    nTipoNif = SysTipos.SysTipoDoc.valNIFIva
                 Else
                     oNumFactura = oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.Item
                     sNumFactura = oNumFactura.ID
@@ -175,9 +175,9 @@ Namespace Aeat
                         ' carries over from the previous line.
                         Date.TryParse(oLinea.IDFactura.FechaExpedicionFacturaEmisor, dtFechaFactura)
                         If Not oLinea.IDFactura.IDEmisorFactura.Item.GetType Is GetType(alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType) Then
-                            nPaisNif = ETGeoCountryId.ESP
+                            nPaisNif = 64
                             sNumFactura = oLinea.IDFactura.IDEmisorFactura.Item
-                            nTipoNif = Facturas.NifType.NIF_ES_EMPRESA
+                            nTipoNif = SysTipos.SysTipoDoc.valNIFIva
                         Else
                             Dim oNumFactura As alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType
                             oNumFactura = oLinea.IDFactura.IDEmisorFactura.Item
@@ -282,7 +282,7 @@ Namespace Aeat
 
                         Date.TryParse(oLinea.IDFactura.FechaExpedicionFacturaEmisor, dtFechaFactura)
                         If Not oLinea.IDFactura.IDEmisorFactura.Item.GetType Is GetType(alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType) Then
-                            nPaisNif = ETGeoCountryId.ESP
+                            nPaisNif = 64
                             sNumFactura = oLinea.IDFactura.IDEmisorFactura.Item
                         Else
                             Dim oNumFactura As alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType
@@ -334,7 +334,7 @@ Namespace Aeat
                 oRegistro.IDFactura.IDEmisorFactura = New alvirioGipuzkoaServiceOpIntracomunitarias.IDFacturaComunitariaTypeIDEmisorFactura
                 ' A Spanish issuer is sent as a plain NIF string. Any other country goes as
                 ' IDOtroType, which needs CodigoPaisSpecified set for the country to be included.
-                If oOpIntracom.iop_ge1_em = ETGeoCountryId.ESP Then
+                If oOpIntracom.iop_ge1_em = 64 Then
                     oRegistro.IDFactura.IDEmisorFactura.Item = oOpIntracom.iop_eminif
                 Else
                     oRegistro.IDFactura.IDEmisorFactura.Item = New alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType With {
@@ -365,7 +365,7 @@ Namespace Aeat
 
                 oRegistro.IDFactura.IDEmisorFactura = New alvirioGipuzkoaServiceOpIntracomunitarias.IDFacturaComunitariaTypeIDEmisorFactura
                 oRegistro.IDFactura.IDEmisorFactura.NombreRazon = oOpIntracom.iop_eminom
-                If oOpIntracom.iop_ge1_em = ETGeoCountryId.ESP Then
+                If oOpIntracom.iop_ge1_em = 64 Then
                     oRegistro.IDFactura.IDEmisorFactura.Item = oOpIntracom.iop_eminif
                 Else
                     oRegistro.IDFactura.IDEmisorFactura.Item = New alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType With {
@@ -384,7 +384,7 @@ Namespace Aeat
                 If Not String.IsNullOrEmpty(oOpIntracom.iop_clirep) Then
                     oRegistro.Contraparte.NIFRepresentante = oOpIntracom.iop_clirep
                 End If
-                If oOpIntracom.iop_ge1_re = ETGeoCountryId.ESP Then
+                If oOpIntracom.iop_ge1_re = 64 Then
                     oRegistro.Contraparte.Item = oOpIntracom.iop_recnif
                 Else
                     oRegistro.Contraparte.Item = New alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType With {

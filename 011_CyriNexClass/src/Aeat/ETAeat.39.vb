@@ -59,7 +59,7 @@ Partial Public Class ETAeat
 
             ' The submission is recorded whether or not the call succeeded. Per-line results are
             ' stored only when it got an id above zero and a response exists.
-            Dim nre_id As Integer = GeneraNuevoEnvio(oParams.acy_id, ETipoEnvio.PagosRecibidas, oDatosEnvio)
+            Dim nre_id As Integer = GeneraNuevoEnvio(oParams.acy_id, 4, oDatosEnvio)
             If nre_id > 0 AndAlso oRespuesta IsNot Nothing Then
                 Dim dTimeStamp As Date
                 Dim dFacdex As Date
@@ -367,7 +367,7 @@ Partial Public Class ETAeat
                 oDatosEnvio.XmlResponse = ex.ToString
             End Try
 
-            Dim nre_id As Integer = GeneraNuevoEnvio(oParams.acy_id, ETipoEnvio.OpSeguro, oDatosEnvio)
+            Dim nre_id As Integer = GeneraNuevoEnvio(oParams.acy_id, 8, oDatosEnvio)
             If nre_id > 0 AndAlso oRespuesta IsNot Nothing Then
                 Dim sRecNif As String
                 Dim nGe1Re As Short

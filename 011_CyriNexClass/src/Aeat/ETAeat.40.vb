@@ -12,10 +12,6 @@ Partial Public Class ETAeat
     Implements IDisposable
     Partial Private Class Comm
 #Region " Propiedades "
-        ''' <summary>
-        ''' Selects which agency's branch every public send and query method takes.
-        ''' </summary>
-        Public Property P_AgenciaTributaria As AgenciaTributaria
 
 #End Region
 #Region " Gipuzkoa "
@@ -71,7 +67,7 @@ Partial Public Class ETAeat
             ' The send is recorded even when the call failed, so the stored request and error text
             ' are kept. Per-line updates need both a positive sequence and a response; the Catch
             ' sets oRespuesta to Nothing.
-            Dim iNewSeq As Integer = GeneraNuevoEnvio(oParams.acy_id, AeatEnvio.Baja, oDatosEnvio)
+            Dim iNewSeq As Integer = GeneraNuevoEnvio(oParams.acy_id, 8, oDatosEnvio)
             If iNewSeq > 0 AndAlso oRespuesta IsNot Nothing Then
                 Dim FchReception As Date
                 Dim sqlB As New StringBuilder

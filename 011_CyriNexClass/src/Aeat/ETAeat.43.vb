@@ -150,5 +150,30 @@ Partial Public Class ETAeat : Implements IDisposable
 
     End Class
 
+    Public Class ConsultarOpSeguroParams : Inherits ConsultarParams
+
+        Public Property lstOpSeguro As List(Of OpSeguro)
+
+
+    End Class
+
+    Public Class EnviarOpSeguroParams : Inherits Params
+
+        Public Property lstOpSeguro As List(Of OpSeguro)
+
+
+    End Class
+
+    ''' <summary>
+    ''' Agencia a la que se envía; GetModoEnvioComunicaciones la toma de Sys_CommCfg.scc_agenci.
+    ''' </summary>
+    Public Enum AgenciaTributaria
+        Aeat
+        Navarra
+        Araba
+        Bizkaia
+        Gipuzkoa
+    End Enum
+
 End Class
 End Namespace

@@ -68,7 +68,7 @@ Namespace Aeat
                 Else
                     Usuario = 1
                 End If
-                lid = P_Data.M_DBGetId(E_DBTableId.sysComms, False)
+                lid = P_Data.M_DBGetId(25, False)
                 If lid > 0 Then
                     ' A VB bound of 6 gives the seven parameters the insert expects.
                     Dim arg(6) As SqlClient.SqlParameter

@@ -102,7 +102,7 @@ Namespace Aeat
                     If .ifr_stc_id = 2 AndAlso .P_Agrupadas IsNot Nothing AndAlso .P_Agrupadas.Count > 0 Then
                         ReDim f.FacturaRecibida.FacturasAgrupadas(.P_Agrupadas.Count - 1)
                         For i = 0 To .P_Agrupadas.Count - 1
-                            f.FacturaRecibida.FacturasAgrupadas(i) = New alvirioServiceFactRecibidas.IDFacturaARType With {.NumSerieFacturaEmisor = .P_Agrupadas(i).irg_recnum, .FechaExpedicionFacturaEmisor = .P_Agrupadas(i).irg_recdat.ToString(alvirioDateFormat)}
+                            f.FacturaRecibida.FacturasAgrupadas(i) = New alvirioServiceFactRecibidas.IDFacturaARType With {.NumSerieFacturaEmisor = oFacturaRecibida.P_Agrupadas(i).irg_recnum, .FechaExpedicionFacturaEmisor = oFacturaRecibida.P_Agrupadas(i).irg_recdat.ToString(alvirioDateFormat)}
                         Next
                     End If
 
@@ -165,8 +165,8 @@ Namespace Aeat
                         With oFacturaRecibida.P_RecibidaRec
                             For i = 0 To .P_RecFacturas.Count - 1
                                 f.FacturaRecibida.FacturasRectificadas(i) = New alvirioServiceFactRecibidas.IDFacturaARType With {
-                                    .FechaExpedicionFacturaEmisor = .P_RecFacturas(i).irn_recdat.ToString(alvirioDateFormat),
-                                    .NumSerieFacturaEmisor = .P_RecFacturas(i).irn_recnum
+                                    .FechaExpedicionFacturaEmisor = oFacturaRecibida.P_RecibidaRec.P_RecFacturas(i).irn_recdat.ToString(alvirioDateFormat),
+                                    .NumSerieFacturaEmisor = oFacturaRecibida.P_RecibidaRec.P_RecFacturas(i).irn_recnum
                                 }
                             Next
                         End With

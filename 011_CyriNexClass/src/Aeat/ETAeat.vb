@@ -225,7 +225,7 @@ Namespace Aeat
 
 #Region "Eventos"
 
-        Public Event E_Message(ByVal Message As String)
+        Public Event E_Message(ByVal cMessage As String, ByVal MessageType As EventLogEntryType)
 
 #End Region
 

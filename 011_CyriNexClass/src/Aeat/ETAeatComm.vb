@@ -280,7 +280,7 @@ Partial Public Class ETAeat
 			End Try
 			' Per-record results are written only when the send row was created (id > 0) and a
 			' response arrived.
-			nIfacId = GeneraNuevoEnvio(oParams.acy_id, CByte(CyriNexClass.Facturas.SysFacturas.K_TipoFra.AgenciaViajes), oDatosEnvio)
+			nIfacId = GeneraNuevoEnvio(oParams.acy_id, 9, oDatosEnvio)
 			If nIfacId > 0 AndAlso Not oGipuzkoaOutput Is Nothing Then
 				Dim sbWork As New Text.StringBuilder
 				Dim dFecha As Date

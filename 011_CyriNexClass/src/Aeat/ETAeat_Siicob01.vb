@@ -13,21 +13,10 @@ Namespace Aeat
 #Region "Varios"
 
 #End Region
-        ''' <summary>
-        ''' Must be assigned before any Envia or Consulta method is called, because every service
-        ''' call goes through it.
-        ''' </summary>
-        Private Property oAeatComm As Comm
 
 
 #Region "Cobros Emitidas"
-        ''' <summary>
-        ''' Must be set before any Carga or Envia method is called. Its flags decide which record
-        ''' kinds are loaded, counted and sent.
-        ''' </summary>
-        Public Property P_PreparaDatos() As PreparaDatos
 
-        Public Property P_lstCobrosEmitidas As List(Of Facturas.CobroEmitida)
         Public Property P_ParamsCobrosEmitidas As EnviarCobrosEmitidasParams
 
         Public Function M_EnviarCobrosEmitidas(acy_id As Integer) As EnviarCobrosEmitidasParams
@@ -85,10 +74,6 @@ Namespace Aeat
         Public Property P_CobrosMetalicoBaja As Integer
 
         Public Sub CargaCobrosMetalicoPendientes(acy_id As Integer)
-            Dim cmdSql As SqlClient.SqlCommand
-            Dim cnSql As SqlClient.SqlConnection
-            Dim dtrSql As SqlClient.SqlDataReader
-
             ' The counters are reset before the flag check, so values from an earlier run never
             ' survive a call with every flag off. The list itself is only replaced when a flag is
             ' on.
@@ -101,28 +86,15 @@ Namespace Aeat
                 pMET(0) = New SqlClient.SqlParameter("loacyid", SqlDbType.Int)
                 pMET(0).Value = acy_id
 
-                cnSql = P_Data.M_DBConnect(True, Nothing)
-                cmdSql = New SqlClient.SqlCommand(SqlSelectCobrosMetalicoPendientes, cnSql)
-                cmdSql.Parameters.AddRange(pMET)
-                dtrSql = cmdSql.ExecuteReader()
+                Dim dtSql As DataTable = P_Data.M_DBSQLExec(SqlSelectCobrosMetalicoPendientes, "TMP_PENDIENTES", False, False, pMET)
 
                 P_lstCobrosMetalico = New List(Of Facturas.CobroMetalico)
-                If Not dtrSql Is Nothing Then
-                    If dtrSql.HasRows Then
-                        While dtrSql.Read()
-                            ' Column 0 is the id from the select. GetInt32 throws if it is DBNull.
-                            Dim o As New Facturas.CobroMetalico(P_Data) With {.icm_id = dtrSql.GetInt32(0)}
-                            o.M_Load()
-                            P_lstCobrosMetalico.Add(o)
-                        End While
-                    End If
-                    ' The reader is closed before the command and connection are disposed below.
-                    dtrSql.Close
-                    dtrSql = Nothing
-                End If
-                cmdSql.Dispose
-                cnSql.Close
-                cnSql.Dispose
+                For Each drSql As DataRow In dtSql.Rows
+                    ' Column 0 is the id from the select. CInt throws if it is DBNull.
+                    Dim o As New Facturas.CobroMetalico(P_Data) With {.icm_id = CInt(drSql(0))}
+                    o.M_Load()
+                    P_lstCobrosMetalico.Add(o)
+                Next
                 If P_PreparaDatos.CobrosMetalicoAlta Then
                     ' Status 10 counts as Alta, 11 as Modif and 12 as Baja. A count is filled only
                     ' when its flag is on. For example, statuses 10, 10, 12 with Alta and Baja
@@ -335,49 +307,26 @@ Namespace Aeat
                 pENS(0) = New SqlParameter("loacyid", SqlDbType.Int)
                 pENS(0).Value = acy_id
 
-                Dim cnSql = P_Data.M_DBConnect(True, Nothing)
-                ' When no connection is obtained, the list is not reassigned and keeps whatever an
-                ' earlier call left in it (or Nothing), while the counters stay at zero.
-                If Not cnSql Is Nothing Then
-                    Dim cmdSql = New SqlCommand(SqlSelectFacturasRecibidasPendientes, cnSql)
-                    cmdSql.Parameters.AddRange(pENS)
-
-                    Dim dtrSql As SqlDataReader
-                    Try
-                        dtrSql = cmdSql.ExecuteReader()
-                    Catch ex As Exception
-                        dtrSql = Nothing
-                        RaiseEvent E_Message(ex.Message, EventLogEntryType.Error)
-                    End Try
-
-                    ' The list is created after ExecuteReader, so a failed query still leaves an
-                    ' empty list and the counts below come out as zero.
+                Dim dtSql As DataTable = P_Data.M_DBSQLExec(SqlSelectFacturasRecibidasPendientes, "TMP_PENDIENTES", False, False, pENS)
+                ' When the query fails, the list is not reassigned and keeps whatever an earlier
+                ' call left in it (or Nothing), while the counters stay at zero.
+                If Not dtSql Is Nothing Then
                     P_lstFacturasRecibidas = New List(Of Facturas.Recibida)
 
-                    If Not dtrSql Is Nothing Then
-                        RaiseEvent E_Message("Cargando fras recibidas...", EventLogEntryType.Information)
-                        If dtrSql.HasRows Then
-                            While dtrSql.Read
-                                Dim oRecibida = New Facturas.Recibida(P_Data) With {.ifr_id = dtrSql.GetInt32(0)}
-                                ' An exception from M_Load ends the read loop. The failing invoice
-                                ' is not added, earlier ones are kept, and the reader and
-                                ' connection are still closed below.
-                                Try
-                                    oRecibida.M_Load()
-                                Catch ex As Exception
-                                    RaiseEvent E_Message(ex.ToString, EventLogEntryType.Error)
-                                    Exit While
-                                End Try
-                                RaiseEvent E_Message("Cargando fra recibida " & oRecibida.ifr_eminum, EventLogEntryType.Information)
-                                P_lstFacturasRecibidas.Add(oRecibida)
-                            End While
-                        End If
-                        dtrSql.Close()
-                        dtrSql = Nothing
-                    End If
-                    cmdSql.Dispose()
-                    cnSql.Close()
-                    cnSql.Dispose()
+                    RaiseEvent E_Message("Cargando fras recibidas...", EventLogEntryType.Information)
+                    For Each drSql As DataRow In dtSql.Rows
+                        Dim oRecibida = New Facturas.Recibida(P_Data) With {.ifr_id = CInt(drSql(0))}
+                        ' An exception from M_Load ends the loop. The failing invoice is not
+                        ' added and earlier ones are kept.
+                        Try
+                            oRecibida.M_Load()
+                        Catch ex As Exception
+                            RaiseEvent E_Message(ex.ToString, EventLogEntryType.Error)
+                            Exit For
+                        End Try
+                        RaiseEvent E_Message("Cargando fra recibida " & oRecibida.ifr_eminum, EventLogEntryType.Information)
+                        P_lstFacturasRecibidas.Add(oRecibida)
+                    Next
                     RaiseEvent E_Message("Contando fras recibidas...", EventLogEntryType.Information)
                     If P_PreparaDatos.FacturasRecibidasAlta Then
                         P_FacturasRecibidasAltas = P_lstFacturasRecibidas.FindAll(Function(x) x.P_StatusComm = 10).Count
@@ -454,10 +403,6 @@ Namespace Aeat
 #End Region
 
 #Region "Inmuebles"
-        Public Property P_lstInmuebles As List(Of Facturas.Inmueble)
-        Public Property P_InmueblesAltas As Integer
-        Public Property P_InmueblesModif As Integer
-        Public Property P_InmueblesBaja As Integer
 #End Region
 
     End Class

@@ -14,7 +14,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
     Partial Public Class IDFacturaExpedidaType
         
         ''' <summary>
@@ -87,7 +87,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
     Partial Public Class IDFacturaExpedidaTypeIDEmisorFactura
         
         ''' <summary>
@@ -113,7 +113,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/ConsultaLR.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/ConsultaLR.xsd")>  _
     Partial Public Class LRFiltroInmueblesAdicionalesType
         
         ''' <summary>
@@ -139,7 +139,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/ConsultaLR.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/ConsultaLR.xsd")>  _
     Partial Public Class LRFiltroPagosType
         
         ''' <summary>
@@ -203,7 +203,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
     Partial Public Class IDFacturaRecibidaNombreBCType
         
         ''' <summary>
@@ -253,7 +253,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
     Partial Public Class IDFacturaRecibidaNombreBCTypeIDEmisorFactura
         
         Private nombreRazonField As String
@@ -295,7 +295,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/ConsultaLR.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/ConsultaLR.xsd")>  _
     Partial Public Class LRFiltroCobrosType
         
         ''' <summary>
@@ -350,7 +350,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
     Partial Public Class ClavePaginacionBienType
         
         ''' <summary>
@@ -411,7 +411,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
     Partial Public Class ClavePaginacionBienTypeIDEmisorFactura
         
         Private nombreRazonField As String
@@ -450,7 +450,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
     Partial Public Class IDFacturaConsulta1Type
         
         ''' <summary>
@@ -499,7 +499,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
     Partial Public Class IDFacturaConsulta1TypeIDEmisorFactura
         
         Private nombreRazonField As String
@@ -538,7 +538,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
     Partial Public Class RangoFechaPresentacionType
         
         ''' <summary>
@@ -576,7 +576,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
     Partial Public Class ContraparteConsultaType
         
         Private nombreRazonField As String
@@ -616,7 +616,7 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
     Partial Public Class IDFacturaConsulta2Type
         
         ''' <summary>
@@ -648,492 +648,5 @@ Namespace alvirioBizkaiaServiceCobroEmitidas
         End Property
     End Class
     
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
-     System.SerializableAttribute(),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd"),  _
-     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRecibidaType)),  _
-     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaExpedidaType))>  _
-    Partial Public Class FacturaType
-        
-        '''<remarks/>
-        Public Property TipoFactura() As ClaveTipoFacturaType
-            Get
-                Return Me.tipoFacturaField
-            End Get
-            Set
-                Me.tipoFacturaField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property TipoRectificativa() As ClaveTipoRectificativaType
-            Get
-                Return Me.tipoRectificativaField
-            End Get
-            Set
-                Me.tipoRectificativaField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property TipoRectificativaSpecified() As Boolean
-            Get
-                Return Me.tipoRectificativaFieldSpecified
-            End Get
-            Set
-                Me.tipoRectificativaFieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlArrayItemAttribute("IDFacturaAgrupada", IsNullable:=false)>  _
-        Public Property FacturasAgrupadas() As IDFacturaARType()
-            Get
-                Return Me.facturasAgrupadasField
-            End Get
-            Set
-                Me.facturasAgrupadasField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlArrayItemAttribute("IDFacturaRectificada", IsNullable:=false)>  _
-        Public Property FacturasRectificadas() As IDFacturaARType()
-            Get
-                Return Me.facturasRectificadasField
-            End Get
-            Set
-                Me.facturasRectificadasField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property ImporteRectificacion() As DesgloseRectificacionType
-            Get
-                Return Me.importeRectificacionField
-            End Get
-            Set
-                Me.importeRectificacionField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property FechaOperacion() As String
-            Get
-                Return Me.fechaOperacionField
-            End Get
-            Set
-                Me.fechaOperacionField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property ClaveRegimenEspecialOTrascendencia() As IdOperacionesTrascendenciaTributariaType
-            Get
-                Return Me.claveRegimenEspecialOTrascendenciaField
-            End Get
-            Set
-                Me.claveRegimenEspecialOTrascendenciaField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property ClaveRegimenEspecialOTrascendenciaAdicional1() As IdOperacionesTrascendenciaTributariaType
-            Get
-                Return Me.claveRegimenEspecialOTrascendenciaAdicional1Field
-            End Get
-            Set
-                Me.claveRegimenEspecialOTrascendenciaAdicional1Field = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property ClaveRegimenEspecialOTrascendenciaAdicional1Specified() As Boolean
-            Get
-                Return Me.claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified
-            End Get
-            Set
-                Me.claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property ClaveRegimenEspecialOTrascendenciaAdicional2() As IdOperacionesTrascendenciaTributariaType
-            Get
-                Return Me.claveRegimenEspecialOTrascendenciaAdicional2Field
-            End Get
-            Set
-                Me.claveRegimenEspecialOTrascendenciaAdicional2Field = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property ClaveRegimenEspecialOTrascendenciaAdicional2Specified() As Boolean
-            Get
-                Return Me.claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified
-            End Get
-            Set
-                Me.claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property NumRegistroAcuerdoFacturacion() As String
-            Get
-                Return Me.numRegistroAcuerdoFacturacionField
-            End Get
-            Set
-                Me.numRegistroAcuerdoFacturacionField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property ImporteTotal() As String
-            Get
-                Return Me.importeTotalField
-            End Get
-            Set
-                Me.importeTotalField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property BaseImponibleACoste() As String
-            Get
-                Return Me.baseImponibleACosteField
-            End Get
-            Set
-                Me.baseImponibleACosteField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property DescripcionOperacion() As String
-            Get
-                Return Me.descripcionOperacionField
-            End Get
-            Set
-                Me.descripcionOperacionField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property RefExterna() As String
-            Get
-                Return Me.refExternaField
-            End Get
-            Set
-                Me.refExternaField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlElementAttribute("FacturaSimplificadaArticulos7.2_7.3")>  _
-        Public Property FacturaSimplificadaArticulos72_73() As SimplificadaCualificadaType
-            Get
-                Return Me.facturaSimplificadaArticulos72_73Field
-            End Get
-            Set
-                Me.facturaSimplificadaArticulos72_73Field = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property FacturaSimplificadaArticulos72_73Specified() As Boolean
-            Get
-                Return Me.facturaSimplificadaArticulos72_73FieldSpecified
-            End Get
-            Set
-                Me.facturaSimplificadaArticulos72_73FieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
-            Get
-                Return Me.entidadSucedidaField
-            End Get
-            Set
-                Me.entidadSucedidaField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property RegPrevioGGEEoREDEMEoCompetencia() As RegPrevioGGEEoREDEMEoCompetenciaType
-            Get
-                Return Me.regPrevioGGEEoREDEMEoCompetenciaField
-            End Get
-            Set
-                Me.regPrevioGGEEoREDEMEoCompetenciaField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property RegPrevioGGEEoREDEMEoCompetenciaSpecified() As Boolean
-            Get
-                Return Me.regPrevioGGEEoREDEMEoCompetenciaFieldSpecified
-            End Get
-            Set
-                Me.regPrevioGGEEoREDEMEoCompetenciaFieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property Macrodato() As MacrodatoType
-            Get
-                Return Me.macrodatoField
-            End Get
-            Set
-                Me.macrodatoField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property MacrodatoSpecified() As Boolean
-            Get
-                Return Me.macrodatoFieldSpecified
-            End Get
-            Set
-                Me.macrodatoFieldSpecified = value
-            End Set
-        End Property
-    End Class
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
-     System.SerializableAttribute(),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
-    Partial Public Class FacturaRecibidaType
-        Inherits FacturaType
-        
-        '''<remarks/>
-        Public Property DesgloseFactura() As DesgloseFacturaRecibidasType
-            Get
-                Return Me.desgloseFacturaField
-            End Get
-            Set
-                Me.desgloseFacturaField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property Contraparte() As PersonaFisicaJuridicaType
-            Get
-                Return Me.contraparteField
-            End Get
-            Set
-                Me.contraparteField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property FechaRegContable() As String
-            Get
-                Return Me.fechaRegContableField
-            End Get
-            Set
-                Me.fechaRegContableField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property CuotaDeducible() As String
-            Get
-                Return Me.cuotaDeducibleField
-            End Get
-            Set
-                Me.cuotaDeducibleField = value
-            End Set
-        End Property
-    End Class
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
-     System.SerializableAttribute(),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
-    Partial Public Class FacturaExpedidaType
-        Inherits FacturaType
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleInmueble", IsNullable:=false)>  _
-        Public Property DatosInmueble() As DatosInmuebleType()
-            Get
-                Return Me.datosInmuebleField
-            End Get
-            Set
-                Me.datosInmuebleField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property ImporteTransmisionInmueblesSujetoAIVA() As String
-            Get
-                Return Me.importeTransmisionInmueblesSujetoAIVAField
-            End Get
-            Set
-                Me.importeTransmisionInmueblesSujetoAIVAField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property EmitidaPorTercerosODestinatario() As EmitidaPorTercerosType
-            Get
-                Return Me.emitidaPorTercerosODestinatarioField
-            End Get
-            Set
-                Me.emitidaPorTercerosODestinatarioField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property EmitidaPorTercerosODestinatarioSpecified() As Boolean
-            Get
-                Return Me.emitidaPorTercerosODestinatarioFieldSpecified
-            End Get
-            Set
-                Me.emitidaPorTercerosODestinatarioFieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property FacturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGas() As EmitidaPorTercerosType
-            Get
-                Return Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField
-            End Get
-            Set
-                Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property FacturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasSpecified() As Boolean
-            Get
-                Return Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified
-            End Get
-            Set
-                Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property VariosDestinatarios() As VariosDestinatariosType
-            Get
-                Return Me.variosDestinatariosField
-            End Get
-            Set
-                Me.variosDestinatariosField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property VariosDestinatariosSpecified() As Boolean
-            Get
-                Return Me.variosDestinatariosFieldSpecified
-            End Get
-            Set
-                Me.variosDestinatariosFieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property Cupon() As CuponType
-            Get
-                Return Me.cuponField
-            End Get
-            Set
-                Me.cuponField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property CuponSpecified() As Boolean
-            Get
-                Return Me.cuponFieldSpecified
-            End Get
-            Set
-                Me.cuponFieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlElementAttribute("FacturaSinIdentifDestinatarioAritculo6.1.d")>  _
-        Public Property FacturaSinIdentifDestinatarioAritculo61d() As CompletaSinDestinatarioType
-            Get
-                Return Me.facturaSinIdentifDestinatarioAritculo61dField
-            End Get
-            Set
-                Me.facturaSinIdentifDestinatarioAritculo61dField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property FacturaSinIdentifDestinatarioAritculo61dSpecified() As Boolean
-            Get
-                Return Me.facturaSinIdentifDestinatarioAritculo61dFieldSpecified
-            End Get
-            Set
-                Me.facturaSinIdentifDestinatarioAritculo61dFieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property Contraparte() As PersonaFisicaJuridicaType
-            Get
-                Return Me.contraparteField
-            End Get
-            Set
-                Me.contraparteField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property TipoDesglose() As FacturaExpedidaTypeTipoDesglose
-            Get
-                Return Me.tipoDesgloseField
-            End Get
-            Set
-                Me.tipoDesgloseField = value
-            End Set
-        End Property
-    End Class
-    
-    '''<remarks/>
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
-     System.SerializableAttribute(),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="https://www.batuz.eus/fitxategiak/batuz/ESQUEMAS/SuministroInformacion.xsd")>  _
-    Partial Public Class FacturaExpedidaTypeTipoDesglose
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlElementAttribute("DesgloseFactura", GetType(TipoSinDesgloseType)),  _
-         System.Xml.Serialization.XmlElementAttribute("DesgloseTipoOperacion", GetType(TipoConDesgloseType))>  _
-        Public Property Item() As Object
-            Get
-                Return Me.itemField
-            End Get
-            Set
-                Me.itemField = value
-            End Set
-        End Property
-    End Class
     
 End Namespace

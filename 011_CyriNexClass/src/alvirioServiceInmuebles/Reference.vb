@@ -179,7 +179,7 @@ Namespace alvirioServiceInmuebles
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/s"& _ 
-        "alvirio/fact/ws/SuministroInformacion.xsd")>  _
+        "sii/fact/ws/SuministroInformacion.xsd")>  _
     Public Class PersonaFisicaJuridicaType
 
         Private nombreRazonField As String
@@ -227,7 +227,7 @@ Namespace alvirioServiceInmuebles
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/s"& _ 
-        "alvirio/fact/ws/RespuestaConsultaLR.xsd")>  _
+        "sii/fact/ws/RespuestaConsultaLR.xsd")>  _
     Public Class EstadoFactura2Type
 
         ''' <summary>

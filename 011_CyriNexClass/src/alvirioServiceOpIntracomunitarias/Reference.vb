@@ -5,7 +5,7 @@ Namespace alvirioServiceOpIntracomunitarias
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/s"& _ 
-        "alvirio/fact/ws/RespuestaSuministro.xsd")>  _
+        "sii/fact/ws/RespuestaSuministro.xsd")>  _
     Partial Public Class RespuestaBienBajaType
         
         ''' <summary>
@@ -129,7 +129,7 @@ Namespace alvirioServiceOpIntracomunitarias
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/s"& _ 
-        "alvirio/fact/ws/RespuestaSuministro.xsd")>  _
+        "sii/fact/ws/RespuestaSuministro.xsd")>  _
     Partial Public Class RespuestaRecibidaBajaType
         
         ''' <summary>
@@ -217,7 +217,7 @@ Namespace alvirioServiceOpIntracomunitarias
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/s"& _ 
-        "alvirio/fact/ws/RespuestaSuministro.xsd")>  _
+        "sii/fact/ws/RespuestaSuministro.xsd")>  _
     Partial Public Class RespuestaExpedidaBajaType
         
         ''' <summary>
@@ -305,7 +305,7 @@ Namespace alvirioServiceOpIntracomunitarias
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/s"& _ 
-        "alvirio/fact/ws/RespuestaSuministro.xsd")>  _
+        "sii/fact/ws/RespuestaSuministro.xsd")>  _
     Partial Public Class RespuestaRecibidaPagoType
         
         ''' <summary>
@@ -375,7 +375,7 @@ Namespace alvirioServiceOpIntracomunitarias
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/s"& _ 
-        "alvirio/fact/ws/RespuestaSuministro.xsd")>  _
+        "sii/fact/ws/RespuestaSuministro.xsd")>  _
     Partial Public Class RespuestaComunBajaType
         
         ''' <summary>
@@ -435,7 +435,7 @@ Namespace alvirioServiceOpIntracomunitarias
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/s"& _ 
-        "alvirio/fact/ws/RespuestaSuministro.xsd")>  _
+        "sii/fact/ws/RespuestaSuministro.xsd")>  _
     Partial Public Class RespuestaOperacionesSegurosType
         
         ''' <summary>
@@ -549,7 +549,7 @@ Namespace alvirioServiceOpIntracomunitarias
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/s"& _ 
-        "alvirio/fact/ws/RespuestaSuministro.xsd")>  _
+        "sii/fact/ws/RespuestaSuministro.xsd")>  _
     Partial Public Class RespuestaAgenciasViajesType
         
         ''' <summary>
@@ -648,7 +648,7 @@ Namespace alvirioServiceOpIntracomunitarias
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/s"& _ 
-        "alvirio/fact/ws/RespuestaSuministro.xsd")>  _
+        "sii/fact/ws/RespuestaSuministro.xsd")>  _
     Partial Public Class RespuestaMetalicoType
         
         ''' <summary>

@@ -1,0 +1,253 @@
+' Request and response roots of this web reference, as in the agency's schemas.
+Namespace alvirioBizkaiaServiceOpTributarias
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroLR.xsd")>  _
+    Public Class BajaLRAgenciasViajes
+        Inherits SuministroInformacionBaja
+
+        Private registroLRBajaAgenciasViajesField() As LRBajaAgenciasViajesType
+
+        <System.Xml.Serialization.XmlElementAttribute("RegistroLRBajaAgenciasViajes")>  _
+        Public Property RegistroLRBajaAgenciasViajes() As LRBajaAgenciasViajesType()
+            Get
+                Return Me.registroLRBajaAgenciasViajesField
+            End Get
+            Set
+                Me.registroLRBajaAgenciasViajesField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroLR.xsd")>  _
+    Public Class BajaLRCobrosMetalico
+        Inherits SuministroInformacionBaja
+
+        Private registroLRBajaCobrosMetalicoField() As LRBajaCobrosMetalicoType
+
+        <System.Xml.Serialization.XmlElementAttribute("RegistroLRBajaCobrosMetalico")>  _
+        Public Property RegistroLRBajaCobrosMetalico() As LRBajaCobrosMetalicoType()
+            Get
+                Return Me.registroLRBajaCobrosMetalicoField
+            End Get
+            Set
+                Me.registroLRBajaCobrosMetalicoField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroLR.xsd")>  _
+    Public Class BajaLROperacionesSeguros
+        Inherits SuministroInformacionBaja
+
+        Private registroLRBajaOperacionesSegurosField() As LRBajaRegistroLROperacionesSegurosType
+
+        <System.Xml.Serialization.XmlElementAttribute("RegistroLRBajaOperacionesSeguros")>  _
+        Public Property RegistroLRBajaOperacionesSeguros() As LRBajaRegistroLROperacionesSegurosType()
+            Get
+                Return Me.registroLRBajaOperacionesSegurosField
+            End Get
+            Set
+                Me.registroLRBajaOperacionesSegurosField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
+    Public Class DetalleIVAEmitidaType
+
+        Private tipoImpositivoField As String
+
+        Private baseImponibleField As String
+
+        Private cuotaRepercutidaField As String
+
+        Private tipoRecargoEquivalenciaField As String
+
+        Private cuotaRecargoEquivalenciaField As String
+
+        Public Property TipoImpositivo() As String
+            Get
+                Return Me.tipoImpositivoField
+            End Get
+            Set
+                Me.tipoImpositivoField = value
+            End Set
+        End Property
+
+        Public Property BaseImponible() As String
+            Get
+                Return Me.baseImponibleField
+            End Get
+            Set
+                Me.baseImponibleField = value
+            End Set
+        End Property
+
+        Public Property CuotaRepercutida() As String
+            Get
+                Return Me.cuotaRepercutidaField
+            End Get
+            Set
+                Me.cuotaRepercutidaField = value
+            End Set
+        End Property
+
+        Public Property TipoRecargoEquivalencia() As String
+            Get
+                Return Me.tipoRecargoEquivalenciaField
+            End Get
+            Set
+                Me.tipoRecargoEquivalenciaField = value
+            End Set
+        End Property
+
+        Public Property CuotaRecargoEquivalencia() As String
+            Get
+                Return Me.cuotaRecargoEquivalenciaField
+            End Get
+            Set
+                Me.cuotaRecargoEquivalenciaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
+    Public Class SujetaPrestacionTypeNoExenta
+
+        Private tipoNoExentaField As TipoOperacionSujetaNoExentaType
+
+        Private desgloseIVAField() As DetalleIVAEmitidaPrestacionType
+
+        Public Property TipoNoExenta() As TipoOperacionSujetaNoExentaType
+            Get
+                Return Me.tipoNoExentaField
+            End Get
+            Set
+                Me.tipoNoExentaField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleIVA", IsNullable:=false)>  _
+        Public Property DesgloseIVA() As DetalleIVAEmitidaPrestacionType()
+            Get
+                Return Me.desgloseIVAField
+            End Get
+            Set
+                Me.desgloseIVAField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
+    Public Class SujetaTypeNoExenta
+
+        Private tipoNoExentaField As TipoOperacionSujetaNoExentaType
+
+        Private desgloseIVAField() As DetalleIVAEmitidaType
+
+        Public Property TipoNoExenta() As TipoOperacionSujetaNoExentaType
+            Get
+                Return Me.tipoNoExentaField
+            End Get
+            Set
+                Me.tipoNoExentaField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleIVA", IsNullable:=false)>  _
+        Public Property DesgloseIVA() As DetalleIVAEmitidaType()
+            Get
+                Return Me.desgloseIVAField
+            End Get
+            Set
+                Me.desgloseIVAField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>  _
+    Public Class SuministroInformacion
+
+        Private cabeceraField As CabeceraAlvirio
+
+        Public Property Cabecera() As CabeceraAlvirio
+            Get
+                Return Me.cabeceraField
+            End Get
+            Set
+                Me.cabeceraField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroLR.xsd")>  _
+    Public Class SuministroLRAgenciasViajes
+        Inherits SuministroInformacion
+
+        Private registroLRAgenciasViajesField() As LRAgenciasViajesType
+
+        <System.Xml.Serialization.XmlElementAttribute("RegistroLRAgenciasViajes")>  _
+        Public Property RegistroLRAgenciasViajes() As LRAgenciasViajesType()
+            Get
+                Return Me.registroLRAgenciasViajesField
+            End Get
+            Set
+                Me.registroLRAgenciasViajesField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroLR.xsd")>  _
+    Public Class SuministroLROperacionesSeguros
+        Inherits SuministroInformacion
+
+        Private registroLROperacionesSegurosField() As LROperacionesSegurosType
+
+        <System.Xml.Serialization.XmlElementAttribute("RegistroLROperacionesSeguros")>  _
+        Public Property RegistroLROperacionesSeguros() As LROperacionesSegurosType()
+            Get
+                Return Me.registroLROperacionesSegurosField
+            End Get
+            Set
+                Me.registroLROperacionesSegurosField = value
+            End Set
+        End Property
+    End Class
+
+End Namespace

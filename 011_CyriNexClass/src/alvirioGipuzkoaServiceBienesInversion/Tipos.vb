@@ -1,0 +1,3698 @@
+' XSD types of this web reference that only a sibling reference held, with this agency's XML namespace.
+Imports System.ComponentModel
+Imports System.CodeDom.Compiler
+Imports System.Xml.Serialization
+
+Namespace alvirioGipuzkoaServiceBienesInversion
+
+	Public Class CabeceraAlvirio
+
+		Private iDVersionAlvirioField As VersionAlvirioType
+
+		Private titularField As PersonaFisicaJuridicaESType
+
+		Private tipoComunicacionField As ClaveTipoComunicacionType
+
+		Public Property IDVersionAlvirio() As VersionAlvirioType
+			Get
+				Return Me.iDVersionAlvirioField
+			End Get
+			Set(value As VersionAlvirioType)
+				Me.iDVersionAlvirioField = value
+			End Set
+		End Property
+
+		Public Property Titular() As PersonaFisicaJuridicaESType
+			Get
+				Return Me.titularField
+			End Get
+			Set(value As PersonaFisicaJuridicaESType)
+				Me.titularField = value
+			End Set
+		End Property
+
+		Public Property TipoComunicacion() As ClaveTipoComunicacionType
+			Get
+				Return Me.tipoComunicacionField
+			End Get
+			Set(value As ClaveTipoComunicacionType)
+				Me.tipoComunicacionField = value
+			End Set
+		End Property
+	End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Partial Public Class ClavePaginacionBienType
+        
+        Private iDEmisorFacturaField As ClavePaginacionBienTypeIDEmisorFactura
+        
+        Private numSerieFacturaEmisorField As String
+        
+        Private fechaExpedicionFacturaEmisorField As String
+        
+        Private identificacionBienField As String
+        
+        Public Property IDEmisorFactura() As ClavePaginacionBienTypeIDEmisorFactura
+            Get
+                Return Me.iDEmisorFacturaField
+            End Get
+            Set
+                Me.iDEmisorFacturaField = value
+            End Set
+        End Property
+        
+        Public Property NumSerieFacturaEmisor() As String
+            Get
+                Return Me.numSerieFacturaEmisorField
+            End Get
+            Set
+                Me.numSerieFacturaEmisorField = value
+            End Set
+        End Property
+        
+        Public Property FechaExpedicionFacturaEmisor() As String
+            Get
+                Return Me.fechaExpedicionFacturaEmisorField
+            End Get
+            Set
+                Me.fechaExpedicionFacturaEmisorField = value
+            End Set
+        End Property
+        
+        Public Property IdentificacionBien() As String
+            Get
+                Return Me.identificacionBienField
+            End Get
+            Set
+                Me.identificacionBienField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Partial Public Class ClavePaginacionBienTypeIDEmisorFactura
+        
+        Private nombreRazonField As String
+        
+        Private itemField As Object
+        
+        Public Property NombreRazon() As String
+            Get
+                Return Me.nombreRazonField
+            End Get
+            Set
+                Me.nombreRazonField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("IDOtro", GetType(IDOtroType)),  _
+         System.Xml.Serialization.XmlElementAttribute("NIF", GetType(String))>  _
+        Public Property Item() As Object
+            Get
+                Return Me.itemField
+            End Get
+            Set
+                Me.itemField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")> _
+    Public Class DesgloseFacturaRecibidasType
+
+        Private inversionSujetoPasivoField() As DetalleIVARecibida2Type
+
+        Private desgloseIVAField() As DetalleIVARecibidaType
+
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleIVA", IsNullable:=False)> _
+        Public Property InversionSujetoPasivo() As DetalleIVARecibida2Type()
+            Get
+                Return Me.inversionSujetoPasivoField
+            End Get
+            Set
+                Me.inversionSujetoPasivoField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleIVA", IsNullable:=False)> _
+        Public Property DesgloseIVA() As DetalleIVARecibidaType()
+            Get
+                Return Me.desgloseIVAField
+            End Get
+            Set
+                Me.desgloseIVAField = value
+            End Set
+        End Property
+
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Public Class DesgloseRectificacionType
+        
+        Private baseRectificadaField As String
+        
+        Private cuotaRectificadaField As String
+        
+        Private cuotaRecargoRectificadoField As String
+        
+        Public Property BaseRectificada() As String
+            Get
+                Return Me.baseRectificadaField
+            End Get
+            Set
+                Me.baseRectificadaField = value
+            End Set
+        End Property
+        
+        Public Property CuotaRectificada() As String
+            Get
+                Return Me.cuotaRectificadaField
+            End Get
+            Set
+                Me.cuotaRectificadaField = value
+            End Set
+        End Property
+        
+        Public Property CuotaRecargoRectificado() As String
+            Get
+                Return Me.cuotaRecargoRectificadoField
+            End Get
+            Set
+                Me.cuotaRecargoRectificadoField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Public Class DetalleExentaType
+        
+        Private causaExencionField As CausaExencionType
+        
+        Private causaExencionFieldSpecified As Boolean
+        
+        Private baseImponibleField As String
+        
+        Public Property CausaExencion() As CausaExencionType
+            Get
+                Return Me.causaExencionField
+            End Get
+            Set
+                Me.causaExencionField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property CausaExencionSpecified() As Boolean
+            Get
+                Return Me.causaExencionFieldSpecified
+            End Get
+            Set
+                Me.causaExencionFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property BaseImponible() As String
+            Get
+                Return Me.baseImponibleField
+            End Get
+            Set
+                Me.baseImponibleField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Public Class DetalleIVAEmitidaPrestacionType
+        
+        Private tipoImpositivoField As String
+        
+        Private baseImponibleField As String
+        
+        Private cuotaRepercutidaField As String
+        
+        Public Property TipoImpositivo() As String
+            Get
+                Return Me.tipoImpositivoField
+            End Get
+            Set
+                Me.tipoImpositivoField = value
+            End Set
+        End Property
+        
+        Public Property BaseImponible() As String
+            Get
+                Return Me.baseImponibleField
+            End Get
+            Set
+                Me.baseImponibleField = value
+            End Set
+        End Property
+        
+        Public Property CuotaRepercutida() As String
+            Get
+                Return Me.cuotaRepercutidaField
+            End Get
+            Set
+                Me.cuotaRepercutidaField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")> _
+    Public Class DetalleIVARecibida2Type
+
+        Private tipoImpositivoField As String
+
+        Private baseImponibleField As String
+
+        Private cuotaSoportadaField As String
+
+        Private tipoRecargoEquivalenciaField As String
+
+        Private cuotaRecargoEquivalenciaField As String
+
+        Public Property TipoImpositivo() As String
+            Get
+                Return Me.tipoImpositivoField
+            End Get
+            Set
+                Me.tipoImpositivoField = value
+            End Set
+        End Property
+
+        Public Property BaseImponible() As String
+            Get
+                Return Me.baseImponibleField
+            End Get
+            Set
+                Me.baseImponibleField = value
+            End Set
+        End Property
+
+        Public Property CuotaSoportada() As String
+            Get
+                Return Me.cuotaSoportadaField
+            End Get
+            Set
+                Me.cuotaSoportadaField = value
+            End Set
+        End Property
+
+        Public Property TipoRecargoEquivalencia() As String
+            Get
+                Return Me.tipoRecargoEquivalenciaField
+            End Get
+            Set
+                Me.tipoRecargoEquivalenciaField = value
+            End Set
+        End Property
+
+        Public Property CuotaRecargoEquivalencia() As String
+            Get
+                Return Me.cuotaRecargoEquivalenciaField
+            End Get
+            Set
+                Me.cuotaRecargoEquivalenciaField = value
+            End Set
+        End Property
+
+    End Class
+
+    <Serializable(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")> _
+    Public Class DetalleIVARecibidaType
+
+        Private tipoImpositivoField As String
+
+        Private baseImponibleField As String
+
+        Private cuotaSoportadaField As String
+
+        Private tipoRecargoEquivalenciaField As String
+
+        Private cuotaRecargoEquivalenciaField As String
+
+        Private porcentCompensacionREAGYPField As String
+
+        Private importeCompensacionREAGYPField As String
+
+        Public Property TipoImpositivo() As String
+            Get
+                Return Me.tipoImpositivoField
+            End Get
+            Set
+                Me.tipoImpositivoField = value
+            End Set
+        End Property
+
+        Public Property BaseImponible() As String
+            Get
+                Return Me.baseImponibleField
+            End Get
+            Set
+                Me.baseImponibleField = value
+            End Set
+        End Property
+
+        Public Property CuotaSoportada() As String
+            Get
+                Return Me.cuotaSoportadaField
+            End Get
+            Set
+                Me.cuotaSoportadaField = value
+            End Set
+        End Property
+
+        Public Property TipoRecargoEquivalencia() As String
+            Get
+                Return Me.tipoRecargoEquivalenciaField
+            End Get
+            Set
+                Me.tipoRecargoEquivalenciaField = value
+            End Set
+        End Property
+
+        Public Property CuotaRecargoEquivalencia() As String
+            Get
+                Return Me.cuotaRecargoEquivalenciaField
+            End Get
+            Set
+                Me.cuotaRecargoEquivalenciaField = value
+            End Set
+        End Property
+
+        Public Property PorcentCompensacionREAGYP() As String
+            Get
+                Return Me.porcentCompensacionREAGYPField
+            End Get
+            Set
+                Me.porcentCompensacionREAGYPField = value
+            End Set
+        End Property
+
+        Public Property ImporteCompensacionREAGYP() As String
+            Get
+                Return Me.importeCompensacionREAGYPField
+            End Get
+            Set
+                Me.importeCompensacionREAGYPField = value
+            End Set
+        End Property
+
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Partial Public Class FacturaExpedidaType
+        Inherits FacturaType
+        
+        Private datosInmuebleField() As DatosInmuebleType
+        
+        Private importeTransmisionInmueblesSujetoAIVAField As String
+        
+        Private emitidaPorTercerosODestinatarioField As EmitidaPorTercerosType
+        
+        Private emitidaPorTercerosODestinatarioFieldSpecified As Boolean
+        
+        Private facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField As EmitidaPorTercerosType
+        
+        Private facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified As Boolean
+        
+        Private variosDestinatariosField As VariosDestinatariosType
+        
+        Private variosDestinatariosFieldSpecified As Boolean
+        
+        Private cuponField As CuponType
+        
+        Private cuponFieldSpecified As Boolean
+        
+        Private facturaSinIdentifDestinatarioAritculo61dField As CompletaSinDestinatarioType
+        
+        Private facturaSinIdentifDestinatarioAritculo61dFieldSpecified As Boolean
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        Private tipoDesgloseField As FacturaExpedidaTypeTipoDesglose
+        
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleInmueble", IsNullable:=false)>  _
+        Public Property DatosInmueble() As DatosInmuebleType()
+            Get
+                Return Me.datosInmuebleField
+            End Get
+            Set
+                Me.datosInmuebleField = value
+            End Set
+        End Property
+        
+        Public Property ImporteTransmisionInmueblesSujetoAIVA() As String
+            Get
+                Return Me.importeTransmisionInmueblesSujetoAIVAField
+            End Get
+            Set
+                Me.importeTransmisionInmueblesSujetoAIVAField = value
+            End Set
+        End Property
+        
+        Public Property EmitidaPorTercerosODestinatario() As EmitidaPorTercerosType
+            Get
+                Return Me.emitidaPorTercerosODestinatarioField
+            End Get
+            Set
+                Me.emitidaPorTercerosODestinatarioField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property EmitidaPorTercerosODestinatarioSpecified() As Boolean
+            Get
+                Return Me.emitidaPorTercerosODestinatarioFieldSpecified
+            End Get
+            Set
+                Me.emitidaPorTercerosODestinatarioFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property FacturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGas() As EmitidaPorTercerosType
+            Get
+                Return Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField
+            End Get
+            Set
+                Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property FacturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasSpecified() As Boolean
+            Get
+                Return Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified
+            End Get
+            Set
+                Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property VariosDestinatarios() As VariosDestinatariosType
+            Get
+                Return Me.variosDestinatariosField
+            End Get
+            Set
+                Me.variosDestinatariosField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property VariosDestinatariosSpecified() As Boolean
+            Get
+                Return Me.variosDestinatariosFieldSpecified
+            End Get
+            Set
+                Me.variosDestinatariosFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property Cupon() As CuponType
+            Get
+                Return Me.cuponField
+            End Get
+            Set
+                Me.cuponField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property CuponSpecified() As Boolean
+            Get
+                Return Me.cuponFieldSpecified
+            End Get
+            Set
+                Me.cuponFieldSpecified = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("FacturaSinIdentifDestinatarioAritculo6.1.d")>  _
+        Public Property FacturaSinIdentifDestinatarioAritculo61d() As CompletaSinDestinatarioType
+            Get
+                Return Me.facturaSinIdentifDestinatarioAritculo61dField
+            End Get
+            Set
+                Me.facturaSinIdentifDestinatarioAritculo61dField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property FacturaSinIdentifDestinatarioAritculo61dSpecified() As Boolean
+            Get
+                Return Me.facturaSinIdentifDestinatarioAritculo61dFieldSpecified
+            End Get
+            Set
+                Me.facturaSinIdentifDestinatarioAritculo61dFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+        
+        Public Property TipoDesglose() As FacturaExpedidaTypeTipoDesglose
+            Get
+                Return Me.tipoDesgloseField
+            End Get
+            Set
+                Me.tipoDesgloseField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Partial Public Class FacturaExpedidaTypeTipoDesglose
+        
+        Private itemField As Object
+        
+        <System.Xml.Serialization.XmlElementAttribute("DesgloseFactura", GetType(TipoSinDesgloseType)),  _
+         System.Xml.Serialization.XmlElementAttribute("DesgloseTipoOperacion", GetType(TipoConDesgloseType))>  _
+        Public Property Item() As Object
+            Get
+                Return Me.itemField
+            End Get
+            Set
+                Me.itemField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Partial Public Class FacturaRecibidaType
+        Inherits FacturaType
+        
+        Private desgloseFacturaField As DesgloseFacturaRecibidasType
+        
+        Private contraparteField As PersonaFisicaJuridicaType
+        
+        Private fechaRegContableField As String
+        
+        Private cuotaDeducibleField As String
+        
+        Public Property DesgloseFactura() As DesgloseFacturaRecibidasType
+            Get
+                Return Me.desgloseFacturaField
+            End Get
+            Set
+                Me.desgloseFacturaField = value
+            End Set
+        End Property
+        
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+        
+        Public Property FechaRegContable() As String
+            Get
+                Return Me.fechaRegContableField
+            End Get
+            Set
+                Me.fechaRegContableField = value
+            End Set
+        End Property
+        
+        Public Property CuotaDeducible() As String
+            Get
+                Return Me.cuotaDeducibleField
+            End Get
+            Set
+                Me.cuotaDeducibleField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaConsultaLR.xsd")>  _
+    Public Class FacturaRespuestaInformadaProveedorType
+        Inherits FacturaRespuestaType
+        
+        Private datosInmuebleField() As DatosInmuebleType
+        
+        Private importeTransmisionInmueblesSujetoAIVAField As String
+        
+        Private emitidaPorTercerosODestinatarioField As EmitidaPorTercerosType
+        
+        Private emitidaPorTercerosODestinatarioFieldSpecified As Boolean
+        
+        Private facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField As EmitidaPorTercerosType
+        
+        Private facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified As Boolean
+        
+        Private variosDestinatariosField As VariosDestinatariosType
+        
+        Private variosDestinatariosFieldSpecified As Boolean
+        
+        Private cuponField As CuponType
+        
+        Private cuponFieldSpecified As Boolean
+        
+        Private facturaSinIdentifDestinatarioAritculo61dField As CompletaSinDestinatarioType
+        
+        Private facturaSinIdentifDestinatarioAritculo61dFieldSpecified As Boolean
+        
+        Private tipoDesgloseField As FacturaRespuestaInformadaProveedorTypeTipoDesglose
+        
+        Private cobrosField As FacturaARType
+        
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleInmueble", IsNullable:=false)>  _
+        Public Property DatosInmueble() As DatosInmuebleType()
+            Get
+                Return Me.datosInmuebleField
+            End Get
+            Set
+                Me.datosInmuebleField = value
+            End Set
+        End Property
+        
+        Public Property ImporteTransmisionInmueblesSujetoAIVA() As String
+            Get
+                Return Me.importeTransmisionInmueblesSujetoAIVAField
+            End Get
+            Set
+                Me.importeTransmisionInmueblesSujetoAIVAField = value
+            End Set
+        End Property
+        
+        Public Property EmitidaPorTercerosODestinatario() As EmitidaPorTercerosType
+            Get
+                Return Me.emitidaPorTercerosODestinatarioField
+            End Get
+            Set
+                Me.emitidaPorTercerosODestinatarioField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property EmitidaPorTercerosODestinatarioSpecified() As Boolean
+            Get
+                Return Me.emitidaPorTercerosODestinatarioFieldSpecified
+            End Get
+            Set
+                Me.emitidaPorTercerosODestinatarioFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property FacturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGas() As EmitidaPorTercerosType
+            Get
+                Return Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField
+            End Get
+            Set
+                Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property FacturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasSpecified() As Boolean
+            Get
+                Return Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified
+            End Get
+            Set
+                Me.facturacionDispAdicionalTerceraYsextayDelMercadoOrganizadoDelGasFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property VariosDestinatarios() As VariosDestinatariosType
+            Get
+                Return Me.variosDestinatariosField
+            End Get
+            Set
+                Me.variosDestinatariosField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property VariosDestinatariosSpecified() As Boolean
+            Get
+                Return Me.variosDestinatariosFieldSpecified
+            End Get
+            Set
+                Me.variosDestinatariosFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property Cupon() As CuponType
+            Get
+                Return Me.cuponField
+            End Get
+            Set
+                Me.cuponField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property CuponSpecified() As Boolean
+            Get
+                Return Me.cuponFieldSpecified
+            End Get
+            Set
+                Me.cuponFieldSpecified = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("FacturaSinIdentifDestinatarioAritculo6.1.d")>  _
+        Public Property FacturaSinIdentifDestinatarioAritculo61d() As CompletaSinDestinatarioType
+            Get
+                Return Me.facturaSinIdentifDestinatarioAritculo61dField
+            End Get
+            Set
+                Me.facturaSinIdentifDestinatarioAritculo61dField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property FacturaSinIdentifDestinatarioAritculo61dSpecified() As Boolean
+            Get
+                Return Me.facturaSinIdentifDestinatarioAritculo61dFieldSpecified
+            End Get
+            Set
+                Me.facturaSinIdentifDestinatarioAritculo61dFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property TipoDesglose() As FacturaRespuestaInformadaProveedorTypeTipoDesglose
+            Get
+                Return Me.tipoDesgloseField
+            End Get
+            Set
+                Me.tipoDesgloseField = value
+            End Set
+        End Property
+        
+        Public Property Cobros() As FacturaARType
+            Get
+                Return Me.cobrosField
+            End Get
+            Set
+                Me.cobrosField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaConsultaLR.xsd")>  _
+    Public Class FacturaRespuestaInformadaProveedorTypeTipoDesglose
+        
+        Private itemField As Object
+        
+        <System.Xml.Serialization.XmlElementAttribute("DesgloseFactura", GetType(TipoSinDesgloseType)),  _
+         System.Xml.Serialization.XmlElementAttribute("DesgloseTipoOperacion", GetType(TipoConDesgloseType))>  _
+        Public Property Item() As Object
+            Get
+                Return Me.itemField
+            End Get
+            Set
+                Me.itemField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRespuestaInformadaProveedorType)), _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRespuestaInformadaClienteType)), _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRespuestaRecibidaType)), _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRespuestaExpedidaType)), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaConsultaLR.xsd")> _
+    Public Class FacturaRespuestaType
+
+        Private tipoFacturaField As ClaveTipoFacturaType
+
+        Private tipoRectificativaField As ClaveTipoRectificativaType
+
+        Private tipoRectificativaFieldSpecified As Boolean
+
+        Private facturasAgrupadasField() As IDFacturaARType
+
+        Private facturasRectificadasField() As IDFacturaARType
+
+        Private importeRectificacionField As DesgloseRectificacionType
+
+        Private fechaOperacionField As String
+
+        Private claveRegimenEspecialOTrascendenciaField As IdOperacionesTrascendenciaTributariaType
+
+        Private claveRegimenEspecialOTrascendenciaAdicional1Field As IdOperacionesTrascendenciaTributariaType
+
+        Private claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified As Boolean
+
+        Private claveRegimenEspecialOTrascendenciaAdicional2Field As IdOperacionesTrascendenciaTributariaType
+
+        Private claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified As Boolean
+
+        Private numRegistroAcuerdoFacturacionField As String
+
+        Private importeTotalField As String
+
+        Private baseImponibleACosteField As String
+
+        Private descripcionOperacionField As String
+
+        Private refExternaField As String
+
+        Private facturaSimplificadaArticulos72_73Field As SimplificadaCualificadaType
+
+        Private facturaSimplificadaArticulos72_73FieldSpecified As Boolean
+
+        Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+
+        Private regPrevioGGEEoREDEMEoCompetenciaField As RegPrevioGGEEoREDEMEoCompetenciaType
+
+        Private regPrevioGGEEoREDEMEoCompetenciaFieldSpecified As Boolean
+
+        Private macrodatoField As MacrodatoType
+
+        Private macrodatoFieldSpecified As Boolean
+
+        Public Property TipoFactura() As ClaveTipoFacturaType
+            Get
+                Return Me.tipoFacturaField
+            End Get
+            Set
+                Me.tipoFacturaField = value
+            End Set
+        End Property
+
+        Public Property TipoRectificativa() As ClaveTipoRectificativaType
+            Get
+                Return Me.tipoRectificativaField
+            End Get
+            Set
+                Me.tipoRectificativaField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property TipoRectificativaSpecified() As Boolean
+            Get
+                Return Me.tipoRectificativaFieldSpecified
+            End Get
+            Set
+                Me.tipoRectificativaFieldSpecified = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlArrayItemAttribute("IDFacturaAgrupada", IsNullable:=False)> _
+        Public Property FacturasAgrupadas() As IDFacturaARType()
+            Get
+                Return Me.facturasAgrupadasField
+            End Get
+            Set
+                Me.facturasAgrupadasField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlArrayItemAttribute("IDFacturaRectificada", IsNullable:=False)> _
+        Public Property FacturasRectificadas() As IDFacturaARType()
+            Get
+                Return Me.facturasRectificadasField
+            End Get
+            Set
+                Me.facturasRectificadasField = value
+            End Set
+        End Property
+
+        Public Property ImporteRectificacion() As DesgloseRectificacionType
+            Get
+                Return Me.importeRectificacionField
+            End Get
+            Set
+                Me.importeRectificacionField = value
+            End Set
+        End Property
+
+        Public Property FechaOperacion() As String
+            Get
+                Return Me.fechaOperacionField
+            End Get
+            Set
+                Me.fechaOperacionField = value
+            End Set
+        End Property
+
+        Public Property ClaveRegimenEspecialOTrascendencia() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaField
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaField = value
+            End Set
+        End Property
+
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional1() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional1Field
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional1Field = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional1Specified() As Boolean
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified = value
+            End Set
+        End Property
+
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional2() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional2Field
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional2Field = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional2Specified() As Boolean
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified = value
+            End Set
+        End Property
+
+        Public Property NumRegistroAcuerdoFacturacion() As String
+            Get
+                Return Me.numRegistroAcuerdoFacturacionField
+            End Get
+            Set
+                Me.numRegistroAcuerdoFacturacionField = value
+            End Set
+        End Property
+
+        Public Property ImporteTotal() As String
+            Get
+                Return Me.importeTotalField
+            End Get
+            Set
+                Me.importeTotalField = value
+            End Set
+        End Property
+
+        Public Property BaseImponibleACoste() As String
+            Get
+                Return Me.baseImponibleACosteField
+            End Get
+            Set
+                Me.baseImponibleACosteField = value
+            End Set
+        End Property
+
+        Public Property DescripcionOperacion() As String
+            Get
+                Return Me.descripcionOperacionField
+            End Get
+            Set
+                Me.descripcionOperacionField = value
+            End Set
+        End Property
+
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlElementAttribute("FacturaSimplificadaArticulos7.2_7.3")> _
+        Public Property FacturaSimplificadaArticulos72_73() As SimplificadaCualificadaType
+            Get
+                Return Me.facturaSimplificadaArticulos72_73Field
+            End Get
+            Set
+                Me.facturaSimplificadaArticulos72_73Field = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property FacturaSimplificadaArticulos72_73Specified() As Boolean
+            Get
+                Return Me.facturaSimplificadaArticulos72_73FieldSpecified
+            End Get
+            Set
+                Me.facturaSimplificadaArticulos72_73FieldSpecified = value
+            End Set
+        End Property
+
+        Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+            Get
+                Return Me.entidadSucedidaField
+            End Get
+            Set
+                Me.entidadSucedidaField = value
+            End Set
+        End Property
+
+        Public Property RegPrevioGGEEoREDEMEoCompetencia() As RegPrevioGGEEoREDEMEoCompetenciaType
+            Get
+                Return Me.regPrevioGGEEoREDEMEoCompetenciaField
+            End Get
+            Set
+                Me.regPrevioGGEEoREDEMEoCompetenciaField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property RegPrevioGGEEoREDEMEoCompetenciaSpecified() As Boolean
+            Get
+                Return Me.regPrevioGGEEoREDEMEoCompetenciaFieldSpecified
+            End Get
+            Set
+                Me.regPrevioGGEEoREDEMEoCompetenciaFieldSpecified = value
+            End Set
+        End Property
+
+        Public Property Macrodato() As MacrodatoType
+            Get
+                Return Me.macrodatoField
+            End Get
+            Set
+                Me.macrodatoField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+        Public Property MacrodatoSpecified() As Boolean
+            Get
+                Return Me.macrodatoFieldSpecified
+            End Get
+            Set
+                Me.macrodatoFieldSpecified = value
+            End Set
+        End Property
+
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd"),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaRecibidaType)),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(FacturaExpedidaType))>  _
+    Partial Public Class FacturaType
+        
+        Private tipoFacturaField As ClaveTipoFacturaType
+        
+        Private tipoRectificativaField As ClaveTipoRectificativaType
+        
+        Private tipoRectificativaFieldSpecified As Boolean
+        
+        Private facturasAgrupadasField() As IDFacturaARType
+        
+        Private facturasRectificadasField() As IDFacturaARType
+        
+        Private importeRectificacionField As DesgloseRectificacionType
+        
+        Private fechaOperacionField As String
+        
+        Private claveRegimenEspecialOTrascendenciaField As IdOperacionesTrascendenciaTributariaType
+        
+        Private claveRegimenEspecialOTrascendenciaAdicional1Field As IdOperacionesTrascendenciaTributariaType
+        
+        Private claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified As Boolean
+        
+        Private claveRegimenEspecialOTrascendenciaAdicional2Field As IdOperacionesTrascendenciaTributariaType
+        
+        Private claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified As Boolean
+        
+        Private numRegistroAcuerdoFacturacionField As String
+        
+        Private importeTotalField As String
+        
+        Private baseImponibleACosteField As String
+        
+        Private descripcionOperacionField As String
+        
+        Private refExternaField As String
+        
+        Private facturaSimplificadaArticulos72_73Field As SimplificadaCualificadaType
+        
+        Private facturaSimplificadaArticulos72_73FieldSpecified As Boolean
+        
+        Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+        
+        Private regPrevioGGEEoREDEMEoCompetenciaField As RegPrevioGGEEoREDEMEoCompetenciaType
+        
+        Private regPrevioGGEEoREDEMEoCompetenciaFieldSpecified As Boolean
+        
+        Private macrodatoField As MacrodatoType
+        
+        Private macrodatoFieldSpecified As Boolean
+        
+        Public Property TipoFactura() As ClaveTipoFacturaType
+            Get
+                Return Me.tipoFacturaField
+            End Get
+            Set
+                Me.tipoFacturaField = value
+            End Set
+        End Property
+        
+        Public Property TipoRectificativa() As ClaveTipoRectificativaType
+            Get
+                Return Me.tipoRectificativaField
+            End Get
+            Set
+                Me.tipoRectificativaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property TipoRectificativaSpecified() As Boolean
+            Get
+                Return Me.tipoRectificativaFieldSpecified
+            End Get
+            Set
+                Me.tipoRectificativaFieldSpecified = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlArrayItemAttribute("IDFacturaAgrupada", IsNullable:=false)>  _
+        Public Property FacturasAgrupadas() As IDFacturaARType()
+            Get
+                Return Me.facturasAgrupadasField
+            End Get
+            Set
+                Me.facturasAgrupadasField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlArrayItemAttribute("IDFacturaRectificada", IsNullable:=false)>  _
+        Public Property FacturasRectificadas() As IDFacturaARType()
+            Get
+                Return Me.facturasRectificadasField
+            End Get
+            Set
+                Me.facturasRectificadasField = value
+            End Set
+        End Property
+        
+        Public Property ImporteRectificacion() As DesgloseRectificacionType
+            Get
+                Return Me.importeRectificacionField
+            End Get
+            Set
+                Me.importeRectificacionField = value
+            End Set
+        End Property
+        
+        Public Property FechaOperacion() As String
+            Get
+                Return Me.fechaOperacionField
+            End Get
+            Set
+                Me.fechaOperacionField = value
+            End Set
+        End Property
+        
+        Public Property ClaveRegimenEspecialOTrascendencia() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaField
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaField = value
+            End Set
+        End Property
+        
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional1() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional1Field
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional1Field = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional1Specified() As Boolean
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional1FieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional2() As IdOperacionesTrascendenciaTributariaType
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional2Field
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional2Field = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property ClaveRegimenEspecialOTrascendenciaAdicional2Specified() As Boolean
+            Get
+                Return Me.claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified
+            End Get
+            Set
+                Me.claveRegimenEspecialOTrascendenciaAdicional2FieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property NumRegistroAcuerdoFacturacion() As String
+            Get
+                Return Me.numRegistroAcuerdoFacturacionField
+            End Get
+            Set
+                Me.numRegistroAcuerdoFacturacionField = value
+            End Set
+        End Property
+        
+        Public Property ImporteTotal() As String
+            Get
+                Return Me.importeTotalField
+            End Get
+            Set
+                Me.importeTotalField = value
+            End Set
+        End Property
+        
+        Public Property BaseImponibleACoste() As String
+            Get
+                Return Me.baseImponibleACosteField
+            End Get
+            Set
+                Me.baseImponibleACosteField = value
+            End Set
+        End Property
+        
+        Public Property DescripcionOperacion() As String
+            Get
+                Return Me.descripcionOperacionField
+            End Get
+            Set
+                Me.descripcionOperacionField = value
+            End Set
+        End Property
+        
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("FacturaSimplificadaArticulos7.2_7.3")>  _
+        Public Property FacturaSimplificadaArticulos72_73() As SimplificadaCualificadaType
+            Get
+                Return Me.facturaSimplificadaArticulos72_73Field
+            End Get
+            Set
+                Me.facturaSimplificadaArticulos72_73Field = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property FacturaSimplificadaArticulos72_73Specified() As Boolean
+            Get
+                Return Me.facturaSimplificadaArticulos72_73FieldSpecified
+            End Get
+            Set
+                Me.facturaSimplificadaArticulos72_73FieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+            Get
+                Return Me.entidadSucedidaField
+            End Get
+            Set
+                Me.entidadSucedidaField = value
+            End Set
+        End Property
+        
+        Public Property RegPrevioGGEEoREDEMEoCompetencia() As RegPrevioGGEEoREDEMEoCompetenciaType
+            Get
+                Return Me.regPrevioGGEEoREDEMEoCompetenciaField
+            End Get
+            Set
+                Me.regPrevioGGEEoREDEMEoCompetenciaField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property RegPrevioGGEEoREDEMEoCompetenciaSpecified() As Boolean
+            Get
+                Return Me.regPrevioGGEEoREDEMEoCompetenciaFieldSpecified
+            End Get
+            Set
+                Me.regPrevioGGEEoREDEMEoCompetenciaFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property Macrodato() As MacrodatoType
+            Get
+                Return Me.macrodatoField
+            End Get
+            Set
+                Me.macrodatoField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property MacrodatoSpecified() As Boolean
+            Get
+                Return Me.macrodatoFieldSpecified
+            End Get
+            Set
+                Me.macrodatoFieldSpecified = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Public Class IDFacturaARType
+        
+        Private numSerieFacturaEmisorField As String
+        
+        Private fechaExpedicionFacturaEmisorField As String
+        
+        Public Property NumSerieFacturaEmisor() As String
+            Get
+                Return Me.numSerieFacturaEmisorField
+            End Get
+            Set
+                Me.numSerieFacturaEmisorField = value
+            End Set
+        End Property
+        
+        Public Property FechaExpedicionFacturaEmisor() As String
+            Get
+                Return Me.fechaExpedicionFacturaEmisorField
+            End Get
+            Set
+                Me.fechaExpedicionFacturaEmisorField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")> _
+    Public Class IDFacturaComunitariaType
+
+        Private iDEmisorFacturaField As IDFacturaComunitariaTypeIDEmisorFactura
+
+        Private numSerieFacturaEmisorField As String
+
+        Private fechaExpedicionFacturaEmisorField As String
+
+        Public Property IDEmisorFactura() As IDFacturaComunitariaTypeIDEmisorFactura
+            Get
+                Return Me.iDEmisorFacturaField
+            End Get
+            Set
+                Me.iDEmisorFacturaField = value
+            End Set
+        End Property
+
+        Public Property NumSerieFacturaEmisor() As String
+            Get
+                Return Me.numSerieFacturaEmisorField
+            End Get
+            Set
+                Me.numSerieFacturaEmisorField = value
+            End Set
+        End Property
+
+        Public Property FechaExpedicionFacturaEmisor() As String
+            Get
+                Return Me.fechaExpedicionFacturaEmisorField
+            End Get
+            Set
+                Me.fechaExpedicionFacturaEmisorField = value
+            End Set
+        End Property
+
+    End Class
+
+    <Serializable(), _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True, [Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")> _
+    Public Class IDFacturaComunitariaTypeIDEmisorFactura
+
+        Private nombreRazonField As String
+
+        Private itemField As Object
+
+        Public Property NombreRazon() As String
+            Get
+                Return Me.nombreRazonField
+            End Get
+            Set
+                Me.nombreRazonField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlElementAttribute("IDOtro", GetType(IDOtroType)), _
+         System.Xml.Serialization.XmlElementAttribute("NIF", GetType(String))> _
+        Public Property Item() As Object
+            Get
+                Return Me.itemField
+            End Get
+            Set
+                Me.itemField = value
+            End Set
+        End Property
+
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Partial Public Class IDFacturaConsulta1Type
+        
+        Private iDEmisorFacturaField As IDFacturaConsulta1TypeIDEmisorFactura
+        
+        Private numSerieFacturaEmisorField As String
+        
+        Private fechaExpedicionFacturaEmisorField As String
+        
+        Public Property IDEmisorFactura() As IDFacturaConsulta1TypeIDEmisorFactura
+            Get
+                Return Me.iDEmisorFacturaField
+            End Get
+            Set
+                Me.iDEmisorFacturaField = value
+            End Set
+        End Property
+        
+        Public Property NumSerieFacturaEmisor() As String
+            Get
+                Return Me.numSerieFacturaEmisorField
+            End Get
+            Set
+                Me.numSerieFacturaEmisorField = value
+            End Set
+        End Property
+        
+        Public Property FechaExpedicionFacturaEmisor() As String
+            Get
+                Return Me.fechaExpedicionFacturaEmisorField
+            End Get
+            Set
+                Me.fechaExpedicionFacturaEmisorField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Partial Public Class IDFacturaConsulta1TypeIDEmisorFactura
+        
+        Private nombreRazonField As String
+        
+        Private itemField As Object
+        
+        Public Property NombreRazon() As String
+            Get
+                Return Me.nombreRazonField
+            End Get
+            Set
+                Me.nombreRazonField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute("IDOtro", GetType(IDOtroType)),  _
+         System.Xml.Serialization.XmlElementAttribute("NIF", GetType(String))>  _
+        Public Property Item() As Object
+            Get
+                Return Me.itemField
+            End Get
+            Set
+                Me.itemField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Partial Public Class IDFacturaConsulta2Type
+        
+        Private numSerieFacturaEmisorField As String
+        
+        Private fechaExpedicionFacturaEmisorField As String
+        
+        Public Property NumSerieFacturaEmisor() As String
+            Get
+                Return Me.numSerieFacturaEmisorField
+            End Get
+            Set
+                Me.numSerieFacturaEmisorField = value
+            End Set
+        End Property
+        
+        Public Property FechaExpedicionFacturaEmisor() As String
+            Get
+                Return Me.fechaExpedicionFacturaEmisorField
+            End Get
+            Set
+                Me.fechaExpedicionFacturaEmisorField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Public Class IDOtroType
+        
+        Private codigoPaisField As CountryType2
+        
+        Private codigoPaisFieldSpecified As Boolean
+        
+        Private iDTypeField As PersonaFisicaJuridicaIDTypeType
+        
+        Private idField As String
+        
+        Public Property CodigoPais() As CountryType2
+            Get
+                Return Me.codigoPaisField
+            End Get
+            Set
+                Me.codigoPaisField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
+        Public Property CodigoPaisSpecified() As Boolean
+            Get
+                Return Me.codigoPaisFieldSpecified
+            End Get
+            Set
+                Me.codigoPaisFieldSpecified = value
+            End Set
+        End Property
+        
+        Public Property IDType() As PersonaFisicaJuridicaIDTypeType
+            Get
+                Return Me.iDTypeField
+            End Get
+            Set
+                Me.iDTypeField = value
+            End Set
+        End Property
+        
+        Public Property ID() As String
+            Get
+                Return Me.idField
+            End Get
+            Set
+                Me.idField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")> _
+    Public Class LRAgenciasViajesType
+        Inherits RegistroAlvirio
+
+        Private contraparteField As PersonaFisicaJuridicaType
+
+        Private importeTotalField As String
+
+        Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set(value As PersonaFisicaJuridicaType)
+                Me.contraparteField = value
+            End Set
+        End Property
+
+        Public Property ImporteTotal() As String
+            Get
+                Return Me.importeTotalField
+            End Get
+            Set(value As String)
+                Me.importeTotalField = value
+            End Set
+        End Property
+
+        Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+            Get
+                Return Me.entidadSucedidaField
+            End Get
+            Set(value As PersonaFisicaJuridicaUnicaESType)
+                Me.entidadSucedidaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")> _
+    Public Class LRBajaAgenciasViajesType
+        Inherits RegistroAlvirio
+
+        Private contraparteField As PersonaFisicaJuridicaType
+
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set(value As PersonaFisicaJuridicaType)
+                Me.contraparteField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")> _
+    Public Class LRBajaBienesInversionType
+        Inherits RegistroAlvirio
+
+        Private iDFacturaField As IDFacturaComunitariaType
+
+        Private identificacionBienField As String
+
+        Private refExternaField As String
+
+        Public Property IDFactura() As IDFacturaComunitariaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set(value As IDFacturaComunitariaType)
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        Public Property IdentificacionBien() As String
+            Get
+                Return Me.identificacionBienField
+            End Get
+            Set(value As String)
+                Me.identificacionBienField = value
+            End Set
+        End Property
+
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set(value As String)
+                Me.refExternaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")> _
+    Public Class LRBajaCobrosMetalicoType
+        Inherits RegistroAlvirio
+
+        Private contraparteField As PersonaFisicaJuridicaType
+
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set(value As PersonaFisicaJuridicaType)
+                Me.contraparteField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")>
+    Public Class LRBajaExpedidasType
+        Inherits RegistroAlvirio
+
+        Private iDFacturaField As IDFacturaExpedidaBCType
+
+        Private refExternaField As String
+
+        Public Property IDFactura As IDFacturaExpedidaBCType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        Public Property RefExterna As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")> _
+    Public Class LRBajaOperacionIntracomunitariaType
+        Inherits RegistroAlvirio
+
+        Private iDFacturaField As IDFacturaComunitariaType
+
+        Private refExternaField As String
+
+        Public Property IDFactura() As IDFacturaComunitariaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set(value As IDFacturaComunitariaType)
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set(value As String)
+                Me.refExternaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")> _
+    Public Class LRBajaRecibidasType
+        Inherits RegistroAlvirio
+
+        Private iDFacturaField As IDFacturaRecibidaNombreBCType
+
+        Private refExternaField As String
+
+        Public Property IDFactura() As IDFacturaRecibidaNombreBCType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set(value As IDFacturaRecibidaNombreBCType)
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set(value As String)
+                Me.refExternaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")> _
+    Public Class LRBajaRegistroLROperacionesSegurosType
+        Inherits RegistroAlvirio
+
+        Private contraparteField As PersonaFisicaJuridicaType
+
+        Private claveOperacionField As ClaveOperacionType
+
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set(value As PersonaFisicaJuridicaType)
+                Me.contraparteField = value
+            End Set
+        End Property
+
+        Public Property ClaveOperacion() As ClaveOperacionType
+            Get
+                Return Me.claveOperacionField
+            End Get
+            Set(value As ClaveOperacionType)
+                Me.claveOperacionField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")> _
+    Public Class LRBienesInversionType
+        Inherits RegistroAlvirio
+
+        Private iDFacturaField As IDFacturaComunitariaType
+
+        Private bienesInversionField As BienDeInversionType
+
+        Public Property IDFactura() As IDFacturaComunitariaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set(value As IDFacturaComunitariaType)
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        Public Property BienesInversion() As BienDeInversionType
+            Get
+                Return Me.bienesInversionField
+            End Get
+            Set(value As BienDeInversionType)
+                Me.bienesInversionField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")> _
+    Public Class LRCobrosMetalicoType
+        Inherits RegistroAlvirio
+
+        Private contraparteField As PersonaFisicaJuridicaType
+
+        Private importeTotalField As String
+
+        Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set(value As PersonaFisicaJuridicaType)
+                Me.contraparteField = value
+            End Set
+        End Property
+
+        Public Property ImporteTotal() As String
+            Get
+                Return Me.importeTotalField
+            End Get
+            Set(value As String)
+                Me.importeTotalField = value
+            End Set
+        End Property
+
+        Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+            Get
+                Return Me.entidadSucedidaField
+            End Get
+            Set(value As PersonaFisicaJuridicaUnicaESType)
+                Me.entidadSucedidaField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/ConsultaLR.xsd")>
+    Public Class LRConsultaAgenciasViajesType
+        Inherits ConsultaInformacion
+
+        Private filtroConsultaField As LRFiltroAgenciasViajesType
+
+        Public Property FiltroConsulta As LRFiltroAgenciasViajesType
+            Get
+                Return Me.filtroConsultaField
+            End Get
+            Set
+                Me.filtroConsultaField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/ConsultaLR.xsd")>
+    Public Class LRConsultaBienesInversionType
+        Inherits ConsultaInformacion
+
+        Private filtroConsultaField As LRFiltroBienInversionType
+
+        Public Property FiltroConsulta As LRFiltroBienInversionType
+            Get
+                Return Me.filtroConsultaField
+            End Get
+            Set
+                Me.filtroConsultaField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/ConsultaLR.xsd")>
+    Public Class LRConsultaCobrosMetalicoType
+        Inherits ConsultaInformacion
+
+        Private filtroConsultaField As LRFiltroCobrosMetalicoType
+
+        Public Property FiltroConsulta As LRFiltroCobrosMetalicoType
+            Get
+                Return Me.filtroConsultaField
+            End Get
+            Set
+                Me.filtroConsultaField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/ConsultaLR.xsd")>
+    Public Class LRConsultaDetOperIntracomunitariasType
+        Inherits ConsultaInformacion
+
+        Private filtroConsultaField As LRFiltroDetOperIntracomunitariasType
+
+        Public Property FiltroConsulta As LRFiltroDetOperIntracomunitariasType
+            Get
+                Return Me.filtroConsultaField
+            End Get
+            Set
+                Me.filtroConsultaField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/ConsultaLR.xsd")>
+    Public Class LRConsultaEmitidasType
+        Inherits ConsultaInformacion
+
+        Private filtroConsultaField As LRFiltroEmitidasType
+
+        Public Property FiltroConsulta As LRFiltroEmitidasType
+            Get
+                Return Me.filtroConsultaField
+            End Get
+            Set
+                Me.filtroConsultaField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/ConsultaLR.xsd")>
+    Public Class LRConsultaRecibidasType
+        Inherits ConsultaInformacion
+
+        Private filtroConsultaField As LRFiltroRecibidasType
+
+        Public Property FiltroConsulta As LRFiltroRecibidasType
+            Get
+                Return Me.filtroConsultaField
+            End Get
+            Set
+                Me.filtroConsultaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")> _
+    Public Class LRFacturasRecibidasType
+        Inherits RegistroAlvirio
+
+        Private iDFacturaField As IDFacturaRecibidaType
+
+        Private facturaRecibidaField As FacturaRecibidaType
+
+        Public Property IDFactura() As IDFacturaRecibidaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set(value As IDFacturaRecibidaType)
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        Public Property FacturaRecibida() As FacturaRecibidaType
+            Get
+                Return Me.facturaRecibidaField
+            End Get
+            Set(value As FacturaRecibidaType)
+                Me.facturaRecibidaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/ConsultaLR.xsd")> _
+    Public Class LRFiltroBienInversionType
+        Inherits RegistroAlvirio
+
+        Private iDFacturaField As IDFacturaConsulta1Type
+
+        Private fechaPresentacionField As RangoFechaPresentacionType
+
+        Private facturaModificadaField As FacturaModificadaType
+
+        Private facturaModificadaFieldSpecified As Boolean
+
+        Private identificacionBienField As String
+
+        Private clavePaginacionField As ClavePaginacionBienType
+
+        Public Property IDFactura() As IDFacturaConsulta1Type
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set(value As IDFacturaConsulta1Type)
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        Public Property FechaPresentacion() As RangoFechaPresentacionType
+            Get
+                Return Me.fechaPresentacionField
+            End Get
+            Set(value As RangoFechaPresentacionType)
+                Me.fechaPresentacionField = value
+            End Set
+        End Property
+
+        Public Property FacturaModificada() As FacturaModificadaType
+            Get
+                Return Me.facturaModificadaField
+            End Get
+            Set(value As FacturaModificadaType)
+                Me.facturaModificadaField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+         Public Property FacturaModificadaSpecified() As Boolean
+            Get
+                Return Me.facturaModificadaFieldSpecified
+            End Get
+            Set(value As Boolean)
+                Me.facturaModificadaFieldSpecified = value
+            End Set
+        End Property
+
+        Public Property IdentificacionBien() As String
+            Get
+                Return Me.identificacionBienField
+            End Get
+            Set(value As String)
+                Me.identificacionBienField = value
+            End Set
+        End Property
+
+        Public Property ClavePaginacion() As ClavePaginacionBienType
+            Get
+                Return Me.clavePaginacionField
+            End Get
+            Set(value As ClavePaginacionBienType)
+                Me.clavePaginacionField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/ConsultaLR.xsd")> _
+    Public Class LRFiltroEmitidasType
+        Inherits RegistroAlvirio
+
+        Private iDFacturaField As IDFacturaConsulta2Type
+
+        Private contraparteField As ContraparteConsultaType
+
+        Private fechaPresentacionField As RangoFechaPresentacionType
+
+        Private fechaCuadreField As RangoFechaPresentacionType
+
+        Private facturaModificadaField As FacturaModificadaType
+
+        Private facturaModificadaFieldSpecified As Boolean
+
+        Private estadoCuadreField As EstadoCuadreType
+
+        Private estadoCuadreFieldSpecified As Boolean
+
+        Private clavePaginacionField As IDFacturaExpedidaBCType
+
+        Public Property IDFactura() As IDFacturaConsulta2Type
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set(value As IDFacturaConsulta2Type)
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        Public Property Contraparte() As ContraparteConsultaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set(value As ContraparteConsultaType)
+                Me.contraparteField = value
+            End Set
+        End Property
+
+        Public Property FechaPresentacion() As RangoFechaPresentacionType
+            Get
+                Return Me.fechaPresentacionField
+            End Get
+            Set(value As RangoFechaPresentacionType)
+                Me.fechaPresentacionField = value
+            End Set
+        End Property
+
+        Public Property FechaCuadre() As RangoFechaPresentacionType
+            Get
+                Return Me.fechaCuadreField
+            End Get
+            Set(value As RangoFechaPresentacionType)
+                Me.fechaCuadreField = value
+            End Set
+        End Property
+
+        Public Property FacturaModificada() As FacturaModificadaType
+            Get
+                Return Me.facturaModificadaField
+            End Get
+            Set(value As FacturaModificadaType)
+                Me.facturaModificadaField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+         Public Property FacturaModificadaSpecified() As Boolean
+            Get
+                Return Me.facturaModificadaFieldSpecified
+            End Get
+            Set(value As Boolean)
+                Me.facturaModificadaFieldSpecified = value
+            End Set
+        End Property
+
+        Public Property EstadoCuadre() As EstadoCuadreType
+            Get
+                Return Me.estadoCuadreField
+            End Get
+            Set(value As EstadoCuadreType)
+                Me.estadoCuadreField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+         Public Property EstadoCuadreSpecified() As Boolean
+            Get
+                Return Me.estadoCuadreFieldSpecified
+            End Get
+            Set(value As Boolean)
+                Me.estadoCuadreFieldSpecified = value
+            End Set
+        End Property
+
+        Public Property ClavePaginacion() As IDFacturaExpedidaBCType
+            Get
+                Return Me.clavePaginacionField
+            End Get
+            Set(value As IDFacturaExpedidaBCType)
+                Me.clavePaginacionField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/ConsultaLR.xsd")> _
+    Public Class LRFiltroRecibidasType
+        Inherits RegistroAlvirio
+
+        Private iDFacturaField As IDFacturaConsulta1Type
+
+        Private fechaPresentacionField As RangoFechaPresentacionType
+
+        Private fechaCuadreField As RangoFechaPresentacionType
+
+        Private facturaModificadaField As FacturaModificadaType
+
+        Private facturaModificadaFieldSpecified As Boolean
+
+        Private estadoCuadreField As EstadoCuadreType
+
+        Private estadoCuadreFieldSpecified As Boolean
+
+        Private clavePaginacionField As IDFacturaRecibidaNombreBCType
+
+        Public Property IDFactura() As IDFacturaConsulta1Type
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set(value As IDFacturaConsulta1Type)
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        Public Property FechaPresentacion() As RangoFechaPresentacionType
+            Get
+                Return Me.fechaPresentacionField
+            End Get
+            Set(value As RangoFechaPresentacionType)
+                Me.fechaPresentacionField = value
+            End Set
+        End Property
+
+        Public Property FechaCuadre() As RangoFechaPresentacionType
+            Get
+                Return Me.fechaCuadreField
+            End Get
+            Set(value As RangoFechaPresentacionType)
+                Me.fechaCuadreField = value
+            End Set
+        End Property
+
+        Public Property FacturaModificada() As FacturaModificadaType
+            Get
+                Return Me.facturaModificadaField
+            End Get
+            Set(value As FacturaModificadaType)
+                Me.facturaModificadaField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+         Public Property FacturaModificadaSpecified() As Boolean
+            Get
+                Return Me.facturaModificadaFieldSpecified
+            End Get
+            Set(value As Boolean)
+                Me.facturaModificadaFieldSpecified = value
+            End Set
+        End Property
+
+        Public Property EstadoCuadre() As EstadoCuadreType
+            Get
+                Return Me.estadoCuadreField
+            End Get
+            Set(value As EstadoCuadreType)
+                Me.estadoCuadreField = value
+            End Set
+        End Property
+
+        <System.Xml.Serialization.XmlIgnoreAttribute()> _
+         Public Property EstadoCuadreSpecified() As Boolean
+            Get
+                Return Me.estadoCuadreFieldSpecified
+            End Get
+            Set(value As Boolean)
+                Me.estadoCuadreFieldSpecified = value
+            End Set
+        End Property
+
+        Public Property ClavePaginacion() As IDFacturaRecibidaNombreBCType
+            Get
+                Return Me.clavePaginacionField
+            End Get
+            Set(value As IDFacturaRecibidaNombreBCType)
+                Me.clavePaginacionField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")> _
+    Public Class LROperacionIntracomunitariaType
+        Inherits RegistroAlvirio
+
+        Private iDFacturaField As IDFacturaComunitariaType
+
+        Private contraparteField As PersonaFisicaJuridicaType
+
+        Private operacionIntracomunitariaField As OperacionIntracomunitariaType
+
+        Public Property IDFactura() As IDFacturaComunitariaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set(value As IDFacturaComunitariaType)
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set(value As PersonaFisicaJuridicaType)
+                Me.contraparteField = value
+            End Set
+        End Property
+
+        Public Property OperacionIntracomunitaria() As OperacionIntracomunitariaType
+            Get
+                Return Me.operacionIntracomunitariaField
+            End Get
+            Set(value As OperacionIntracomunitariaType)
+                Me.operacionIntracomunitariaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"), _
+     System.SerializableAttribute(), _
+     System.Diagnostics.DebuggerStepThroughAttribute(), _
+     System.ComponentModel.DesignerCategoryAttribute("code"), _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")> _
+    Public Class LROperacionesSegurosType
+        Inherits RegistroAlvirio
+
+        Private contraparteField As PersonaFisicaJuridicaType
+
+        Private claveOperacionField As ClaveOperacionType
+
+        Private importeTotalField As String
+
+        Private entidadSucedidaField As PersonaFisicaJuridicaUnicaESType
+
+        Public Property Contraparte() As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set(value As PersonaFisicaJuridicaType)
+                Me.contraparteField = value
+            End Set
+        End Property
+
+        Public Property ClaveOperacion() As ClaveOperacionType
+            Get
+                Return Me.claveOperacionField
+            End Get
+            Set(value As ClaveOperacionType)
+                Me.claveOperacionField = value
+            End Set
+        End Property
+
+        Public Property ImporteTotal() As String
+            Get
+                Return Me.importeTotalField
+            End Get
+            Set(value As String)
+                Me.importeTotalField = value
+            End Set
+        End Property
+
+        Public Property EntidadSucedida() As PersonaFisicaJuridicaUnicaESType
+            Get
+                Return Me.entidadSucedidaField
+            End Get
+            Set(value As PersonaFisicaJuridicaUnicaESType)
+                Me.entidadSucedidaField = value
+            End Set
+        End Property
+    End Class
+
+<System.SerializableAttribute(),  _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")>  _
+Public Class LRfacturasEmitidasType
+    Inherits RegistroAlvirio
+    
+    Private iDFacturaField As IDFacturaExpedidaType
+    
+    Private facturaExpedidaField As FacturaExpedidaType
+    
+    Public Property IDFactura() As IDFacturaExpedidaType
+        Get
+            Return Me.iDFacturaField
+        End Get
+        Set
+            Me.iDFacturaField = value
+        End Set
+    End Property
+    
+    Public Property FacturaExpedida() As FacturaExpedidaType
+        Get
+            Return Me.facturaExpedidaField
+        End Get
+        Set
+            Me.facturaExpedidaField = value
+        End Set
+    End Property
+End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Public Class NoSujetaType
+        
+        Private importePorArticulos7_14_OtrosField As String
+        
+        Private importeTAIReglasLocalizacionField As String
+        
+        Public Property ImportePorArticulos7_14_Otros() As String
+            Get
+                Return Me.importePorArticulos7_14_OtrosField
+            End Get
+            Set
+                Me.importePorArticulos7_14_OtrosField = value
+            End Set
+        End Property
+        
+        Public Property ImporteTAIReglasLocalizacion() As String
+            Get
+                Return Me.importeTAIReglasLocalizacionField
+            End Get
+            Set
+                Me.importeTAIReglasLocalizacionField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>
+    Public Class RespuestaAgenciasViajesBajaType
+        Private periodoLiquidacionField As RespuestaAgenciasViajesBajaTypePeriodoLiquidacion
+
+        Private contraparteField As PersonaFisicaJuridicaType
+
+        Private estadoRegistroField As EstadoRegistroType
+
+        Private codigoErrorRegistroField As String
+
+        Private descripcionErrorRegistroField As String
+
+        Private cSVField As String
+
+        Public Property PeriodoLiquidacion As RespuestaAgenciasViajesBajaTypePeriodoLiquidacion
+            Get
+                Return Me.periodoLiquidacionField
+            End Get
+            Set
+                Me.periodoLiquidacionField = value
+            End Set
+        End Property
+
+        Public Property Contraparte As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+
+        Public Property EstadoRegistro As EstadoRegistroType
+            Get
+                Return Me.estadoRegistroField
+            End Get
+            Set
+                Me.estadoRegistroField = value
+            End Set
+        End Property
+
+        <XmlElement(DataType:="integer")>
+        Public Property CodigoErrorRegistro As String
+            Get
+                Return Me.codigoErrorRegistroField
+            End Get
+            Set
+                Me.codigoErrorRegistroField = value
+            End Set
+        End Property
+
+        Public Property DescripcionErrorRegistro As String
+            Get
+                Return Me.descripcionErrorRegistroField
+            End Get
+            Set
+                Me.descripcionErrorRegistroField = value
+            End Set
+        End Property
+
+        Public Property CSV As String
+            Get
+                Return Me.cSVField
+            End Get
+            Set
+                Me.cSVField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(AnonymousType:=True, Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>
+    Public Class RespuestaAgenciasViajesBajaTypePeriodoLiquidacion
+        Private ejercicioField As String
+
+        Private periodoField As TipoPeriodoType
+
+        Public Property Ejercicio As String
+            Get
+                Return Me.ejercicioField
+            End Get
+            Set
+                Me.ejercicioField = value
+            End Set
+        End Property
+
+        Public Property Periodo As TipoPeriodoType
+            Get
+                Return Me.periodoField
+            End Get
+            Set
+                Me.periodoField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>  _
+    Public Class RespuestaBienType
+        
+        Private periodoLiquidacionField As RespuestaBienTypePeriodoLiquidacion
+        
+        Private iDFacturaField As IDFacturaComunitariaType
+        
+        Private identificacionBienField As String
+        
+        Private refExternaField As String
+        
+        Private estadoRegistroField As EstadoRegistroType
+        
+        Private codigoErrorRegistroField As String
+        
+        Private descripcionErrorRegistroField As String
+        
+        Private cSVField As String
+        
+        Private registroDuplicadoField As RegistroDuplicadoType
+        
+        Public Property PeriodoLiquidacion() As RespuestaBienTypePeriodoLiquidacion
+            Get
+                Return Me.periodoLiquidacionField
+            End Get
+            Set
+                Me.periodoLiquidacionField = value
+            End Set
+        End Property
+        
+        Public Property IDFactura() As IDFacturaComunitariaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+        
+        Public Property IdentificacionBien() As String
+            Get
+                Return Me.identificacionBienField
+            End Get
+            Set
+                Me.identificacionBienField = value
+            End Set
+        End Property
+        
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+        
+        Public Property EstadoRegistro() As EstadoRegistroType
+            Get
+                Return Me.estadoRegistroField
+            End Get
+            Set
+                Me.estadoRegistroField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(DataType:="integer")>  _
+        Public Property CodigoErrorRegistro() As String
+            Get
+                Return Me.codigoErrorRegistroField
+            End Get
+            Set
+                Me.codigoErrorRegistroField = value
+            End Set
+        End Property
+        
+        Public Property DescripcionErrorRegistro() As String
+            Get
+                Return Me.descripcionErrorRegistroField
+            End Get
+            Set
+                Me.descripcionErrorRegistroField = value
+            End Set
+        End Property
+        
+        Public Property CSV() As String
+            Get
+                Return Me.cSVField
+            End Get
+            Set
+                Me.cSVField = value
+            End Set
+        End Property
+        
+        Public Property RegistroDuplicado() As RegistroDuplicadoType
+            Get
+                Return Me.registroDuplicadoField
+            End Get
+            Set
+                Me.registroDuplicadoField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>  _
+    Public Class RespuestaBienTypePeriodoLiquidacion
+        
+        Private ejercicioField As String
+        
+        Private periodoField As TipoPeriodoType
+        
+        Public Property Ejercicio() As String
+            Get
+                Return Me.ejercicioField
+            End Get
+            Set
+                Me.ejercicioField = value
+            End Set
+        End Property
+        
+        Public Property Periodo() As TipoPeriodoType
+            Get
+                Return Me.periodoField
+            End Get
+            Set
+                Me.periodoField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd"),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(RespuestaLROperacionesSegurosType)),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(RespuestaLRAgenciasViajesType)),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(RespuestaLRIMetalicoType)),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(RespuestaLROComunitariasType)),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(RespuestaLRBienesInversionType)),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(RespuestaLRFRecibidasType)),  _
+     System.Xml.Serialization.XmlIncludeAttribute(GetType(RespuestaLRFEmitidasType))>  _
+    Public Class RespuestaComunAltaType
+        
+        Private cSVField As String
+        
+        Private datosPresentacionField As DatosPresentacionType
+        
+        Private cabeceraField As CabeceraAlvirio
+        
+        Private estadoEnvioField As EstadoEnvioType
+        
+        Public Property CSV() As String
+            Get
+                Return Me.cSVField
+            End Get
+            Set
+                Me.cSVField = value
+            End Set
+        End Property
+        
+        Public Property DatosPresentacion() As DatosPresentacionType
+            Get
+                Return Me.datosPresentacionField
+            End Get
+            Set
+                Me.datosPresentacionField = value
+            End Set
+        End Property
+        
+        Public Property Cabecera() As CabeceraAlvirio
+            Get
+                Return Me.cabeceraField
+            End Get
+            Set
+                Me.cabeceraField = value
+            End Set
+        End Property
+        
+        Public Property EstadoEnvio() As EstadoEnvioType
+            Get
+                Return Me.estadoEnvioField
+            End Get
+            Set
+                Me.estadoEnvioField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>
+    Public Class RespuestaComunitariaBajaType
+        Private iDFacturaField As IDFacturaComunitariaType
+
+        Private refExternaField As String
+
+        Private estadoRegistroField As EstadoRegistroType
+
+        Private codigoErrorRegistroField As String
+
+        Private descripcionErrorRegistroField As String
+
+        Private cSVField As String
+
+        Public Property IDFactura As IDFacturaComunitariaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+
+        Public Property RefExterna As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+
+        Public Property EstadoRegistro As EstadoRegistroType
+            Get
+                Return Me.estadoRegistroField
+            End Get
+            Set
+                Me.estadoRegistroField = value
+            End Set
+        End Property
+
+        <XmlElement(DataType:="integer")>
+        Public Property CodigoErrorRegistro As String
+            Get
+                Return Me.codigoErrorRegistroField
+            End Get
+            Set
+                Me.codigoErrorRegistroField = value
+            End Set
+        End Property
+
+        Public Property DescripcionErrorRegistro As String
+            Get
+                Return Me.descripcionErrorRegistroField
+            End Get
+            Set
+                Me.descripcionErrorRegistroField = value
+            End Set
+        End Property
+
+        Public Property CSV As String
+            Get
+                Return Me.cSVField
+            End Get
+            Set
+                Me.cSVField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>  _
+    Public Class RespuestaComunitariaType
+        
+        Private iDFacturaField As IDFacturaComunitariaType
+        
+        Private refExternaField As String
+        
+        Private estadoRegistroField As EstadoRegistroType
+        
+        Private codigoErrorRegistroField As String
+        
+        Private descripcionErrorRegistroField As String
+        
+        Private cSVField As String
+        
+        Private registroDuplicadoField As RegistroDuplicadoType
+        
+        Public Property IDFactura() As IDFacturaComunitariaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+        
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+        
+        Public Property EstadoRegistro() As EstadoRegistroType
+            Get
+                Return Me.estadoRegistroField
+            End Get
+            Set
+                Me.estadoRegistroField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(DataType:="integer")>  _
+        Public Property CodigoErrorRegistro() As String
+            Get
+                Return Me.codigoErrorRegistroField
+            End Get
+            Set
+                Me.codigoErrorRegistroField = value
+            End Set
+        End Property
+        
+        Public Property DescripcionErrorRegistro() As String
+            Get
+                Return Me.descripcionErrorRegistroField
+            End Get
+            Set
+                Me.descripcionErrorRegistroField = value
+            End Set
+        End Property
+        
+        Public Property CSV() As String
+            Get
+                Return Me.cSVField
+            End Get
+            Set
+                Me.cSVField = value
+            End Set
+        End Property
+        
+        Public Property RegistroDuplicado() As RegistroDuplicadoType
+            Get
+                Return Me.registroDuplicadoField
+            End Get
+            Set
+                Me.registroDuplicadoField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>  _
+    Public Class RespuestaExpedidaType
+        
+        Private iDFacturaField As IDFacturaExpedidaType
+        
+        Private refExternaField As String
+        
+        Private estadoRegistroField As EstadoRegistroType
+        
+        Private codigoErrorRegistroField As String
+        
+        Private descripcionErrorRegistroField As String
+        
+        Private cSVField As String
+        
+        Private registroDuplicadoField As RegistroDuplicadoType
+        
+        Public Property IDFactura() As IDFacturaExpedidaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+        
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+        
+        Public Property EstadoRegistro() As EstadoRegistroType
+            Get
+                Return Me.estadoRegistroField
+            End Get
+            Set
+                Me.estadoRegistroField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(DataType:="integer")>  _
+        Public Property CodigoErrorRegistro() As String
+            Get
+                Return Me.codigoErrorRegistroField
+            End Get
+            Set
+                Me.codigoErrorRegistroField = value
+            End Set
+        End Property
+        
+        Public Property DescripcionErrorRegistro() As String
+            Get
+                Return Me.descripcionErrorRegistroField
+            End Get
+            Set
+                Me.descripcionErrorRegistroField = value
+            End Set
+        End Property
+        
+        Public Property CSV() As String
+            Get
+                Return Me.cSVField
+            End Get
+            Set
+                Me.cSVField = value
+            End Set
+        End Property
+        
+        Public Property RegistroDuplicado() As RegistroDuplicadoType
+            Get
+                Return Me.registroDuplicadoField
+            End Get
+            Set
+                Me.registroDuplicadoField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>  _
+    Public Class RespuestaLRAgenciasViajesType
+        Inherits RespuestaComunAltaType
+        
+        Private respuestaLineaField() As RespuestaAgenciasViajesType
+        
+        <System.Xml.Serialization.XmlElementAttribute("RespuestaLinea")>  _
+        Public Property RespuestaLinea() As RespuestaAgenciasViajesType()
+            Get
+                Return Me.respuestaLineaField
+            End Get
+            Set
+                Me.respuestaLineaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>  _
+    Public Class RespuestaLRIMetalicoType
+        Inherits RespuestaComunAltaType
+        
+        Private respuestaLineaField() As RespuestaMetalicoType
+        
+        <System.Xml.Serialization.XmlElementAttribute("RespuestaLinea")>  _
+        Public Property RespuestaLinea() As RespuestaMetalicoType()
+            Get
+                Return Me.respuestaLineaField
+            End Get
+            Set
+                Me.respuestaLineaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>  _
+    Public Class RespuestaLROperacionesSegurosType
+        Inherits RespuestaComunAltaType
+        
+        Private respuestaLineaField() As RespuestaOperacionesSegurosType
+        
+        <System.Xml.Serialization.XmlElementAttribute("RespuestaLinea")>  _
+        Public Property RespuestaLinea() As RespuestaOperacionesSegurosType()
+            Get
+                Return Me.respuestaLineaField
+            End Get
+            Set
+                Me.respuestaLineaField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>
+    Public Class RespuestaMetalicoBajaType
+        Private periodoLiquidacionField As RespuestaMetalicoBajaTypePeriodoLiquidacion
+
+        Private contraparteField As PersonaFisicaJuridicaType
+
+        Private estadoRegistroField As EstadoRegistroType
+
+        Private codigoErrorRegistroField As String
+
+        Private descripcionErrorRegistroField As String
+
+        Private cSVField As String
+
+        Public Property PeriodoLiquidacion As RespuestaMetalicoBajaTypePeriodoLiquidacion
+            Get
+                Return Me.periodoLiquidacionField
+            End Get
+            Set
+                Me.periodoLiquidacionField = value
+            End Set
+        End Property
+
+        Public Property Contraparte As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+
+        Public Property EstadoRegistro As EstadoRegistroType
+            Get
+                Return Me.estadoRegistroField
+            End Get
+            Set
+                Me.estadoRegistroField = value
+            End Set
+        End Property
+
+        <XmlElement(DataType:="integer")>
+        Public Property CodigoErrorRegistro As String
+            Get
+                Return Me.codigoErrorRegistroField
+            End Get
+            Set
+                Me.codigoErrorRegistroField = value
+            End Set
+        End Property
+
+        Public Property DescripcionErrorRegistro As String
+            Get
+                Return Me.descripcionErrorRegistroField
+            End Get
+            Set
+                Me.descripcionErrorRegistroField = value
+            End Set
+        End Property
+
+        Public Property CSV As String
+            Get
+                Return Me.cSVField
+            End Get
+            Set
+                Me.cSVField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(AnonymousType:=True, Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>
+    Public Class RespuestaMetalicoBajaTypePeriodoLiquidacion
+        Private ejercicioField As String
+
+        Private periodoField As TipoPeriodoType
+
+        Public Property Ejercicio As String
+            Get
+                Return Me.ejercicioField
+            End Get
+            Set
+                Me.ejercicioField = value
+            End Set
+        End Property
+
+        Public Property Periodo As TipoPeriodoType
+            Get
+                Return Me.periodoField
+            End Get
+            Set
+                Me.periodoField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>
+    Public Class RespuestaOperacionesSegurosBajaType
+        Private periodoLiquidacionField As RespuestaOperacionesSegurosBajaTypePeriodoLiquidacion
+
+        Private contraparteField As PersonaFisicaJuridicaType
+
+        Private claveOperacionField As ClaveOperacionType
+
+        Private estadoRegistroField As EstadoRegistroType
+
+        Private codigoErrorRegistroField As String
+
+        Private descripcionErrorRegistroField As String
+
+        Private cSVField As String
+
+        Public Property PeriodoLiquidacion As RespuestaOperacionesSegurosBajaTypePeriodoLiquidacion
+            Get
+                Return Me.periodoLiquidacionField
+            End Get
+            Set
+                Me.periodoLiquidacionField = value
+            End Set
+        End Property
+
+        Public Property Contraparte As PersonaFisicaJuridicaType
+            Get
+                Return Me.contraparteField
+            End Get
+            Set
+                Me.contraparteField = value
+            End Set
+        End Property
+
+        Public Property ClaveOperacion As ClaveOperacionType
+            Get
+                Return Me.claveOperacionField
+            End Get
+            Set
+                Me.claveOperacionField = value
+            End Set
+        End Property
+
+        Public Property EstadoRegistro As EstadoRegistroType
+            Get
+                Return Me.estadoRegistroField
+            End Get
+            Set
+                Me.estadoRegistroField = value
+            End Set
+        End Property
+
+        <XmlElement(DataType:="integer")>
+        Public Property CodigoErrorRegistro As String
+            Get
+                Return Me.codigoErrorRegistroField
+            End Get
+            Set
+                Me.codigoErrorRegistroField = value
+            End Set
+        End Property
+
+        Public Property DescripcionErrorRegistro As String
+            Get
+                Return Me.descripcionErrorRegistroField
+            End Get
+            Set
+                Me.descripcionErrorRegistroField = value
+            End Set
+        End Property
+
+        Public Property CSV As String
+            Get
+                Return Me.cSVField
+            End Get
+            Set
+                Me.cSVField = value
+            End Set
+        End Property
+    End Class
+
+    <Serializable>
+    <System.CodeDom.Compiler.GeneratedCode("System.Xml", "4.7.3056.0")>
+    <DebuggerStepThrough>
+    <DesignerCategory("code")>
+    <XmlType(AnonymousType:=True, Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>
+    Public Class RespuestaOperacionesSegurosBajaTypePeriodoLiquidacion
+        Private ejercicioField As String
+
+        Private periodoField As TipoPeriodoType
+
+        Public Property Ejercicio As String
+            Get
+                Return Me.ejercicioField
+            End Get
+            Set
+                Me.ejercicioField = value
+            End Set
+        End Property
+
+        Public Property Periodo As TipoPeriodoType
+            Get
+                Return Me.periodoField
+            End Get
+            Set
+                Me.periodoField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/RespuestaSuministro.xsd")>  _
+    Public Class RespuestaRecibidaType
+        
+        Private iDFacturaField As IDFacturaRecibidaType
+        
+        Private refExternaField As String
+        
+        Private estadoRegistroField As EstadoRegistroType
+        
+        Private codigoErrorRegistroField As String
+        
+        Private descripcionErrorRegistroField As String
+        
+        Private cSVField As String
+        
+        Private registroDuplicadoField As RegistroDuplicadoType
+        
+        Public Property IDFactura() As IDFacturaRecibidaType
+            Get
+                Return Me.iDFacturaField
+            End Get
+            Set
+                Me.iDFacturaField = value
+            End Set
+        End Property
+        
+        Public Property RefExterna() As String
+            Get
+                Return Me.refExternaField
+            End Get
+            Set
+                Me.refExternaField = value
+            End Set
+        End Property
+        
+        Public Property EstadoRegistro() As EstadoRegistroType
+            Get
+                Return Me.estadoRegistroField
+            End Get
+            Set
+                Me.estadoRegistroField = value
+            End Set
+        End Property
+        
+        <System.Xml.Serialization.XmlElementAttribute(DataType:="integer")>  _
+        Public Property CodigoErrorRegistro() As String
+            Get
+                Return Me.codigoErrorRegistroField
+            End Get
+            Set
+                Me.codigoErrorRegistroField = value
+            End Set
+        End Property
+        
+        Public Property DescripcionErrorRegistro() As String
+            Get
+                Return Me.descripcionErrorRegistroField
+            End Get
+            Set
+                Me.descripcionErrorRegistroField = value
+            End Set
+        End Property
+        
+        Public Property CSV() As String
+            Get
+                Return Me.cSVField
+            End Get
+            Set
+                Me.cSVField = value
+            End Set
+        End Property
+        
+        Public Property RegistroDuplicado() As RegistroDuplicadoType
+            Get
+                Return Me.registroDuplicadoField
+            End Get
+            Set
+                Me.registroDuplicadoField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Public Class SujetaPrestacionType
+        
+        Private exentaField() As DetalleExentaType
+        
+        Private noExentaField As SujetaPrestacionTypeNoExenta
+        
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleExenta", IsNullable:=false)>  _
+        Public Property Exenta() As DetalleExentaType()
+            Get
+                Return Me.exentaField
+            End Get
+            Set
+                Me.exentaField = value
+            End Set
+        End Property
+        
+        Public Property NoExenta() As SujetaPrestacionTypeNoExenta
+            Get
+                Return Me.noExentaField
+            End Get
+            Set
+                Me.noExentaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Public Class SujetaType
+        
+        Private exentaField() As DetalleExentaType
+        
+        Private noExentaField As SujetaTypeNoExenta
+        
+        <System.Xml.Serialization.XmlArrayItemAttribute("DetalleExenta", IsNullable:=false)>  _
+        Public Property Exenta() As DetalleExentaType()
+            Get
+                Return Me.exentaField
+            End Get
+            Set
+                Me.exentaField = value
+            End Set
+        End Property
+        
+        Public Property NoExenta() As SujetaTypeNoExenta
+            Get
+                Return Me.noExentaField
+            End Get
+            Set
+                Me.noExentaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroLR.xsd")>  _
+    Public Class SuministroLRBienesInversion
+        Inherits SuministroInformacion
+        
+        Private registroLRBienesInversionField() As LRBienesInversionType
+        
+        <System.Xml.Serialization.XmlElementAttribute("RegistroLRBienesInversion")>  _
+        Public Property RegistroLRBienesInversion() As LRBienesInversionType()
+            Get
+                Return Me.registroLRBienesInversionField
+            End Get
+            Set
+                Me.registroLRBienesInversionField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Public Class TipoConDesgloseType
+        
+        Private prestacionServiciosField As TipoSinDesglosePrestacionType
+        
+        Private entregaField As TipoSinDesgloseType
+        
+        Public Property PrestacionServicios() As TipoSinDesglosePrestacionType
+            Get
+                Return Me.prestacionServiciosField
+            End Get
+            Set
+                Me.prestacionServiciosField = value
+            End Set
+        End Property
+        
+        Public Property Entrega() As TipoSinDesgloseType
+            Get
+                Return Me.entregaField
+            End Get
+            Set
+                Me.entregaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Public Class TipoSinDesglosePrestacionType
+        
+        Private sujetaField As SujetaPrestacionType
+        
+        Private noSujetaField As NoSujetaType
+        
+        Public Property Sujeta() As SujetaPrestacionType
+            Get
+                Return Me.sujetaField
+            End Get
+            Set
+                Me.sujetaField = value
+            End Set
+        End Property
+        
+        Public Property NoSujeta() As NoSujetaType
+            Get
+                Return Me.noSujetaField
+            End Get
+            Set
+                Me.noSujetaField = value
+            End Set
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://egoitza.gipuzkoa.eus/ogasuna/alvirio/ficheros/SuministroInformacion.xsd")>  _
+    Public Class TipoSinDesgloseType
+        
+        Private sujetaField As SujetaType
+        
+        Private noSujetaField As NoSujetaType
+        
+        Public Property Sujeta() As SujetaType
+            Get
+                Return Me.sujetaField
+            End Get
+            Set
+                Me.sujetaField = value
+            End Set
+        End Property
+        
+        Public Property NoSujeta() As NoSujetaType
+            Get
+                Return Me.noSujetaField
+            End Get
+            Set
+                Me.noSujetaField = value
+            End Set
+        End Property
+    End Class
+
+End Namespace
