@@ -74,7 +74,7 @@ Public Class Com_ConfigEdi : Inherits QuaneDex.ET_F_Edit
         If Not b_Nif Then
             ' A number that fails the check can still be accepted. Only a No answer marks the
             ' control invalid, and nothing here sets P_ValidOk back to True.
-            If Pregunta(1168) = MsgBoxResult.No Then
+            If Pregunta(6, Nothing, P_App.P_ETLanguage) = MsgBoxResult.No Then
                 TxtNif.P_ValidOk = False
                 Exit Sub
             End If

@@ -282,7 +282,7 @@ Partial Class DW_Consulta
         Me.txt_Config.Location = New System.Drawing.Point(101, 21)
         Me.txt_Config.Name = "txt_Config"
         Me.txt_Config.P_AsocitedChk = False
-        Me.txt_Config.P_CleanValue = TormeLio.CleanValueType.Value0
+        Me.txt_Config.P_CleanValue = 0
         Me.txt_Config.P_CurrentText = Nothing
         Me.txt_Config.P_CurrentValue = Nothing
         Me.txt_Config.P_DBField = Nothing

@@ -19,7 +19,7 @@ Public Class Sys_Resources
             wCol.Caption = P_Data.Tables("TMP_LANGUAGES").Columns(i).ColumnName.Substring(4)
             wCol.Field = P_Data.Tables("TMP_LANGUAGES").Columns(i).ColumnName
             wCol.Width = 400
-            wCol.DataType = ET_C_Grid.GrdField.TiposGrid.wString
+            wCol.DataType = ET_C_Grid.GrdField.TiposGrid.TipoString
             GrdTextos.P_GrdFields.Add(wCol)
         Next
         GrdTextos.M_GrdReset2(P_Data.Tables("TMP_LANGUAGES"))
