@@ -154,7 +154,7 @@ Public Class Com_EnvioOpIntracomunitarias
 
     Private Sub ConfiguraGridOpIntracom()
         Dim colcfg As String
-        Dim oCol As C1FlexGrid.Column
+        Dim oCol As C1.Win.C1FlexGrid.Column
         With GrdResultados
 
             .BeginInit()
@@ -281,7 +281,7 @@ Public Class Com_EnvioOpIntracomunitarias
 
             .SetDataBinding(lstEmitidas, String.Empty, True)
 
-            Dim loStyle As C1FlexGrid.CellStyle
+            Dim loStyle As C1.Win.C1FlexGrid.CellStyle
             ' Based on "Normal" so that only the fore colour differs. Colorea looks this style up
             ' by name.
             loStyle = .Styles.Add("StyleInc", .Styles("Normal"))

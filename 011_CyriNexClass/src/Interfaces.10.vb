@@ -598,63 +598,253 @@ Partial Public Module Interfaces
 
         Partial Private Class FACTRECICAB
             <Description("Id de registro cabecera. Obligatorio")>
-            Public ID_CAB As Integer
+            Public ID_CAB As Integer = -1
             <Description("Nif emisor de la factura. Obligatorio")>
-            Public NIF_FACT_EMI As Integer
+            Public NIF_FACT_EMI As Integer = -1
             <Description("Nif representante del emisor de la factura.Obligatorio")>
-            Public NIF_REPRE_EMI As Integer
+            Public NIF_REPRE_EMI As Integer = -1
             <Description("Nombre o razón social del emisor de la factura. Obligatorio")>
-            Public RAZON_EMI As Integer
+            Public RAZON_EMI As Integer = -1
             <Description("Código AEAT del país emisor de la factura. Obligatorio")>
-            Public ID_PAIS_EMI As Integer
+            Public ID_PAIS_EMI As Integer = -1
             <Description("Tipo de documento del receptor de la factura. Ver tabla AEAT L4. Obligatorio")>
-            Public TIPO_DOC_EMI As Integer
+            Public TIPO_DOC_EMI As Integer = -1
             <Description("Número de factura del emisor. Obligatorio")>
-            Public NUM_FACT As Integer
+            Public NUM_FACT As Integer = -1
             <Description("Fecha de operación de la factura. Obligatorio")>
-            Public FECHA_OPER As Integer
+            Public FECHA_OPER As Integer = -1
             <Description("Fecha de expedición de la factura. Obligatorio")>
-            Public FECHA_EXP As Integer
+            Public FECHA_EXP As Integer = -1
             <Description("Fecha de operación de la factura. Obligatorio")>
-            Public FECHA_CONT As Integer
+            Public FECHA_CONT As Integer = -1
             <Description("Tipo de la factura. Ver tabla AEAT L2_RECI. Obligatorio")>
-            Public TIPO_FACT As Integer
+            Public TIPO_FACT As Integer = -1
             <Description("Tipo de la factura. Ver tabla AEAT L3.2. Obligatorio")>
-            Public CLAVE1_FACT As Integer
+            Public CLAVE1_FACT As Integer = -1
             <Description("Tipo de la factura. Ver tabla AEAT L3.2")>
-            Public CLAVE2_FACT As Integer
+            Public CLAVE2_FACT As Integer = -1
             <Description("Tipo de la factura. Ver tabla AEAT L3.2")>
-            Public CLAVE3_FACT As Integer
+            Public CLAVE3_FACT As Integer = -1
             <Description("Importe total de la factura. Obligatorio")>
-            Public IMPT_TOT As Integer
+            Public IMPT_TOT As Integer = -1
             <Description("Importe total de la cuota deducible de la factura. Obligatorio")>
-            Public CUOTA_DEDUC As Integer
+            Public CUOTA_DEDUC As Integer = -1
             <Description("Descripción o concepto de la factura. Obligatorio")>
-            Public CONCEPT As Integer
+            Public CONCEPT As Integer = -1
             <Description("Nif del representante del emisor de la factura.")>
-            Public NIF_RECEP_REPR As Integer
+            Public NIF_RECEP_REPR As Integer = -1
             <Description("Nif del receptor de la factura.")>
-            Public NIF_RECEP As Integer
+            Public NIF_RECEP As Integer = -1
             <Description("Código AEAT del país receptor de la factura.")>
-            Public ID_PAIS_RECEP As Integer
+            Public ID_PAIS_RECEP As Integer = -1
             <Description("Tipo de documento del receptor de la factura. Ver tabla AEAT L4.")>
-            Public TIPO_DOC_RECEP As Integer
+            Public TIPO_DOC_RECEP As Integer = -1
             <Description("Número fin de factura del emisor. (solo F4)")>
-            Public NUM_FACT_FIN As Integer
+            Public NUM_FACT_FIN As Integer = -1
             <Description("Periodo de la factura")>
-            Public PERIODO As Integer
+            Public PERIODO As Integer = -1
             <Description("Ejercicio de la factura")>
-            Public EJERCICIO As Integer
+            Public EJERCICIO As Integer = -1
             <Description("Referencia externa).")>
-            Public REF_EXTERNA As Integer
+            Public REF_EXTERNA As Integer = -1
             <Description("Identifica las facturas simplificadas que identifican al destinatario de acuerdo con los apartados 2 y 3 del artículo 7 del RD 1619/2012")>
-            Public FACT_SIMPLIF As Integer
+            Public FACT_SIMPLIF As Integer = -1
             <Description("Identificar las facturas con dificultades para enviarse en plazo por no tener constancia del cambio de condición a GGEE, de la inclusión en REDEME o de un cambio en la competencia inspectora")>
-            Public FACT_GGEEREDEME As Integer
+            Public FACT_GGEEREDEME As Integer = -1
             <Description("Empresa sucedida Nif")>
-            Public ENTIDAD_SUCES_NIF As Integer
+            Public ENTIDAD_SUCES_NIF As Integer = -1
             <Description("Empresa sucedida Nombre")>
-            Public ENTIDAD_SUCES_NOMBRE As Integer
+            Public ENTIDAD_SUCES_NOMBRE As Integer = -1
+        End Class
+
+        ''' <summary>
+        ''' Column map for the VAT rows of received invoices, linked to their header through ID_CAB.
+        ''' </summary>
+        Private Class FACTRECIIVA
+            <Description("Id de registro cabecera. Obligatorio")>
+            Public ID_CAB As Integer = -1
+            <Description("Id de registro IVA. Obligatorio")>
+            Public ID_IVA As Integer = -1
+            <Description("Indica si es inversión del sujeto pasivo.")>
+            Public INV_SUJ As Integer = -1
+            <Description("Indica el tipo de IVA (0, 4, 10 o 21). Obligatorio")>
+            Public TIPO_IVA As Integer = -1
+            <Description("Base imponible. Obligatorio")>
+            Public BASE_IMPO As Integer = -1
+            <Description("Cuota. Obligatorio")>
+            Public CUOTA As Integer = -1
+            <Description("Indica el tipo de IVA de recargo de equivalencia (0.5, 1.4, 5.2 o 0.75).")>
+            Public RECAR_EQUIV As Integer = -1
+            <Description("Cuota de recargo de equivalencia.")>
+            Public CUOTA_REC_EQUI As Integer = -1
+            <Description("Porcentaje de compensación del régimen especial de agricultura, ganadería y pesca.")>
+            Public IVA_REAGYP As Integer = -1
+            <Description("Importe de compensación del régimen especial de agricultura, ganadería y pesca.")>
+            Public IMP_REAGYP As Integer = -1
+        End Class
+
+        ''' <summary>
+        ''' Column map for the customs declaration (DUA) of a received invoice.
+        ''' </summary>
+        Private Class FACTRECIDUA
+            <Description("Id de registro cabecera")>
+            Public ID_CAB As Integer = -1
+            <Description("Id de registro DUA")>
+            Public ID_DUA As Integer = -1
+            <Description("Número del DUA")>
+            Public NUM_DUA As Integer = -1
+            <Description("Fecha del DUA")>
+            Public FECH_DUA As Integer = -1
+        End Class
+
+        ''' <summary>
+        ''' Column map for rectification data of received invoices.
+        ''' </summary>
+        Private Class FACTRECIREC
+            <Description("Id de registro cabecera")>
+            Public ID_CAB As Integer = -1
+            <Description("Id de registro rectificativa")>
+            Public ID_RECT As Integer = -1
+            <Description("Tipo de la factura rectificativa. Ver tabla AEAT L5")>
+            Public TIPO_RECT As Integer = -1
+            <Description("Base rectificada")>
+            Public BASE_RECT As Integer = -1
+            <Description("Cuota rectificada")>
+            Public CUOTA_RECT As Integer = -1
+            <Description("Cuota de recargo de equivalencia.")>
+            Public CUOTA_REC_EQUI As Integer = -1
+        End Class
+
+        ''' <summary>
+        ''' Column map for the numbers and dates of the invoices a received invoice rectifies.
+        ''' </summary>
+        Private Class FACTRECIRECNUM
+            <Description("Id de registro cabecera")>
+            Public ID_CAB As Integer = -1
+            <Description("Id de registro rectificativa")>
+            Public ID_RECTNUM As Integer = -1
+            <Description("Número de factura rectificada")>
+            Public ID_FACT_RECT As Integer = -1
+            <Description("Fecha de la factura rectificada")>
+            Public FECHA_FACT_RECT As Integer = -1
+        End Class
+
+        ''' <summary>
+        ''' Column map for cash collections, one row per customer and year.
+        ''' </summary>
+        Private Class COBROMETALICOCAB
+            <Description("Id de registro. Obligatorio")>
+            Public ID_CAB As Integer = -1
+            <Description("Nif del declarante. Obligatorio")>
+            Public NIF_FACT_EMI As Integer = -1
+            <Description("Nif del representante del declarante")>
+            Public NIF_REPRE As Integer = -1
+            <Description("Código AEAT del país del declarante.")>
+            Public ID_PAIS_EMI As Integer = -1
+            <Description("Tipo de documento del declarante. Ver tabla AEAT L4.")>
+            Public TIPO_DOC_EMI As Integer = -1
+            <Description("Ejercicio. Obligatorio")>
+            Public EJERCICIO As Integer = -1
+            <Description("Importe total cobrado en metálico. Obligatorio")>
+            Public IMPT_TOT As Integer = -1
+            <Description("Nombre o razón social del cliente. Obligatorio")>
+            Public RAZON_RECEPT As Integer = -1
+            <Description("Nif del cliente. Obligatorio")>
+            Public NIF_RECEP As Integer = -1
+            <Description("Código AEAT del país del cliente.")>
+            Public ID_PAIS As Integer = -1
+            <Description("Tipo de documento del cliente. Ver tabla AEAT L4.")>
+            Public TIPO_DOC As Integer = -1
+            <Description("Número o referencia del cobro")>
+            Public NUM_COBRO As Integer = -1
+        End Class
+
+        ''' <summary>
+        ''' Column map for collections of issued invoices; the invoice is named by issuer, number and date.
+        ''' </summary>
+        Private Class COBROEMITCAB
+            <Description("Id de registro. Obligatorio")>
+            Public ID_CAB As Integer = -1
+            <Description("Nif del emisor de la factura. Obligatorio")>
+            Public NIF_FACT_EMI As Integer = -1
+            <Description("Código AEAT del país emisor de la factura.")>
+            Public ID_PAIS_EMI As Integer = -1
+            <Description("Tipo de documento del emisor. Ver tabla AEAT L4.")>
+            Public TIPO_DOC_EMI As Integer = -1
+            <Description("Número de factura del emisor. Obligatorio")>
+            Public NUM_FACT As Integer = -1
+            <Description("Fecha de expedición de la factura. Obligatorio")>
+            Public FECHA_EXP As Integer = -1
+            <Description("Fecha del cobro. Obligatorio")>
+            Public FECHA_OPER As Integer = -1
+            <Description("Importe cobrado. Obligatorio")>
+            Public IMPT_TOT As Integer = -1
+            <Description("Medio de cobro. Ver tabla AEAT L11. Obligatorio")>
+            Public MEDIO_COBRO As Integer = -1
+            <Description("Cuenta bancaria o medio de cobro utilizado")>
+            Public CUENTA_COBRO As Integer = -1
+            <Description("Número o referencia del cobro")>
+            Public NUM_COBRO As Integer = -1
+        End Class
+
+        ''' <summary>
+        ''' Column map for payments of received invoices; the invoice is named by issuer, number and date.
+        ''' </summary>
+        Private Class PAGORECICAB
+            <Description("Id de registro. Obligatorio")>
+            Public ID_CAB As Integer = -1
+            <Description("Nif del emisor de la factura. Obligatorio")>
+            Public NIF_FACT_EMI As Integer = -1
+            <Description("Código AEAT del país emisor de la factura.")>
+            Public ID_PAIS_EMI As Integer = -1
+            <Description("Tipo de documento del emisor. Ver tabla AEAT L4.")>
+            Public TIPO_DOC_EMI As Integer = -1
+            <Description("Número de factura del emisor. Obligatorio")>
+            Public NUM_FACT As Integer = -1
+            <Description("Fecha de expedición de la factura. Obligatorio")>
+            Public FECHA_EXP As Integer = -1
+            <Description("Fecha del pago. Obligatorio")>
+            Public FECHA_OPER As Integer = -1
+            <Description("Importe pagado. Obligatorio")>
+            Public IMPT_TOT As Integer = -1
+            <Description("Medio de pago. Ver tabla AEAT L11. Obligatorio")>
+            Public MEDIO_PAGO As Integer = -1
+            <Description("Cuenta bancaria o medio de pago utilizado")>
+            Public CUENTA_PAGO As Integer = -1
+            <Description("Número o referencia del pago")>
+            Public NUM_PAGO As Integer = -1
+        End Class
+
+        ''' <summary>
+        ''' Column map for insurance operations, one row per counterpart, year and operation key.
+        ''' </summary>
+        Private Class OPSEGUROCAB
+            <Description("Id de registro. Obligatorio")>
+            Public ID_CAB As Integer = -1
+            <Description("Nif del declarante. Obligatorio")>
+            Public NIF_EMI As Integer = -1
+            <Description("Código AEAT del país del declarante.")>
+            Public ID_PAIS_EMI As Integer = -1
+            <Description("Tipo de documento del declarante. Ver tabla AEAT L4.")>
+            Public TIPO_DOC_EMI As Integer = -1
+            <Description("Nif de la contraparte. Obligatorio")>
+            Public NIF_REC As Integer = -1
+            <Description("Nif del representante de la contraparte")>
+            Public NIF_REPRES_REC As Integer = -1
+            <Description("Nombre o razón social de la contraparte. Obligatorio")>
+            Public NOMBRE_REC As Integer = -1
+            <Description("Código AEAT del país de la contraparte.")>
+            Public ID_PAIS_REC As Integer = -1
+            <Description("Tipo de documento de la contraparte. Ver tabla AEAT L4.")>
+            Public TIPO_DOC_REC As Integer = -1
+            <Description("Clave de la operación de seguros. Obligatorio")>
+            Public CLAVE_OP As Integer = -1
+            <Description("Importe total de la operación. Obligatorio")>
+            Public IMPT_TOT As Integer = -1
+            <Description("Ejercicio. Obligatorio")>
+            Public EJERCICIO As Integer = -1
+            <Description("Referencia de la operación")>
+            Public REF_FACT As Integer = -1
         End Class
 
 #End Region

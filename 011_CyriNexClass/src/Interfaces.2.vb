@@ -83,7 +83,7 @@ Partial Public Module Interfaces
                 ' Shared member: the assignment applies to every Emitida instance and must happen
                 ' before any record is reviewed.
                 Emitida.oFacturaIncid = oFacturaIncid
-                Dim oConn = P_Data.M_DBConnect(False, Nothing)
+                Dim oConn As SqlConnection = Nothing
 
                 ' This scan covers the whole list before the loop, because the loop blanks
                 ' mismatched NIFs and a later scan would no longer see them. String.Equals is
@@ -184,9 +184,6 @@ Partial Public Module Interfaces
 
                     oFactura.M_RevisaImportacion()
                 Next
-
-                oConn.Close()
-                oConn.Dispose()
             End If
         End Sub
         ''' <summary>
@@ -227,7 +224,7 @@ Partial Public Module Interfaces
                 NewMessage(String.Format(cMsgTmp, 0), EventLogEntryType.Information)
 
                 Recibida.oFacturaIncid = oFacturaIncid
-                Dim oConn = P_Data.M_DBConnect(False, Nothing)
+                Dim oConn As SqlConnection = Nothing
 
                 If lstFacturasRecibidas.FindAll(Function(x) Not x.ifr_recnif.Equals(oDatosEmpresa.acy_code)).Count > 0 Then
                     '...Comprobamos que no hayan recibidas que se hayan indicado.
@@ -303,9 +300,6 @@ Partial Public Module Interfaces
 
                     oFactura.M_RevisaImportacion()
                 Next
-
-                oConn.Close()
-                oConn.Dispose()
             End If
         End Sub
         Private Sub ProcesaCobrosEmitidas()
@@ -314,7 +308,7 @@ Partial Public Module Interfaces
                 NewMessage(String.Format(cMsgTmp, 0), EventLogEntryType.Information)
 
                 CobroEmitida.oFacturaIncid = oFacturaIncid
-                Dim oConn = P_Data.M_DBConnect(False, Nothing)
+                Dim oConn As SqlConnection = Nothing
 
                 Dim nProcessedItems As Integer
                 For Each oCobro In lstCobrosEmitidas
@@ -386,7 +380,7 @@ Partial Public Module Interfaces
                 NewMessage(String.Format(cMsgTmp, 0), EventLogEntryType.Information)
 
                 PagoRecibida.oFacturaIncid = oFacturaIncid
-                Dim oConn = P_Data.M_DBConnect(False, Nothing)
+                Dim oConn As SqlConnection = Nothing
 
                 Dim nProcessedItems As Integer
                 For Each oPago In lstPagosRecibidas
@@ -452,7 +446,7 @@ Partial Public Module Interfaces
                 NewMessage(String.Format(cMsgTmp, 0), EventLogEntryType.Information)
 
                 CobroEmitida.oFacturaIncid = oFacturaIncid
-                Dim oConn = P_Data.M_DBConnect(False, Nothing)
+                Dim oConn As SqlConnection = Nothing
 
                 Dim nProcessedItems As Integer
                 For Each oCobro In lstCobrosMetalico
@@ -498,7 +492,7 @@ Partial Public Module Interfaces
                 NewMessage(String.Format(cMsgTmp, 0), EventLogEntryType.Information)
 
                 OpIntracomunitaria.oFacturaIncid = oFacturaIncid
-                Dim oConn = P_Data.M_DBConnect(False, Nothing)
+                Dim oConn As SqlConnection = Nothing
 
                 ' Flags a record when either NIF differs from the company's. Unlike issued and
                 ' received invoices, neither NIF is cleared afterwards.
@@ -542,9 +536,6 @@ Partial Public Module Interfaces
 
                     oOpIntracom.M_RevisaImportacion()
                 Next
-
-                oConn.Close()
-                oConn.Dispose()
             End If
         End Sub
         Private Sub procesaOpSeguro()
@@ -554,7 +545,7 @@ Partial Public Module Interfaces
                 NewMessage(String.Format(cMsgTmp, 0), EventLogEntryType.Information)
 
                 OpSeguro.oFacturaIncid = oFacturaIncid
-                Dim oConn = P_Data.M_DBConnect(False, Nothing)
+                Dim oConn As SqlConnection = Nothing
 
                 Dim nProcessedItems As Integer
                 For Each oOpSeguro In lstOperacionSeguro
@@ -588,9 +579,6 @@ Partial Public Module Interfaces
 
                     oOpSeguro.M_RevisaImportacion()
                 Next
-
-                oConn.Close()
-                oConn.Dispose()
             End If
         End Sub
 

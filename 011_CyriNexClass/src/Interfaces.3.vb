@@ -62,6 +62,7 @@ Partial Module Interfaces
             End If
 
             If P_HayError = False AndAlso Me.P_CobrosEmitidas Then
+                GetCobrosEmitidas()
             End If
 
             If P_HayError = False AndAlso Me.P_PagosRecibidas Then
@@ -78,7 +79,7 @@ Partial Module Interfaces
         ''' <summary>
         ''' The id is an Integer, so only its numeric text is inserted into the statement.
         ''' </summary>
-        Private Const sqlUpdateEdiEnviAlvirio As String = "update Edi_Envi_ALVIRIO set eds_siipen = 0 where eds_id = {0}"
+        Private Const sqlUpdateEdiEnviAlvirio As String = "update Edi_Envi_ALVIRIO set eds_siipen = 0 where eds_id = {0};"
 
         ''' <summary>
         ''' Builds one batch with an update per collected eds_id, one per line, and writes it

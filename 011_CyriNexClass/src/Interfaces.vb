@@ -201,11 +201,11 @@ Partial Public Module Interfaces
         ''' Placeholders are id, company, process type and user; the creation date is set by the
         ''' server with getdate().
         ''' </summary>
-        Private Const strInsertInxProc As String = "Insert into Inx_Proc (ixp_id, ixp_acy_id, ixp_003001, ixp_syu_cr, ixp_dat_cr) values ({0},{1},{2},{3},getdate())"
+        Private Const strInsertInxProc As String = "Insert into Inx_Proc (ixp_id, ixp_acy_id, ixp_003001, ixp_syu_cr, ixp_dat_cr) values ({0},{1},{2},{3},getdate());"
         ''' <summary>
         ''' Placeholders are row id, process id, type code and item id.
         ''' </summary>
-        Private Const strInsertInxProcX As String = "Insert into Inx_X (ixx_id, ixx_ixp_id, ixx_001001, ixx_ifx_id) values ({0}, {1}, {2}, {3})"
+        Private Const strInsertInxProcX As String = "Insert into Inx_X (ixx_id, ixx_ixp_id, ixx_001001, ixx_ifx_id) values ({0}, {1}, {2}, {3});"
 
 
 #Region " .Save "
@@ -230,9 +230,9 @@ Partial Public Module Interfaces
 
             Dim bRet As Boolean
 
-            ' One connection is opened here and shared by every child M_SaveImport and by
-            ' M_SaveParticular, then closed once all SQL text has been built.
-            Dim oConn As SqlClient.SqlConnection = Me.P_Data.M_DBConnect(False, Nothing)      'Connect or No
+            ' No SqlClient connection is opened: the children build SQL text and read through
+            ' P_Data, which opens its own connection on either engine.
+            Dim oConn As SqlClient.SqlConnection = Nothing
             GuardaFacturasEmitidas(oConn, oSqlBuilder, nIxpId)
             GuardaFacturasRecibidas(oConn, oSqlBuilder, nIxpId)
             GuardaCobrosEmitidas(oConn, oSqlBuilder, nIxpId)
@@ -243,8 +243,6 @@ Partial Public Module Interfaces
 
 
             bRet = M_SaveParticular(oConn, oSqlBuilder)
-            oConn.Close()
-            oConn.Dispose()
 
             ' A failure to write the disk copy is swallowed so that it never stops the database
             ' write below.

@@ -134,9 +134,8 @@ Namespace Facturas
         ''' El total es la suma de bases, cuotas y recargos de las líneas de IVA.
         ''' </summary>
         Public Overrides Sub M_CalculaTotal()
-            If P_Ivas IsNot Nothing AndAlso P_Ivas.Count > 0 Then
-                ife_factot = P_Ivas.Sum(Function(i) i.ifv_base + i.ifv_cuota + i.ifv_reccuo)
-            End If
+            Dim oIvas = M_Vivas(P_Ivas)
+            If oIvas.Count > 0 Then ife_factot = oIvas.Sum(Function(i) i.ifv_base + i.ifv_cuota + i.ifv_reccuo)
         End Sub
 
         Protected Overrides Function M_GetIncidencias() As String
@@ -152,9 +151,9 @@ Namespace Facturas
             M_Incidencia(oSb, ife_stf_id = 0, "Falta el tipo de factura.")
             M_Incidencia(oSb, ife_sto_1 = 0, "Falta la clave de operación.")
             M_Incidencia(oSb, ife_stf_id <> 2 AndAlso Not ife_art61d AndAlso String.IsNullOrWhiteSpace(ife_recnif), "Falta el NIF del destinatario.")
-            M_Incidencia(oSb, P_Ivas Is Nothing OrElse P_Ivas.Count = 0, "La factura no tiene líneas de IVA.")
-            M_Incidencia(oSb, P_Ivas IsNot Nothing AndAlso P_Ivas.Any(Function(i) Not String.IsNullOrEmpty(i.P_Incidencias)), "Hay líneas de IVA con incidencias.")
-            M_Incidencia(oSb, P_EsInmuebles AndAlso (P_Inmuebles Is Nothing OrElse P_Inmuebles.Count = 0), "Faltan los datos del inmueble.")
+            M_Incidencia(oSb, M_Vivas(P_Ivas).Count = 0, "La factura no tiene líneas de IVA.")
+            M_Incidencia(oSb, M_Vivas(P_Ivas).Any(Function(i) Not String.IsNullOrEmpty(i.P_Incidencias)), "Hay líneas de IVA con incidencias.")
+            M_Incidencia(oSb, P_EsInmuebles AndAlso M_Vivas(P_Inmuebles).Count = 0, "Faltan los datos del inmueble.")
             M_Incidencia(oSb, P_EsRectificativa AndAlso (P_EmitidaRec Is Nothing OrElse P_EmitidaRec.ifr_str_id = 0), "Falta el tipo de rectificativa.")
             Return oSb.ToString
         End Function

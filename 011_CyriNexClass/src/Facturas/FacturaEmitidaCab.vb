@@ -147,38 +147,22 @@ Namespace Facturas
 
 		Public Sub M_Busca(ByRef oConn As SqlConnection)
 
-			Dim locmd1 As SqlClient.SqlCommand
-			Dim loRes As SqlClient.SqlDataReader
+			' The search goes through P_Data (the engine of the configuration); oConn is the caller's
+			' SQL Server connection, Nothing on PostgreSQL.
+			Dim lotbl As DataTable = P_Data.M_DBSQLExec(sqlBuscaFacturaEmitidaReader, "TMP_BUSCAFRAEMITIDA", False, False, New SqlParameter() _
+				{New SqlParameter(sqlBuscaFacturaParam1, SqlDbType.Int) With {.Value = ife_acy_id},
+				New SqlParameter(sqlBuscaFacturaParam4, SqlDbType.Date) With {.Value = ife_facdat.Date},
+				New SqlParameter(sqlBuscaFacturaParam5, SqlDbType.Char) With {.Value = ife_eminif},
+				New SqlParameter(sqlBuscaFacturaParam6, SqlDbType.SmallInt) With {.Value = ife_ge1_em},
+				New SqlParameter(sqlBuscaFacturaParam3, SqlDbType.Char) With {.Value = ife_eminum}})
 
-			locmd1 = New SqlClient.SqlCommand(sqlBuscaFacturaEmitidaReader, oConn)
-			locmd1.Parameters.Clear()
-			With locmd1.Parameters
-				' SqlDbType.Date sends only the date part of ife_facdat.
-				.AddRange(New SqlParameter() _
-					{New SqlParameter(sqlBuscaFacturaParam1, SqlDbType.Int) With {.Value = ife_acy_id},
-					New SqlParameter(sqlBuscaFacturaParam4, SqlDbType.Date) With {.Value = ife_facdat},
-					New SqlParameter(sqlBuscaFacturaParam5, SqlDbType.Char) With {.Value = ife_eminif},
-					New SqlParameter(sqlBuscaFacturaParam6, SqlDbType.SmallInt) With {.Value = ife_ge1_em},
-					New SqlParameter(sqlBuscaFacturaParam3, SqlDbType.Char) With {.Value = ife_eminum}})
-
-				loRes = locmd1.ExecuteReader
-				If loRes IsNot Nothing Then
-					If loRes.HasRows Then
-						' With several matches the last row read wins. The query has no ORDER BY,
-						' so which id that is depends on the server. No match leaves ife_id
-						' unchanged.
-						Do While loRes.Read
-							If Not loRes.GetInt32(0).Equals(ife_id) Then
-								ife_id = loRes.GetInt32(0)
-							End If
-						Loop
-					End If
-					loRes.Close()
-					loRes = Nothing
-				End If
-				locmd1.Dispose()
-				locmd1 = Nothing
-			End With
+			If lotbl IsNot Nothing Then
+				' With several matches the last row read wins. The query has no ORDER BY, so which id
+				' that is depends on the server. No match leaves ife_id unchanged.
+				For Each loRow As DataRow In lotbl.Rows
+					ife_id = CInt(loRow(0))
+				Next
+			End If
 		End Sub
 
 	End Class	' FacturaEmitidaCab

@@ -35,8 +35,25 @@ Namespace Facturas
 
         Public Shared oFacturaIncid As FacturaIncid
 
+        Private _oData As BrisaNex.BrisaNex
+
         Public Property P_Data As BrisaNex.BrisaNex
+            Get
+                Return _oData
+            End Get
+            Set(value As BrisaNex.BrisaNex)
+                _oData = value
+                M_DataAsignada()
+            End Set
+        End Property
+
         Protected P_Row As DataRow
+
+        ''' <summary>
+        ''' Para las clases cuyas cabeceras de factura buscan con su P_Data compartido.
+        ''' </summary>
+        Protected Overridable Sub M_DataAsignada()
+        End Sub
 
         Public Property P_IfmId As Integer
         Public Property P_StatusComm As Byte
@@ -73,14 +90,15 @@ Namespace Facturas
 
         ''' <summary>
         ''' Envuelve la fila de la pantalla y carga en P_Data las tablas hijas que la pantalla lee.
-        ''' Un registro nuevo nace pendiente de enviar, y así la pantalla lo deja editar.
+        ''' Un registro nuevo nace con su parte de alta, pendiente de enviar, y así la pantalla lo
+        ''' deja editar.
         ''' </summary>
         Public Sub New(ByRef oData As BrisaNex.BrisaNex, ByVal oRow As DataRow)
             P_Data = oData
             P_Row = oRow
             M_LeeRow(oRow)
-            If M_EsNuevo() Then M_SetValor(P_Prefijo & "pencom", True)
             M_CreaTablasHijas()
+            If M_EsNuevo() AndAlso Me.GetType.GetProperty(P_Prefijo & "pencom") IsNot Nothing Then M_NuevoParte(valPendienteAlta, True)
             M_CargaHijos()
             M_CargaComm()
             M_Calcula()
@@ -155,6 +173,16 @@ Namespace Facturas
             Return P_Row IsNot Nothing AndAlso P_Row.Table.Columns.Contains(BrisaNex.BrisaNex.strFldNew) AndAlso P_Row(BrisaNex.BrisaNex.strFldNew).Equals(True)
         End Function
 
+        ''' <summary>
+        ''' Fila de la pantalla marcada para borrar (las listas de hijos la conservan, porque la
+        ''' pantalla busca en ellas cada fila de su tabla).
+        ''' </summary>
+        Public ReadOnly Property P_Borrada As Boolean
+            Get
+                Return P_Row IsNot Nothing AndAlso M_Borrada(P_Row)
+            End Get
+        End Property
+
         Protected Shared Function M_Borrada(ByVal oRow As DataRow) As Boolean
             Return oRow.Table.Columns.Contains(BrisaNex.BrisaNex.strFldDeleted) AndAlso oRow(BrisaNex.BrisaNex.strFldDeleted).Equals(True)
         End Function
@@ -178,15 +206,16 @@ Namespace Facturas
         End Function
 
         ''' <summary>
-        ''' Filas hijas de una tabla: de P_Data cuando el registro es el de una pantalla, de la base de
-        ''' datos si no. Cada fila se envuelve en un objeto de la clase hija.
+        ''' Filas hijas de una tabla: de P_Data cuando el registro es el de una pantalla (también las
+        ''' marcadas para borrar), de la base de datos si no. Cada fila se envuelve en un objeto de la
+        ''' clase hija.
         ''' </summary>
         Protected Function M_CargaLista(Of T As {InvRegistro, New})(ByVal cTabla As String, ByVal cClaveExt As String) As List(Of T)
             Dim oLista As New List(Of T)
             Dim aRows As IEnumerable(Of DataRow)
             If P_Row IsNot Nothing Then
                 If P_Data.Tables.IndexOf(cTabla) < 0 Then Return oLista
-                aRows = P_Data.Tables(cTabla).Rows.Cast(Of DataRow).Where(Function(r) Not M_Borrada(r))
+                aRows = P_Data.Tables(cTabla).Rows.Cast(Of DataRow)
             Else
                 Dim oTb = M_Consulta("select * from " & cTabla & " where " & cClaveExt & " = @loid", P_Id)
                 If oTb Is Nothing Then Return oLista
@@ -199,6 +228,13 @@ Namespace Facturas
                 oLista.Add(oHijo)
             Next
             Return oLista
+        End Function
+
+        ''' <summary>
+        ''' Los hijos de una lista que no están marcados para borrar.
+        ''' </summary>
+        Protected Shared Function M_Vivas(Of T As InvRegistro)(ByVal oLista As List(Of T)) As List(Of T)
+            Return If(oLista Is Nothing, New List(Of T), oLista.Where(Function(h) Not h.P_Borrada).ToList)
         End Function
 
         ''' <summary>
@@ -283,7 +319,7 @@ Namespace Facturas
 
         ''' <summary>
         ''' Prepara el registro de la pantalla para que ET_F_Edit lo guarde. Devuelve el texto que
-        ''' impide guardar, o vacío. Un registro pendiente sin partes recibe el de alta.
+        ''' impide guardar, o vacío.
         ''' </summary>
         Public Function M_Save() As String
             If P_Row IsNot Nothing Then
@@ -294,7 +330,6 @@ Namespace Facturas
             If Not String.IsNullOrEmpty(cBloqueo) Then Return cBloqueo
             M_CalculaTotal()
             M_Calcula()
-            If CBool(M_GetValor(P_Prefijo & "pencom")) AndAlso M_Partes.Count = 0 Then M_NuevoParte(valPendienteAlta, True)
             M_EscribeRow()
             Return String.Empty
         End Function
@@ -448,7 +483,7 @@ Namespace Facturas
             Select Case True
                 Case oValor Is Nothing : Return "''"
                 Case TypeOf oValor Is String : Return M_SqlTexto(CStr(oValor))
-                Case TypeOf oValor Is Date : Return "'" & CDate(oValor).ToString(BrisaNex.BrisaNex.SqlDateTimeFormat, CultureInfo.InvariantCulture) & "'"
+                Case TypeOf oValor Is Date : Return "'" & If(CDate(oValor).Year < 1900, New Date(1900, 1, 1), CDate(oValor)).ToString(BrisaNex.BrisaNex.SqlDateTimeFormat, CultureInfo.InvariantCulture) & "'"
                 Case TypeOf oValor Is Boolean : Return If(CBool(oValor), "1", "0")
                 Case Else : Return Convert.ToString(oValor, CultureInfo.InvariantCulture)
             End Select

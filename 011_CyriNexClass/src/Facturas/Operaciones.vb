@@ -83,9 +83,12 @@ Namespace Facturas
             End Get
         End Property
 
+        Protected Overrides Sub M_DataAsignada()
+            FacturaEmitidaCab.P_Data = P_Data
+        End Sub
+
         Protected Overrides Sub M_CargaHijos()
             If ice_ife_id > 0 AndAlso (P_FacturaEmitida Is Nothing OrElse P_FacturaEmitida.ife_id <> ice_ife_id) Then
-                FacturaEmitidaCab.P_Data = P_Data
                 P_FacturaEmitida = New FacturaEmitidaCab With {.ife_id = ice_ife_id}
                 P_FacturaEmitida.CargaFacturaRow()
             End If
@@ -153,9 +156,12 @@ Namespace Facturas
             Return P_PagosDuplicados
         End Function
 
+        Protected Overrides Sub M_DataAsignada()
+            FacturaRecibidaCab.P_Data = P_Data
+        End Sub
+
         Protected Overrides Sub M_CargaHijos()
             If icr_ifr_id > 0 AndAlso (P_FacturaRecibida Is Nothing OrElse P_FacturaRecibida.ifr_id <> icr_ifr_id) Then
-                FacturaRecibidaCab.P_Data = P_Data
                 P_FacturaRecibida = New FacturaRecibidaCab With {.ifr_id = icr_ifr_id}
                 P_FacturaRecibida.CargaFacturaRow()
             End If

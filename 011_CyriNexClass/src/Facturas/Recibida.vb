@@ -196,9 +196,10 @@ Namespace Facturas
         ''' líneas de IVA.
         ''' </summary>
         Public Overloads Sub M_CalculaTotal(ByVal lTotal As Boolean, ByVal lCuota As Boolean)
-            If P_Ivas Is Nothing OrElse P_Ivas.Count = 0 Then Return
-            If lTotal Then ifr_factot = P_Ivas.Sum(Function(i) i.irv_base + i.irv_cuota + i.irv_reccuo + i.irv_impgyp)
-            If lCuota Then ifr_faccuo = P_Ivas.Sum(Function(i) i.irv_cuota)
+            Dim oIvas = M_Vivas(P_Ivas)
+            If oIvas.Count = 0 Then Return
+            If lTotal Then ifr_factot = oIvas.Sum(Function(i) i.irv_base + i.irv_cuota + i.irv_reccuo + i.irv_impgyp)
+            If lCuota Then ifr_faccuo = oIvas.Sum(Function(i) i.irv_cuota)
         End Sub
 
         Protected Overrides Function M_GetIncidencias() As String
@@ -209,8 +210,8 @@ Namespace Facturas
             M_Incidencia(oSb, ifr_stc_id = 0, "Falta el tipo de factura.")
             M_Incidencia(oSb, ifr_stp_1 = 0, "Falta la clave de operación.")
             M_Incidencia(oSb, String.IsNullOrWhiteSpace(ifr_eminif), "Falta el NIF del emisor.")
-            M_Incidencia(oSb, P_Ivas Is Nothing OrElse P_Ivas.Count = 0, "La factura no tiene líneas de IVA.")
-            M_Incidencia(oSb, P_Ivas IsNot Nothing AndAlso P_Ivas.Any(Function(i) Not String.IsNullOrEmpty(i.P_Incidencias)), "Hay líneas de IVA con incidencias.")
+            M_Incidencia(oSb, M_Vivas(P_Ivas).Count = 0, "La factura no tiene líneas de IVA.")
+            M_Incidencia(oSb, M_Vivas(P_Ivas).Any(Function(i) Not String.IsNullOrEmpty(i.P_Incidencias)), "Hay líneas de IVA con incidencias.")
             M_Incidencia(oSb, P_EsDUA AndAlso (P_Dua Is Nothing OrElse String.IsNullOrWhiteSpace(P_Dua.iru_number)), "Falta el número del DUA.")
             M_Incidencia(oSb, P_EsRectificativa AndAlso (P_RecibidaRec Is Nothing OrElse P_RecibidaRec.irr_str_id = 0), "Falta el tipo de rectificativa.")
             Return oSb.ToString
