@@ -117,7 +117,8 @@ INSERT INTO Sys_Tab2 (tb2_id, tb2_tb1_id, tb2_code, tb2_name) VALUES
     (15, 1, 15, '2T - Segundo Trimestre'), (16, 1, 16, '3T - Tercer Trimestre'), (17, 1, 17, '4T - Cuarto Trimestre'),
     (10010, 1001, 0, 'Pendiente de envío'), (10011, 1001, 1, 'Correcto'), (10012, 1001, 2, 'Aceptado con errores'),
     (10013, 1001, 3, 'Incorrecto'), (10014, 1001, 4, 'Enviado'), (10015, 1001, 5, 'Error de comunicación'),
-    (10016, 1001, 6, 'Anulado'),
+    (10016, 1001, 6, 'Anulado'), (10019, 1001, 9, 'No enviar'), (10020, 1001, 10, 'Pendiente de alta'),
+    (10021, 1001, 11, 'Pendiente de modificación'), (10022, 1001, 12, 'Pendiente de baja'),
     (20001, 2001, 1, 'Facturas emitidas'), (20002, 2001, 2, 'Facturas recibidas'), (20003, 2001, 3, 'Cobros de facturas emitidas'),
     (20004, 2001, 4, 'Pagos de facturas recibidas'), (20005, 2001, 5, 'Operaciones intracomunitarias'),
     (20006, 2001, 6, 'Operaciones con trascendencia tributaria'), (20007, 2001, 7, 'Bienes de inversión'),
@@ -349,7 +350,7 @@ CREATE TABLE Inv_Emitida (
     ife_eminif varchar(20) NOT NULL DEFAULT '', ife_eminom varchar(120) NOT NULL DEFAULT '', ife_ge1_em integer NOT NULL DEFAULT 0,
     ife_std_em smallint NOT NULL DEFAULT 0, ife_emiter smallint NOT NULL DEFAULT 0,
     ife_recnif varchar(20) NOT NULL DEFAULT '', ife_recnom varchar(120) NOT NULL DEFAULT '', ife_ge1_re integer NOT NULL DEFAULT 0,
-    ife_std_re smallint NOT NULL DEFAULT 0, ife_clirep smallint NOT NULL DEFAULT 0, ife_clivar smallint NOT NULL DEFAULT 0,
+    ife_std_re smallint NOT NULL DEFAULT 0, ife_clirep varchar(20) NOT NULL DEFAULT '', ife_clivar smallint NOT NULL DEFAULT 0,
     ife_sto_1 smallint NOT NULL DEFAULT 0, ife_sto_2 smallint NOT NULL DEFAULT 0, ife_sto_3 smallint NOT NULL DEFAULT 0,
     ife_stg_id smallint NOT NULL DEFAULT 0, ife_faccon varchar(500) NOT NULL DEFAULT '', ife_factot numeric(14,2) NOT NULL DEFAULT 0,
     ife_cupon smallint NOT NULL DEFAULT 0, ife_sucnif varchar(20) NOT NULL DEFAULT '', ife_sucnam varchar(60) NOT NULL DEFAULT '',
@@ -464,7 +465,7 @@ CREATE TABLE Inv_BienInversion (
     ibi_ge1_em integer NOT NULL DEFAULT 0, ibi_std_em smallint NOT NULL DEFAULT 0, ibi_facdat timestamp NOT NULL DEFAULT '1900-01-01',
     ibi_conbie varchar(60) NOT NULL DEFAULT '', ibi_conent varchar(60) NOT NULL DEFAULT '', ibi_datini timestamp NOT NULL DEFAULT '1900-01-01',
     ibi_impanu numeric(14,2) NOT NULL DEFAULT 0, ibi_imppro numeric(14,2) NOT NULL DEFAULT 0, ibi_impefe numeric(14,2) NOT NULL DEFAULT 0,
-    ibi_clirep smallint NOT NULL DEFAULT 0, ibi_refext varchar(60) NOT NULL DEFAULT '', ibi_regfac varchar(60) NOT NULL DEFAULT '',
+    ibi_clirep varchar(20) NOT NULL DEFAULT '', ibi_refext varchar(60) NOT NULL DEFAULT '', ibi_regfac varchar(60) NOT NULL DEFAULT '',
     ibi_sucnif varchar(20) NOT NULL DEFAULT '', ibi_sucnam varchar(60) NOT NULL DEFAULT '',
     ibi_pencom smallint NOT NULL DEFAULT 0, ibi_errfor smallint NOT NULL DEFAULT 0,
     ibi_syu_cr integer NOT NULL DEFAULT 1, ibi_dat_cr timestamp NOT NULL DEFAULT localtimestamp,
@@ -477,14 +478,14 @@ CREATE TABLE Inv_OpIntracom (
     iop_recnom varchar(120) NOT NULL DEFAULT '', iop_ge1_re integer NOT NULL DEFAULT 0, iop_std_re smallint NOT NULL DEFAULT 0,
     iop_ge1_id integer NOT NULL DEFAULT 0, iop_facdat timestamp NOT NULL DEFAULT '1900-01-01', iop_descri varchar(250) NOT NULL DEFAULT '',
     iop_addres varchar(150) NOT NULL DEFAULT '', iop_docs varchar(150) NOT NULL DEFAULT '', iop_plazo varchar(60) NOT NULL DEFAULT '',
-    iop_clirep smallint NOT NULL DEFAULT 0, iop_refext varchar(60) NOT NULL DEFAULT '', iop_regfac varchar(60) NOT NULL DEFAULT '',
+    iop_clirep varchar(20) NOT NULL DEFAULT '', iop_refext varchar(60) NOT NULL DEFAULT '', iop_regfac varchar(60) NOT NULL DEFAULT '',
     iop_ggered smallint NOT NULL DEFAULT 0, iop_sucnif varchar(20) NOT NULL DEFAULT '', iop_sucnam varchar(60) NOT NULL DEFAULT '',
     iop_pencom smallint NOT NULL DEFAULT 0, iop_errfor smallint NOT NULL DEFAULT 0,
     iop_syu_cr integer NOT NULL DEFAULT 1, iop_dat_cr timestamp NOT NULL DEFAULT localtimestamp,
     iop_syu_mo integer NOT NULL DEFAULT 1, iop_dat_mo timestamp NOT NULL DEFAULT localtimestamp);
 CREATE TABLE Inv_Inmueble (
     imb_id integer PRIMARY KEY, imb_acy_id integer NOT NULL DEFAULT 0, imb_pencom smallint NOT NULL DEFAULT 0,
-    imb_errfor smallint NOT NULL DEFAULT 0);
+    imb_errfor smallint NOT NULL DEFAULT 0, imb_inmref varchar(25) NOT NULL DEFAULT '');
 
 -- Comunicaciones e importaciones ----------------------------------------------------------------
 CREATE TABLE Inv_Comm (
