@@ -55,4 +55,5 @@ if ! psql_admin -d postgres -tAc "SELECT 1 FROM pg_database WHERE datname = '$DB
     fi
 fi
 
+scripts/cert.sh
 echo "PostgreSQL: host 127.0.0.1 port $PORT database $DB user $DBUSER password $DBPASS (data $DATA)"

@@ -158,8 +158,8 @@ Public Class ET_C_Button
         End If
 
         Dim usrCfg As ET_UsrCfg
-        ' Throws an InvalidCastException unless the parent form derives from ET_F_BaseClass.
-        usrCfg = CType(Me.ParentForm, ET_F_BaseClass).P_UsrCgf
+        ' A parent form that is not an ET_F_BaseClass (a plain dialog) keeps the default colors.
+        usrCfg = TryCast(Me.ParentForm, ET_F_BaseClass)?.P_UsrCgf
 
         If Not usrCfg Is Nothing Then
             ' The color-changed handlers copy these colors onto the inner button.

@@ -263,6 +263,23 @@ Friend Class ET_PSQL
             oMatch = oTop.Match(cText)
         End While
 
+        ' A batch with a #temporary table (the cubes of DW_SQL): SET NOCOUNT goes, "into #t" makes
+        ' a temporary table, #t is quoted, and each statement of the batch ends with ";".
+        If Regex.IsMatch(cText, "(?<![\w""])#\w") Then
+            cText = Regex.Replace(cText, "\bset\s+nocount\s+(on|off)\s*;?", String.Empty, RegexOptions.IgnoreCase)
+            cText = Regex.Replace(cText, "\binto\s+#", "into temp #", RegexOptions.IgnoreCase)
+            cText = Regex.Replace(cText, "(?<![\w""])#(\w+)", """#$1""")
+            ' A SELECT or DROP outside brackets starts a statement, unless a CTE, a UNION or ";"
+            ' comes just before it.
+            For Each oStart As Match In Regex.Matches(cText, "\b(select|drop)\b", RegexOptions.IgnoreCase).Cast(Of Match).Reverse()
+                Dim cBefore As String = cText.Substring(0, oStart.Index).TrimEnd()
+                If cBefore.Count(Function(c) c = "("c) = cBefore.Count(Function(c) c = ")"c) AndAlso
+                   Not Regex.IsMatch(cBefore, "(^|[(;)]|\b(union|all|except|intersect))$", RegexOptions.IgnoreCase) Then
+                    cText = cBefore & "; " & cText.Substring(oStart.Index)
+                End If
+            Next
+        End If
+
         Return Regex.Replace(cText, ChrW(1) & "(\d+)" & ChrW(1), Function(m) aLiterals(CInt(m.Groups(1).Value)))
     End Function
 

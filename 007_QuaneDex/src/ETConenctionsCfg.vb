@@ -106,8 +106,11 @@ Public Class ETConenctionsCfg
         If WriteFileEncoded Then
             DestFile = System.IO.Path.GetFileName(Fichero)
             Try
-                If System.IO.File.Exists(DestFile) Then System.IO.File.Delete(DestFile)
-                System.IO.File.Copy(Fichero, DestFile)
+                ' When the working folder is the file's own folder the copy would delete the file.
+                If System.IO.Path.GetFullPath(DestFile) <> System.IO.Path.GetFullPath(Fichero) Then
+                    If System.IO.File.Exists(DestFile) Then System.IO.File.Delete(DestFile)
+                    System.IO.File.Copy(Fichero, DestFile)
+                End If
             Catch ex As Exception
             End Try
         End If

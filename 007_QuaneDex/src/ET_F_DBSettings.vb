@@ -13,7 +13,7 @@ Public Class ET_F_DBSettings
     Public Event E_AfterDDBBChange()
     Public Event E_RefreshControls()
 
-    Private _ErrorMsg As String
+    Private _ErrorMsg As String = String.Empty
     <System.ComponentModel.Description("Error indicado en el intento de conexión."), System.ComponentModel.Category("ET")> _
     Public Property P_ErrMsg As String
         Get

@@ -280,10 +280,11 @@ Partial Public Class ET_F_Edit
         If Me.P_IsTopLevelForm Then
             Me.P_DBParentForm = Me
         Else
-            ' Without an explicit parent, the active MDI child becomes the parent and must be an
-            ' ET_F_Edit for CType to succeed. Registering lets the parent's close check find this
-            ' form.
-            If Me.P_DBParentForm Is Nothing Then Me.P_DBParentForm = CType(Me.MdiParent.ActiveMdiChild, ET_F_Edit)
+            ' Without an explicit parent, the MDI child that was active when this form was opened
+            ' (P_ParentForm; Mono already makes the new form the active child during Load) becomes
+            ' the parent and must be an ET_F_Edit for CType to succeed. Registering lets the
+            ' parent's close check find this form.
+            If Me.P_DBParentForm Is Nothing Then Me.P_DBParentForm = CType(If(Me.P_ParentForm, Me.MdiParent.ActiveMdiChild), ET_F_Edit)
             Me.P_DBParentForm.M_RegisterChildForm(Me)
         End If
 

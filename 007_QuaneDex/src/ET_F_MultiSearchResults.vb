@@ -521,10 +521,10 @@ Public Class ET_F_MultiSearchResults
         Me.BackColor = Me.P_UsrCgf.P_ColorBCFrm                                       '// BackColor de los frames
         Me.grd_Datos.Styles.Normal.ForeColor = Me.P_UsrCgf.P_ColorFCLbl
         '// Definición del Form de Mantenimiento en Uso
-        Dim _ParentSearchForm As ET_F_MultiSearch = CType(Me.P_App.ActiveMdiChild, ET_F_MultiSearch)
+        Dim _ParentSearchForm As ET_F_MultiSearch = CType(Me.P_ParentForm, ET_F_MultiSearch)
         Me._ParentSearchForm = _ParentSearchForm    '// Guardar el Form de Mantenimiento
-        ' The results form takes its SQL, rights, fields and headers from the active MDI child.
-        ' That child must be an ET_F_MultiSearch when this form loads, or the cast fails.
+        ' The results form takes its SQL, rights, fields and headers from the search form that
+        ' opened it.
         Me._SQL = _ParentSearchForm.P_SQL
 
         Me._Open = _ParentSearchForm.P_EnabledOpen

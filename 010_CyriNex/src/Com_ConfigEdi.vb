@@ -32,6 +32,7 @@ Public Class Com_ConfigEdi : Inherits QuaneDex.ET_F_Edit
                         dtr_Total = dtr_Actual(0)
                     Else
                         dtr_Total = P_Data.M_DBAppend("Sys_EndPoint", True)
+                        row.Item("sep_id") = dtr_Total.Item("sep_id")
                     End If
 
                     dtr_Total.Item("sep_scc_id") = P_DBId

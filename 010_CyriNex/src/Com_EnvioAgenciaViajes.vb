@@ -14,6 +14,8 @@ Public Class Com_EnvioAgenciaViajes
 
     Private Sub Com_EnvioAgenciaViajes_E_SetUp() Handles Me.E_SetUp
         BtOpen.Enabled = False
+        BtExcel.Enabled = True
+        BtCsv.Enabled = True
         ' The table must exist before loading and binding. The grid is configured last because
         ' loading may replace dtAgenciaViajes, and the grid has to bind to the final table.
         CreaCursorAgenciaViajes()
@@ -301,4 +303,18 @@ Public Class Com_EnvioAgenciaViajes
 
 #End Region
 
+    Private Sub BtCsv_Click(sender As Object, e As EventArgs) Handles BtCsv.Click
+        Dim op As New SaveFileDialog
+        op.DefaultExt = "txt"
+        op.Filter = "TXT (*.txt)|*.txt"
+        If op.ShowDialog() = DialogResult.OK Then
+            Try
+                Me.GrdResultados.ClipSeparators = ";" + Chr(13)
+                Me.GrdResultados.SaveGrid(op.FileName, C1.Win.C1FlexGrid.FileFormatEnum.TextCustom, C1.Win.C1FlexGrid.FileFlags.AsDisplayed, System.Text.Encoding.Default)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+        End If
+        op = Nothing
+    End Sub
 End Class

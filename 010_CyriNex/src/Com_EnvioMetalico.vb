@@ -20,6 +20,8 @@ Public Class Com_EnvioMetalico
     Private Sub Com_EnvioMetalico_E_SetUp() Handles Me.E_SetUp
 
         Me.BtOpen.Enabled = False
+        Me.BtExcel.Enabled = True
+        Me.BtCsv.Enabled = True
 
         ' The table must exist before it is filled, and the grid binds to it afterwards. Changing
         ' this order leaves the grid bound to an empty or old table.
@@ -60,7 +62,7 @@ Public Class Com_EnvioMetalico
 
         ' With send parameters present, records and the XML response come from the parameter
         ' objects. Otherwise they come from P_lstCobrosMetalico, with no response text.
-        If oComEnvio.oComm.P_ParamsEmitidas IsNot Nothing Then
+        If oComEnvio.oComm.P_ParamsCobrosMetalico IsNot Nothing Then
 
             ' P_DBId selects the subset: 600 takes every record, and 60, 61 and 62 keep the
             ' records whose P_StatusComm is 10, 11 and 12.
@@ -71,26 +73,26 @@ Public Class Com_EnvioMetalico
                     lstMetalico = oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico
 
                 Case 60 'altas
-                    If CType(oComEnvio.oComm.P_ParamsEmitidas, Aeat.ETAeat.Params).DatosEnvioAlta IsNot Nothing Then
+                    If CType(oComEnvio.oComm.P_ParamsCobrosMetalico, Aeat.ETAeat.Params).DatosEnvioAlta IsNot Nothing Then
                         XmlResponse = CType(oComEnvio.oComm.P_ParamsCobrosMetalico, Aeat.ETAeat.Params).DatosEnvioAlta.XmlResponse
                     End If
-                    If oComEnvio.oComm.P_ParamsEmitidas.lstFacturas IsNot Nothing Then
+                    If oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico IsNot Nothing Then
                         lstMetalico = oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = 10)
                     End If
 
                 Case 61 'modificaciones
-                    If CType(oComEnvio.oComm.P_ParamsEmitidas, Aeat.ETAeat.Params).DatosEnvioModif IsNot Nothing Then
+                    If CType(oComEnvio.oComm.P_ParamsCobrosMetalico, Aeat.ETAeat.Params).DatosEnvioModif IsNot Nothing Then
                         XmlResponse = CType(oComEnvio.oComm.P_ParamsCobrosMetalico, Aeat.ETAeat.Params).DatosEnvioModif.XmlResponse
                     End If
-                    If oComEnvio.oComm.P_ParamsEmitidas.lstFacturas IsNot Nothing Then
+                    If oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico IsNot Nothing Then
                         lstMetalico = oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = 11)
                     End If
 
                 Case 62 'bajas
-                    If CType(oComEnvio.oComm.P_ParamsEmitidas, Aeat.ETAeat.Params).DatosEnvioBaja IsNot Nothing Then
+                    If CType(oComEnvio.oComm.P_ParamsCobrosMetalico, Aeat.ETAeat.Params).DatosEnvioBaja IsNot Nothing Then
                         XmlResponse = CType(oComEnvio.oComm.P_ParamsCobrosMetalico, Aeat.ETAeat.Params).DatosEnvioBaja.XmlResponse
                     End If
-                    If oComEnvio.oComm.P_ParamsEmitidas.lstFacturas IsNot Nothing Then
+                    If oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico IsNot Nothing Then
                         lstMetalico = oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = 12)
                     End If
 
@@ -342,8 +344,7 @@ Public Class Com_EnvioMetalico
 
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles BtOpen.Click
 
-        ' The record's icm_id is passed as the key to the invoice edit form.
-        Me.P_App.M_App_DoForm("Inv_EmitidaEdi", "", GetCobroMetalicoActiva.icm_id, "", "", "", "", "", "", "", "", "", "")
+        Me.P_App.M_App_DoForm("Inv_CobroMetalicoEdi", "", GetCobroMetalicoActiva.icm_id, "", "", "", "", "", "", "", "", "", "")
 
 
     End Sub
@@ -374,5 +375,19 @@ Public Class Com_EnvioMetalico
 
         Me.BtOpen.PerformClick()
 
+    End Sub
+    Private Sub BtCsv_Click(sender As Object, e As EventArgs) Handles BtCsv.Click
+        Dim op As New SaveFileDialog
+        op.DefaultExt = "txt"
+        op.Filter = "TXT (*.txt)|*.txt"
+        If op.ShowDialog() = DialogResult.OK Then
+            Try
+                Me.GrdResultados.ClipSeparators = ";" + Chr(13)
+                Me.GrdResultados.SaveGrid(op.FileName, C1.Win.C1FlexGrid.FileFormatEnum.TextCustom, C1.Win.C1FlexGrid.FileFlags.AsDisplayed, System.Text.Encoding.Default)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+        End If
+        op = Nothing
     End Sub
 End Class

@@ -20,6 +20,7 @@ Public Class Com_EnvioOpIntracomunitarias
         ' The designer leaves the Excel export disabled. It is enabled only once the form is set
         ' up.
         BtExcel.Enabled = True
+        BtCsv.Enabled = True
         ' The table is created before loading, so the grid binds to the right columns even when
         ' there are no operations.
         CreaCursorOpIntracomunitarias()
@@ -361,5 +362,19 @@ Public Class Com_EnvioOpIntracomunitarias
 
     Private Sub GrdResultados_DoubleClick(sender As Object, e As System.EventArgs) Handles GrdResultados.DoubleClick
         BtOpen.PerformClick()
+    End Sub
+    Private Sub BtCsv_Click(sender As Object, e As EventArgs) Handles BtCsv.Click
+        Dim op As New SaveFileDialog
+        op.DefaultExt = "txt"
+        op.Filter = "TXT (*.txt)|*.txt"
+        If op.ShowDialog() = DialogResult.OK Then
+            Try
+                Me.GrdResultados.ClipSeparators = ";" + Chr(13)
+                Me.GrdResultados.SaveGrid(op.FileName, C1.Win.C1FlexGrid.FileFormatEnum.TextCustom, C1.Win.C1FlexGrid.FileFlags.AsDisplayed, System.Text.Encoding.Default)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+        End If
+        op = Nothing
     End Sub
 End Class

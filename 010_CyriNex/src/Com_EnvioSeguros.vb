@@ -28,6 +28,8 @@ Public Class Com_EnvioSeguros
     Private Sub Com_EnvioOpSeguros_E_SetUp() Handles Me.E_SetUp
         ' Open stays disabled until the load finds at least one operation.
         BtOpen.Enabled = False
+        BtExcel.Enabled = True
+        BtCsv.Enabled = True
         CreaCursorOpSeguros()
         CargarCursorOpSeguros()
         ConfiguraGridOpSeguros()
@@ -389,5 +391,19 @@ Public Class Com_EnvioSeguros
     Private Sub GrdResultados_DoubleClick(sender As Object, e As EventArgs) Handles GrdResultados.DoubleClick
         ' A double-click opens the operation through the same path as the Open button.
         BtOpen.PerformClick()
+    End Sub
+    Private Sub BtCsv_Click(sender As Object, e As EventArgs) Handles BtCsv.Click
+        Dim op As New SaveFileDialog
+        op.DefaultExt = "txt"
+        op.Filter = "TXT (*.txt)|*.txt"
+        If op.ShowDialog() = DialogResult.OK Then
+            Try
+                Me.GrdResultados.ClipSeparators = ";" + Chr(13)
+                Me.GrdResultados.SaveGrid(op.FileName, C1.Win.C1FlexGrid.FileFormatEnum.TextCustom, C1.Win.C1FlexGrid.FileFlags.AsDisplayed, System.Text.Encoding.Default)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+        End If
+        op = Nothing
     End Sub
 End Class

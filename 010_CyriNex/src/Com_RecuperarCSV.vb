@@ -42,6 +42,15 @@ Public Class Com_RecuperarCSV
          nRow.Item("scm_csv") = String.Empty
          nRow.Item("scm_dat_cr") = row.Item("scm_dat_cr")
          nRow.Item("cuantos_aeat") = 0
+         ' Los registros de la consulta a la agencia que son de este envío, y su CSV.
+         If dtConsulta IsNot Nothing Then
+            For Each rowInv As DataRow In dtInvComm.Select("ifm_scm_id = " & CStr(row(0)))
+               For Each rowAeat As DataRow In dtConsulta.Select("id = " & CStr(rowInv("ifm_ifx_id")))
+                  nRow.Item("cuantos_aeat") = CInt(nRow.Item("cuantos_aeat")) + 1
+                  If Not IsDBNull(rowAeat("aeatCSV")) Then nRow.Item("scm_csv") = rowAeat("aeatCSV")
+               Next
+            Next
+         End If
 
          ' Linked invoice count, e.g. three Inv_Comm rows with ifm_scm_id 7 give 3; none gives 0.
          nRow.Item("cuantos_prog") = dtInvComm.Select("ifm_scm_id = " & CStr(row(0))).Count

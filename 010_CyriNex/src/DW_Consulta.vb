@@ -273,7 +273,7 @@ Partial Public Class DW_Consulta
         cGrupoLbl = String.Empty
         oRows = CType(P_Data, DataSet).Tables("DW_OPTIONS") _
             .Select("dwg_order = " & nOrder.ToString)
-        If oRows.Count = 1 Then
+        If oRows.Count > 0 Then
             oRow = oRows.ElementAt(0)
             cGrupoLbl = CStr(oRow("dwg_name")).Trim.ToUpper
         End If
@@ -862,7 +862,8 @@ Partial Public Class DW_Consulta
 
         ' On a delete, the current format is only reset when it is the one being deleted.
         If Not lIsDelete OrElse (lIsDelete AndAlso P_CubeCfg = nId) Then
-            'reset control
+            'reset control: el borrado deja el control sin formato
+            If lIsDelete Then nId = 0
             P_CubeCfg = nId 'el evento valid del control almacena el dato en la variable local
             txt_Config.M_SetValue(nId, False)
         End If

@@ -61,7 +61,7 @@ Public Class DW_Cube : Inherits ET_F_BaseClass
                     .Add("sto_text", "Clave factura", OrientationConstants.ddCubeDetailField)
                     .Add("ife_recnom", "Nombre receptor", OrientationConstants.ddCubeDetailField)
                     .Add("pais_rec", "Páis receptor", OrientationConstants.ddCubeDetailField)
-                    .Add("stv_text", "% IVA", OrientationConstants.ddCubeDetailField)
+                    .Add("stt_text", "% IVA", OrientationConstants.ddCubeDetailField)
                     .Add("stq_text", "% Eq. IVA", OrientationConstants.ddCubeDetailField)
                     .Add("ifv_sujeta", "Suj", OrientationConstants.ddCubeDetailField)
                     .Add("ifv_exenta", "Exe", OrientationConstants.ddCubeDetailField)
@@ -90,7 +90,7 @@ Public Class DW_Cube : Inherits ET_F_BaseClass
                     .Add("ope_tri", "Trimestre", OrientationConstants.ddCubeDetailField)
                     .Add("stc_text", "Tipo factura", OrientationConstants.ddCubeDetailField)
                     .Add("stp_text", "Clave factura", OrientationConstants.ddCubeDetailField)
-                    .Add("ifr_recnom", "Nombre emisor", OrientationConstants.ddCubeDetailField)
+                    .Add("ifr_eminom", "Nombre emisor", OrientationConstants.ddCubeDetailField)
                     .Add("pais_emi", "Páis emisor", OrientationConstants.ddCubeDetailField)
                     .Add("ifr_period", "Periodo", OrientationConstants.ddCubeDetailField)
                     .Add("ifr_facdat", "Fª Registro", OrientationConstants.ddCubeDetailField)
@@ -111,7 +111,7 @@ Public Class DW_Cube : Inherits ET_F_BaseClass
                         .NumberFormat = "###,###,###,##0.00"
                     End With
                 Case 4 'Facturas Recibidas con impuestos
-                    .Add("ifr_recnif", "Nif emisor", OrientationConstants.ddCubeRowField)
+                    .Add("ifr_eminif", "Nif emisor", OrientationConstants.ddCubeRowField)
                     .Add("ope_year", "Ejercicio", OrientationConstants.ddCubeColumnField)
                     With .Add("ope_month", "Mes", OrientationConstants.ddCubeColumnField)
                         .DataType = 2
@@ -120,9 +120,9 @@ Public Class DW_Cube : Inherits ET_F_BaseClass
                     .Add("ope_tri", "Trimestre", OrientationConstants.ddCubeDetailField)
                     .Add("stc_text", "Tipo factura", OrientationConstants.ddCubeDetailField)
                     .Add("stp_text", "Clave factura", OrientationConstants.ddCubeDetailField)
-                    .Add("ife_recnom", "Nombre receptor", OrientationConstants.ddCubeDetailField)
+                    .Add("ifr_eminom", "Nombre emisor", OrientationConstants.ddCubeDetailField)
                     .Add("pais_emi", "Páis emisor", OrientationConstants.ddCubeDetailField)
-                    .Add("stv_text", "% IVA", OrientationConstants.ddCubeDetailField)
+                    .Add("stt_text", "% IVA", OrientationConstants.ddCubeDetailField)
                     .Add("stq_text", "% Eq. IVA", OrientationConstants.ddCubeDetailField)
                     .Add("irv_invsuj", "Inv", OrientationConstants.ddCubeDetailField)
                     .Add("ifr_period", "Periodo", OrientationConstants.ddCubeDetailField)

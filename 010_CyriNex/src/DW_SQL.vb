@@ -102,7 +102,8 @@ Public Class DW_SQL
                   " Inv_Recibida.ifr_refext," &
                   cFldEstadoAEAT &
                   " 1 as cuantos," &
-                  " Inv_Recibida.ifr_factot" &
+                  " Inv_Recibida.ifr_factot," &
+                  " Inv_Recibida.ifr_faccuo" &
                   " From Inv_Recibida" &
                   " Inner join Sys_TipoReci on Inv_Recibida.ifr_stc_id = Sys_TipoReci.stc_id" &
                   " Inner join Sys_TipoOpRe on Inv_Recibida.ifr_stp_1 = Sys_TipoOpRe.stp_id" &

@@ -208,7 +208,7 @@ Public Class Inx_Importa0
             ' A true value here stops the review form from opening.
             lHayError = oVelvovex.P_HayError
         Catch ex As Exception
-            MessageBox.Show(ex.ToString, Me.P_App.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            E_MuestraMensaje(New BackGroundShowMessage With {.MensajeTexto = ex.ToString, .MensajeTipo = EventLogEntryType.Error})
             lHayError = True
         End Try
     End Sub
@@ -223,7 +223,7 @@ Public Class Inx_Importa0
                 StatusLabel1.Text = cMessage
             End If
         Else
-            MessageBox.Show(cMessage, Me.P_App.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            E_MuestraMensaje(New BackGroundShowMessage With {.MensajeTexto = cMessage, .MensajeTipo = MessageType})
         End If
     End Sub
 
@@ -260,7 +260,7 @@ Public Class Inx_Importa0
             oAeat.M_Start(P_App.P_EmpresaActiva)
             lHayError = oAeat.P_HayError
         Catch ex As Exception
-            MessageBox.Show(ex.ToString, Me.P_App.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            E_MuestraMensaje(New BackGroundShowMessage With {.MensajeTexto = ex.ToString, .MensajeTipo = EventLogEntryType.Error})
             lHayError = True
         End Try
     End Sub
@@ -306,7 +306,7 @@ Public Class Inx_Importa0
                 StatusLabel1.Text = cMessage
             End If
         Else
-            MessageBox.Show(cMessage, Me.P_App.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            E_MuestraMensaje(New BackGroundShowMessage With {.MensajeTexto = cMessage, .MensajeTipo = MessageType})
         End If
     End Sub
 
@@ -317,7 +317,7 @@ Public Class Inx_Importa0
             oCsv.M_Start(P_App.P_EmpresaActiva)
             lHayError = oCsv.P_HayError
         Catch ex As Exception
-            MessageBox.Show(ex.ToString, Me.P_App.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            E_MuestraMensaje(New BackGroundShowMessage With {.MensajeTexto = ex.ToString, .MensajeTipo = EventLogEntryType.Error})
             lHayError = True
         End Try
     End Sub
@@ -375,7 +375,7 @@ Public Class Inx_Importa0
             Try
                 oFile.M_Save()
             Catch ex As Exception
-                MessageBox.Show(ex.ToString)
+                E_MuestraMensaje(New BackGroundShowMessage With {.MensajeTexto = ex.ToString, .MensajeTipo = EventLogEntryType.Error})
             End Try
         End If
     End Sub

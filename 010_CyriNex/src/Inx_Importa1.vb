@@ -2223,3 +2223,18 @@ Public Class Inx_Importa1
     End Sub
 
 End Class
+
+Namespace wHelper
+
+    ''' <summary>
+    ''' Action that the import leaves on a record, its P_StatusComm: the Inv_Comm part it will get
+    ''' (ifm_001001, Sys_Tab2 1001).
+    ''' </summary>
+    Public Enum edF_Status As Byte
+        NoEnviar = 9
+        Alta = 10
+        Actualizar = 11
+        Baja = 12
+    End Enum
+
+End Namespace

@@ -121,8 +121,8 @@ INSERT INTO Sys_Tab2 (tb2_id, tb2_tb1_id, tb2_code, tb2_name) VALUES
     (10021, 1001, 11, 'Pendiente de modificación'), (10022, 1001, 12, 'Pendiente de baja'),
     (20001, 2001, 1, 'Facturas emitidas'), (20002, 2001, 2, 'Facturas recibidas'), (20003, 2001, 3, 'Cobros de facturas emitidas'),
     (20004, 2001, 4, 'Pagos de facturas recibidas'), (20005, 2001, 5, 'Operaciones intracomunitarias'),
-    (20006, 2001, 6, 'Operaciones con trascendencia tributaria'), (20007, 2001, 7, 'Bienes de inversión'),
-    (20008, 2001, 8, 'Entidades mancomunadas / grupos'), (20009, 2001, 9, 'Administración de aduanas'),
+    (20006, 2001, 6, 'Cobros en metálico'), (20007, 2001, 7, 'Bienes de inversión'),
+    (20008, 2001, 8, 'Operaciones de seguros'), (20009, 2001, 9, 'Agencias de viajes'),
     (20010, 2001, 100, 'Url'),
     (30011, 3001, 1, 'Facturas emitidas'), (30012, 3001, 2, 'Facturas recibidas'), (30013, 3001, 3, 'Cobros'),
     (30014, 3001, 4, 'Pagos');
@@ -210,7 +210,7 @@ CREATE TABLE Sys_EndPoint (
     sep_id integer PRIMARY KEY, sep_scc_id integer NOT NULL, sep_002001 smallint NOT NULL, sep_demo smallint NOT NULL DEFAULT 0,
     sep_endpoi varchar(250) NOT NULL DEFAULT '');
 INSERT INTO Sys_EndPoint (sep_id, sep_scc_id, sep_002001, sep_demo, sep_endpoi)
-SELECT 10 * d.demo + s.n + 1, 1, s.code, d.demo, s.url
+SELECT 1000 + 10 * d.demo + s.n + 1, 1, s.code, d.demo, s.url
   FROM (VALUES (0, 1, 'http://127.0.0.1:8095/aeat/SuministroFactEmitidas'),
                (1, 2, 'http://127.0.0.1:8095/aeat/SuministroFactRecibidas'),
                (2, 3, 'http://127.0.0.1:8095/aeat/SuministroCobrosEmitidas'),
@@ -511,11 +511,11 @@ CREATE TABLE DW_Options (
     dwo_root varchar(60) NOT NULL DEFAULT '', dwo_yea smallint NOT NULL DEFAULT 0, dwo_dat smallint NOT NULL DEFAULT 1,
     dwo_cli smallint NOT NULL DEFAULT 0, dwo_pvd smallint NOT NULL DEFAULT 0, dwo_com smallint NOT NULL DEFAULT 0,
     dwo_mon smallint NOT NULL DEFAULT 0);
-INSERT INTO DW_Options (dwo_id, dwo_dwg_id, dwo_name, dwo_root) VALUES
-    (1, 1, 'Facturas emitidas por cliente', 'ife_facope'), (2, 1, 'Facturas emitidas por tipo de IVA', 'ife_facope'),
-    (3, 2, 'Facturas recibidas por proveedor', 'ifr_facdat'), (4, 2, 'Facturas recibidas por tipo de IVA', 'ifr_facdat'),
-    (100, 3, 'Facturas emitidas por estado de la comunicación', 'ife_facope'),
-    (101, 3, 'Facturas recibidas por estado de la comunicación', 'ifr_facdat');
+INSERT INTO DW_Options (dwo_id, dwo_dwg_id, dwo_name, dwo_root, dwo_yea, dwo_mon) VALUES
+    (1, 1, 'Facturas emitidas por cliente', 'ife_facope', 1, 1), (2, 1, 'Facturas emitidas por tipo de IVA', 'ife_facope', 1, 1),
+    (3, 2, 'Facturas recibidas por proveedor', 'ifr_facdat', 1, 1), (4, 2, 'Facturas recibidas por tipo de IVA', 'ifr_facdat', 1, 1),
+    (100, 3, 'Facturas emitidas por estado de la comunicación', 'ife_facope', 1, 1),
+    (101, 3, 'Facturas recibidas por estado de la comunicación', 'ifr_facdat', 1, 1);
 CREATE TABLE DW_CubeCfg (
     dwc_id integer PRIMARY KEY, dwc_dwo_id integer NOT NULL DEFAULT 0, dwc_syu_id integer NOT NULL DEFAULT 0,
     dwc_orig smallint NOT NULL DEFAULT 0, dwc_gen smallint NOT NULL DEFAULT 0, dwc_name varchar(100) NOT NULL DEFAULT '',

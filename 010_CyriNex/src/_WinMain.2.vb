@@ -139,6 +139,7 @@ Partial Public Class _WinMain
                 oRow("scc_acy_id") = P_EmpresaActiva
                 oRow("scc_mode") = 2
                 oRow("Q_Updated") = True
+                oId = CInt(oRow("scc_id"))
                 oRow = Nothing
                 P_App_Data.M_DBSave2("Sys_CommCfg")
             End If

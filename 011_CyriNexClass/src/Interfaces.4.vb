@@ -73,6 +73,10 @@ Partial Public Module Interfaces
                     Next
                     Dim NumeroES As String
                     Dim recTipo As Byte
+                    ' Small integer columns are read as values and converted with CByte: once a
+                    ' later column has been read, the ODBC reader returns the earlier ones in the
+                    ' driver's type (smallint on PostgreSQL, tinyint only on SQL Server), which
+                    ' GetByte refuses.
                     Do While dr.Read
                         Dim oEmitida As Facturas.Emitida
                         If P_Cancel = True Then Exit Do
@@ -88,9 +92,9 @@ Partial Public Module Interfaces
 
                         ' Customers flagged cli_NoRoi always get type 5. Otherwise pai_tipo 1
                         ' gives type 1.
-                        If dr.GetByte(nCli_RoIBajo).Equals(1) Then
+                        If CByte(dr(nCli_RoIBajo)).Equals(1) Then
                             recTipo = 5
-                        ElseIf dr.GetByte(nPai_Tipo).Equals(1) Then
+                        ElseIf CByte(dr(nPai_Tipo)).Equals(1) Then
                             recTipo = 1
                         Else
                             recTipo = 5
@@ -112,7 +116,7 @@ Partial Public Module Interfaces
                             .ife_recnom = dr.GetString(6).TrimEnd,
                             .ife_recnif = dr.GetString(7).TrimEnd,
                             .ife_ge1_re = GetPais(dr.GetString(8).TrimEnd),
-                            .ife_stf_id = dr.GetByte(nIdSTF),
+                            .ife_stf_id = CByte(dr(nIdSTF)),
                             .ife_stg_id = 2,
                             .ife_sto_1 = 1,
                             .ife_std_re = recTipo,
@@ -124,7 +128,7 @@ Partial Public Module Interfaces
                             .ife_recnif = GetNifIso(.ife_recnif, .ife_ge1_re)
                             ' f1f_reclam = 1 forces type 5 and ife_stg_id 1, overriding
                             ' f1f_003026.
-                            If dr.GetByte(nf1fRecLite) = 1 Then
+                            If CByte(dr(nf1fRecLite)) = 1 Then
                                 .ife_stf_id = 5
                                 .ife_stg_id = 1
                             End If
@@ -159,7 +163,7 @@ Partial Public Module Interfaces
                         End If
 
                         If nCia_303tip > -1 Then
-                            If dr.GetByte(nCia_303tip) = 2 Then
+                            If CByte(dr(nCia_303tip)) = 2 Then
                                 oEmitida.ife_ejerci = CType(oEmitida.ife_facope.Year, Short)
                                 ' Only when cia_303tip is 2 is the period set, as 13 plus the
                                 ' quarter of the operation date: May gives (5-1)\3+1 = 2, so
@@ -336,11 +340,11 @@ Partial Public Module Interfaces
                                         .ifv_base = dr.GetDecimal(nBaseImp),
                                         .ifv_stt_id = GetIvaTipo(dr.GetInt32(nIdQiv), lSujeta),
                                         .ifv_cuota = GetEmitidasIvaCuota(.ifv_base, .ifv_stt_id),
-                                        .ifv_sujeta = GetEmitidasIvaSujeta(dr.GetByte(nIdF1Tipo)),
-                                        .ifv_exenta = GetEmitidasIvaExenta(dr.GetByte(nIdF1Tipo)),
-                                        .ifv_stv_id = GetTipoDesgloseOperacion(dr.GetByte(nISP_Bienes) <> 0, dr.GetByte(nIdCatEGO)),
-                                        .ifv_stn_id = GetEmitidasIvaTipoNoSujeta(.ifv_sujeta, dr.GetByte(nIDifv_stn)),
-                                        .ifv_sts_id = GetEmitidasIvaTipoExenta(.ifv_sujeta, dr.GetByte(nIDifv_sts))}
+                                        .ifv_sujeta = GetEmitidasIvaSujeta(CByte(dr(nIdF1Tipo))),
+                                        .ifv_exenta = GetEmitidasIvaExenta(CByte(dr(nIdF1Tipo))),
+                                        .ifv_stv_id = GetTipoDesgloseOperacion(CByte(dr(nISP_Bienes)) <> 0, CByte(dr(nIdCatEGO))),
+                                        .ifv_stn_id = GetEmitidasIvaTipoNoSujeta(.ifv_sujeta, CByte(dr(nIDifv_stn))),
+                                        .ifv_sts_id = GetEmitidasIvaTipoExenta(.ifv_sujeta, CByte(dr(nIDifv_sts)))}
                                     'Esta propiedad tb sirve para indicar que en re se ha indicado que facturadas bienes para quitr esa opcion en AAT
                                     If iva.ifv_cuota = 0 AndAlso {4, 5}.Contains(.ife_stf_id) Then iva.ifv_cuota = .ife_factot
                                     ' ife_stg_id is 1 only when f1f_reclam was 1 in the header
@@ -364,10 +368,10 @@ Partial Public Module Interfaces
                                     ' This reads the raw f1l_003022 column, not iva.ifv_sts_id, so
                                     ' it applies even when the line was marked non-subject by
                                     ' GetEmitidasIvaTipoExenta.
-                                    If iva.ifv_stn_id <> 2 AndAlso {5, 6}.Contains(dr.GetByte(nIDifv_sts)) Then .ife_sto_2 = 2
+                                    If iva.ifv_stn_id <> 2 AndAlso {5, 6}.Contains(CByte(dr(nIDifv_sts))) Then .ife_sto_2 = 2
 
                                     'Rellenar calves 1 2 y 3
-                                    If Not IsDBNull(dr(nq34_003023)) AndAlso Not dr.GetByte(nq34_003023).Equals(0) Then
+                                    If Not IsDBNull(dr(nq34_003023)) AndAlso Not CByte(dr(nq34_003023)).Equals(0) Then
                                         ' A non-zero key from Q_340_Prop fills the three ife_sto
                                         ' slots. A value of 1 counts as the default and 0 as
                                         ' empty. Key 7 always goes first and shifts the others
@@ -375,7 +379,7 @@ Partial Public Module Interfaces
                                         ' order, e.g. slots 8,0,0 with key 6 become 6,8,0. Any
                                         ' other key takes the first free slot after the first and
                                         ' is dropped when none is free.
-                                        Dim nCifrev_sto As Byte = dr.GetByte(nq34_003023)
+                                        Dim nCifrev_sto As Byte = CByte(dr(nq34_003023))
                                         If .ife_sto_1 = 1 Then
                                             .ife_sto_1 = nCifrev_sto
                                         Else
@@ -413,7 +417,7 @@ Partial Public Module Interfaces
 
                                     End If
                                     'Rellenar inmuebles
-                                    If Not IsDBNull(dr(nq34_nvalsii)) AndAlso dr.GetByte(nq34_nvalsii) > 0 Then
+                                    If Not IsDBNull(dr(nq34_nvalsii)) AndAlso CByte(dr(nq34_nvalsii)) > 0 Then
                                         ' Property references are added only when 12 or 13 is in
                                         ' any of the three slots. This uses the slots as they
                                         ' stand after this row's key was merged.
@@ -422,7 +426,7 @@ Partial Public Module Interfaces
 
                                             If .P_Inmuebles Is Nothing Then .P_Inmuebles = New List(Of Facturas.Emitida.EmitidaInm)
                                             With .P_Inmuebles
-                                                .Add(New Facturas.Emitida.EmitidaInm With {.ifi_sti_id = dr.GetByte(nq34_nvalsii), .ifi_inmref = dr.GetString(nq34_cvalsii).TrimEnd})
+                                                .Add(New Facturas.Emitida.EmitidaInm With {.ifi_sti_id = CByte(dr(nq34_nvalsii)), .ifi_inmref = dr.GetString(nq34_cvalsii).TrimEnd})
                                             End With
                                         End If
 

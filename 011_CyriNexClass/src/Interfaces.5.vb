@@ -159,6 +159,7 @@ Partial Public Module Interfaces
                         Orden = lFecha
                     End If
 
+                    ' Small integer columns go through CByte, as in GetFacturasEmitidasCab.
                     While DrFacturas.Read
                         If P_Cancel Then Exit While
 
@@ -171,7 +172,7 @@ Partial Public Module Interfaces
 
                             ' pai_tipo 1 gives issuer status 1, anything else 5. The EU check
                             ' below can still change it to 5.
-                            If DrFacturas.GetByte(lPaiTipo).Equals(1) Then
+                            If CByte(DrFacturas(lPaiTipo)).Equals(1) Then
                                 nFacSt = 1
                             Else
                                 nFacSt = 5
@@ -213,12 +214,12 @@ Partial Public Module Interfaces
 
                             ' Order matters here. f2f_ccaja = 1 sets key 7, but f2f_autofa = 1
                             ' further down overrides it with 9.
-                            If DrFacturas.GetByte(lSerie) = 1 Then nFac.ifr_stp_1 = 7
+                            If CByte(DrFacturas(lSerie)) = 1 Then nFac.ifr_stp_1 = 7
                             ' Column 12 is f2f_003027. A zero keeps ifr_stc_id at 1.
-                            If DrFacturas.GetByte(12) <> 0 Then nFac.ifr_stc_id = DrFacturas.GetByte(12)
-                            If DrFacturas.GetByte(lAnulada) = 1 Then nFac.P_StatusComm = 12
+                            If CByte(DrFacturas(12)) <> 0 Then nFac.ifr_stc_id = CByte(DrFacturas(12))
+                            If CByte(DrFacturas(lAnulada)) = 1 Then nFac.P_StatusComm = 12
                             If lCambioCajaCriterio > -1 Then
-                                If DrFacturas.GetByte(lCambioCajaCriterio) = 2 Then
+                                If CByte(DrFacturas(lCambioCajaCriterio)) = 2 Then
                                     nFac.ifr_ejerci = nFac.ifr_facope.Year
                                     ' When cia_303tip is 2, the year comes from f2f_fcrec and the
                                     ' period is 14 to 17 by quarter. For example, May gives 13 +
@@ -226,7 +227,7 @@ Partial Public Module Interfaces
                                     nFac.ifr_period = 13 + ((nFac.ifr_facope.Month - 1) \ 3) + 1
                                 End If
                             End If
-                            If DrFacturas.GetByte(lStpos_op) = 1 Then nFac.ifr_stp_1 = 9
+                            If CByte(DrFacturas(lStpos_op)) = 1 Then nFac.ifr_stp_1 = 9
 
                             nFac.P_Ivas = New List(Of Facturas.Recibida.RecibidaIva)
 
@@ -323,23 +324,23 @@ Partial Public Module Interfaces
                                 nIva.irv_invsuj = dr.GetBoolean(lAutoex)
 
                                 ' Keys 0 and null never change the invoice keys.
-                                If IsDBNull(dr.Item(lStpos_or)) = False AndAlso dr.GetByte(lStpos_or) <> 0 Then
+                                If IsDBNull(dr.Item(lStpos_or)) = False AndAlso CByte(dr(lStpos_or)) <> 0 Then
 
                                     ' Slot 1 still holding the default 1 simply takes the line's
                                     ' key.
                                     If oRow.ifr_stp_1 = 1 Then
-                                        oRow.ifr_stp_1 = dr.GetByte(lStpos_or)
+                                        oRow.ifr_stp_1 = CByte(dr(lStpos_or))
                                     Else
 
                                         ' Key 7 always goes first and pushes the others down. For
                                         ' example, (9,5,0) becomes (7,9,5).
-                                        If dr.GetByte(lStpos_or) = 7 Then
+                                        If CByte(dr(lStpos_or)) = 7 Then
 
                                             oRow.ifr_stp_3 = oRow.ifr_stp_2
                                             oRow.ifr_stp_2 = oRow.ifr_stp_1
-                                            oRow.ifr_stp_1 = dr.GetByte(lStpos_or)
+                                            oRow.ifr_stp_1 = CByte(dr(lStpos_or))
 
-                                        ElseIf dr.GetByte(lStpos_or) = 5 OrElse dr.GetByte(lStpos_or) = 12 Then
+                                        ElseIf CByte(dr(lStpos_or)) = 5 OrElse CByte(dr(lStpos_or)) = 12 Then
                                             ' Keys 5 and 12 go in ascending order among the three
                                             ' slots, and 0 counts as an empty slot. For example,
                                             ' (7,0,0) with 5 becomes (5,7,0), and (9,0,0) with 12
@@ -349,15 +350,15 @@ Partial Public Module Interfaces
                                             x2 = oRow.ifr_stp_2
                                             x3 = oRow.ifr_stp_3
 
-                                            If oRow.ifr_stp_1 > dr.GetByte(lStpos_or) Then
-                                                oRow.ifr_stp_1 = dr.GetByte(lStpos_or)
+                                            If oRow.ifr_stp_1 > CByte(dr(lStpos_or)) Then
+                                                oRow.ifr_stp_1 = CByte(dr(lStpos_or))
                                                 oRow.ifr_stp_2 = x1
                                                 oRow.ifr_stp_3 = x2
-                                            ElseIf x2 > dr.GetByte(lStpos_or) OrElse x2 = 0 Then
-                                                oRow.ifr_stp_2 = dr.GetByte(lStpos_or)
+                                            ElseIf x2 > CByte(dr(lStpos_or)) OrElse x2 = 0 Then
+                                                oRow.ifr_stp_2 = CByte(dr(lStpos_or))
                                                 oRow.ifr_stp_3 = x2
-                                            ElseIf x3 > dr.GetByte(lStpos_or) OrElse x3 = 0 Then
-                                                oRow.ifr_stp_3 = dr.GetByte(lStpos_or)
+                                            ElseIf x3 > CByte(dr(lStpos_or)) OrElse x3 = 0 Then
+                                                oRow.ifr_stp_3 = CByte(dr(lStpos_or))
                                             End If
 
                                         Else
@@ -365,9 +366,9 @@ Partial Public Module Interfaces
                                             ' Any other key fills slot 2, or else slot 3, but only
                                             ' where that slot is 0 or 1. Key 1 is ignored.
                                             If oRow.ifr_stp_2 = 0 OrElse oRow.ifr_stp_2 = 1 Then
-                                                If dr.GetByte(lStpos_or) <> 1 Then oRow.ifr_stp_2 = dr.GetByte(lStpos_or)
+                                                If CByte(dr(lStpos_or)) <> 1 Then oRow.ifr_stp_2 = CByte(dr(lStpos_or))
                                             ElseIf oRow.ifr_stp_3 = 0 OrElse oRow.ifr_stp_3 = 1 Then
-                                                If dr.GetByte(lStpos_or) <> 1 Then oRow.ifr_stp_3 = dr.GetByte(lStpos_or)
+                                                If CByte(dr(lStpos_or)) <> 1 Then oRow.ifr_stp_3 = CByte(dr(lStpos_or))
                                             End If
 
                                         End If

@@ -99,6 +99,7 @@ Partial Public Class ETAeat
                     If Not oFra Is Nothing Then
                         oFra.aeatErrorCodigo = oRespLin.CodigoErrorRegistro
                         oFra.aeatErrorDescripcion = oRespLin.DescripcionErrorRegistro
+                        oFra.aeatEstado = oRespLin.EstadoRegistro.ToString
                         oFra.aeatFechaPresentacion = datPresentacion
                         ' Statements are only collected here and are written together in a single
                         ' database call after the loop.
@@ -258,6 +259,7 @@ Partial Public Class ETAeat
                     For Each oFra As Facturas.BienInversion In oParams.lstBienesInversion.FindAll(Function(oItem) oItem.ibi_eminif = strIDEm AndAlso oItem.ibi_facdat = datFecha AndAlso oItem.ibi_eminum = oRespLin.IDFactura.NumSerieFacturaEmisor)
                         oFra.aeatErrorCodigo = oRespLin.CodigoErrorRegistro
                         oFra.aeatErrorDescripcion = oRespLin.DescripcionErrorRegistro
+                        oFra.aeatEstado = oRespLin.EstadoRegistro.ToString
                         oFra.aeatFechaPresentacion = datPresentacion
                         sb.Append(oFra.M_GetConsultaRegistroEnvio(intId, oRespLin.EstadoRegistro, oRespLin.CodigoErrorRegistro & Space(1) & oRespLin.DescripcionErrorRegistro))
                         If Not blnErrors AndAlso (oRespLin.EstadoRegistro) = alvirioGipuzkoaServiceBienesInversion.EstadoRegistroType.Incorrecto Then
@@ -346,6 +348,7 @@ Partial Public Class ETAeat
                     For Each oFra As Facturas.BienInversion In oParams.lstBienesInversion.FindAll(Function(oItem) oItem.ibi_eminif = strIDEm AndAlso oItem.ibi_facdat = datFecha AndAlso oItem.ibi_eminum = oRespLin.IDFactura.NumSerieFacturaEmisor)
                         oFra.aeatErrorCodigo = oRespLin.CodigoErrorRegistro
                         oFra.aeatErrorDescripcion = oRespLin.DescripcionErrorRegistro
+                        oFra.aeatEstado = oRespLin.EstadoRegistro.ToString
                         oFra.aeatFechaPresentacion = datPresentacion
                         sb.Append(oFra.M_GetConsultaRegistroEnvio(intId, oRespLin.EstadoRegistro, oRespLin.CodigoErrorRegistro & Space(1) & oRespLin.DescripcionErrorRegistro))
                         If Not blnErrors AndAlso (oRespLin.EstadoRegistro) = alvirioGipuzkoaServiceBienesInversion.EstadoRegistroType.Incorrecto Then

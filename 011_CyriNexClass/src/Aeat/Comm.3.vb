@@ -235,6 +235,7 @@ Partial Public Class ETAeat
                     If Not oFra Is Nothing Then
                         oFra.aeatErrorCodigo = oRespLin.CodigoErrorRegistro
                         oFra.aeatErrorDescripcion = oRespLin.DescripcionErrorRegistro
+                        oFra.aeatEstado = oRespLin.EstadoRegistro.ToString
                         oFra.aeatFechaPresentacion = dPresentacion
                         oSb.Append(oFra.M_GetConsultaRegistroEnvio(lEnvioId, oRespLin.EstadoRegistro, oRespLin.CodigoErrorRegistro & Space(1) & oRespLin.DescripcionErrorRegistro))
                         ' One rejected line is enough to flag the whole batch. errCode stays empty

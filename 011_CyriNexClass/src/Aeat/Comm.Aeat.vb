@@ -160,6 +160,7 @@ Namespace Aeat
                             If Not oCobroMetalico Is Nothing Then
                                 oCobroMetalico.aeatErrorCodigo = RespuestaFras.CodigoErrorRegistro
                                 oCobroMetalico.aeatErrorDescripcion = RespuestaFras.DescripcionErrorRegistro
+                                oCobroMetalico.aeatEstado = RespuestaFras.EstadoRegistro.ToString
                                 oCobroMetalico.aeatFechaPresentacion = Fechapresentacion
                                 ' Each record adds its own statement, and all of them are written
                                 ' in a single database call after the loop.
@@ -258,6 +259,7 @@ Namespace Aeat
                             If Not oCobroMetalico Is Nothing Then
                                 oCobroMetalico.aeatErrorCodigo = RespuestaFras.CodigoErrorRegistro
                                 oCobroMetalico.aeatErrorDescripcion = RespuestaFras.DescripcionErrorRegistro
+                                oCobroMetalico.aeatEstado = RespuestaFras.EstadoRegistro.ToString
                                 oCobroMetalico.aeatFechaPresentacion = Fechapresentacion
                                 oSQLwrite.Append(oCobroMetalico.M_GetConsultaRegistroEnvio(Envio_id, RespuestaFras.EstadoRegistro, RespuestaFras.CodigoErrorRegistro & Space(1) & RespuestaFras.DescripcionErrorRegistro))
                                 If Not ErroresFound Then
@@ -439,6 +441,7 @@ Namespace Aeat
                         If Not oFactura Is Nothing Then
                             oFactura.aeatErrorCodigo = RespuestaFras.CodigoErrorRegistro
                             oFactura.aeatErrorDescripcion = RespuestaFras.DescripcionErrorRegistro
+                            oFactura.aeatEstado = RespuestaFras.EstadoRegistro.ToString
                             oFactura.aeatFechaPresentacion = Fechapresentacion
                             oSQLwrite.Append(oFactura.M_GetConsultaRegistroEnvio(Envio_id, RespuestaFras.EstadoRegistro, RespuestaFras.CodigoErrorRegistro & Space(1) & RespuestaFras.DescripcionErrorRegistro))
                             ' Any invoice returned as Incorrecto marks the whole send as having

@@ -237,14 +237,15 @@ Partial Public Class ETAeat
                 For Each oFra In oRspFact.RespuestaLinea
                     Dim lFra As Date
                     DateTime.TryParse(oFra.IDFactura.FechaExpedicionFacturaEmisor, lFra)
-                    ' Answer lines are matched against oParams.lstFacturas by number, issue date
-                    ' and ife_std_em = 64. A line with no match is skipped, and with duplicates
+                    ' Answer lines are matched against oParams.lstFacturas by number and issue
+                    ' date. A line with no match is skipped, and with duplicates
                     ' only the first invoice found is updated. If the date fails to parse, lFra is
                     ' DateTime.MinValue and the line matches nothing.
-                    Dim oFact As CyriNexClass.Facturas.Emitida = oParams.lstFacturas.Find(Function(f) f.ife_eminum = oFra.IDFactura.NumSerieFacturaEmisor AndAlso f.ife_facdat = lFra AndAlso f.ife_std_em = 64)
+                    Dim oFact As CyriNexClass.Facturas.Emitida = oParams.lstFacturas.Find(Function(f) f.ife_eminum = oFra.IDFactura.NumSerieFacturaEmisor AndAlso f.ife_facdat = lFra)
                     If oFact IsNot Nothing Then
                         oFact.aeatErrorCodigo = oFra.CodigoErrorRegistro
                         oFact.aeatErrorDescripcion = oFra.DescripcionErrorRegistro
+                        oFact.aeatEstado = oFra.EstadoRegistro.ToString
                         oFact.aeatFechaPresentacion = dtWhen
                         ' All updates are gathered into one SQL batch and written once. The error
                         ' text is code, a space, then description, so code "A" and description "B"
@@ -351,10 +352,11 @@ Partial Public Class ETAeat
                     DateTime.TryParse(oFra.IDFactura.FechaExpedicionFacturaEmisor, lFra)
                     ' Unmatched answer lines are skipped, and with duplicates only the first
                     ' invoice found is updated.
-                    Dim oFact As CyriNexClass.Facturas.Emitida = oParams.lstFacturas.Find(Function(f) f.ife_eminum = oFra.IDFactura.NumSerieFacturaEmisor AndAlso f.ife_facdat = lFra AndAlso f.ife_std_em = 64)
+                    Dim oFact As CyriNexClass.Facturas.Emitida = oParams.lstFacturas.Find(Function(f) f.ife_eminum = oFra.IDFactura.NumSerieFacturaEmisor AndAlso f.ife_facdat = lFra)
                     If oFact IsNot Nothing Then
                         oFact.aeatErrorCodigo = oFra.CodigoErrorRegistro
                         oFact.aeatErrorDescripcion = oFra.DescripcionErrorRegistro
+                        oFact.aeatEstado = oFra.EstadoRegistro.ToString
                         oFact.aeatFechaPresentacion = dtWhen
                         oSql.Append(oFact.M_GetConsultaRegistroEnvio(nIdEnvio, oFra.EstadoRegistro, oFra.CodigoErrorRegistro & Space(1) & oFra.DescripcionErrorRegistro))
                         If Not bAnyErrors AndAlso oFra.EstadoRegistro = alvirioServiceFactEmitidas.EstadoRegistroType.Incorrecto Then

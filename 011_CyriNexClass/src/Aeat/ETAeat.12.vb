@@ -617,6 +617,7 @@ Namespace Aeat
                                 If Not itemFacturaInm Is Nothing Then
                                     itemFacturaInm.aeatErrorCodigo = .CodigoErrorRegistro
                                     itemFacturaInm.aeatErrorDescripcion = .DescripcionErrorRegistro
+                                    itemFacturaInm.aeatEstado = .EstadoRegistro.ToString
                                     itemFacturaInm.aeatFechaPresentacion = dFecha
                                     ' Errores latches: once any matched line is Incorrecto, later
                                     ' lines cannot clear it.

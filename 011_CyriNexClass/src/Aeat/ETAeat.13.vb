@@ -292,6 +292,7 @@ Partial Public Class ETAeat
                     For Each frs As Facturas.OpIntracomunitaria In oParams.lstOpIntracom.FindAll(Function(x As Facturas.OpIntracomunitaria) x.iop_eminum = oRsp.IDFactura.NumSerieFacturaEmisor AndAlso x.iop_eminif = sNIF AndAlso x.iop_facdat = oFraDat)
                         frs.aeatErrorCodigo = oRsp.CodigoErrorRegistro
                         frs.aeatErrorDescripcion = oRsp.DescripcionErrorRegistro
+                        frs.aeatEstado = oRsp.EstadoRegistro.ToString
                         frs.aeatFechaPresentacion = fechaPresentacion
                         ' EstadoRegistro is stored as its numeric enum value. The message is the
                         ' error code and description joined by a space.
@@ -385,6 +386,7 @@ Partial Public Class ETAeat
                     For Each frs As Facturas.OpIntracomunitaria In oParams.lstOpIntracom.FindAll(Function(x As Facturas.OpIntracomunitaria) x.iop_eminum = oRsp.IDFactura.NumSerieFacturaEmisor AndAlso x.iop_eminif = sNIF AndAlso x.iop_facdat = oFraDat)
                         frs.aeatErrorCodigo = oRsp.CodigoErrorRegistro
                         frs.aeatErrorDescripcion = oRsp.DescripcionErrorRegistro
+                        frs.aeatEstado = oRsp.EstadoRegistro.ToString
                         frs.aeatFechaPresentacion = fechaPresentacion
                         sbfras.Append(frs.M_GetConsultaRegistroEnvio(nIdEnv, CByte(oRsp.EstadoRegistro), oRsp.CodigoErrorRegistro & Space(1) & oRsp.DescripcionErrorRegistro))
                         ' One Incorrecto line marks the whole cancellation "Con errores".

@@ -226,6 +226,7 @@ Namespace Aeat
                         If oRegistro IsNot Nothing Then
                             oRegistro.aeatErrorCodigo = oRespuesta.CodigoErrorRegistro
                             oRegistro.aeatErrorDescripcion = oRespuesta.DescripcionErrorRegistro
+                            oRegistro.aeatEstado = oRespuesta.EstadoRegistro.ToString
                             oRegistro.aeatFechaPresentacion = fch
                             sql.Append(oRegistro.M_GetConsultaRegistroEnvio(id_envio, CByte(oRespuesta.EstadoRegistro), String.Concat(oRespuesta.CodigoErrorRegistro, Space(1), oRespuesta.DescripcionErrorRegistro)))
                             ' This flag is set after GeneraNuevoEnvio has already been called with
@@ -379,6 +380,7 @@ Namespace Aeat
                         If oRegistro IsNot Nothing Then
                             oRegistro.aeatErrorCodigo = oRespuesta.CodigoErrorRegistro
                             oRegistro.aeatErrorDescripcion = oRespuesta.DescripcionErrorRegistro
+                            oRegistro.aeatEstado = oRespuesta.EstadoRegistro.ToString
                             oRegistro.aeatFechaPresentacion = fch
                             sql.Append(oRegistro.M_GetConsultaRegistroEnvio(id_envio, CByte(oRespuesta.EstadoRegistro), String.Concat(oRespuesta.CodigoErrorRegistro, Space(1), oRespuesta.DescripcionErrorRegistro)))
                             If Not bConErrores AndAlso oRespuesta.EstadoRegistro = CyriNexClass.alvirioServiceOpTributarias.EstadoRegistroType.Incorrecto Then

@@ -260,6 +260,7 @@ Partial Public Class ETAeat
                         If Not oCob Is Nothing Then
                             oCob.aeatErrorCodigo = ars.CodigoErrorRegistro
                             oCob.aeatErrorDescripcion = ars.DescripcionErrorRegistro
+                            oCob.aeatEstado = ars.EstadoRegistro.ToString
                             oCob.aeatFechaPresentacion = dFechaPresentacion
                             ' The state is stored as its enum ordinal, and the message as code +
                             ' one space + description.
@@ -373,6 +374,7 @@ Partial Public Class ETAeat
                         If Not oViajes Is Nothing Then
                             oViajes.aeatErrorCodigo = ars.CodigoErrorRegistro
                             oViajes.aeatErrorDescripcion = ars.DescripcionErrorRegistro
+                            oViajes.aeatEstado = ars.EstadoRegistro.ToString
                             oViajes.aeatFechaPresentacion = dFechaPresentacion
                             sbUpdates.Append(oViajes.M_GetConsultaRegistroEnvio(nId, CByte(ars.EstadoRegistro), ars.CodigoErrorRegistro & Space(1) & ars.DescripcionErrorRegistro))
 

@@ -136,6 +136,7 @@ Namespace Aeat
                         For Each Bien As Facturas.BienInversion In oParams.lstBienesInversion.FindAll(Function(oBien As Facturas.BienInversion) oBien.ibi_eminif = factura_eminif AndAlso oBien.ibi_facdat = factura_fra_fec AndAlso oBien.ibi_eminum = RespuestaLinea.IDFactura.NumSerieFacturaEmisor)
                             Bien.aeatErrorCodigo = RespuestaLinea.CodigoErrorRegistro
                             Bien.aeatErrorDescripcion = RespuestaLinea.DescripcionErrorRegistro
+                            Bien.aeatEstado = RespuestaLinea.EstadoRegistro.ToString
                             Bien.aeatFechaPresentacion = Fecha
                             ' Each matched good adds its own statement to one batch. The status
                             ' stored is the numeric value of EstadoRegistro, and the message is
@@ -258,6 +259,7 @@ Namespace Aeat
                         For Each Bien As Facturas.BienInversion In oParams.lstBienesInversion.FindAll(Function(oBien As Facturas.BienInversion) oBien.ibi_eminif = factura_eminif AndAlso oBien.ibi_facdat = factura_fra_fec AndAlso oBien.ibi_eminum = RespuestaLinea.IDFactura.NumSerieFacturaEmisor)
                             Bien.aeatErrorCodigo = RespuestaLinea.CodigoErrorRegistro
                             Bien.aeatErrorDescripcion = RespuestaLinea.DescripcionErrorRegistro
+                            Bien.aeatEstado = RespuestaLinea.EstadoRegistro.ToString
                             Bien.aeatFechaPresentacion = Fecha
                             sbSql.Append(Bien.M_GetConsultaRegistroEnvio(id_envio, CByte(RespuestaLinea.EstadoRegistro), RespuestaLinea.CodigoErrorRegistro + Space(1) + RespuestaLinea.DescripcionErrorRegistro))
                             If Not adderror AndAlso RespuestaLinea.EstadoRegistro = alvirioArabaServiceBienesInversion.EstadoRegistroType.Incorrecto Then

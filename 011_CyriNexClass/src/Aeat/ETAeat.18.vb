@@ -101,6 +101,7 @@ Partial Public Class ETAeat
                         If Not oFra Is Nothing Then
                             oFra.aeatErrorCodigo = row.CodigoErrorRegistro
                             oFra.aeatErrorDescripcion = row.DescripcionErrorRegistro
+                            oFra.aeatEstado = row.EstadoRegistro.ToString
                             oFra.aeatFechaPresentacion = fechaPresentacion
                             ' One history statement is built for each response line that matches a
                             ' record. Lines with no matching record are skipped without notice.
@@ -440,6 +441,7 @@ Partial Public Class ETAeat
                         If Not oFra Is Nothing Then
                             oFra.aeatErrorCodigo = row.CodigoErrorRegistro
                             oFra.aeatErrorDescripcion = row.DescripcionErrorRegistro
+                            oFra.aeatEstado = row.EstadoRegistro.ToString
                             oFra.aeatFechaPresentacion = fechaPresentacion
                             sbHis.Append(oFra.M_GetConsultaRegistroEnvio(nEnvio, row.EstadoRegistro, row.CodigoErrorRegistro & Space(1) & row.DescripcionErrorRegistro))
                             If Not errores AndAlso row.EstadoRegistro = CyriNexClass.alvirioArabaServiceOpTributarias.EstadoRegistroType.Incorrecto Then

@@ -132,6 +132,7 @@ Partial Public Class ETAeat
 
                         osiiCobroMetalico.aeatErrorCodigo = oRespCobroMetalico.CodigoErrorRegistro
                         osiiCobroMetalico.aeatErrorDescripcion = oRespCobroMetalico.DescripcionErrorRegistro
+                        osiiCobroMetalico.aeatEstado = oRespCobroMetalico.EstadoRegistro.ToString
                         osiiCobroMetalico.aeatFechaPresentacion = dtPresentacion
                         ' The stored error text is code, a space, then description. When the
                         ' record has no error it is a single space.
@@ -387,6 +388,7 @@ Partial Public Class ETAeat
 
                             oFactRecibida.aeatErrorCodigo = oFactRecibidaRpta.CodigoErrorRegistro
                             oFactRecibida.aeatErrorDescripcion = oFactRecibidaRpta.DescripcionErrorRegistro
+                            oFactRecibida.aeatEstado = oFactRecibidaRpta.EstadoRegistro.ToString
                             oFactRecibida.aeatFechaPresentacion = dtPresentacion
                             sSqlUpdFactRecibidas.Append(oFactRecibida.M_GetConsultaRegistroEnvio(ajl_id, oFactRecibidaRpta.EstadoRegistro, oFactRecibidaRpta.CodigoErrorRegistro & Space(1) & oFactRecibidaRpta.DescripcionErrorRegistro))
 
@@ -514,6 +516,7 @@ Partial Public Class ETAeat
 
                             oFactRecibida.aeatErrorCodigo = oFactRecibidaRpta.CodigoErrorRegistro
                             oFactRecibida.aeatErrorDescripcion = oFactRecibidaRpta.DescripcionErrorRegistro
+                            oFactRecibida.aeatEstado = oFactRecibidaRpta.EstadoRegistro.ToString
                             oFactRecibida.aeatFechaPresentacion = dtPresentacion
                             sSqlUpdFactRecibidas.Append(oFactRecibida.M_GetConsultaRegistroEnvio(ajl_id, oFactRecibidaRpta.EstadoRegistro, oFactRecibidaRpta.CodigoErrorRegistro & Space(1) & oFactRecibidaRpta.DescripcionErrorRegistro))
                             If Not bErrors AndAlso oFactRecibidaRpta.EstadoRegistro = alvirioArabaServiceFactRecibidas.EstadoRegistroType.Incorrecto Then bErrors = True

@@ -257,6 +257,7 @@ Partial Public Class ETAeat
                     If Not oFacturaEmitida Is Nothing Then
                         oFacturaEmitida.aeatErrorCodigo = oResp.CodigoErrorRegistro
                         oFacturaEmitida.aeatErrorDescripcion = oResp.DescripcionErrorRegistro
+                        oFacturaEmitida.aeatEstado = oResp.EstadoRegistro.ToString
                         oFacturaEmitida.aeatFechaPresentacion = Fecha
                         ' Statements for all lines are concatenated and written in a single call
                         ' after the loop.
@@ -338,6 +339,7 @@ Partial Public Class ETAeat
                     If Not oFacturaEmitida Is Nothing Then
                         oFacturaEmitida.aeatErrorCodigo = oResp.CodigoErrorRegistro
                         oFacturaEmitida.aeatErrorDescripcion = oResp.DescripcionErrorRegistro
+                        oFacturaEmitida.aeatEstado = oResp.EstadoRegistro.ToString
                         oFacturaEmitida.aeatFechaPresentacion = Fecha
                         sSql.Append(oFacturaEmitida.M_GetConsultaRegistroEnvio(eviId, oResp.EstadoRegistro, oResp.CodigoErrorRegistro & Space(1) & oResp.DescripcionErrorRegistro))
                         If Not bErrores AndAlso oResp.EstadoRegistro = alvirioArabaServiceFactEmitidas.EstadoRegistroType.Incorrecto Then

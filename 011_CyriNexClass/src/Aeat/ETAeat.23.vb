@@ -205,6 +205,7 @@ Namespace Aeat
                         For Each oOpIntracom In oParams.lstOpIntracom.FindAll(Function(item) item.iop_eminum = oLinea.IDFactura.NumSerieFacturaEmisor AndAlso item.iop_facdat = dt AndAlso item.iop_eminif = doc)
                             oOpIntracom.aeatErrorCodigo = oLinea.CodigoErrorRegistro
                             oOpIntracom.aeatErrorDescripcion = oLinea.DescripcionErrorRegistro
+                            oOpIntracom.aeatEstado = oLinea.EstadoRegistro.ToString
                             oOpIntracom.aeatFechaPresentacion = dtPresentation
                             ' Code and description are joined by one space. When both are empty,
                             ' the stored text is a single space.
@@ -311,6 +312,7 @@ Namespace Aeat
                         For Each oOpIntracom In oParams.lstOpIntracom.FindAll(Function(item) item.iop_eminum = oLinea.IDFactura.NumSerieFacturaEmisor AndAlso item.iop_facdat = dt AndAlso item.iop_eminif = doc)
                             oOpIntracom.aeatErrorCodigo = oLinea.CodigoErrorRegistro
                             oOpIntracom.aeatErrorDescripcion = oLinea.DescripcionErrorRegistro
+                            oOpIntracom.aeatEstado = oLinea.EstadoRegistro.ToString
                             oOpIntracom.aeatFechaPresentacion = dtPresentation
                             sqls.Append(oOpIntracom.M_GetConsultaRegistroEnvio(envId, oLinea.EstadoRegistro, oLinea.CodigoErrorRegistro & Space(1) & oLinea.DescripcionErrorRegistro))
                             If Not withErrors AndAlso oLinea.EstadoRegistro = CyriNexClass.alvirioArabaServiceOpIntracomunitarias.EstadoRegistroType.Incorrecto Then withErrors = True

@@ -120,6 +120,7 @@ Partial Public Class ETAeat
                     If oPago IsNot Nothing Then
                         oPago.aeatErrorCodigo = oRes.CodigoErrorRegistro
                         oPago.aeatErrorDescripcion = oRes.DescripcionErrorRegistro
+                        oPago.aeatEstado = oRes.EstadoRegistro.ToString
                         oPago.aeatFechaPresentacion = PresentationDate
                         sb.Append(oPago.M_GetConsultaRegistroEnvio(IdMensaje, CByte(oRes.EstadoRegistro), oRes.CodigoErrorRegistro & Space(1) & oRes.DescripcionErrorRegistro))
 
@@ -517,6 +518,7 @@ Partial Public Class ETAeat
                     If oSeguro IsNot Nothing Then
                         oSeguro.aeatErrorCodigo = oRes.CodigoErrorRegistro
                         oSeguro.aeatErrorDescripcion = oRes.DescripcionErrorRegistro
+                        oSeguro.aeatEstado = oRes.EstadoRegistro.ToString
                         oSeguro.aeatFechaPresentacion = PresentationDate
 
                         sb.Append(oSeguro.M_GetConsultaRegistroEnvio(IdMensaje, CByte(oRes.EstadoRegistro), oRes.CodigoErrorRegistro & Space(1) & oRes.DescripcionErrorRegistro))

@@ -114,6 +114,7 @@ Namespace Aeat
                         If oOpSeguro IsNot Nothing Then
                             oOpSeguro.aeatErrorCodigo = oLinea.CodigoErrorRegistro
                             oOpSeguro.aeatErrorDescripcion = oLinea.DescripcionErrorRegistro
+                            oOpSeguro.aeatEstado = oLinea.EstadoRegistro.ToString
                             oOpSeguro.aeatFechaPresentacion = dFechaPresentacion
                             ' The statements for all lines are built up and written in one
                             ' database call after the loop. The stored message is the error code,

@@ -126,6 +126,7 @@ Namespace Aeat
 						If Not op Is Nothing Then
 							op.aeatErrorCodigo = oRespuestaLn.CodigoErrorRegistro
 							op.aeatErrorDescripcion = oRespuestaLn.DescripcionErrorRegistro
+							op.aeatEstado = oRespuestaLn.EstadoRegistro.ToString
 							op.aeatFechaPresentacion = fechaPresentacion
 
 							' Code and description are joined with one space, so two empty values
@@ -238,6 +239,7 @@ Namespace Aeat
 						If Not op Is Nothing Then
 							op.aeatErrorCodigo = oRespuestaLn.CodigoErrorRegistro
 							op.aeatErrorDescripcion = oRespuestaLn.DescripcionErrorRegistro
+							op.aeatEstado = oRespuestaLn.EstadoRegistro.ToString
 							op.aeatFechaPresentacion = fechaPresentacion
 
 							strBuild.Append(op.M_GetConsultaRegistroEnvio(id_alvirio_envio, oRespuestaLn.EstadoRegistro, oRespuestaLn.CodigoErrorRegistro & Space(1) & oRespuestaLn.DescripcionErrorRegistro))
@@ -399,6 +401,7 @@ Namespace Aeat
 
 							op.aeatErrorCodigo = oRespuestaLn.CodigoErrorRegistro
 							op.aeatErrorDescripcion = oRespuestaLn.DescripcionErrorRegistro
+							op.aeatEstado = oRespuestaLn.EstadoRegistro.ToString
 							op.aeatFechaPresentacion = fechaPresentacion
 
 							strBuild.Append(op.M_GetConsultaRegistroEnvio(id_alvirio_envio, oRespuestaLn.EstadoRegistro, oRespuestaLn.CodigoErrorRegistro & Space(1) & oRespuestaLn.DescripcionErrorRegistro))
@@ -503,6 +506,7 @@ Namespace Aeat
 
 							op.aeatErrorCodigo = oRespuestaLn.CodigoErrorRegistro
 							op.aeatErrorDescripcion = oRespuestaLn.DescripcionErrorRegistro
+							op.aeatEstado = oRespuestaLn.EstadoRegistro.ToString
 							op.aeatFechaPresentacion = fechaPresentacion
 
 							strBuild.Append(op.M_GetConsultaRegistroEnvio(id_alvirio_envio, oRespuestaLn.EstadoRegistro, oRespuestaLn.CodigoErrorRegistro & Space(1) & oRespuestaLn.DescripcionErrorRegistro))

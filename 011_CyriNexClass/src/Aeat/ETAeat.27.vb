@@ -226,6 +226,7 @@ Partial Public Class ETAeat
                     If tipoFac IsNot Nothing Then
                         tipoFac.aeatErrorCodigo = linea.CodigoErrorRegistro
                         tipoFac.aeatErrorDescripcion = linea.DescripcionErrorRegistro
+                        tipoFac.aeatEstado = linea.EstadoRegistro.ToString
                         tipoFac.aeatFechaPresentacion = dFechaPresentacion
 
                         ' Statements for all matched lines are collected and written in one batch
@@ -328,6 +329,7 @@ Partial Public Class ETAeat
                     If tipoFac IsNot Nothing Then
                         tipoFac.aeatErrorCodigo = linea.CodigoErrorRegistro
                         tipoFac.aeatErrorDescripcion = linea.DescripcionErrorRegistro
+                        tipoFac.aeatEstado = linea.EstadoRegistro.ToString
                         tipoFac.aeatFechaPresentacion = dFechaPresentacion
 
                         sVal.Append(tipoFac.M_GetConsultaRegistroEnvio(ete_id, CType(linea.EstadoRegistro, Byte), linea.CodigoErrorRegistro & Space(1) & linea.DescripcionErrorRegistro))

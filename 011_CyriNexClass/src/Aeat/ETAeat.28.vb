@@ -121,6 +121,7 @@ Namespace Aeat
                                 If oFact IsNot Nothing Then
                                     oFact.aeatErrorCodigo = oRespLinea.CodigoErrorRegistro
                                     oFact.aeatErrorDescripcion = oRespLinea.DescripcionErrorRegistro
+                                    oFact.aeatEstado = oRespLinea.EstadoRegistro.ToString
                                     oFact.aeatFechaPresentacion = dFechaPresentacion
                                     .Append(oFact.M_GetConsultaRegistroEnvio(nEnvio, oRespLinea.EstadoRegistro, oRespLinea.CodigoErrorRegistro & Space(1) & oRespLinea.DescripcionErrorRegistro))
                                     ' Only lines with status Incorrecto set the flag. The caller
@@ -223,6 +224,7 @@ Namespace Aeat
                                 If oFact IsNot Nothing Then
                                     oFact.aeatErrorCodigo = oRespLinea.CodigoErrorRegistro
                                     oFact.aeatErrorDescripcion = oRespLinea.DescripcionErrorRegistro
+                                    oFact.aeatEstado = oRespLinea.EstadoRegistro.ToString
                                     oFact.aeatFechaPresentacion = dFechaPresentacion
                                     .Append(oFact.M_GetConsultaRegistroEnvio(nEnvio, oRespLinea.EstadoRegistro, oRespLinea.CodigoErrorRegistro & Space(1) & oRespLinea.DescripcionErrorRegistro))
                                     If Not lConErrores AndAlso oRespLinea.EstadoRegistro = alvirioBizkaiaServiceFactRecibidas.EstadoRegistroType.Incorrecto Then lConErrores = True

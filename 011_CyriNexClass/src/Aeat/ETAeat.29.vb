@@ -377,6 +377,7 @@ Namespace Aeat
                             With oFra
                                 .aeatErrorCodigo = oRespuesta.CodigoErrorRegistro
                                 .aeatErrorDescripcion = oRespuesta.DescripcionErrorRegistro
+                                .aeatEstado = oRespuesta.EstadoRegistro.ToString
                                 .aeatFechaPresentacion = fecha
                                 miStringBuilder.Append(.M_GetConsultaRegistroEnvio(EnvioId, oRespuesta.EstadoRegistro,
                                                                                 oRespuesta.CodigoErrorRegistro & Space(1) & oRespuesta.DescripcionErrorRegistro))    '*** Bizkaia
@@ -475,6 +476,7 @@ Namespace Aeat
                             With oFra
                                 .aeatErrorCodigo = oRespuesta.CodigoErrorRegistro
                                 .aeatErrorDescripcion = oRespuesta.DescripcionErrorRegistro
+                                .aeatEstado = oRespuesta.EstadoRegistro.ToString
                                 .aeatFechaPresentacion = fecha
                                 miStringBuilder.Append(.M_GetConsultaRegistroEnvio(EnvioId, oRespuesta.EstadoRegistro,
                                                                                 oRespuesta.CodigoErrorRegistro & Space(1) & oRespuesta.DescripcionErrorRegistro))    '*** Bizkaia

@@ -257,6 +257,7 @@ Partial Public Class ETAeat
                     For Each oOpIntracom As Facturas.OpIntracomunitaria In oParams.lstOpIntracom.FindAll(Function(f) f.aeatFechaExpedicion = emittDate AndAlso f.iop_eminif = sIdEmFact)
                         oOpIntracom.aeatErrorCodigo = alvirioResppOpIntrac.CodigoErrorRegistro
                         oOpIntracom.aeatErrorDescripcion = alvirioResppOpIntrac.DescripcionErrorRegistro
+                        oOpIntracom.aeatEstado = alvirioResppOpIntrac.EstadoRegistro.ToString
                         oOpIntracom.aeatFechaPresentacion = timeStamp
                         ' The stored state is the EstadoRegistro enum value as a byte. The message
                         ' is the error code, a space, then the description.
@@ -360,6 +361,7 @@ Partial Public Class ETAeat
                     For Each oOpIntracom As Facturas.OpIntracomunitaria In oParams.lstOpIntracom.FindAll(Function(f) f.aeatFechaExpedicion = emittDate AndAlso f.iop_eminif = sIdEmFact)
                         oOpIntracom.aeatErrorCodigo = alvirioResppOpIntrac.CodigoErrorRegistro
                         oOpIntracom.aeatErrorDescripcion = alvirioResppOpIntrac.DescripcionErrorRegistro
+                        oOpIntracom.aeatEstado = alvirioResppOpIntrac.EstadoRegistro.ToString
                         oOpIntracom.aeatFechaPresentacion = timeStamp
                         sbSQL.Append(oOpIntracom.M_GetConsultaRegistroEnvio(nIdEnvio, CByte(alvirioResppOpIntrac.EstadoRegistro),
                                                                      alvirioResppOpIntrac.CodigoErrorRegistro & Space(1) &

@@ -187,6 +187,7 @@ Partial Public Class ETAeat
                     If oFV IsNot Nothing Then
                         oFV.aeatErrorCodigo = oRes.CodigoErrorRegistro
                         oFV.aeatErrorDescripcion = oRes.DescripcionErrorRegistro
+                        oFV.aeatEstado = oRes.EstadoRegistro.ToString
                         oFV.aeatFechaPresentacion = dFechaPresentacion
                         sSql.Append(oFV.M_GetConsultaRegistroEnvio(iEnvio, CType(oRes.EstadoRegistro, Byte), oRes.CodigoErrorRegistro & Space(1) & oRes.DescripcionErrorRegistro))
                         ' One Incorrecto line is enough to mark the whole send "Con errores",

@@ -106,6 +106,7 @@ Namespace Aeat
                         If oOpSeguro IsNot Nothing Then
                             oOpSeguro.aeatErrorCodigo = rErr.CodigoErrorRegistro
                             oOpSeguro.aeatErrorDescripcion = rErr.DescripcionErrorRegistro
+                            oOpSeguro.aeatEstado = rErr.EstadoRegistro.ToString
                             oOpSeguro.aeatFechaPresentacion = fechaPresentacion
                             ' The statements for all matched records are collected here and
                             ' written to the database in a single call after the loop.
@@ -217,6 +218,7 @@ Namespace Aeat
                         If oOpSeguro IsNot Nothing Then
                             oOpSeguro.aeatErrorCodigo = rErr.CodigoErrorRegistro
                             oOpSeguro.aeatErrorDescripcion = rErr.DescripcionErrorRegistro
+                            oOpSeguro.aeatEstado = rErr.EstadoRegistro.ToString
                             oOpSeguro.aeatFechaPresentacion = fechaPresentacion
                             sqlCmd.Append(oOpSeguro.M_GetConsultaRegistroEnvio(idEnvio, rErr.EstadoRegistro, rErr.CodigoErrorRegistro & Space(1) & rErr.DescripcionErrorRegistro))
                             If anyError = False AndAlso rErr.EstadoRegistro = EstadoRegistroType.Incorrecto Then

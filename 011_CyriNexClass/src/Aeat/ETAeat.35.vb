@@ -111,6 +111,7 @@ Namespace Aeat
                         If oFactura IsNot Nothing Then
                             oFactura.aeatErrorCodigo = oResFac.CodigoErrorRegistro
                             oFactura.aeatErrorDescripcion = oResFac.DescripcionErrorRegistro
+                            oFactura.aeatEstado = oResFac.EstadoRegistro.ToString
                             oFactura.aeatFechaPresentacion = FechaPresentacion
                             ' The error code and description are joined with a space, so a line
                             ' without errors stores a single space.

@@ -245,6 +245,7 @@ Namespace Aeat
                             If Not oFra Is Nothing Then
                                 oFra.aeatErrorCodigo = oRespuesta.CodigoErrorRegistro
                                 oFra.aeatErrorDescripcion = oRespuesta.DescripcionErrorRegistro
+                                oFra.aeatEstado = oRespuesta.EstadoRegistro.ToString
                                 oFra.aeatFechaPresentacion = TimeStampPresentacion
                                 '
                                 sQry.Append(oFra.M_GetConsultaRegistroEnvio(RecordId, CType(oRespuesta.EstadoRegistro, Byte), oRespuesta.CodigoErrorRegistro & Space(1) & oRespuesta.DescripcionErrorRegistro))
@@ -340,6 +341,7 @@ Namespace Aeat
                             If Not oFra Is Nothing Then
                                 oFra.aeatErrorCodigo = oRespuesta.CodigoErrorRegistro
                                 oFra.aeatErrorDescripcion = oRespuesta.DescripcionErrorRegistro
+                                oFra.aeatEstado = oRespuesta.EstadoRegistro.ToString
                                 oFra.aeatFechaPresentacion = TimeStampPresentacion
                                 '
                                 sQry.Append(oFra.M_GetConsultaRegistroEnvio(RecordId, CType(oRespuesta.EstadoRegistro, Byte), oRespuesta.CodigoErrorRegistro & Space(1) & oRespuesta.DescripcionErrorRegistro))

@@ -193,6 +193,7 @@ Namespace Aeat
                         For Each oFra As Facturas.OpIntracomunitaria In oParams.lstOpIntracom.FindAll(Function(oOp) oOp.iop_eminif = sNumFactura AndAlso oOp.iop_eminum = oLinea.IDFactura.NumSerieFacturaEmisor AndAlso oOp.iop_facdat = dtFechaFactura)
                             oFra.aeatErrorCodigo = oLinea.CodigoErrorRegistro
                             oFra.aeatErrorDescripcion = oLinea.DescripcionErrorRegistro
+                            oFra.aeatEstado = oLinea.EstadoRegistro.ToString
                             oFra.aeatFechaPresentacion = dtFechaPresentacion
                             sSQL.Append(oFra.M_GetConsultaRegistroEnvio(nIdEnvio, oLinea.EstadoRegistro, oLinea.CodigoErrorRegistro & Space(1) & oLinea.DescripcionErrorRegistro))
                             ' One Incorrecto line is enough to mark the whole send as having
@@ -295,6 +296,7 @@ Namespace Aeat
                         For Each oFra As Facturas.OpIntracomunitaria In oParams.lstOpIntracom.FindAll(Function(oOp) oOp.iop_eminif = sNumFactura AndAlso oOp.iop_eminum = oLinea.IDFactura.NumSerieFacturaEmisor AndAlso oOp.iop_facdat = dtFechaFactura)
                             oFra.aeatErrorCodigo = oLinea.CodigoErrorRegistro
                             oFra.aeatErrorDescripcion = oLinea.DescripcionErrorRegistro
+                            oFra.aeatEstado = oLinea.EstadoRegistro.ToString
                             oFra.aeatFechaPresentacion = dtFechaPresentacion
                             sSQL.Append(oFra.M_GetConsultaRegistroEnvio(nIdEnvio, oLinea.EstadoRegistro, oLinea.CodigoErrorRegistro & Space(1) & oLinea.DescripcionErrorRegistro))
                             If Not bHayErrores AndAlso oLinea.EstadoRegistro = alvirioGipuzkoaServiceOpIntracomunitarias.EstadoRegistroType.Incorrecto Then

@@ -96,6 +96,7 @@ Partial Public Class ETAeat
                     If oPago IsNot Nothing Then
                         oPago.aeatErrorCodigo = rLinea.CodigoErrorRegistro
                         oPago.aeatErrorDescripcion = rLinea.DescripcionErrorRegistro
+                        oPago.aeatEstado = rLinea.EstadoRegistro.ToString
                         oPago.aeatFechaPresentacion = dTimeStamp
                         ' Statements from all lines are accumulated and written in one call after
                         ' the loop.
@@ -399,6 +400,7 @@ Partial Public Class ETAeat
                     If oSeguro IsNot Nothing Then
                         oSeguro.aeatErrorCodigo = oLinea.CodigoErrorRegistro
                         oSeguro.aeatErrorDescripcion = oLinea.DescripcionErrorRegistro
+                        oSeguro.aeatEstado = oLinea.EstadoRegistro.ToString
                         oSeguro.aeatFechaPresentacion = dTimeStamp
                         wSql.Append(oSeguro.M_GetConsultaRegistroEnvio(nre_id, oLinea.EstadoRegistro, oLinea.CodigoErrorRegistro & Space(1) & oLinea.DescripcionErrorRegistro))
                         If Not fStop AndAlso oLinea.EstadoRegistro = alvirioGipuzkoaServiceOpTributarias.EstadoRegistroType.Incorrecto Then fStop = True

@@ -113,6 +113,7 @@ Partial Public Class ETAeat
                     If oOpSeguro IsNot Nothing Then
                         oOpSeguro.aeatErrorCodigo = oLinea.CodigoErrorRegistro
                         oOpSeguro.aeatErrorDescripcion = oLinea.DescripcionErrorRegistro
+                        oOpSeguro.aeatEstado = oLinea.EstadoRegistro.ToString
                         oOpSeguro.aeatFechaPresentacion = FchReception
                         '
                         sqlB.Append(oOpSeguro.M_GetConsultaRegistroEnvio(iNewSeq, CByte(oLinea.EstadoRegistro), oLinea.CodigoErrorRegistro + Space(1) + oLinea.DescripcionErrorRegistro))

@@ -391,6 +391,7 @@ Namespace Aeat
                         If oFactura IsNot Nothing Then
                             oFactura.aeatErrorCodigo = oRespLinea.CodigoErrorRegistro
                             oFactura.aeatErrorDescripcion = oRespLinea.DescripcionErrorRegistro
+                            oFactura.aeatEstado = oRespLinea.EstadoRegistro.ToString
                             oFactura.aeatFechaPresentacion = dFecha
                             strUpdates.Append(oFactura.M_GetConsultaRegistroEnvio(sys_comm_id, CType(oRespLinea.EstadoRegistro, Byte), oRespLinea.CodigoErrorRegistro & Space(1) & oRespLinea.DescripcionErrorRegistro))
                             ' A single Incorrecto line is enough to flag the whole submission. The
@@ -490,6 +491,7 @@ Namespace Aeat
                         If oFactura IsNot Nothing Then
                             oFactura.aeatErrorCodigo = oRespLinea.CodigoErrorRegistro
                             oFactura.aeatErrorDescripcion = oRespLinea.DescripcionErrorRegistro
+                            oFactura.aeatEstado = oRespLinea.EstadoRegistro.ToString
                             oFactura.aeatFechaPresentacion = dFecha
                             strUpdates.Append(oFactura.M_GetConsultaRegistroEnvio(sys_comm_id, CType(oRespLinea.EstadoRegistro, Byte), oRespLinea.CodigoErrorRegistro & Space(1) & oRespLinea.DescripcionErrorRegistro))
                             If Not lModif AndAlso oRespLinea.EstadoRegistro = alvirioServiceOpTributarias.EstadoRegistroType.Incorrecto Then

@@ -154,6 +154,7 @@ Partial Public Class ETAeat
 						' #Grabo en la factura el codigo que aplica...#
 						iFra.aeatErrorCodigo = oItem.CodigoErrorRegistro
 						iFra.aeatErrorDescripcion = oItem.DescripcionErrorRegistro
+						iFra.aeatEstado = oItem.EstadoRegistro.ToString
 						iFra.aeatFechaPresentacion = dFechaEnvio
 						' #Genero el registro de actualizacion#
 						sSql.Append(iFra.M_GetConsultaRegistroEnvio(ID, oItem.EstadoRegistro, oItem.CodigoErrorRegistro & Space(1) & oItem.DescripcionErrorRegistro))
@@ -264,6 +265,7 @@ Partial Public Class ETAeat
 						' #Grabo en la factura el codigo que aplica...#
 						iFra.aeatErrorCodigo = oItem.CodigoErrorRegistro
 						iFra.aeatErrorDescripcion = oItem.DescripcionErrorRegistro
+						iFra.aeatEstado = oItem.EstadoRegistro.ToString
 						iFra.aeatFechaPresentacion = dFechaEnvio
 						' #Genero el registro de actualizacion#
 						sSql.Append(iFra.M_GetConsultaRegistroEnvio(ID, oItem.EstadoRegistro, oItem.CodigoErrorRegistro & Space(1) & oItem.DescripcionErrorRegistro))
@@ -429,6 +431,7 @@ Partial Public Class ETAeat
 				DateTime.TryParse(.TimestampUltimaModificacion, oFra.aeatFechaUltimaModificacion)
 				oFra.aeatErrorCodigo = .CodigoErrorRegistro
 				oFra.aeatErrorDescripcion = .DescripcionErrorRegistro
+				oFra.aeatEstado = .EstadoRegistro.ToString
 			End With
 
 			' #Resultado#

@@ -117,6 +117,7 @@ Partial Public Class ETAeat : Implements IDisposable
                     If (oCobroMetalico IsNot Nothing) Then
                         oCobroMetalico.aeatErrorCodigo = o2.CodigoErrorRegistro
                         oCobroMetalico.aeatErrorDescripcion = o2.DescripcionErrorRegistro
+                        oCobroMetalico.aeatEstado = o2.EstadoRegistro.ToString
 
                         oCobroMetalico.aeatFechaPresentacion = tsAeatEnvio
                         aSb.Append(oCobroMetalico.M_GetConsultaRegistroEnvio(Idx, o2.EstadoRegistro, o2.CodigoErrorRegistro & Space(1) & o2.DescripcionErrorRegistro))
@@ -484,6 +485,7 @@ Partial Public Class ETAeat : Implements IDisposable
                     If oCobroMetalico IsNot Nothing Then
                         oCobroMetalico.aeatErrorCodigo = o2.CodigoErrorRegistro
                         oCobroMetalico.aeatErrorDescripcion = o2.DescripcionErrorRegistro
+                        oCobroMetalico.aeatEstado = o2.EstadoRegistro.ToString
 
                         oCobroMetalico.aeatFechaPresentacion = tsAeatEnvio
                         aSb.Append(oCobroMetalico.M_GetConsultaRegistroEnvio(Idx, o2.EstadoRegistro, o2.CodigoErrorRegistro & Space(1) & o2.DescripcionErrorRegistro))

@@ -166,6 +166,7 @@ Namespace Aeat
                                 With oFraRecibida
                                     .aeatErrorCodigo = oRespuestaRegistro.CodigoErrorRegistro
                                     .aeatErrorDescripcion = oRespuestaRegistro.DescripcionErrorRegistro
+                                    .aeatEstado = oRespuestaRegistro.EstadoRegistro.ToString
                                     .aeatFechaPresentacion = dtFechaPresentacion
                                     ' The status text is the code, a space and the description. A
                                     ' line with no error therefore yields a single space.
@@ -430,6 +431,7 @@ Namespace Aeat
                             With oFraRecibida
                                 .aeatErrorCodigo = oRespuestaRegistro.CodigoErrorRegistro
                                 .aeatErrorDescripcion = oRespuestaRegistro.DescripcionErrorRegistro
+                                .aeatEstado = oRespuestaRegistro.EstadoRegistro.ToString
                                 .aeatFechaPresentacion = dtFechaPresentacion
                                 sbUpdate.Append(.M_GetConsultaRegistroEnvio(aeat_id, CInt(oRespuestaRegistro.EstadoRegistro),
                                                                             oRespuestaRegistro.CodigoErrorRegistro & Space(1) & oRespuestaRegistro.DescripcionErrorRegistro))
@@ -570,6 +572,7 @@ Namespace Aeat
                                 With oFraRecibida
                                     .aeatErrorCodigo = oRespuestaRegistro.CodigoErrorRegistro
                                     .aeatErrorDescripcion = oRespuestaRegistro.DescripcionErrorRegistro
+                                    .aeatEstado = oRespuestaRegistro.EstadoRegistro.ToString
                                     .aeatFechaPresentacion = dtFechaPresentacion
                                     sbUpdate.Append(.M_GetConsultaRegistroEnvio(aeat_id, CInt(oRespuestaRegistro.EstadoRegistro),
                                                                                     oRespuestaRegistro.CodigoErrorRegistro & Space(1) & oRespuestaRegistro.DescripcionErrorRegistro))

@@ -318,6 +318,7 @@ Partial Public Class ETAeat
 					If Not oFraTmp Is Nothing Then
 						oFraTmp.aeatErrorCodigo = oFra.CodigoErrorRegistro
 						oFraTmp.aeatErrorDescripcion = oFra.DescripcionErrorRegistro
+						oFraTmp.aeatEstado = oFra.EstadoRegistro.ToString
 						oFraTmp.aeatFechaPresentacion = dFecha
 
 						sbWork.Append(oFraTmp.M_GetConsultaRegistroEnvio(nIfacId, CByte(oFra.EstadoRegistro), oFra.CodigoErrorRegistro & Space(1) & oFra.DescripcionErrorRegistro))

@@ -301,6 +301,7 @@ Partial Public Class ETAeat
                     If oCobroEmitida IsNot Nothing Then
                         oCobroEmitida.aeatErrorCodigo = oRespuesta.CodigoErrorRegistro
                         oCobroEmitida.aeatErrorDescripcion = oRespuesta.DescripcionErrorRegistro
+                        oCobroEmitida.aeatEstado = oRespuesta.EstadoRegistro.ToString
                         oCobroEmitida.aeatFechaPresentacion = dFechaPresentacion
                         ' All per-line statements are gathered and written in a single call.
                         sbSQL.Append(oCobroEmitida.M_GetConsultaRegistroEnvio(nId,

@@ -1,0 +1,142 @@
+Imports Xunit
+Imports CyriNexClass.Aeat
+Imports CyriNexClass.Facturas
+
+''' <summary>
+''' Com_Envio and Com_Consultar: the pending issued invoices of a company are loaded, sent to the
+''' agency its communications setup names (the local stand-in, scripts/standins.sh) with the
+''' certificate of its record (scripts/cert.sh), and the answers written back; then queried.
+''' </summary>
+<Collection("Database")>
+Public Class EnvioTests
+    Implements IDisposable
+
+    Private Const IdEmpresa As Integer = 910901
+    Private ReadOnly oData As BrisaNex.BrisaNex = Database.NewData()
+    Private ReadOnly aKey() As SqlClient.SqlParameter = {Database.P("@acy", IdEmpresa)}
+
+    Public Sub New()
+        ' As _WinMain_E_App_Init: the agency's dd-MM-yyyy dates are read in the program's culture.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        Dim cRaiz As String = AppContext.BaseDirectory
+        While Not IO.File.Exists(IO.Path.Combine(cRaiz, "scripts", "cert.sh"))
+            cRaiz = IO.Path.GetDirectoryName(cRaiz.TrimEnd(IO.Path.DirectorySeparatorChar))
+        End While
+        For Each cScript In {"cert.sh", "standins.sh"}
+            Using oProc = Process.Start(New ProcessStartInfo("bash", IO.Path.Combine(cRaiz, "scripts", cScript)) With {.UseShellExecute = False})
+                oProc.WaitForExit()
+                Assert.Equal(0, oProc.ExitCode)
+            End Using
+        Next
+        Dispose()
+        ' A company of the test's own, with the seed company's certificate and endpoints.
+        Assert.True(oData.M_DBSQLWrite("insert into Acc_Company (acy_id, acy_code, acy_name, acy_certyp, acy_cerfil, acy_cerpas) select @acy, 'A00000000', 'Empresa de envios', acy_certyp, acy_cerfil, acy_cerpas from Acc_Company where acy_id = 1", aKey), oData.P_ErrorDescription)
+        Assert.True(oData.M_DBSQLWrite("insert into Sys_CommCfg (scc_id, scc_acy_id, scc_code, scc_name, scc_mode, scc_agenci) values (@acy, @acy, 'A00000000', 'Empresa de envios', 2, 1)", aKey), oData.P_ErrorDescription)
+        Assert.True(oData.M_DBSQLWrite("insert into Sys_EndPoint (sep_id, sep_scc_id, sep_002001, sep_demo, sep_endpoi) select @acy * 100 + sep_id, @acy, sep_002001, sep_demo, sep_endpoi from Sys_EndPoint where sep_scc_id = 1", aKey), oData.P_ErrorDescription)
+    End Sub
+
+    ' Inv_EmitidaEdi: a new invoice with one VAT line, saved as its E_OkToSave and ET_F_Edit do.
+    Private Function Emitida(cNumero As String, dFecha As Date, cNifEmisor As String) As Integer
+        Dim oEdit = Database.NewData()
+        oEdit.M_DBCreate("Inv_Emitida")
+        Dim oRow As DataRow = oEdit.M_DBAppend("Inv_Emitida", True)
+        For Each oPar In {("ife_acy_id", CObj(IdEmpresa)), ("ife_stf_id", 1), ("ife_sto_1", 1), ("ife_eminum", cNumero), ("ife_facdat", dFecha), ("ife_facope", dFecha),
+                          ("ife_eminif", cNifEmisor), ("ife_ge1_em", 64), ("ife_recnif", "12345678Z"), ("ife_recnom", "Cliente"), ("ife_ge1_re", 64)}
+            oRow(oPar.Item1) = oPar.Item2
+        Next
+        Dim oEmi As New Emitida(oEdit, oRow)
+        Dim oIva As DataRow = oEdit.M_DBAppend("Inv_EmitidaIva", True)
+        For Each oPar In {("ifv_ife_id", oRow("ife_id")), ("ifv_stv_id", CObj(1)), ("ifv_stt_id", 4), ("ifv_sts_id", 1), ("ifv_sujeta", 1), ("ifv_base", 100D), ("ifv_cuota", 21D)}
+            oIva(oPar.Item1) = oPar.Item2
+        Next
+        oEmi.M_RefreshControls(True)
+        Assert.Equal(String.Empty, oEmi.M_Save())
+        Assert.True(oEdit.M_DBSave(""), oEdit.P_ErrorDescription)
+        Return CInt(oRow("ife_id"))
+    End Function
+
+    ' Com_Envio: what is pending of the company is loaded and sent, as BtEnviar does.
+    Private Function Envia() As ETAeat
+        Dim oComm As New ETAeat(Database.NewData(), IdEmpresa, IntPtr.Zero)
+        Dim cAviso As String = String.Empty
+        AddHandler oComm.E_Message, Sub(cMsg As String, nTipo As EventLogEntryType) If nTipo = EventLogEntryType.Error Then cAviso &= cMsg
+        For Each pInfo In GetType(ETAeat.PreparaDatos).GetProperties
+            pInfo.SetValue(oComm.P_PreparaDatos, True, Nothing)
+        Next
+        oComm.CargaFacturasEmitidasPendientes(IdEmpresa)
+        Assert.Equal(2, oComm.P_FacturasEmitidasAltas)
+        Assert.NotNull(oComm.M_EnviarFacturasEmitidas(IdEmpresa))
+        Assert.Equal(String.Empty, cAviso)
+        Return oComm
+    End Function
+
+    ''' <summary>
+    ''' Two issued invoices, the second with an issuer NIF whose control character is wrong: the
+    ''' agency accepts the first with the send's CSV and rejects the second (1104); both answers
+    ''' are written to Inv_Comm and the invoices (the rejected one stays pending, with errors).
+    ''' </summary>
+    <Theory>
+    <InlineData(1)>
+    <InlineData(3)>
+    <InlineData(4)>
+    <InlineData(5)>
+    Public Sub Envio_EmitidasAceptadaYRechazada_GuardaLasRespuestas(nAgencia As Integer)
+        Assert.True(oData.M_DBSQLWrite("update Sys_CommCfg set scc_agenci = @agencia where scc_acy_id = @acy", {Database.P("@agencia", nAgencia), Database.P("@acy", IdEmpresa)}))
+        Dim cSerie = "E" & Guid.NewGuid.ToString("N").Substring(0, 10)
+        Dim nBuena = Emitida(cSerie & "-1", New Date(2024, 3, 1), "A00000000")
+        Dim nMala = Emitida(cSerie & "-2", New Date(2024, 3, 2), "A00000001")
+
+        Dim oEnvio = Envia().P_ParamsEmitidas
+        Dim cCsv As String = oEnvio.DatosEnvioAlta.Csv
+        Assert.False(String.IsNullOrEmpty(cCsv))
+        Assert.Equal("Con errores", oEnvio.DatosEnvioAlta.errDescription)
+        Dim oBuena = oEnvio.lstFacturas.Find(Function(f) f.ife_id = nBuena)
+        Dim oMala = oEnvio.lstFacturas.Find(Function(f) f.ife_id = nMala)
+        Assert.Equal("Correcto", oBuena.aeatEstado)
+        Assert.True(String.IsNullOrEmpty(oBuena.aeatErrorCodigo), oBuena.aeatErrorDescripcion)
+        Assert.Equal("Incorrecto", oMala.aeatEstado)
+        Assert.Equal("1104", oMala.aeatErrorCodigo)
+
+        ' Inv_Comm: answer 1 (Correcto) or 3 (Incorrecto), the agency's text and the send (Sys_Comm, with the CSV).
+        Dim cSql = "select ifm_01001r, ifm_respon, scm_csv, ife_pencom, ife_errfor from Inv_Comm inner join Sys_Comm on ifm_scm_id = scm_id inner join Inv_Emitida on ifm_ifx_id = ife_id where ifm_id = @id"
+        Dim aBuena = oData.M_DBSQLExecReader(cSql, {Database.P("@id", oBuena.P_IfmId)})
+        Assert.Equal({1, 0, 0}, {CInt(aBuena(0)), CInt(aBuena(3)), CInt(aBuena(4))})
+        Assert.Equal(cCsv, CStr(aBuena(2)))
+        Dim aMala = oData.M_DBSQLExecReader(cSql, {Database.P("@id", oMala.P_IfmId)})
+        Assert.Equal({3, 1, 1}, {CInt(aMala(0)), CInt(aMala(3)), CInt(aMala(4))})
+        Assert.StartsWith("1104 ", CStr(aMala(1)))
+    End Sub
+
+    ''' <summary>
+    ''' Com_Consultar: the query of the period lists what the agency kept of the send, the
+    ''' accepted invoice with its CSV; the rejected one was not kept.
+    ''' </summary>
+    <Fact>
+    Public Sub Consulta_Emitidas_DevuelveLaAceptada()
+        Dim cSerie = "C" & Guid.NewGuid.ToString("N").Substring(0, 10)
+        Emitida(cSerie & "-1", New Date(2024, 5, 3), "A00000000")
+        Emitida(cSerie & "-2", New Date(2024, 5, 4), "A00000001")
+        Dim cCsv As String = Envia().P_ParamsEmitidas.DatosEnvioAlta.Csv
+
+        Dim oConsulta = New ETAeat(Database.NewData(), IdEmpresa, IntPtr.Zero).M_ConsultaFacturasEmitidas(IdEmpresa, 2024, 5)
+        Assert.NotNull(oConsulta)
+        Assert.True(String.IsNullOrEmpty(oConsulta.errCode), oConsulta.errDescription)
+        Assert.NotNull(oConsulta.lstFacturasEmitidas)
+        Dim lst = oConsulta.lstFacturasEmitidas.FindAll(Function(f) f.ife_eminum.StartsWith(cSerie))
+        Assert.Single(lst)
+        Assert.Equal(cSerie & "-1", lst(0).ife_eminum)
+        Assert.Equal(cCsv, lst(0).aeatCSV)
+        Assert.Equal("Correcta", lst(0).aeatEstado)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        oData.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id in (select ife_id from Inv_Emitida where ife_acy_id = @acy)", aKey)
+        oData.M_DBSQLWrite("delete from Inv_EmitidaIva where ifv_ife_id in (select ife_id from Inv_Emitida where ife_acy_id = @acy)", aKey)
+        oData.M_DBSQLWrite("delete from Inv_Emitida where ife_acy_id = @acy", aKey)
+        oData.M_DBSQLWrite("delete from Sys_Comm where scm_acy_id = @acy", aKey)
+        oData.M_DBSQLWrite("delete from Sys_EndPoint where sep_scc_id = @acy", aKey)
+        oData.M_DBSQLWrite("delete from Sys_CommCfg where scc_acy_id = @acy", aKey)
+        oData.M_DBSQLWrite("delete from Acc_Company where acy_id = @acy", aKey)
+    End Sub
+
+End Class
