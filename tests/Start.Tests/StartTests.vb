@@ -21,9 +21,13 @@ Public Class StartTests
     <Fact>
     Public Sub MainWindow_OpensConnectedToPostgreSQLWithTheSeededCompany()
         ' The program starts as its start command starts it: CyriNex.exe as the entry assembly, in
-        ' its folder, which holds config\SQLConfig.xml.
+        ' its folder, which holds config\SQLConfig.xml. It takes its first argument (here the test
+        ' host's) as the name of a stored connection, so that one is stored.
         Dim cDir As String = AppContext.BaseDirectory
         Environment.CurrentDirectory = cDir
+        Dim oCfg As New QuaneDex.ETConenctionsCfg
+        oCfg.dtGrdConexiones.Rows.Add(1, Environment.GetCommandLineArgs()(1), "127.0.0.1:55432", "cyrinex", False, "cyrinex", "cyrinex", "")
+        oCfg.SaveFile(cDir)
         Dim oDomain As AppDomain = AppDomain.CreateDomain("CyriNex", Nothing,
             New AppDomainSetup With {.ApplicationBase = cDir, .ConfigurationFile = IO.Path.Combine(cDir, "CyriNex.exe.config")})
         Dim oThread As New Threading.Thread(Sub() oDomain.ExecuteAssembly(IO.Path.Combine(cDir, "CyriNex.exe")))
