@@ -83,6 +83,28 @@ Public Class Screens
         Return CType(oForm, T)
     End Function
 
+    ''' <summary>
+    ''' A value typed or picked in a control (its M_SetValue, late bound to the control's overload).
+    ''' </summary>
+    Public Shared Sub Teclea(oForm As Object, cName As String, oValue As Object)
+        Dim oCtl As Object = Ctl(Of Object)(oForm, cName)
+        oCtl.M_SetValue(oValue)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Archivo > Guardar (the window stays open).
+    ''' </summary>
+    Public Function Guarda() As Boolean
+        ' As ET_F_Main.M_App_Save, which also swallows what the save throws.
+        Dim oForm = CType(Main.ActiveMdiChild, QuaneDex.ET_F_Edit)
+        oForm.Validate()
+        Dim lOk = oForm.M_DBSave(True)
+        Application.DoEvents()
+        Check()
+        Return lOk
+    End Function
+
     Public Shared Function Ctl(Of T)(oForm As Object, cName As String) As T
         Dim oProp = oForm.GetType.GetProperty(cName, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
         Return CType(oProp.GetValue(oForm, Nothing), T)
