@@ -5,8 +5,11 @@ set -euo pipefail
 cd "$(dirname "$0")/.."
 [ -f 010_CyriNex/src/bin/Debug/CyriNex.exe ] || scripts/setup.sh
 scripts/db.sh
+scripts/erp.sh
 scripts/standins.sh
 cd 010_CyriNex/src/bin/Debug
-export MONO_IOMAP=all
+# The import batch is also written to c:\syvovan (a folder beside the program here).
+mkdir -p 'c:/syvovan'
+export MONO_IOMAP=all LANG=es_ES.UTF-8
 if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a mono CyriNex.exe "$@"; fi
 exec mono CyriNex.exe "$@"

@@ -4,7 +4,8 @@
 set -euo pipefail
 cd "$(dirname "$0")/.."
 scripts/setup.sh
-[ -x scripts/db.sh ] && scripts/db.sh
+scripts/db.sh
+scripts/erp.sh
 [ -x scripts/standins.sh ] && scripts/standins.sh
-export MONO_IOMAP=all
-xvfb-run -a dotnet test CyriNex.slnx -nologo --no-build
+export MONO_IOMAP=all LANG=es_ES.UTF-8
+xvfb-run -a dotnet test CyriNex.slnx -nologo --no-build -m:1

@@ -280,6 +280,19 @@ Friend Class ET_PSQL
             Next
         End If
 
+        ' A batch whose statements SQL Server separates with blanks only: each INSERT, UPDATE or
+        ' DELETE outside brackets starts a statement, unless "for", "on" or "do" comes before it.
+        For Each oStart As Match In Regex.Matches(cText, "\b(insert|update|delete)\b", RegexOptions.IgnoreCase).Cast(Of Match).Reverse()
+            Dim cBefore As String = cText.Substring(0, oStart.Index).TrimEnd()
+            If cBefore.Length > 0 AndAlso cBefore.Count(Function(c) c = "("c) = cBefore.Count(Function(c) c = ")"c) AndAlso
+               Not Regex.IsMatch(cBefore, "([(;]|\b(for|on|do))$", RegexOptions.IgnoreCase) Then
+                cText = cBefore & "; " & cText.Substring(oStart.Index)
+            End If
+        Next
+
+        ' LIKE compares without case, as SQL Server's collation does.
+        cText = Regex.Replace(cText, "\blike\b", "ilike", RegexOptions.IgnoreCase)
+
         Return Regex.Replace(cText, ChrW(1) & "(\d+)" & ChrW(1), Function(m) aLiterals(CInt(m.Groups(1).Value)))
     End Function
 

@@ -9,14 +9,13 @@ Public Class Inv_EmitidaInmEdi
 
     Private Sub Inv_EmitidaRecEdi_E_LoadAfterDBCreate() Handles Me.E_LoadAfterDBCreate
 
-        ' Assumes the parent form is an Inv_EmitidaEdi; the save and setup handlers read this
-        ' field.
-        oInvEmitidaEdi = Me.P_ParentForm
+        ' Nothing when the import review opens the form, which then shows the data read-only.
+        oInvEmitidaEdi = TryCast(Me.P_ParentForm, Inv_EmitidaEdi)
 
     End Sub
 
     Private Sub Inv_EmitidaInmEdi_E_DataHasBeenSavedInParent() Handles Me.E_DataHasBeenSavedInParent
-        oInvEmitidaEdi.M_CargaRegistroInmuebles()
+        oInvEmitidaEdi?.M_CargaRegistroInmuebles()
     End Sub
 
     Private Sub Inv_EmitidaInmEdi_E_SetUp() Handles Me.E_SetUp
@@ -35,12 +34,13 @@ Public Class Inv_EmitidaInmEdi
 
         '' Para deshabilitar los controles en modo de sólo lectura
       
-        If Not oInvEmitidaEdi.P_Emitida.ife_pencom = CboInmueblesSituacion.P_Enabled Then
+        Dim lEnabled As Boolean = oInvEmitidaEdi IsNot Nothing AndAlso oInvEmitidaEdi.P_Emitida.ife_pencom
+        If Not lEnabled = CboInmueblesSituacion.P_Enabled Then
             For Each ctr As Control In Me.Controls
                 If M_HasProperty(ctr, "P_Enabled") Then
-                    CYRINEX_SetEnabledControl(ctr, oInvEmitidaEdi.P_Emitida.ife_pencom)
+                    CYRINEX_SetEnabledControl(ctr, lEnabled)
                 Else
-                    ctr.Enabled = oInvEmitidaEdi.P_Emitida.ife_pencom
+                    ctr.Enabled = lEnabled
                 End If
             Next
         End If

@@ -4,23 +4,24 @@ Public Class Inv_EmitidaRecEdi
 
 #Region "Events"
     Private Sub Inv_EmitidaRecEdi_E_DataHasBeenSavedInParent() Handles Me.E_DataHasBeenSavedInParent
-        oInvEmitidaEdi.M_CargaRegistroRectificativas(True)
+        oInvEmitidaEdi?.M_CargaRegistroRectificativas(True)
     End Sub
     Private Sub Inv_EmitidaRecEdi_E_LoadAfterDBCreate() Handles Me.E_LoadAfterDBCreate
-        ' The parent must be an Inv_EmitidaEdi; later handlers rely on this reference.
-        oInvEmitidaEdi = CType(Me.P_ParentForm, Inv_EmitidaEdi)
+        ' Nothing when the import review opens the form, which then shows the data read-only.
+        oInvEmitidaEdi = TryCast(Me.P_ParentForm, Inv_EmitidaEdi)
     End Sub
 #End Region
 #Region "Methods"
     Private Sub SetControlsEnabled()
         ' The number box stands for every control: the loop runs only when ife_pencom differs from
         ' its state.
-        If oInvEmitidaEdi.P_Emitida.ife_pencom <> TxtRectificativaNumero.P_Enabled Then
+        Dim lEnabled As Boolean = oInvEmitidaEdi IsNot Nothing AndAlso oInvEmitidaEdi.P_Emitida.ife_pencom
+        If lEnabled <> TxtRectificativaNumero.P_Enabled Then
             For Each oControl As Control In Me.Controls
                 If Me.M_HasProperty(oControl, "P_Enabled") Then
-                    CYRINEX_SetEnabledControl(oControl, oInvEmitidaEdi.P_Emitida.ife_pencom)
+                    CYRINEX_SetEnabledControl(oControl, lEnabled)
                 Else
-                    oControl.Enabled = oInvEmitidaEdi.P_Emitida.ife_pencom
+                    oControl.Enabled = lEnabled
                 End If
             Next
         End If

@@ -124,8 +124,7 @@ INSERT INTO Sys_Tab2 (tb2_id, tb2_tb1_id, tb2_code, tb2_name) VALUES
     (20006, 2001, 6, 'Cobros en metálico'), (20007, 2001, 7, 'Bienes de inversión'),
     (20008, 2001, 8, 'Operaciones de seguros'), (20009, 2001, 9, 'Agencias de viajes'),
     (20010, 2001, 100, 'Url'),
-    (30011, 3001, 1, 'Facturas emitidas'), (30012, 3001, 2, 'Facturas recibidas'), (30013, 3001, 3, 'Cobros'),
-    (30014, 3001, 4, 'Pagos');
+    (30011, 3001, 1, 'ERP Velvovex'), (30012, 3001, 2, 'Fichero XML AEAT'), (30013, 3001, 3, 'Fichero de texto');
 
 CREATE TABLE Sys_SearchForms (
     syf_id integer PRIMARY KEY, syf_text varchar(100) NOT NULL DEFAULT '', syf_assemb varchar(60) NOT NULL DEFAULT '',
@@ -192,8 +191,8 @@ CREATE TABLE Acc_Company (
     acy_odbcro varchar(100) DEFAULT '',
     acy_syu_cr integer NOT NULL DEFAULT 1, acy_dat_cr timestamp NOT NULL DEFAULT localtimestamp,
     acy_syu_mo integer NOT NULL DEFAULT 1, acy_dat_mo timestamp NOT NULL DEFAULT localtimestamp);
-INSERT INTO Acc_Company (acy_id, acy_code, acy_name, acy_abrev, acy_addres, acy_zip, acy_city, acy_provin, acy_color, acy_predet)
-VALUES (1, 'B00000000', 'Empresa de pruebas, S.L.', 'PRUEBAS', 'Calle Mayor, 1', '28001', 'Madrid', 'Madrid', 15790320, 1);
+INSERT INTO Acc_Company (acy_id, acy_code, acy_name, acy_abrev, acy_addres, acy_zip, acy_city, acy_provin, acy_color, acy_predet, acy_odbcro)
+VALUES (1, 'B00000000', 'Empresa de pruebas, S.L.', 'PRUEBAS', 'Calle Mayor, 1', '28001', 'Madrid', 'Madrid', 15790320, 1, 'Velvovex');
 
 -- Comunicaciones: scc_mode 1 = real (sep_demo 0), 2 = pruebas (sep_demo 1); scc_agenci 1 = AEAT.
 CREATE TABLE Sys_CommCfg (

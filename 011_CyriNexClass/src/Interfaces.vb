@@ -201,11 +201,11 @@ Partial Public Module Interfaces
         ''' Placeholders are id, company, process type and user; the creation date is set by the
         ''' server with getdate().
         ''' </summary>
-        Private Const strInsertInxProc As String = "Insert into Inx_Proc (ixp_id, ixp_acy_id, ixp_003001, ixp_syu_cr, ixp_dat_cr) values ({0},{1},{2},{3},getdate());"
+        Private Const strInsertInxProc As String = "Insert into Inx_Proc (ixp_id, ixp_acy_id, ixp_003001, ixp_syu_cr, ixp_dat_cr) values ({0},{1},{2},{3},getdate())"
         ''' <summary>
         ''' Placeholders are row id, process id, type code and item id.
         ''' </summary>
-        Private Const strInsertInxProcX As String = "Insert into Inx_X (ixx_id, ixx_ixp_id, ixx_001001, ixx_ifx_id) values ({0}, {1}, {2}, {3});"
+        Private Const strInsertInxProcX As String = "Insert into Inx_X (ixx_id, ixx_ixp_id, ixx_001001, ixx_ifx_id) values ({0}, {1}, {2}, {3})"
 
 
 #Region " .Save "

@@ -24,6 +24,7 @@ Public Class ImportTests
             "delete from Inv_Emitida where ife_acy_id = @acy",
             "delete from Inv_Recibida where ifr_acy_id = @acy",
             "delete from Inv_CobroMetalico where icm_acy_id = @acy",
+            "delete from Inv_Comm where ifm_ifx_id in (select ixx_ifx_id from Inx_X inner join Inx_Proc on ixx_ixp_id = ixp_id where ixp_acy_id = @acy)",
             "delete from Inx_X where ixx_ixp_id in (select ixp_id from Inx_Proc where ixp_acy_id = @acy)",
             "delete from Inx_Proc where ixp_acy_id = @acy",
             "delete from Acc_Company where acy_id = @acy",
@@ -76,7 +77,8 @@ Public Class ImportTests
     <Fact>
     Public Sub CsvRecibidas_SeGuardanConSusIvas()
         Dim oCsv = Csv("FacturasRecibidas.txt")
-        Assert.Single(oCsv.lstFacturasRecibidas)
+        ' Without PERIODO/EJERCICIO columns the period comes from the accounting date (FECHA_CONT).
+        Assert.Equal(2026, CInt(oCsv.lstFacturasRecibidas.Single.ifr_ejerci))
 
         oCsv.M_Save()
         Assert.False(oCsv.P_HayError, String.Join(Environment.NewLine, lstMensajes))

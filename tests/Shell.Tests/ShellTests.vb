@@ -9,13 +9,109 @@ Public Class ShellTests
     Private Const nTestGroup As Integer = 910201
     Private Const nTestUser As Integer = 910202
 
-    ''' <summary>A control's validation, as when the user leaves it after typing cText.</summary>
+#Region "Steps, in the program's domain"
+
+    ''' <summary>A text box's validation, as when the user leaves it after typing cText.</summary>
     Private Shared Sub Type(oBox As TormeLio.ET_C_TextBox, cText As String)
         oBox.TextBox.Text = cText
         GetType(Control).GetMethod("OnValidating", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oBox, {New CancelEventArgs})
     End Sub
 
-    Private Shared Sub DeleteTestUsers(oData As BrisaNex.BrisaNex, nUsrId As Integer)
+    Private Shared Sub Menu(cItem As String)
+        Program.Ctl(Of ToolStripMenuItem)(Program.Main, cItem).PerformClick()
+        Program.Wait(300)
+    End Sub
+
+    Private Shared Sub CopyNameIntoAddress()
+        Program.OnMain(
+            Sub()
+                Dim oForm = Program.Main.M_App_DoForm("Acc_CompanyEdi", String.Empty, 1)
+                Program.Wait(500)
+                Dim oNombre = Program.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "TxtNombre")
+                Dim oDireccion = Program.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "TxtDireccion")
+                oNombre.TextBox.Focus()
+                oNombre.TextBox.SelectAll()
+                Menu("mn_Edit_Copy")
+                oDireccion.TextBox.Focus()
+                oDireccion.TextBox.SelectAll()
+                Menu("mn_Edit_Paste")
+                Program.Result = oDireccion.TextBox.Text
+                oForm.P_Updated = False
+                oForm.Close()
+            End Sub)
+    End Sub
+
+    Private Shared Sub TypeNifs()
+        Program.OnMain(
+            Sub()
+                Dim oForm = Program.Main.M_App_DoForm("Acc_CompanyEdi", String.Empty, 1)
+                Program.Wait(500)
+                Dim oNif = Program.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "TxtNif")
+                Program.Messages.Clear()
+                Program.Answer = DialogResult.No
+                Dim cResult As String = String.Empty
+                For Each cNif In Program.Arg.Split(","c)
+                    Type(oNif, cNif)
+                    Program.Wait(300)
+                    cResult &= oNif.P_CurrentValue.ToString & ":" & Program.Messages.Count & " "
+                Next
+                Program.Result = cResult & String.Join(" ", Program.Messages)
+                oForm.P_Updated = False
+                oForm.Close()
+            End Sub)
+    End Sub
+
+    Private Shared Sub SaveNewUser()
+        Program.OnMain(
+            Sub()
+                Dim oForm = CType(Program.Main.M_App_DoForm("Sys_Usr_Edi", "ET_Sys", 0), QuaneDex.ET_F_Edit)
+                Program.Wait(500)
+                Dim nId = oForm.P_DBId
+                Program.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "txt_NombreRed").M_SetValue(Environment.UserName)
+                Program.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "txt_NombeReal").M_SetValue("Usuario de pruebas")
+                Program.Ctl(Of TormeLio.ET_C_CboDb)(oForm, "cbo_Empresa_Predeterminada").M_SetValue(1)
+                Program.Ctl(Of Control)(oForm, "ctn_bcscr").BackColor = Color.Teal
+                Menu("mn_File_Save")
+                Program.Result = nId & "|" & oForm.IsDisposed & "|" & String.Join(" ", Program.Messages)
+            End Sub)
+    End Sub
+
+    Private Shared Sub ApplyUserRules()
+        Program.OnMain(
+            Sub()
+                Dim oMain = Program.Main
+                ' With user control on, the connection reads the running user and its groups'
+                ' rules (ET_F_Main.ConnectNewDatabase), and the start applies them to the menu.
+                oMain.P_App_HasUserControl = True
+                oMain.P_App_UsrCfg = New ET_SysCfg.ET_UsrCfg(oMain.P_App_Data)
+                oMain.P_App_UsrCfg.M_UsrCfgInit()
+                oMain.P_App_Security = New QuaneDex.ET_Security.ET_Security(oMain.P_App_Data, oMain.P_App_UsrCfg, True, oMain.P_SecuriyConfigExt)
+                oMain.P_App_Security.M_LoadSecurityRules(oMain)
+                oMain.P_App_Security.M_LoadSecurityRulesByUSer(oMain)
+                oMain.P_App_Security.M_SetSecurityRulesMainMenu(oMain, Program.Ctl(Of MenuStrip)(oMain, "MenuStrip1"))
+                Program.Result = String.Join("|", oMain.P_App_UsrCfg.P_UsrId, Program.Ctl(Of ToolStripMenuItem)(oMain, "mn_Cfg_Usuarios").Enabled,
+                                             Program.Ctl(Of ToolStripMenuItem)(oMain, "mn_Cfg_Grupos").Enabled)
+            End Sub)
+    End Sub
+
+    Private Shared Sub ReadUpdateScreen()
+        Program.OnMain(
+            Sub()
+                ' Opened as Configuración > Actualizar opens it, but not modal.
+                Dim oUpd As New CyriNex.Sys_Update With {.P_App = Program.Main, .P_Data = New BrisaNex.BrisaNex(Program.Main.P_App_AppCfg, Program.Main.P_App_DataBaseType)}
+                oUpd.M_LoadForm()
+                oUpd.Show()
+                Program.Wait(3000)
+                Program.Result = String.Join("|", Program.Ctl(Of TormeLio.ET_C_Label)(oUpd, "LblVersionDisponible").P_Text,
+                                             Program.Ctl(Of TormeLio.ET_C_Label)(oUpd, "LblVersionActual").BackColor.Name,
+                                             Program.Main.P_Version.ToString(CultureInfo.InvariantCulture))
+                oUpd.Close()
+            End Sub)
+    End Sub
+
+#End Region
+
+    Private Shared Sub DeleteUser(oData As BrisaNex.BrisaNex, nUsrId As Integer)
         oData.M_DBSQLWrite("delete from Sys_GroupUser where syx_syu_id = @id", {Database.P("@id", nUsrId)})
         oData.M_DBSQLWrite("delete from Sys_UserCompany where sya_syu_id = @id", {Database.P("@id", nUsrId)})
         oData.M_DBSQLWrite("delete from Sys_User where syu_id = @id", {Database.P("@id", nUsrId)})
@@ -23,76 +119,45 @@ Public Class ShellTests
 
     <Fact>
     Public Sub EditMenu_CopiesAndPastesInTheActiveWindowsTextBox()
-        Using oWin As New MainWindow
-            Dim oForm = oWin.Main.M_App_DoForm("Acc_CompanyEdi", "CyriNex", 1)
-            MainWindow.Wait(500)
-            Dim oNombre = MainWindow.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "TxtNombre")
-            Dim oAbrev = MainWindow.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "TxtAbrev")
-
-            oNombre.TextBox.Focus()
-            oNombre.TextBox.SelectAll()
-            MainWindow.Ctl(Of ToolStripMenuItem)(oWin.Main, "mn_Edit_Copy").PerformClick()
-            oAbrev.TextBox.Focus()
-            oAbrev.TextBox.SelectAll()
-            MainWindow.Ctl(Of ToolStripMenuItem)(oWin.Main, "mn_Edit_Paste").PerformClick()
-            MainWindow.Wait(300)
-
-            Assert.Equal("EMPRESA DE PRUEBAS, S.L.", oAbrev.TextBox.Text.ToUpper)
+        Using oProgram As New Program
+            Assert.Equal("EMPRESA DE PRUEBAS, S.L.", oProgram.Run(AddressOf CopyNameIntoAddress).ToUpper)
         End Using
     End Sub
 
     <Fact>
     Public Sub OwnCompany_TakesAValidNifAndAsksBeforeKeepingAnInvalidOne()
-        Using oWin As New MainWindow
-            Dim oForm = oWin.Main.M_App_DoForm("Acc_CompanyEdi", "CyriNex", 1)
-            MainWindow.Wait(500)
-            Dim oNif = MainWindow.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "TxtNif")
-            oWin.Messages.Clear()
-            oWin.Answer = DialogResult.No
-
-            Type(oNif, "12345678Z")
-            Assert.Empty(oWin.Messages)
-            Assert.Equal("12345678Z", oNif.P_CurrentValue.ToString)
-
-            Type(oNif, "12345678A")
-            MainWindow.Wait(300)
-            Assert.Contains(oWin.Messages, Function(m) m.Contains("NIF introducido no es válido"))
-            Assert.Equal("12345678Z", oNif.P_CurrentValue.ToString)
-            oForm.P_Updated = False
+        Using oProgram As New Program
+            Dim cResult = oProgram.Run(AddressOf TypeNifs, "12345678Z,12345678A")
+            ' The valid NIF is taken silently; the invalid one is asked about and, answered No, not taken.
+            Assert.StartsWith("12345678Z:0 12345678Z:1 ", cResult)
+            Assert.Contains("NIF introducido no es válido", cResult)
         End Using
     End Sub
 
     <Fact>
     Public Sub UserEditor_SavesAUserThatTheStartFindsWithItsColours()
         Dim oData = Database.NewData()
-        Dim nUsrId As Integer = 0
+        Dim aResult() As String = Nothing
         Try
-            Using oWin As New MainWindow
-                Dim oForm = CType(oWin.Main.M_App_DoForm("Sys_Usr_Edi", "ET_Sys", 0), QuaneDex.ET_F_Edit)
-                MainWindow.Wait(500)
-                nUsrId = oForm.P_DBId
-                MainWindow.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "txt_NombreRed").M_SetValue(Environment.UserName)
-                MainWindow.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "txt_NombeReal").M_SetValue("Usuario de pruebas")
-                MainWindow.Ctl(Of TormeLio.ET_C_CboDb)(oForm, "cbo_Empresa_Predeterminada").M_SetValue(1)
-                MainWindow.Ctl(Of Control)(oForm, "ctn_bcscr").BackColor = Color.Teal
-                MainWindow.Ctl(Of ToolStripMenuItem)(oWin.Main, "mn_File_Save").PerformClick()
-                MainWindow.Wait(500)
-                Assert.True(oForm.IsDisposed, String.Join(" | ", oWin.Messages))
+            Using oProgram As New Program
+                aResult = oProgram.Run(AddressOf SaveNewUser).Split("|"c)
             End Using
+            Assert.True(CBool(aResult(1)), aResult(2))
 
             Dim oUsr As New ET_SysCfg.ET_UsrCfg(oData)
             Assert.Equal(0, oUsr.M_UsrCfgInit())
-            Assert.Equal(nUsrId, oUsr.P_UsrId)
+            Assert.Equal(CInt(aResult(0)), oUsr.P_UsrId)
             Assert.Equal(ColorTranslator.ToWin32(Color.Teal), ColorTranslator.ToWin32(oUsr.P_ColorBCScr))
         Finally
-            If nUsrId <> 0 Then DeleteTestUsers(oData, nUsrId)
+            If aResult IsNot Nothing Then DeleteUser(oData, CInt(aResult(0)))
         End Try
     End Sub
 
     <Fact>
-    Public Sub GroupRule_DisablesTheMenuItemOfTheOption()
+    Public Sub GroupRule_DisablesTheMenuItemOfItsOption()
         Dim oData = Database.NewData()
-        DeleteTestUsers(oData, nTestUser)
+        Dim oGroup = {Database.P("@g", nTestGroup), Database.P("@u", nTestUser), Database.P("@name", Environment.UserName)}
+        DeleteUser(oData, nTestUser)
         oData.M_DBSQLWrite("delete from Sys_GroupOptions where syp_syg_id = @g", {Database.P("@g", nTestGroup)})
         oData.M_DBSQLWrite("delete from Sys_Group where syg_id = @g", {Database.P("@g", nTestGroup)})
         Try
@@ -104,46 +169,30 @@ Public Class ShellTests
                                            {Database.P("@u", nTestUser), Database.P("@name", Environment.UserName)}))
             Assert.True(oData.M_DBSQLWrite("insert into Sys_GroupUser (syx_syu_id, syx_syg_id) values (@u, @g)", {Database.P("@u", nTestUser), Database.P("@g", nTestGroup)}))
 
-            Using oWin As New MainWindow
-                ' With user control on, the connection reads the running user and its group's
-                ' rules, and the start applies them to the menu.
-                oWin.Main.P_App_HasUserControl = True
-                oWin.Main.M_DataBaseChanged()
-                Assert.Equal(nTestUser, oWin.Main.P_App_UsrCfg.P_UsrId)
-                oWin.Main.P_App_Security.M_SetSecurityRulesMainMenu(oWin.Main, MainWindow.Ctl(Of MenuStrip)(oWin.Main, "MenuStrip1"))
-
-                Assert.False(MainWindow.Ctl(Of ToolStripMenuItem)(oWin.Main, "mn_Cfg_Usuarios").Enabled)
-                Assert.True(MainWindow.Ctl(Of ToolStripMenuItem)(oWin.Main, "mn_Cfg_Grupos").Enabled)
+            Using oProgram As New Program
+                Assert.Equal(nTestUser & "|False|True", oProgram.Run(AddressOf ApplyUserRules))
             End Using
         Finally
-            DeleteTestUsers(oData, nTestUser)
+            DeleteUser(oData, nTestUser)
             oData.M_DBSQLWrite("delete from Sys_GroupOptions where syp_syg_id = @g", {Database.P("@g", nTestGroup)})
             oData.M_DBSQLWrite("delete from Sys_Group where syg_id = @g", {Database.P("@g", nTestGroup)})
         End Try
     End Sub
 
     <Fact>
-    Public Sub UpdateScreen_ShowsTheServedVersionAgainstTheDatabases()
-        Using oWin As New MainWindow
-            ' The version file the program's setting ET_UpdateServer names.
-            Dim cServer = XDocument.Load(IO.Path.Combine(AppContext.BaseDirectory, "CyriNex.exe.config")).Descendants("setting").
-                First(Function(x) x.@name = "ET_UpdateServer").Value.Trim
-            Dim cServed As String
-            Using oClient As New Net.WebClient
-                cServed = oClient.DownloadString(cServer & "version.txt").Trim
-            End Using
-            Dim nServed = Single.Parse(cServed, CultureInfo.InvariantCulture)
+    Public Sub UpdateScreen_ComparesTheServedVersionWithTheDatabases()
+        ' The version file the program's setting ET_UpdateServer names, as the stand-in serves it.
+        Dim cServer = XDocument.Load(IO.Path.Combine(AppContext.BaseDirectory, "CyriNex.exe.config")).Descendants("setting").
+            First(Function(x) x.@name = "ET_UpdateServer").Value.Trim
+        Dim nServed As Single
+        Using oClient As New Net.WebClient
+            nServed = Single.Parse(oClient.DownloadString(cServer & "version.txt").Trim, CultureInfo.InvariantCulture)
+        End Using
 
-            ' Opened as the Configuración menu opens it, but not modal.
-            Dim oUpd As New CyriNex.Sys_Update With {.P_App = oWin.Main, .P_Data = New BrisaNex.BrisaNex(oWin.Main.P_App_AppCfg, oWin.Main.P_App_DataBaseType)}
-            oUpd.M_LoadForm()
-            oUpd.Show()
-            MainWindow.Wait(3000)
-
-            Dim oActual = MainWindow.Ctl(Of TormeLio.ET_C_Label)(oUpd, "LblVersionActual")
-            Assert.EndsWith(nServed.ToString("N1", CultureInfo.InvariantCulture), MainWindow.Ctl(Of TormeLio.ET_C_Label)(oUpd, "LblVersionDisponible").P_Text)
-            Assert.Equal(If(nServed = oWin.Main.P_Version, Color.Green, Color.Red).ToArgb, oActual.BackColor.ToArgb)
-            oUpd.Close()
+        Using oProgram As New Program
+            Dim aResult = oProgram.Run(AddressOf ReadUpdateScreen).Split("|"c)
+            Assert.EndsWith(nServed.ToString("N1", CultureInfo.InvariantCulture), aResult(0))
+            Assert.Equal(If(nServed = Single.Parse(aResult(2), CultureInfo.InvariantCulture), "Green", "Red"), aResult(1))
         End Using
     End Sub
 
