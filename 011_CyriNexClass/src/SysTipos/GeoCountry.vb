@@ -17,7 +17,7 @@ Namespace SysTipos
             _lstGeoCountry = New List(Of Pais)
             ' The whole table is read once here, and later lookups never query again. A NULL name
             ' or ISO code throws on TrimEnd.
-            For Each ro As DataRow In oData.M_DBSQLExec("select ge1_id, ge1_name1, ge1_iso, ge1_ue from Geo_Country", "TMP_COUNTRY").Rows
+            For Each ro As DataRow In oData.M_DBSQLExec("select ge1_id, ge1_name1, ge1_iso, ge1_ue from Geo_Country", "TMP_COUNTRY", False, False, Nothing).Rows
                 _lstGeoCountry.Add(New Pais With {.ge1_id = ro.Item(0), _
                     .ge1_name1 = ro.Field(Of String)(1).TrimEnd, _
                                   .ge1_iso = ro.Field(Of String)(2).TrimEnd, _

@@ -19,7 +19,7 @@ Public Class SysTipoMedio
     Public Sub New(ByRef oData As BrisaNex.BrisaNex)
 
         _lstSysTipoMedio = New List(Of TipoMedio)
-        For Each ro As DataRow In oData.M_DBSQLExec("select stm_id, stm_code, stm_text from Sys_TipoMedio", "TMP_TIPOSMEDIO").Rows
+        For Each ro As DataRow In oData.M_DBSQLExec("select stm_id, stm_code, stm_text from Sys_TipoMedio", "TMP_TIPOSMEDIO", False, False, Nothing).Rows
             ' stm_id must arrive as a Byte column or Field throws. A NULL code or text throws on
             ' TrimEnd.
             _lstSysTipoMedio.Add(New TipoMedio With {.stm_id = ro.Field(Of Byte)(0), .stm_code = ro.Field(Of String)(1).TrimEnd, _
