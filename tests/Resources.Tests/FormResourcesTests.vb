@@ -10,6 +10,7 @@ Public Class FormResourcesTests
 
     <Theory>
     <InlineData("TormeLio", "TormeLio.ET_F_DBTextBox", 0)>
+    <InlineData("TormeLio", "TormeLio.ET_F_CboTab", 0)>
     <InlineData("QuaneDex", "QuaneDex.ET_F_DBConnections", 7)>
     <InlineData("QuaneDex", "QuaneDex.ET_F_Search", 0)>
     <InlineData("QuaneDex", "QuaneDex.ET_F_Browse", 0)>
@@ -69,6 +70,16 @@ Public Class FormResourcesTests
     <InlineData("CyriNex", "CyriNex.Inv_RecibidaRecEdi", 0)>
     <InlineData("CyriNex", "CyriNex.Inx_Importa0", 0)>
     <InlineData("CyriNex", "CyriNex.Inx_ImportaHelp", 18)>
+    <InlineData("CyriNex", "CyriNex.Inx_ImportaEmitida", 13)>
+    <InlineData("CyriNex", "CyriNex.Inx_ImportaRecibida", 9)>
+    <InlineData("CyriNex", "CyriNex.Inx_Importa1", 0)>
+    <InlineData("CyriNex", "CyriNex.Inx_ImportaCobro", 0)>
+    <InlineData("CyriNex", "CyriNex.Inx_ImportaPago", 0)>
+    <InlineData("CyriNex", "CyriNex.Com_Envio", 0)>
+    <InlineData("CyriNex", "CyriNex.Com_EnvioMetalico", 0)>
+    <InlineData("CyriNex", "CyriNex.Com_EnvioSeguros", 0)>
+    <InlineData("CyriNex", "CyriNex.Com_EnvioAgenciaViajes", 0)>
+    <InlineData("CyriNex", "CyriNex.Com_EnvioOpIntracomunitarias", 0)>
     <InlineData("CyriNex", "CyriNex.Inx_ProcesoBus", 3)>
     <InlineData("CyriNex", "CyriNex.Inx_ProcesoEdi", 52)>
     <InlineData("CyriNex", "CyriNex.Sys_About", 0)>
