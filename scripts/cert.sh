@@ -17,6 +17,8 @@ if [ ! -f "$PFX" ]; then
         -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1
     rm -f "$DIR/clave.pem"
 fi
+# The user's certificate store, which the company screen opens (Mono keeps it as a folder).
+mkdir -p "$HOME/.config/.mono/certs/My"
 PGPASSWORD=cyrinex psql -X -q -h 127.0.0.1 -p "${CYRINEX_DB_PORT:-55432}" -U cyrinex -d cyrinex -v ON_ERROR_STOP=1 \
     -v fil="$PFX" -v pas="$(printf %s "$PASS" | base64)" <<'SQL'
 UPDATE Acc_Company SET acy_certyp = 1, acy_cerfil = :'fil', acy_cerpas = :'pas'

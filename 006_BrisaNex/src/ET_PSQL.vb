@@ -236,6 +236,14 @@ Friend Class ET_PSQL
         cText = Regex.Replace(cText, "\[([^\]]+)\]",
                               Function(m) If(Regex.IsMatch(m.Groups(1).Value, "^[A-Za-z_]\w*$"), m.Groups(1).Value, """" & m.Groups(1).Value & """"))
         cText = Regex.Replace(cText, "\b(datepart\s*\(\s*)([A-Za-z]+)(\s*,)", "$1'$2'$3", RegexOptions.IgnoreCase)
+        ' PostgreSQL takes no table prefix on a SET column.
+        cText = Regex.Replace(cText, "\b(update\s+(\w+)\s+set\s+)\2\.", "$1", RegexOptions.IgnoreCase)
+        ' IF <condition> BEGIN select ... END [ELSE select ...] becomes one SELECT giving the same rows.
+        Dim oIf As Match = Regex.Match(cText, "^\s*if\s+(.+?)\s+begin\s+(select\s.+?)\s*;?\s*end\s*;?(?:\s*else\s+(select\s.+?))?\s*;?\s*$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        If oIf.Success Then
+            cText = oIf.Groups(2).Value & " where " & oIf.Groups(1).Value
+            If oIf.Groups(3).Success Then cText &= " union all " & oIf.Groups(3).Value & " where not (" & oIf.Groups(1).Value & ")"
+        End If
         cText = Regex.Replace(cText, "(?<![\w@""])(@?)([A-Za-z_]\w*(?:@\w+)+)",
                               Function(m) If(m.Groups(1).Value = "@", "@" & m.Groups(2).Value.Replace("@", "_"), """" & m.Groups(2).Value.ToLowerInvariant() & """"))
 

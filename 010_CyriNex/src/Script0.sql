@@ -27,6 +27,12 @@ CREATE FUNCTION col_length(text, text) RETURNS integer
        FROM pg_attribute a JOIN pg_class c ON c.oid = a.attrelid
       WHERE c.relname = lower(regexp_replace($1, ''^.*\.'', '''')) AND a.attname = lower($2)
         AND a.attnum > 0 AND NOT a.attisdropped AND c.relkind = ''r'' AND pg_table_is_visible(c.oid)';
+-- sys.columns y object_id('dbo.Tabla'): las columnas de una tabla.
+CREATE SCHEMA sys;
+CREATE VIEW sys.columns AS SELECT attname::text AS name, attrelid::integer AS object_id FROM pg_attribute
+    WHERE attnum > 0 AND NOT attisdropped;
+CREATE FUNCTION object_id(text) RETURNS integer
+    LANGUAGE sql STABLE AS 'SELECT to_regclass(regexp_replace(lower($1), ''^dbo\.'', ''''))::oid::integer';
 
 -- Sistema ------------------------------------------------------------------------------------
 CREATE TABLE Sys_Cfg (n_version numeric(6,2) NOT NULL, d_updated timestamp NOT NULL);
@@ -46,15 +52,73 @@ INSERT INTO Sys_Parameters VALUES
 CREATE TABLE Sys_ParamEdit (
     spe_spr_id integer NOT NULL, spe_contrl varchar(30) NOT NULL DEFAULT '', spe_field varchar(30) NOT NULL DEFAULT '',
     spe_label varchar(60) NOT NULL DEFAULT '', spe_data varchar(250) NOT NULL DEFAULT '', spe_noempt smallint NOT NULL DEFAULT 0);
-INSERT INTO Sys_ParamEdit VALUES (1254, 'Rdo', 'spr_int', 'Control de usuarios', '1=Desactivado,2=Activado', 1);
+INSERT INTO Sys_ParamEdit VALUES (1254, 'ET_C_Rdo', 'spr_int', 'Control de usuarios', 'Desactivado,Activado', 1);
 
+-- Opciones del menú y de los formularios (syo_id = Tag del menú / P_SecurityId / syf_securi). Las 13
+-- columnas van en el orden que leen ET_Security.M_LoadSecurityRules y Sys_Grp_Edi (select *, por posición).
 CREATE TABLE Sys_Options (
     syo_id integer PRIMARY KEY, syo_name varchar(60) NOT NULL DEFAULT '', syo_master integer NOT NULL DEFAULT 0,
-    syo_menu smallint NOT NULL DEFAULT 0, syo_submnu smallint NOT NULL DEFAULT 0, syo_index varchar(20) NOT NULL DEFAULT '',
-    syo_level smallint NOT NULL DEFAULT 0, syo_syl_id integer NOT NULL DEFAULT 0,
+    syo_submnu smallint NOT NULL DEFAULT 0, syo_index varchar(20) NOT NULL DEFAULT '', syo_level smallint NOT NULL DEFAULT 0,
     syo_r_init smallint NOT NULL DEFAULT 1, syo_c_init smallint NOT NULL DEFAULT 1, syo_w_init smallint NOT NULL DEFAULT 1,
     syo_d_init smallint NOT NULL DEFAULT 1, syo_p_init smallint NOT NULL DEFAULT 1, syo_e_init smallint NOT NULL DEFAULT 1,
-    syo_r_nace smallint NOT NULL DEFAULT 1, syo_w_nace smallint NOT NULL DEFAULT 1, syo_p_nace smallint NOT NULL DEFAULT 1);
+    syo_syl_id integer NOT NULL DEFAULT 0);
+INSERT INTO Sys_Options (syo_id, syo_name, syo_master, syo_submnu, syo_index, syo_level) VALUES
+    (1, 'Archivo', 0, 1, '01', 1),
+    (101, 'Cambiar de empresa', 1, 0, '0101', 2),
+    (102, 'Guardar y cerrar', 1, 0, '0102', 2),
+    (103, 'Guardar', 1, 0, '0103', 2),
+    (104, 'Imprimir', 1, 0, '0104', 2),
+    (105, 'Finalizar', 1, 0, '0105', 2),
+    (2, 'Editar', 0, 1, '02', 1),
+    (201, 'Deshacer', 2, 0, '0201', 2),
+    (202, 'Rehacer', 2, 0, '0202', 2),
+    (203, 'Cortar', 2, 0, '0203', 2),
+    (204, 'Copiar', 2, 0, '0204', 2),
+    (205, 'Pegar', 2, 0, '0205', 2),
+    (206, 'Seleccionar todo', 2, 0, '0206', 2),
+    (5, 'Facturas', 0, 1, '03', 1),
+    (501, 'Buscar facturas emitidas', 5, 0, '0301', 2),
+    (502, 'Nueva factura emitida', 5, 0, '0302', 2),
+    (503, 'Buscar facturas recibidas', 5, 0, '0303', 2),
+    (504, 'Nueva factura recibida', 5, 0, '0304', 2),
+    (505, 'Buscar cobros', 5, 0, '0305', 2),
+    (506, 'Buscar pagos', 5, 0, '0306', 2),
+    (507, 'Buscar bienes de inversión', 5, 0, '0307', 2),
+    (508, 'Nuevo bien de inversión', 5, 0, '0308', 2),
+    (509, 'Buscar op. intracomunitarias', 5, 0, '0309', 2),
+    (510, 'Nueva op. intracomunitaria', 5, 0, '0310', 2),
+    (511, 'Buscar cobros en metálico', 5, 0, '0311', 2),
+    (512, 'Nuevo cobro en metálico', 5, 0, '0312', 2),
+    (513, 'Buscar op. de seguros', 5, 0, '0313', 2),
+    (514, 'Nueva op. de seguros', 5, 0, '0314', 2),
+    (515, 'Buscar agencias de viajes', 5, 0, '0315', 2),
+    (516, 'Nueva agencia de viajes', 5, 0, '0316', 2),
+    (6, 'Interfaces', 0, 1, '04', 1),
+    (601, 'Importar datos', 6, 0, '0401', 2),
+    (602, 'Buscar procesos de importación', 6, 0, '0402', 2),
+    (7, 'Comunicaciones', 0, 1, '05', 1),
+    (701, 'Configurar comunicaciones', 7, 0, '0501', 2),
+    (702, 'Enviar datos pendientes', 7, 0, '0502', 2),
+    (703, 'Consultar datos informados', 7, 0, '0503', 2),
+    (704, 'Buscar procesos de comunicación', 7, 0, '0504', 2),
+    (1000, 'Informes y listados', 0, 1, '06', 1),
+    (1001, 'Informes y listados generales', 1000, 0, '0601', 2),
+    (8, 'Configuración', 0, 1, '07', 1),
+    (801, 'Grupos de usuarios', 8, 0, '0701', 2),
+    (802, 'Usuarios', 8, 0, '0702', 2),
+    (803, 'Colores', 8, 0, '0703', 2),
+    (805, 'Tablas auxiliares', 8, 0, '0704', 2),
+    (806, 'Parámetros del sistema', 8, 0, '0705', 2),
+    (807, 'Conexión a la base de datos', 8, 0, '0706', 2),
+    (808, 'Informes de servidor', 8, 0, '0707', 2),
+    (810, 'Empresas propias', 8, 0, '0708', 2),
+    (811, 'Textos y mensajes / Conexiones predeterminadas', 8, 0, '0709', 2),
+    (812, 'Actualizar', 8, 0, '0710', 2),
+    (3, 'Ventana', 0, 1, '08', 1),
+    (301, 'Cascada', 3, 0, '0801', 2),
+    (302, 'Organizar horizontal', 3, 0, '0802', 2),
+    (303, 'Organizar vertical', 3, 0, '0803', 2),
+    (304, 'Maximizar ventana activa', 3, 0, '0804', 2);
 
 CREATE TABLE Sys_Group (syg_id integer PRIMARY KEY, syg_name varchar(60) NOT NULL DEFAULT '');
 INSERT INTO Sys_Group VALUES (1, 'Administradores');
