@@ -34,6 +34,21 @@ Public Class Inv_AgenciaViajesBus
             End If
         Next
     End Sub
+    ''' <summary>
+    ''' Borra la operación de la agencia de viajes y sus partes de comunicación.
+    ''' </summary>
+    Private Sub Inv_AgenciaViajesBus_E_Delete(nId As Integer) Handles Me.E_Delete
+
+        Dim daSqlParam(0) As SqlClient.SqlParameter
+
+        daSqlParam(0) = New SqlClient.SqlParameter("loiavid", SqlDbType.Int)
+        daSqlParam(0).Value = nId
+
+        P_Data.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id = @loiavid" _
+                            & " delete from Inv_AgenciaViajes where iav_id = @loiavid", daSqlParam)
+
+    End Sub
+
     Private Sub Inv_AgenciaViajesBus_E_GetSQL() Handles Me.E_GetSQL
 
 

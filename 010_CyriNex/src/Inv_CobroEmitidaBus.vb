@@ -72,7 +72,7 @@ Public Class Inv_CobroEmitidaBus
 
         ' Single quotes are stripped before the value goes into the SQL, so "O'Neil" is searched
         ' as "ONeil".
-        If chk_ReceptorNif.P_CurrentValue = 1 Then P_SQL += " and Inv_Emitida.ife_eminif = '" + CStr(ReceptorNif.P_CurrentValue).Replace("'", "") + "'"
+        If chk_ReceptorNif.P_CurrentValue = 1 Then P_SQL += " and Inv_Emitida.ife_recnif = '" + CStr(ReceptorNif.P_CurrentValue).Replace("'", "") + "'"
         ' Prefix match: "ACME" also finds "ACME SL".
         If chk_ReceptorNombre.P_CurrentValue = 1 Then P_SQL += " and Inv_Emitida.ife_recnom like '" + CStr(ReceptorNombre.P_CurrentValue).Replace("'", "") + "%'"
         ' Date bounds are inclusive at both ends.

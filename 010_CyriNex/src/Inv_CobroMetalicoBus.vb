@@ -37,6 +37,21 @@ Public Class Inv_CobroMetalicoBus
 
 #Region "Metodos"
 
+    ''' <summary>
+    ''' Borra el cobro en metálico y sus partes de comunicación.
+    ''' </summary>
+    Private Sub Inv_CobroMetalicoBus_E_Delete(nId As Integer) Handles Me.E_Delete
+
+        Dim daSqlParam(0) As SqlClient.SqlParameter
+
+        daSqlParam(0) = New SqlClient.SqlParameter("loicmid", SqlDbType.Int)
+        daSqlParam(0).Value = nId
+
+        P_Data.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id = @loicmid" _
+                            & " delete from Inv_CobroMetalico where icm_id = @loicmid", daSqlParam)
+
+    End Sub
+
     Private Sub Inv_CobroMetalicoBus_E_GetSQL() Handles Me.E_GetSQL
         '---------------------------------------------------------------------------
         ' 2015.11.017 Estado de envio añadidas funcionalidades de auditora

@@ -62,6 +62,28 @@ Public Class Inv_EmitidaBus
 
     End Sub
 
+    ''' <summary>
+    ''' Borra la factura con sus tablas de detalle, sus cobros y los partes de comunicación
+    ''' de ambos.
+    ''' </summary>
+    Private Sub Inv_EmitidaBus_E_Delete(nId As Integer) Handles Me.E_Delete
+
+        Dim daSqlParam(0) As SqlClient.SqlParameter
+
+        daSqlParam(0) = New SqlClient.SqlParameter("loifeid", SqlDbType.Int)
+        daSqlParam(0).Value = nId
+
+        P_Data.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id = @loifeid or ifm_ifx_id in (select ice_id from Inv_CobroEmitida where ice_ife_id = @loifeid)" _
+                            & " delete from Inv_CobroEmitida where ice_ife_id = @loifeid" _
+                            & " delete from Inv_EmitidaIva where ifv_ife_id = @loifeid" _
+                            & " delete from Inv_EmitidaRec where ifr_ife_id = @loifeid" _
+                            & " delete from Inv_EmitidaRecNum where irt_ife_id = @loifeid" _
+                            & " delete from Inv_EmitidaInm where ifi_ife_id = @loifeid" _
+                            & " delete from Inv_EmitidaAgr where ifg_ife_id = @loifeid" _
+                            & " delete from Inv_Emitida where ife_id = @loifeid", daSqlParam)
+
+    End Sub
+
     Private Sub Inv_EmitidaBus_E_GetSQL() Handles Me.E_GetSQL
 
         ' estado and estadoAEAT both come from the newest Inv_Comm row; estadoAEAT is '' when

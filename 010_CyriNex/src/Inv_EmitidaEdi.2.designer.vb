@@ -302,7 +302,7 @@ Partial Public Class Inv_EmitidaEdi
         Me.GrdRectificativaNumeros.P_GrdFields.Add(CType(resources.GetObject("GrdRectificativaNumeros.P_GrdFields"), TormeLio.ET_C_Grid.GrdField))
         Me.GrdRectificativaNumeros.P_GrdFields.Add(CType(resources.GetObject("GrdRectificativaNumeros.P_GrdFields1"), TormeLio.ET_C_Grid.GrdField))
         Me.GrdRectificativaNumeros.P_GrdHeaders = Nothing
-        Me.GrdRectificativaNumeros.P_GrdIdColumn = "ifi_id"
+        Me.GrdRectificativaNumeros.P_GrdIdColumn = "irt_id"
         Me.GrdRectificativaNumeros.P_GrdImageList = Nothing
         Me.GrdRectificativaNumeros.P_GrdTable = ""
         Me.GrdRectificativaNumeros.P_IgnoreUpdates = False

@@ -160,7 +160,7 @@ Public Class Inv_EmitidaIvaEdi
         P_EmitidaIva.M_RefreshControls()
     End Sub
 
-    Private Sub CboTipoIva_E_ResetCombo() Handles CboTipoIva.E_ResetCombo, CboRecargoTipoIva.E_ResetCombo
+    Private Sub CboTipoIva_E_ResetCombo() Handles CboTipoIva.E_ResetCombo
         CboTipoIva.M_ResetCombo(_WinMain.P_SysTipoIva.M_GetDatatable(Nothing), 1)
     End Sub
 

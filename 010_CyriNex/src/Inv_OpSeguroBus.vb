@@ -68,6 +68,21 @@ Public Class Inv_OpSeguroBus
         Next
     End Sub
     ''' <summary>
+    ''' Borra la operación de seguros y sus partes de comunicación.
+    ''' </summary>
+    Private Sub Inv_OpSeguroBus_E_Delete(nId As Integer) Handles MyBase.E_Delete
+
+        Dim daSqlParam(0) As SqlClient.SqlParameter
+
+        daSqlParam(0) = New SqlClient.SqlParameter("loiosid", SqlDbType.Int)
+        daSqlParam(0).Value = nId
+
+        P_Data.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id = @loiosid" _
+                            & " delete from Inv_OpSeguro where ios_id = @loiosid", daSqlParam)
+
+    End Sub
+
+    ''' <summary>
     ''' Both status columns and both status filters read the latest Inv_Comm row by ifm_dat_cr, so a
     ''' filter compares against the same row the grid shows.
     ''' </summary>

@@ -988,6 +988,7 @@ Partial Class Inv_PagoRecibidaBus
         Me.Controls.Add(Me.chk_EmisorNif)
         Me.Name = "Inv_PagoRecibidaBus"
         Me.P_EditForm = "Inv_PagoRecibidaEdi"
+        Me.P_EnabledNew = False
         Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields"), TormeLio.ET_C_Grid.GrdField))
         Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields1"), TormeLio.ET_C_Grid.GrdField))
         Me.P_GrdFields.Add(CType(resources.GetObject("$this.P_GrdFields2"), TormeLio.ET_C_Grid.GrdField))

@@ -61,6 +61,21 @@ Public Class Inv_PagoRecibidaBus
     ''' The base query is always limited to the active company; inner joins leave out payments
     ''' without a matching invoice, invoice type or payment medium.
     ''' </summary>
+    ''' <summary>
+    ''' Borra el pago y sus partes de comunicación.
+    ''' </summary>
+    Private Sub Inv_PagoRecibidaBus_E_Delete(nId As Integer) Handles Me.E_Delete
+
+        Dim daSqlParam(0) As SqlClient.SqlParameter
+
+        daSqlParam(0) = New SqlClient.SqlParameter("loicrid", SqlDbType.Int)
+        daSqlParam(0).Value = nId
+
+        P_Data.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id = @loicrid" _
+                            & " delete from Inv_PagoRecibida where icr_id = @loicrid", daSqlParam)
+
+    End Sub
+
     Private Sub Inv_PagoRecibidaBus_E_GetSQL() Handles Me.E_GetSQL
 
         'Formación SQL
@@ -172,7 +187,7 @@ Public Class Inv_PagoRecibidaBus
     End Sub
     Private Sub CboTipoFactura_E_ResetCombo() Handles TipoFactura.E_ResetCombo
 
-        Me.TipoFactura.M_ResetCombo(My.Forms._WinMain.P_SysTipoEmit.M_GetDatatable, 1)
+        Me.TipoFactura.M_ResetCombo(My.Forms._WinMain.P_SysTipoReci.M_GetDatatable, 1)
 
     End Sub
 

@@ -10,6 +10,28 @@ Public Class Inv_RecibidaBus
         InitializeComponent()
     End Sub
 
+    ''' <summary>
+    ''' Borra la factura con sus tablas de detalle, sus pagos y los partes de comunicación
+    ''' de ambos.
+    ''' </summary>
+    Private Sub Inv_RecibidaBus_E_Delete(nId As Integer) Handles Me.E_Delete
+
+        Dim daSqlParam(0) As SqlClient.SqlParameter
+
+        daSqlParam(0) = New SqlClient.SqlParameter("loifrid", SqlDbType.Int)
+        daSqlParam(0).Value = nId
+
+        P_Data.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id = @loifrid or ifm_ifx_id in (select icr_id from Inv_PagoRecibida where icr_ifr_id = @loifrid)" _
+                            & " delete from Inv_PagoRecibida where icr_ifr_id = @loifrid" _
+                            & " delete from Inv_RecibidaIva where irv_ifr_id = @loifrid" _
+                            & " delete from Inv_RecibidaRec where irr_ifr_id = @loifrid" _
+                            & " delete from Inv_RecibidaRecNum where irn_ifr_id = @loifrid" _
+                            & " delete from Inv_RecibidaDua where iru_ifr_id = @loifrid" _
+                            & " delete from Inv_RecibidaAgr where irg_ifr_id = @loifrid" _
+                            & " delete from Inv_Recibida where ifr_id = @loifrid", daSqlParam)
+
+    End Sub
+
     Private Sub Inv_RecibidaBus_E_GetSQL() Handles Me.E_GetSQL
         ' Both status columns read the newest Inv_Comm row by ifm_dat_cr. The left join keeps
         ' invoices with no reply. Their estadoAEAT comes back as '' instead of null.

@@ -73,7 +73,7 @@ Public Class Inv_RecibidaIvaEdi
         P_RecibidaIva.M_RefreshControls()
     End Sub
 
-    Private Sub CboTipoIva_E_ResetCombo() Handles CboTipoIva.E_ResetCombo, CboRecargoTipoIva.E_ResetCombo
+    Private Sub CboTipoIva_E_ResetCombo() Handles CboTipoIva.E_ResetCombo
         With CboTipoIva
             .M_ResetCombo(_WinMain.P_SysTipoIva.M_GetDatatable(Nothing), 1)
         End With

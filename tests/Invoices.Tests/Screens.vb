@@ -53,6 +53,10 @@ Public Class Screens
             If oForm.GetType.Name = "MessageBoxForm" AndAlso oForm.Visible Then
                 Messages.Add(oForm.Text & ": " & String.Join(" ", oForm.Controls.Cast(Of Control).Select(Function(c) c.Text)) & M_Texto(oForm))
                 oForm.DialogResult = If(oForm.Controls.OfType(Of Button).Count = 1, DialogResult.OK, Answer)
+            ElseIf oForm.GetType.Name = "ET_F_StopSave" AndAlso oForm.Visible Then
+                ' What blocks a save: the empty required fields and the form's own text.
+                Messages.Add("ET_F_StopSave: " & String.Join(" ", oForm.Controls.OfType(Of TextBox).Select(Function(c) c.Text)))
+                oForm.Close()
             End If
         Next
     End Sub
@@ -95,6 +99,12 @@ Public Class Screens
     ''' <summary>
     ''' Archivo > Guardar (the window stays open).
     ''' </summary>
+    Public ReadOnly Property Texto As String
+        Get
+            Return String.Join(vbLf, Messages)
+        End Get
+    End Property
+
     Public Function Guarda() As Boolean
         ' As ET_F_Main.M_App_Save, which also swallows what the save throws.
         Dim oForm = CType(Main.ActiveMdiChild, QuaneDex.ET_F_Edit)
