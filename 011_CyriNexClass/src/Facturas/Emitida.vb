@@ -273,7 +273,7 @@ Namespace Facturas
                 P_DebeSerSujeta = 2
                 P_DebeSerExenta = If(P_Emitida IsNot Nothing AndAlso P_Emitida.ife_sto_1 = 2, CByte(1), CByte(2))
                 Dim oSb As New StringBuilder
-                M_Incidencia(oSb, ifv_stv_id = 0, "Falta el tipo de operación.")
+                M_Incidencia(oSb, ifv_stv_id = 0 AndAlso (P_Emitida Is Nothing OrElse P_Emitida.ife_stg_id = 2), "Falta el tipo de operación.")
                 M_Incidencia(oSb, P_TiposIvaPermitidos.Length > 0 AndAlso Not P_TiposIvaPermitidos.Contains(ifv_stt_id), "El tipo de IVA no corresponde.")
                 M_Incidencia(oSb, Not P_TiposExentoPermitidos.Contains(ifv_sts_id), "El tipo de exención no corresponde.")
                 M_Incidencia(oSb, Not ifv_sujeta AndAlso ifv_stn_id = 0, "Falta la causa de no sujeción.")
