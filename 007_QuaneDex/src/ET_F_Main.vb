@@ -648,9 +648,8 @@ Public Class ET_F_Main
 
         If (Me.ActiveMdiChild Is Nothing) Then
         Else
-            ' A child exposing a public P_DbTable property is saved as ET_F_Edit; any other child
-            ' is saved as ET_F_BaseClass.
-            If HasProperty(Me.ActiveMdiChild, "P_DbTable") Then
+            ' An ET_F_Edit child is saved as ET_F_Edit; any other child is saved as ET_F_BaseClass.
+            If TypeOf Me.ActiveMdiChild Is ET_F_Edit Then
                 Try
                     'llamo al evento de guardar del formulario
                     With CType(Me.ActiveMdiChild, ET_F_Edit)

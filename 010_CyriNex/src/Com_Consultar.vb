@@ -375,7 +375,8 @@ Partial Public Class Com_Consultar
         op.Filter = "XML (*.xml)|*.xml"
         If op.ShowDialog() = DialogResult.OK Then
             Try
-                IO.File.WriteAllText(op.FileName, XmlResponse)
+                ' La respuesta se serializa en UTF-16 y así lo declara su cabecera.
+                IO.File.WriteAllText(op.FileName, XmlResponse, System.Text.Encoding.Unicode)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try

@@ -300,9 +300,9 @@ Public Class Com_Envio
             End Try
             If oParams IsNot Nothing Then
                 oEnvios(nLibro) = oParams
-                row("enviado") = True
                 row("errores") = RegistrosLibro(nLibro).Count(Function(x) Not String.IsNullOrEmpty(x.aeatErrorDescripcion))
                 Dim lstEnvios As List(Of Aeat.ETAeat.DatosEnvio) = DatosEnvios(oParams)
+                row("enviado") = lstEnvios.Count > 0
                 row("csv") = String.Join(" ", lstEnvios.Where(Function(x) Not String.IsNullOrEmpty(x.Csv)).Select(Function(x) x.Csv))
                 Dim cRespuesta As String = String.Join(" ", lstEnvios.Where(Function(x) Not String.IsNullOrEmpty(x.errDescription)).Select(Function(x) (x.errCode & " " & x.errDescription).Trim))
                 If lstEnvios.Count = 0 Then cRespuesta = "No enviado"

@@ -56,7 +56,7 @@ Partial Class Com_RecuperarCSV
         Me.GrdDatos.P_GrdFields.Add(CType(resources.GetObject("GrdDatos.P_GrdFields3"), TormeLio.ET_C_Grid.GrdField))
         Me.GrdDatos.P_GrdFields.Add(CType(resources.GetObject("GrdDatos.P_GrdFields4"), TormeLio.ET_C_Grid.GrdField))
         Me.GrdDatos.P_GrdHeaders = Nothing
-        Me.GrdDatos.P_GrdIdColumn = Nothing
+        Me.GrdDatos.P_GrdIdColumn = "scm_id"
         Me.GrdDatos.P_GrdImageList = Nothing
         Me.GrdDatos.P_GrdTable = Nothing
         Me.GrdDatos.P_IgnoreUpdates = False

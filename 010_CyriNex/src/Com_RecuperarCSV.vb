@@ -59,6 +59,17 @@ Public Class Com_RecuperarCSV
       CargaGrid()
    End Sub
 
+   ' Guardar: los envíos marcados toman el CSV que la agencia da en la consulta.
+   Private Sub Com_RecuperarCSV_E_OkToSave() Handles Me.E_OkToSave
+      For Each row As DataRow In dtGrid.Select("marca = true and scm_csv <> ''")
+         If Not P_Data.M_DBSQLWrite("update Sys_Comm set scm_csv = @locsv where scm_id = @loid",
+                                    {New SqlClient.SqlParameter("locsv", row("scm_csv")), New SqlClient.SqlParameter("loid", row("scm_id"))}) Then
+            P_OkToSave = P_Data.P_ErrorDescription
+            Return
+         End If
+      Next
+   End Sub
+
    Private Sub CreaCursorGrid()
       dtGrid = New DataTable("TMP_DATOS")
       With dtGrid.Columns
