@@ -321,6 +321,8 @@ Partial Public Class _WinMain
         Thread.CurrentThread.CurrentCulture.NumberFormat.CurrencyGroupSeparator = ","
         Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator = "."
         Thread.CurrentThread.CurrentCulture.NumberFormat.NumberGroupSeparator = ","
+        ' The background work (imports, downloads, sends) runs with the same culture.
+        CultureInfo.DefaultThreadCurrentCulture = Thread.CurrentThread.CurrentCulture
 
         ' Habilitamos estilos visuales.
         Application.EnableVisualStyles()

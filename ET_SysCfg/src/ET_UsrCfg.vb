@@ -40,7 +40,7 @@ Public Class ET_UsrCfg
             P_UsrName = Environment.UserName
             If String.IsNullOrEmpty(P_UsrName) Then Return 1
 
-            Dim oTable As DataTable = P_Data.M_DBSQLExec("select * from Sys_User where syu_name = @name", "ET_USRCFG", False, False,
+            Dim oTable As DataTable = P_Data.M_DBSQLExec("select * from Sys_User where upper(syu_name) = upper(@name)", "ET_USRCFG", False, False,
                                                          {New SqlClient.SqlParameter("@name", P_UsrName)})
             If oTable Is Nothing Then Return 4
             If oTable.Rows.Count = 0 Then Return 2

@@ -6,7 +6,7 @@ Imports System.Threading
 ''' application domain of its own, in its folder (config\SQLConfig.xml), with its first argument
 ''' (here the test host's) naming a stored connection. Steps run in that domain on the main
 ''' window's thread; message boxes are answered as a user would (one button: OK; otherwise
-''' Answer) and their texts kept.
+''' Answer) and their texts kept; other dialogs are closed.
 ''' </summary>
 Public Class Program
     Implements IDisposable
@@ -106,9 +106,17 @@ Public Class Program
                 Dim oText = oForm.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                 Messages.Add(If(oText Is Nothing, oForm.Text, CStr(oText.GetValue(oForm))))
                 oForm.DialogResult = If(oForm.Controls.OfType(Of Button).Count = 1, DialogResult.OK, Answer)
+            ElseIf oForm.Modal AndAlso oForm.Visible Then
+                ' Any other dialog (such as "Campos obligatorios pendientes") is named and closed.
+                Messages.Add(oForm.Name & ": " & String.Join(" ", Texts(oForm)))
+                oForm.Close()
             End If
         Next
     End Sub
+
+    Private Shared Function Texts(oControl As Control) As IEnumerable(Of String)
+        Return oControl.Controls.Cast(Of Control).SelectMany(Function(c) If(TypeOf c Is TextBoxBase, {c.Text}, Texts(c)))
+    End Function
 
     Private Shared Sub Quit()
         If Main Is Nothing Then Return

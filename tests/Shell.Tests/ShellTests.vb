@@ -36,7 +36,8 @@ Public Class ShellTests
                 oDireccion.TextBox.SelectAll()
                 Menu("mn_Edit_Paste")
                 Program.Result = oDireccion.TextBox.Text
-                oForm.P_Updated = False
+                ' Closed without saving.
+                Program.Answer = DialogResult.No
                 oForm.Close()
             End Sub)
     End Sub
@@ -69,6 +70,7 @@ Public Class ShellTests
                 Dim nId = oForm.P_DBId
                 Program.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "txt_NombreRed").M_SetValue(Environment.UserName)
                 Program.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "txt_NombeReal").M_SetValue("Usuario de pruebas")
+                Program.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "TxtPass").M_SetValue("clave")
                 Program.Ctl(Of TormeLio.ET_C_CboDb)(oForm, "cbo_Empresa_Predeterminada").M_SetValue(1)
                 Program.Ctl(Of Control)(oForm, "ctn_bcscr").BackColor = Color.Teal
                 Menu("mn_File_Save")
