@@ -85,7 +85,7 @@ Public Class Inx_ProcesoBus
         ' Inx_X must be deleted after every other table, because each delete, including the
         ' Inv_Comm one just before it, finds its rows through Inx_X. Deleting it earlier would
         ' leave the remaining rows in place with nothing pointing to them.
-        sSQL = "delete from Inv_Comm where ifm_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)" _
+        sSQL = "delete from Inv_Comm where ifm_ifx_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)" _
                & " delete from Inx_X where ixx_ixp_id = @loixpid" _
                & " delete from Inx_Proc where ixp_id = @loixpid"
 

@@ -114,7 +114,11 @@ Public Class Inx_ProcesoEdi
         For Each Row As DataRow In P_Data.Tables(TablaPadre).Rows
             RowCount += 1
 
-            Me.P_Data.M_DBCreate(Tabla)
+            ' The invoice itself is read into its cursor and marked updated, so its save writes pencom.
+            With Me.P_Data.M_DBCreate(Tabla, CInt(Row(0))).Rows.Find(Row(0))
+                .Item(Fx) = False
+                .Item("Q_Updated") = True
+            End With
             Row(Fx) = False
 
             With Me.P_Data.M_DBAppend("INV_COMM", True)

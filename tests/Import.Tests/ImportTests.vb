@@ -170,4 +170,47 @@ Public Class ImportTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Interfaces > Buscar proceso de importación, in the company of the import: the saved CSV process
+    ''' is listed, opens with its invoices, "No enviar" takes them out of the pending sends, and
+    ''' deleting it takes its records with it.
+    ''' </summary>
+    <Fact>
+    Public Sub ProcesoImportacion_SeBuscaSeAbreNoSeEnviaYSeBorra()
+        Csv("FacturasEmitidas.txt").M_Save()
+        Dim nProceso As Integer = CInt(Valor("select ixp_id from Inx_Proc where ixp_acy_id = @acy"))
+        Dim aFacturas = oData.M_DBSQLExec("select ixx_ifx_id from Inx_X where ixx_ixp_id = @ixp", "T_FACTURAS", False, False, {Database.P("@ixp", nProceso)}).Rows.Cast(Of DataRow).Select(Function(r) Database.P("@ifx", r(0))).ToArray
+        Dim oCfg As New QuaneDex.ETConenctionsCfg
+        oCfg.dtGrdConexiones.Rows.Add(1, Environment.GetCommandLineArgs()(1), "127.0.0.1:55432", "cyrinex", False, "cyrinex", "cyrinex", "")
+        oCfg.SaveFile(AppContext.BaseDirectory)
+        Using s As New Screens
+            s.Main.M_CompanyChanged(IdEmpresa)
+            Dim oBus = s.Open(Of CyriNex.Inx_ProcesoBus)(0)
+            oBus.P_AssemblyName = "CyriNex"
+            oBus.bt_Search.PerformClick()
+            Application.DoEvents()
+            s.Check()
+            Assert.Equal({nProceso}, oBus.P_ResultForm.P_TmpTable.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("ixp_id"))).ToArray)
+
+            oBus.M_Open(nProceso)
+            Dim oEdi = CType(s.Main.ActiveMdiChild, CyriNex.Inx_ProcesoEdi)
+            s.Check()
+            Assert.Equal(2, CType(oEdi.P_Data, DataSet).Tables("TMP_EMITIDAS").Rows.Count)
+            Screens.Ctl(Of TormeLio.ET_C_Button)(oEdi, "btNewCancel").PerformClick()
+            Application.DoEvents()
+            s.Check()
+            Assert.Equal(2L, CLng(Valor("select count(*) from Inv_Comm inner join Inv_Emitida on ifm_ifx_id = ife_id where ife_acy_id = @acy and ifm_001001 = 9")))
+            Assert.Equal(0L, CLng(Valor("select count(*) from Inv_Emitida where ife_acy_id = @acy and ife_pencom <> 0")))
+            oEdi.Close()
+
+            oBus.M_Delete(nProceso)
+            s.Check()
+        End Using
+        Assert.Equal(0L, CLng(Valor("select count(*) from Inx_Proc where ixp_acy_id = @acy")))
+        Assert.Equal(0L, CLng(Valor("select count(*) from Inv_Emitida where ife_acy_id = @acy")))
+        For Each oFactura In aFacturas
+            Assert.Equal(0L, CLng(oData.M_DBSQLExecReader("select (select count(*) from Inx_X where ixx_ifx_id = @ifx) + (select count(*) from Inv_EmitidaIva where ifv_ife_id = @ifx) + (select count(*) from Inv_Comm where ifm_ifx_id = @ifx)", {oFactura})(0)))
+        Next
+    End Sub
+
 End Class
