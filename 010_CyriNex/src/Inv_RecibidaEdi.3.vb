@@ -78,6 +78,9 @@ Partial Public Class Inv_RecibidaEdi
     Private Sub CboRectificativaTipo_E_ControlChange(ByVal oValue As Object) Handles CboRectificativaTipo.E_ControlChange
         ControlChanged(False)
     End Sub
+    Private Sub TxtDuaNumero_E_ControlChange(ByVal oValue As Object) Handles TxtDuaNumero.E_ControlChange
+        ControlChanged(False)
+    End Sub
     Private Sub TxtFacturaCuotaDeducible_E_ControlChange(ByVal oValue As Object) Handles TxtFacturaCuotaDeducible.E_ControlChange
         ControlChanged(False)
     End Sub

@@ -122,10 +122,11 @@ INSERT INTO Sys_Options (syo_id, syo_name, syo_master, syo_submnu, syo_index, sy
 
 CREATE TABLE Sys_Group (syg_id integer PRIMARY KEY, syg_name varchar(60) NOT NULL DEFAULT '');
 INSERT INTO Sys_Group VALUES (1, 'Administradores');
-CREATE TABLE Sys_GroupUser (syx_syu_id integer NOT NULL, syx_syg_id integer NOT NULL);
-INSERT INTO Sys_GroupUser VALUES (1, 1);
+-- Column 0 is the key BrisaNex gives new rows (M_DBAppend); serial for rows inserted by hand.
+CREATE TABLE Sys_GroupUser (syx_id serial PRIMARY KEY, syx_syu_id integer NOT NULL, syx_syg_id integer NOT NULL);
+INSERT INTO Sys_GroupUser (syx_syu_id, syx_syg_id) VALUES (1, 1);
 CREATE TABLE Sys_GroupOptions (
-    syp_syg_id integer NOT NULL, syp_syo_id integer NOT NULL, syp_read smallint NOT NULL DEFAULT 1,
+    syp_id serial PRIMARY KEY, syp_syg_id integer NOT NULL, syp_syo_id integer NOT NULL, syp_read smallint NOT NULL DEFAULT 1,
     syp_create smallint NOT NULL DEFAULT 1, syp_write smallint NOT NULL DEFAULT 1, syp_delete smallint NOT NULL DEFAULT 1,
     syp_print smallint NOT NULL DEFAULT 1, syp_export smallint NOT NULL DEFAULT 1);
 
@@ -219,7 +220,7 @@ CREATE TABLE Sys_GridCfg (
 CREATE TABLE Sys_SSRS (
     ssr_id integer PRIMARY KEY, ssr_name varchar(100) NOT NULL DEFAULT '', ssr_url varchar(250) NOT NULL DEFAULT '',
     ssr_path varchar(250) NOT NULL DEFAULT '', ssr_notes text NOT NULL DEFAULT '', ssr_000022 integer NOT NULL DEFAULT 0);
-CREATE TABLE Sys_SSRSGroup (ssg_ssr_id integer NOT NULL, ssg_syg_id integer NOT NULL, ssg_nallow smallint NOT NULL DEFAULT 0);
+CREATE TABLE Sys_SSRSGroup (ssg_id serial PRIMARY KEY, ssg_ssr_id integer NOT NULL, ssg_syg_id integer NOT NULL, ssg_nallow smallint NOT NULL DEFAULT 0);
 
 -- Empresas -----------------------------------------------------------------------------------
 CREATE TABLE Geo_Country (

@@ -1460,6 +1460,21 @@ Partial Public Class C1FlexGridBase
         End If
     End Sub
 
+    ' Mono's check box cell toggles its edited value on a click or the space bar without marking
+    ' the cell dirty, so the tick would reach the model only once the cell is left: it is
+    ' committed here, and the cell shows the model's value again (a refused edit puts the old one back).
+    Private Sub View_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles View.CellContentClick
+        CommitCheck()
+    End Sub
+
+    Private Sub CommitCheck()
+        Dim oCell As DataGridViewCheckBoxCell = TryCast(View.CurrentCell, DataGridViewCheckBoxCell)
+        If oCell Is Nothing OrElse Not oCell.IsInEditMode OrElse Not oCell.EditingCellValueChanged Then Return
+        View.EndEdit()
+        oCell.EditingCellValueChanged = False
+        View.InvalidateCell(oCell)
+    End Sub
+
     Private Sub View_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles View.DataError
         e.ThrowException = False
     End Sub
@@ -1587,6 +1602,7 @@ Partial Public Class C1FlexGridBase
 
     Private Sub View_KeyUp(sender As Object, e As KeyEventArgs) Handles View.KeyUp
         OnKeyUp(e)
+        If e.KeyCode = Keys.Space AndAlso View.IsHandleCreated Then View.BeginInvoke(New Action(AddressOf CommitCheck))
     End Sub
 
     Private Sub View_DragEnter(sender As Object, e As DragEventArgs) Handles View.DragEnter

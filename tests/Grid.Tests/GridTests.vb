@@ -167,4 +167,42 @@ Public Class GridTests
         End Using
     End Sub
 
+    ' A click of the mouse on a grid cell, as the view receives it from the window.
+    Private Shared Sub Pulsa(oFlex As C1FlexGrid, nRow As Integer, nCol As Integer)
+        Dim oView = oFlex.Controls.OfType(Of DataGridView).Single
+        Dim oRect = oView.GetCellDisplayRectangle(nCol, nRow - 1, False)
+        Dim oArgs As New MouseEventArgs(MouseButtons.Left, 1, oRect.X + oRect.Width \ 2, oRect.Y + oRect.Height \ 2, 0)
+        For Each cEvento In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(cEvento, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oView, {oArgs})
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' A click on an editable Boolean field's check box of an ET_C_Grid bound by M_GrdReset2 ticks
+    ''' the shown table's row, where the edit screens read the ticks (Sys_Grp_Edi's marca).
+    ''' </summary>
+    <Fact>
+    Public Sub Grid_ClickOnACheckTicksTheTableRow()
+        Using oForm As New QuaneDex.ET_F_BaseClass
+            Dim oGrid As New ET_C_Grid With {.P_GrdIdColumn = "id", .Dock = DockStyle.Fill}
+            oGrid.P_GrdFields.Add(New ET_C_Grid.GrdField With {.Field = "marca", .Caption = "Marca", .DataType = Tipo.TipoBoolean, .AllowEdit = True, .Width = 50})
+            oGrid.P_GrdFields.Add(New ET_C_Grid.GrdField With {.Field = "nombre", .Caption = "Usuario", .DataType = Tipo.TipoString, .Width = 200})
+            oForm.Controls.Add(oGrid)
+            oForm.Show()
+            Dim dtData As New DataTable("Grd_Usuarios")
+            dtData.Columns.Add("id", GetType(Integer))
+            dtData.Columns.Add("nombre", GetType(String))
+            dtData.Columns.Add("marca", GetType(Boolean))
+            dtData.Rows.Add(1, "Alfa", False)
+            dtData.Rows.Add(2, "Beta", False)
+            oGrid.M_GrdReset2(dtData)
+            Application.DoEvents()
+
+            Pulsa(oGrid.grd_Datos, 2, 2)
+            Assert.Equal({False, True}, dtData.Rows.Cast(Of DataRow).Select(Function(r) CBool(r("marca"))))
+            Assert.Equal(1, dtData.Select("marca=True").Length)
+        End Using
+    End Sub
+
 End Class
