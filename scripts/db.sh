@@ -46,7 +46,7 @@ psql_admin -d postgres -tAc "SELECT 1 FROM pg_roles WHERE rolname = '$DBUSER'" |
     psql_admin -d postgres -c "CREATE ROLE $DBUSER LOGIN PASSWORD '$DBPASS'"
 
 if ! psql_admin -d postgres -tAc "SELECT 1 FROM pg_database WHERE datname = '$DB'" | grep -q 1; then
-    psql_admin -d postgres -c "CREATE DATABASE $DB OWNER $DBUSER ENCODING 'UTF8' TEMPLATE template0"
+    psql_admin -d postgres -c "CREATE DATABASE $DB OWNER $DBUSER ENCODING 'UTF8' LC_CTYPE 'C.UTF-8' LC_COLLATE 'C.UTF-8' TEMPLATE template0"
     if ! PGPASSWORD=$DBPASS psql -X -q -h 127.0.0.1 -p "$PORT" -U "$DBUSER" -d "$DB" \
             -v ON_ERROR_STOP=1 -1 -f "$SCRIPT" >/dev/null; then
         psql_admin -d postgres -c "DROP DATABASE $DB"
