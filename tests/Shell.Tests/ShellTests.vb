@@ -96,6 +96,60 @@ Public Class ShellTests
             End Sub)
     End Sub
 
+    ''' <summary>Ticks a check cell of a C1FlexGrid as the user does (row and column of the grid): a
+    ''' data cell takes the value, a cell of SetCellCheck's takes the click.</summary>
+    Private Shared Sub ClickCheck(oGrd As C1.Win.C1FlexGrid.C1FlexGrid, nRow As Integer, nCol As Integer)
+        Dim oView = CType(GetType(C1.Win.C1FlexGrid.C1FlexGrid).GetProperty("View", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(oGrd, Nothing), DataGridView)
+        If TypeOf oView(nCol, nRow - oGrd.Rows.Fixed) Is DataGridViewCheckBoxCell Then
+            oView(nCol, nRow - oGrd.Rows.Fixed).Value = True
+        Else
+            GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oView,
+                {New DataGridViewCellMouseEventArgs(nCol, nRow - oGrd.Rows.Fixed, 20, 5, New MouseEventArgs(MouseButtons.Left, 1, 20, 5, 0))})
+        End If
+    End Sub
+
+    ''' <summary>The row of a grid whose column cCol holds nId.</summary>
+    Private Shared Function GrdRow(oGrd As C1.Win.C1FlexGrid.C1FlexGrid, cCol As String, nId As Integer) As Integer
+        Return Enumerable.Range(oGrd.Rows.Fixed, oGrd.Rows.Count - oGrd.Rows.Fixed).First(Function(r) CInt(oGrd(r, oGrd.Cols.IndexOf(cCol))) = nId)
+    End Function
+
+    ''' <summary>A new group with user 1 ticked and option 802 (Usuarios) without access, saved
+    ''' (Guardar), renamed and saved again (Guardar y cerrar).</summary>
+    Private Shared Sub SaveNewGroup()
+        Program.OnMain(
+            Sub()
+                Dim oForm = CType(Program.Main.M_App_DoForm("Sys_Grp_Edi", "ET_Sys", 0), QuaneDex.ET_F_Edit)
+                Program.Wait(500)
+                Dim nId = oForm.P_DBId
+                Type(Program.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "txt_Nombre"), "Grupo de pruebas")
+                Dim oUsuarios = Program.Ctl(Of TormeLio.ET_C_Grid)(oForm, "grd_Usuarios").grd_Datos
+                ClickCheck(oUsuarios, GrdRow(oUsuarios, "syu_id", 1), oUsuarios.Cols.IndexOf("marca"))
+                Dim oPrivilegios = Program.Ctl(Of C1.Win.C1FlexGrid.C1FlexGrid)(oForm, "grd_Privilegios")
+                ClickCheck(oPrivilegios, GrdRow(oPrivilegios, "n_id", 802), oPrivilegios.Cols.IndexOf("_Read"))
+                Program.Wait(300)
+                Menu("mn_File_SaveRetain")
+                Type(Program.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "txt_Nombre"), "Grupo de pruebas 2")
+                Menu("mn_File_Save")
+                Program.Result = nId & "|" & oForm.IsDisposed & "|" & String.Join(" ", Program.Messages)
+            End Sub)
+    End Sub
+
+    ''' <summary>The group reopened: its name, whether user 1 is ticked, option 802's access.</summary>
+    Private Shared Sub ReadGroup()
+        Program.OnMain(
+            Sub()
+                Dim oForm = Program.Main.M_App_DoForm("Sys_Grp_Edi", "ET_Sys", CInt(Program.Arg))
+                Program.Wait(500)
+                Dim oUsuarios = Program.Ctl(Of TormeLio.ET_C_Grid)(oForm, "grd_Usuarios").grd_Datos
+                Dim oPrivilegios = Program.Ctl(Of C1.Win.C1FlexGrid.C1FlexGrid)(oForm, "grd_Privilegios")
+                Program.Result = String.Join("|", Program.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "txt_Nombre").M_GetValue(),
+                                             oUsuarios(GrdRow(oUsuarios, "syu_id", 1), oUsuarios.Cols.IndexOf("marca")),
+                                             oPrivilegios.GetCellCheck(GrdRow(oPrivilegios, "n_id", 802), oPrivilegios.Cols.IndexOf("_Read")))
+                oForm.P_Updated = False
+                oForm.Close()
+            End Sub)
+    End Sub
+
     Private Shared Sub ReadUpdateScreen()
         Program.OnMain(
             Sub()
@@ -178,6 +232,27 @@ Public Class ShellTests
             DeleteUser(oData, nTestUser)
             oData.M_DBSQLWrite("delete from Sys_GroupOptions where syp_syg_id = @g", {Database.P("@g", nTestGroup)})
             oData.M_DBSQLWrite("delete from Sys_Group where syg_id = @g", {Database.P("@g", nTestGroup)})
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GroupEditor_SavesANewGroupWithItsUserAndRightsAndShowsThemAgain()
+        Dim oData = Database.NewData()
+        Dim nId As Integer = 0
+        Try
+            Using oProgram As New Program
+                Dim aResult = oProgram.Run(AddressOf SaveNewGroup).Split("|"c)
+                nId = CInt(aResult(0))
+                Assert.True(CBool(aResult(1)), aResult(2))
+                Assert.Equal("GRUPO DE PRUEBAS 2|True|Unchecked", oProgram.Run(AddressOf ReadGroup, CStr(nId)))
+            End Using
+            Assert.Equal(1, CInt(oData.M_DBSQLExecReader("select count(*) from Sys_GroupUser where syx_syg_id = @g and syx_syu_id = 1", {Database.P("@g", nId)})(0)))
+            Assert.Equal(0, CInt(oData.M_DBSQLExecReader("select syp_read from Sys_GroupOptions where syp_syg_id = @g and syp_syo_id = 802", {Database.P("@g", nId)})(0)))
+        Finally
+            For Each cSql In {"delete from Sys_GroupUser where syx_syg_id = @g", "delete from Sys_GroupOptions where syp_syg_id = @g",
+                              "delete from Sys_SSRSGroup where ssg_syg_id = @g", "delete from Sys_Group where syg_id = @g"}
+                If nId > 1 Then oData.M_DBSQLWrite(cSql, {Database.P("@g", nId)})
+            Next
         End Try
     End Sub
 

@@ -21,6 +21,12 @@ Public Class Sys_Grp_Edi
         SalvaPrivilegios()
         SalvaSrvReportsPrivilegios()
     End Sub
+    Private Sub F_Grp_Edi_E_DataHasBeenSaved() Handles Me.E_DataHasBeenSaved
+        ' Lo grabado pasa a ser el estado original: otro guardado no vuelve a añadir los usuarios
+        For Each row As DataRow In Me.P_Data.Tables("Grd_Usuarios").Rows
+            row("marca_orig") = row("marca")
+        Next
+    End Sub
     Private Sub F_Grp_Edi_E_SetUp() Handles Me.E_SetUp
         Dim frm As ET_F_BaseClass
         LoadGroupUsers()

@@ -187,6 +187,13 @@ Partial Public Class Sys_Usr_Edi
 
     End Sub
 
+    ' Lo grabado pasa a ser la asignación original: otro guardado no vuelve a añadir los grupos
+    Private Sub F_Usr_Edi_E_DataHasBeenSaved() Handles Me.E_DataHasBeenSaved
+        For Each oRow As DataRow In P_Data.Tables("Grd_Grupos").Rows
+            oRow("Marca_Orig") = oRow("Marca")
+        Next
+    End Sub
+
     ' Evento de inicio del control
     Private Sub F_Usr_Edi_E_SetUp() Handles Me.E_SetUp
         txt_LoginPass.TextBox.PasswordChar = "*"c
