@@ -615,6 +615,21 @@ Partial Public Class ET_F_BaseClass
 
 #Region " Evento FormClosing"
 
+    ' .NET Framework validates only the active control when the form closes (Validate(True)) and
+    ' before a save (Validate). Mono leaves Validate undone and validates every control, hidden ones
+    ' too, when the form closes; there both go through the active control, as M_MustSave does.
+    Public Overrides Function ValidateChildren() As Boolean
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return MyBase.ValidateChildren()
+        Return Validate()
+    End Function
+
+    Public Overloads Function Validate() As Boolean
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse ActiveControl Is Nothing Then Return MyBase.Validate()
+        SelectNextControl(ActiveControl, True, False, True, True)
+        SelectNextControl(ActiveControl, False, False, True, True)
+        Return True
+    End Function
+
     Private Sub ET_F_BaseClass_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Reset on every close attempt, so an E_FormClosing handler must set it False each time to

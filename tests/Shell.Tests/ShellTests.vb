@@ -199,6 +199,7 @@ Public Class ShellTests
                 aResult = oProgram.Run(AddressOf SaveNewUser).Split("|"c)
             End Using
             Assert.True(CBool(aResult(1)), aResult(2))
+            Assert.DoesNotContain("modificaciones", aResult(2))
 
             Dim oUsr As New ET_SysCfg.ET_UsrCfg(oData)
             Assert.Equal(0, oUsr.M_UsrCfgInit())
