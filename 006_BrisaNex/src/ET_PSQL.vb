@@ -279,29 +279,32 @@ Friend Class ET_PSQL
             cText = Regex.Replace(cText, "(?<![\w""])#(\w+)", """#$1""")
             ' A SELECT or DROP outside brackets starts a statement, unless a CTE, a UNION or ";"
             ' comes just before it.
-            For Each oStart As Match In Regex.Matches(cText, "\b(select|drop)\b", RegexOptions.IgnoreCase).Cast(Of Match).Reverse()
-                Dim cBefore As String = cText.Substring(0, oStart.Index).TrimEnd()
-                If cBefore.Count(Function(c) c = "("c) = cBefore.Count(Function(c) c = ")"c) AndAlso
-                   Not Regex.IsMatch(cBefore, "(^|[(;)]|\b(union|all|except|intersect))$", RegexOptions.IgnoreCase) Then
-                    cText = cBefore & "; " & cText.Substring(oStart.Index)
-                End If
-            Next
+            cText = M_SplitStatements(cText, "select|drop", "[(;)]|\b(union|all|except|intersect)")
         End If
 
         ' A batch whose statements SQL Server separates with blanks only: each INSERT, UPDATE or
         ' DELETE outside brackets starts a statement, unless "for", "on" or "do" comes before it.
-        For Each oStart As Match In Regex.Matches(cText, "\b(insert|update|delete)\b", RegexOptions.IgnoreCase).Cast(Of Match).Reverse()
-            Dim cBefore As String = cText.Substring(0, oStart.Index).TrimEnd()
-            If cBefore.Length > 0 AndAlso cBefore.Count(Function(c) c = "("c) = cBefore.Count(Function(c) c = ")"c) AndAlso
-               Not Regex.IsMatch(cBefore, "([(;]|\b(for|on|do))$", RegexOptions.IgnoreCase) Then
-                cText = cBefore & "; " & cText.Substring(oStart.Index)
-            End If
-        Next
+        cText = M_SplitStatements(cText, "insert|update|delete", "[(;]|\b(for|on|do)")
 
         ' LIKE compares without case, as SQL Server's collation does.
         cText = Regex.Replace(cText, "\blike\b", "ilike", RegexOptions.IgnoreCase)
 
         Return Regex.Replace(cText, ChrW(1) & "(\d+)" & ChrW(1), Function(m) aLiterals(CInt(m.Groups(1).Value)))
+    End Function
+
+    ''' <summary>
+    ''' Ends with ";" the statement before each keyword found outside brackets, unless the text
+    ''' just before the keyword is empty or matches cNotAfter.
+    ''' </summary>
+    Private Shared Function M_SplitStatements(cText As String, cKeywords As String, cNotAfter As String) As String
+        For Each oStart As Match In Regex.Matches(cText, "\b(" & cKeywords & ")\b", RegexOptions.IgnoreCase).Cast(Of Match).Reverse()
+            Dim cBefore As String = cText.Substring(0, oStart.Index).TrimEnd()
+            If cBefore.Count(Function(c) c = "("c) = cBefore.Count(Function(c) c = ")"c) AndAlso
+               Not Regex.IsMatch(cBefore, "(^|" & cNotAfter & ")$", RegexOptions.IgnoreCase) Then
+                cText = cBefore & "; " & cText.Substring(oStart.Index)
+            End If
+        Next
+        Return cText
     End Function
 
     ''' <summary>
