@@ -88,7 +88,7 @@ INSERT INTO Fact1 (f1f_id, f1f_cia_id, f1f_cli_id, f1f_q_seri, f1f_numero, f1f_f
 VALUES (101, 1, 1, 1, '0001', '2026-01-15', '2026-01-15', 100, 21, 121),
        (102, 1, 2, 1, '0002', '2026-02-10', '2026-02-10', 200, 0, 200);
 INSERT INTO Faclin1 (f1l_id, f1l_f1f_id, f1l_fco_id, f1l_qiv_id, f1l_003004, f1l_003022, f1l_base)
-VALUES (1001, 101, 1, 4, 1, 0, 100), (1002, 102, 1, 1, 2, 5, 200);
+VALUES (1001, 101, 1, 4, 1, 1, 100), (1002, 102, 1, 1, 2, 5, 200);
 
 INSERT INTO Fact2 (f2f_id, f2f_cia_id, f2f_pvd_id, f2f_numero, f2f_fcfact, f2f_fecha, f2f_dcrea, f2f_fcrec, f2f_total, f2f_ccaja)
 VALUES (201, 1, 1, 'F-77', '2026-01-20', '2026-01-22', '2026-01-22', '2026-01-22', 60.50, 1);

@@ -132,6 +132,8 @@ Public Class ImportTests
         Assert.Equal("F-77", oVelvovex.lstFacturasRecibidas.Single.ifr_eminum)
         Assert.Equal(121D, oVelvovex.lstCobrosEmitidas.Single.ice_total)
         Assert.Equal("P-1", oVelvovex.lstPagosRecibidas.Single.icr_eminum)
+        ' Clean ERP lines (S1 at 21 %, E2 at 0 %) come in without notices.
+        Assert.All(oVelvovex.lstFacturasEmitidas, Sub(f) Assert.True(String.IsNullOrEmpty(f.P_Incidencias), f.P_Incidencias))
 
         oVelvovex.M_Save()
         Assert.False(oVelvovex.P_HayError, String.Join(Environment.NewLine, lstMensajes))
@@ -139,6 +141,7 @@ Public Class ImportTests
         Assert.Equal(121D, CDec(Valor("select ice_total from Inv_CobroEmitida inner join Inv_Emitida on ice_ife_id = ife_id where ife_acy_id = @acy and ife_eminum = 'A0001'")))
         Assert.Equal(60.5D, CDec(Valor("select icr_total from Inv_PagoRecibida inner join Inv_Recibida on icr_ifr_id = ifr_id where ifr_acy_id = @acy and ifr_eminum = 'F-77'")))
         Assert.Equal(1, CInt(Valor("select ixp_003001 from Inx_Proc where ixp_acy_id = @acy")))
+        Assert.Equal(0L, CLng(Valor("select count(*) from Inv_Emitida where ife_acy_id = @acy and ife_errfor <> 0")))
         Assert.Equal(0, CInt(oErp.M_DBSQLExec("select eds_siipen from EDI_ENVI_ALVIRIO where eds_id = 1", "T_PENDIENTE").Rows(0)(0)))
     End Sub
 

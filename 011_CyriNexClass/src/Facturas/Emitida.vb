@@ -253,9 +253,9 @@ Namespace Facturas
             End Sub
 
             ''' <summary>
-            ''' Sujeta y no exenta: tipos de IVA y exención S1-S3. Exenta: sin tipo de IVA y exención
-            ''' E1-E6. No sujeta: nada de eso, y necesita causa de no sujeción. Una exportación (clave
-            ''' 02) debe ser exenta.
+            ''' Sujeta y no exenta: tipos de IVA y exención S1-S3. Exenta: sin tipo de IVA (0, o el 1 del
+            ''' 0 % que dan los importadores) y exención E1-E6. No sujeta: ni tipo de IVA ni exención, y
+            ''' necesita causa de no sujeción. Una exportación (clave 02) debe ser exenta.
             ''' </summary>
             Protected Friend Overrides Sub M_Calcula()
                 Dim oTipos = If(P_Emitida IsNot Nothing, P_Emitida.P_SysTipoIva, Nothing)
@@ -263,10 +263,10 @@ Namespace Facturas
                     P_TiposIvaPermitidos = If(oTipos Is Nothing, {}, oTipos.lstSysTipoIva.Select(Function(t) t.stt_id).ToArray)
                     P_TiposExentoPermitidos = {1, 2, 3}
                 ElseIf ifv_sujeta Then
-                    P_TiposIvaPermitidos = {0}
+                    P_TiposIvaPermitidos = {0, 1}
                     P_TiposExentoPermitidos = {4, 5, 6, 7, 8, 9}
                 Else
-                    P_TiposIvaPermitidos = {0}
+                    P_TiposIvaPermitidos = {0, 1}
                     P_TiposExentoPermitidos = {0}
                 End If
                 P_TiposOperacionPermitidos = {1, 2}
