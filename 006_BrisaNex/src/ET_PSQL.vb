@@ -674,6 +674,15 @@ Friend Class ET_PSQL
 
         Public Sub New(parameterName As String, value As Object)
             Me.sqlParameter = New NpgsqlParameter(M_AdaptParameterName(parameterName), value)
+            M_StringUntyped()
+        End Sub
+
+        ''' <summary>
+        ''' A String value goes untyped, so PostgreSQL reads it as the type of the column it is
+        ''' compared with or stored in, as SQL Server converts it ("5" against an integer column).
+        ''' </summary>
+        Private Sub M_StringUntyped()
+            If TypeOf Me.sqlParameter.Value Is String Then Me.sqlParameter.NpgsqlDbType = NpgsqlTypes.NpgsqlDbType.Unknown
         End Sub
 
         Public Property Precision As Byte Implements ET_DBParameter.Precision
@@ -709,6 +718,7 @@ Friend Class ET_PSQL
             End Get
             Set(value As System.Data.DbType)
                 Me.sqlParameter.DbType = value
+                M_StringUntyped()
             End Set
         End Property
 

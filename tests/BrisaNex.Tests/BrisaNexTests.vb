@@ -61,6 +61,22 @@ Public Class BrisaNexTests
     End Sub
 
     <Fact>
+    Public Sub TextValue_ComparesWithANumberColumn()
+        ' Inv_BienInversionEdi.vb: the invoice id comes as the form's text parameter.
+        Dim oData = Database.NewData()
+        Dim aKey = {Database.P("@id", 910011)}
+        oData.M_DBSQLWrite("delete from Inv_Emitida where ife_id = @id", aKey)
+        Try
+            Assert.True(oData.M_DBSQLWrite("insert into Inv_Emitida (ife_id, ife_acy_id, ife_eminum) values (@id, 1, 'T-11')", aKey), oData.P_ErrorDescription)
+            Dim lst = oData.M_DBSQLExecReader("select ife_eminum, ife_eminif, acy_name, ife_ge1_em, ife_std_em, ife_facdat from Inv_Emitida Inner join Acc_Company on ife_acy_id = acy_id and ife_id = @ife_id", {Database.P("@ife_id", "910011")})
+            Assert.True(lst.Count > 0, oData.P_ErrorDescription)
+            Assert.Equal("T-11", lst(0))
+        Finally
+            oData.M_DBSQLWrite("delete from Inv_Emitida where ife_id = @id", aKey)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub BracketedNames_RunAsTheUpgradeWritesThem()
         Dim oData = Database.NewData()
         ' _WinMain.3.vb, Version_2_8, on the row the schema already holds.

@@ -248,6 +248,20 @@ Public Class FacturasTests
         Assert.Equal(InvRegistro.valPendienteAlta, oLeido.P_StatusComm)
     End Sub
 
+    <Fact>
+    Public Sub BienInversion_SameGood_IsRepeatedOnlyOnAnotherInvoice()
+        ' Facturas > Nuevo Bien de Inversión: the invoice is typed in, ibi_ifx_id stays 0.
+        Dim cNumero = Numero()
+        For Each cFactura In {cNumero, Numero(), cNumero}
+            Dim oRow = Nuevo(Database.NewData(), "Inv_BienInversion")
+            Rellena(oRow, "ibi_acy_id", 1, "ibi_eminum", cFactura, "ibi_facdat", New Date(2024, 6, 1), "ibi_conbie", "Carretilla elevadora",
+                    "ibi_datini", New Date(2024, 7, 1))
+            Dim oBien As New BienInversion(Datos(oRow), oRow)
+            oBien.M_RefreshControls()
+            If aCreados.Count < 3 Then Guarda(oRow, oBien) Else Assert.Equal("Ya existe el bien Carretilla elevadora en la factura " & cNumero & ".", oBien.M_Save())
+        Next
+    End Sub
+
     Private Shared Function Envuelve(cTabla As String, oRow As DataRow) As InvRegistro
         Select Case cTabla
             Case "Inv_CobroMetalico" : Return New CobroMetalico(Datos(oRow), oRow)

@@ -599,7 +599,9 @@ Namespace Facturas
         End Function
 
         Protected Overrides Function M_CompruebaGuardar() As String
-            If M_CuentaOtros("ibi_ifx_id = @loifxid and ibi_conbie = @lobien", {New SqlParameter("loifxid", ibi_ifx_id), New SqlParameter("lobien", If(ibi_conbie, String.Empty))}) > 0 Then
+            If M_CuentaOtros("ibi_acy_id = @loacyid and ibi_eminif = @lonif and ibi_eminum = @lonumber and ibi_facdat = @lofecha and ibi_conbie = @lobien",
+                             {New SqlParameter("loacyid", ibi_acy_id), New SqlParameter("lonif", If(ibi_eminif, String.Empty)), New SqlParameter("lonumber", If(ibi_eminum, String.Empty)),
+                              New SqlParameter("lofecha", ibi_facdat), New SqlParameter("lobien", If(ibi_conbie, String.Empty))}) > 0 Then
                 Return "Ya existe el bien " & ibi_conbie & " en la factura " & ibi_eminum & "."
             End If
             Return String.Empty
