@@ -1344,9 +1344,9 @@ Partial Public Class C1FlexGridBase
         Return _allowEditing AndAlso r >= _rows.Fixed AndAlso c >= _cols.Fixed AndAlso _cols.List(c).AllowEditing
     End Function
 
-    Private Sub View_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles View.CellMouseClick
+    Private Sub View_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles View.CellMouseClick, View.ColumnHeaderMouseClick
         If e.RowIndex < 0 AndAlso e.ColumnIndex >= 0 AndAlso FilterGlyphShown(e.ColumnIndex) AndAlso
-           (e.Button = MouseButtons.Right OrElse (e.Button = MouseButtons.Left AndAlso e.X >= View.Columns(e.ColumnIndex).Width - FilterGlyphWidth)) Then
+           ((e.Button = MouseButtons.Right AndAlso View.ContextMenuStrip Is Nothing) OrElse (e.Button = MouseButtons.Left AndAlso e.X >= View.Columns(e.ColumnIndex).Width - FilterGlyphWidth)) Then
             ShowFilter(e.ColumnIndex)
             Return
         End If

@@ -1,6 +1,7 @@
 ' Stand-in for ComponentOne C1FlexGrid, written from the project's calls: column filters.
-' With AllowFiltering, a right click on a column header lists the column's values to choose the
-' rows to show. FilterDefinition gives the filters as XML, to be kept and set back later:
+' With AllowFiltering, a click on the funnel of a column header (or a right click on the header of
+' a grid with no context menu) lists the column's values to choose the rows to show.
+' FilterDefinition gives the filters as XML, to be kept and set back later:
 ' <ColumnFilters><ColumnFilter ColumnName="name"><Value>text</Value>...</ColumnFilter></ColumnFilters>
 
 Imports System.Xml.Linq
@@ -99,7 +100,7 @@ Partial Public Class C1FlexGridBase
                                     End Sub
         Dim oDrop As New ToolStripDropDown With {.AutoClose = True}
         AddHandler oDrop.Closed, Sub(s, e) oDrop.BeginInvoke(New Action(AddressOf oDrop.Dispose))
-        Dim oOk As New Button With {.Text = "Aceptar", .Width = oList.Width}
+        Dim oOk As New ToolStripButton With {.Text = "Aceptar", .AutoSize = False, .Width = oList.Width}
         AddHandler oOk.Click, Sub(s, e)
                                   Dim oKeep As New HashSet(Of String)
                                   Dim lAll As Boolean = True
@@ -117,8 +118,9 @@ Partial Public Class C1FlexGridBase
                               End Sub
         Dim oPanel As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True, .WrapContents = False}
         oPanel.Controls.Add(oList)
-        oPanel.Controls.Add(oOk)
+        oPanel.Size = oPanel.PreferredSize
         oDrop.Items.Add(New ToolStripControlHost(oPanel) With {.AutoSize = True})
+        oDrop.Items.Add(oOk)
         Dim rcHeader As Rectangle = View.GetCellDisplayRectangle(c, -1, False)
         oDrop.Show(View, New Point(rcHeader.Left, rcHeader.Bottom))
     End Sub

@@ -205,4 +205,26 @@ Public Class GridTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A click on a column header of an ET_C_Grid sorts its rows by that column, a second click
+    ''' the other way, and each sort refreshes the grid's screen (AfterSort, E_GrdDataRefresh).
+    ''' </summary>
+    <Fact>
+    Public Sub Grid_ClickOnAHeaderSortsByThatColumn()
+        Using oForm As New QuaneDex.ET_F_BaseClass
+            Dim oGrid = Rejilla(oForm)
+            oGrid.M_GrdReset2(Tabla({1, "Beta", 1D, Nothing, ""}, {2, "Alfa", 2D, Nothing, ""}, {3, "Gamma", 3D, Nothing, ""}))
+            Application.DoEvents()
+            Dim nRefrescos As Integer = 0
+            AddHandler oGrid.E_GrdDataRefresh, Sub() nRefrescos += 1
+            Dim oFlex = oGrid.grd_Datos
+
+            Pulsa(oFlex, 0, oFlex.Cols.IndexOf("nombre"))
+            Assert.Equal({"Alfa", "Beta", "Gamma"}, Nombres(oFlex))
+            Pulsa(oFlex, 0, oFlex.Cols.IndexOf("nombre"))
+            Assert.Equal({"Gamma", "Beta", "Alfa"}, Nombres(oFlex))
+            Assert.Equal(2, nRefrescos)
+        End Using
+    End Sub
+
 End Class
