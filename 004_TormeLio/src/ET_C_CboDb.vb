@@ -123,7 +123,9 @@ Imports QuaneDex.ET_F_BaseClass
 
         CalculateMaxWidth(nFldText)
 
-        ComboBox.SelectedValue = nValue
+        ' Mono matches SelectedValue with Equals, so the id goes in as the key column's type (Byte
+        ' in the type tables).
+        ComboBox.SelectedValue = CTypeDynamic(nValue, P_DBComboTable.Columns(0).DataType)
         P_CurrentText = M_GetCboText(nValue)
     End Sub
 
@@ -309,7 +311,8 @@ Imports QuaneDex.ET_F_BaseClass
     End Function
 
     Public Sub M_SetValue(ByVal nId As Integer, Optional ByVal lNoRaiseUpdated As Boolean = False)
-        ComboBox.SelectedValue = nId
+        ' As in _FillCombo, the id takes the key column's type once the list is filled.
+        ComboBox.SelectedValue = If(ComboBox.DataSource Is Nothing, nId, CTypeDynamic(nId, P_DBComboTable.Columns(0).DataType))
         ' Storing the shown text means the next Validating sees no change and does not raise
         ' E_ControlValid again.
         P_CurrentText = ComboBox.Text

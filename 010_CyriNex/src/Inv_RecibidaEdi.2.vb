@@ -35,6 +35,8 @@ Partial Public Class Inv_RecibidaEdi
     End Sub
 
     Private Sub Inv_RecibidaEdi_E_OkToSave() Handles Me.E_OkToSave
+        ' The result of M_Save decides whether the save goes ahead.
+        P_OkToSave = P_Recibida.M_Save()
     End Sub
 
     Public Sub M_CargaRegistroIva(lRefreshData As Boolean)

@@ -95,6 +95,26 @@ Public Class EmitidaScreenTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Reopened, the invoice's lists show their stored choices; going through each of them and
+    ''' saving again leaves the row's values as they were.
+    ''' </summary>
+    <Fact>
+    Public Sub Emitida_Reabierta_LosCombosMuestranYGuardanLoElegido()
+        Using s As New Screens
+            Dim nId = NuevaFactura(s, "L" & Guid.NewGuid.ToString("N").Substring(0, 12)).P_DBId
+            s.Main.ActiveMdiChild.Close()
+            Dim oEdi = s.Open(Of Inv_EmitidaEdi)(nId)
+            For Each cCbo In {"CboFacturaTipo", "CboClave1", "CboFacturaDesglose", "CboReceptorTipoDocumentoEx"}
+                Dim oCbo = Screens.Ctl(Of TormeLio.ET_C_CboDb)(oEdi, cCbo)
+                Assert.Equal(oCbo.M_GetCboText(1), oCbo.ComboBox.Text)
+                oEdi.ActiveControl = oCbo
+            Next
+            Assert.True(s.Guarda(), s.Texto)
+            Assert.Equal({1, 1, 1, 1}, Lee("select ife_stf_id, ife_sto_1, ife_stg_id, ife_std_re from Inv_Emitida where ife_id = @id", nId).Select(Function(o) CInt(o)).ToArray)
+        End Using
+    End Sub
+
     Private Shared Sub Boton(oGrid As TormeLio.ET_C_GridCmd, cBoton As String)
         Screens.Ctl(Of ToolStrip)(oGrid, "ToolStrip1").Items(cBoton).PerformClick()
         Application.DoEvents()

@@ -76,6 +76,19 @@ Public Class RecibidaScreenTests
     End Sub
 
     ''' <summary>
+    ''' A second invoice with the same number, issuer NIF and year is refused with its message.
+    ''' </summary>
+    <Fact>
+    Public Sub Recibida_Repetida_NoSeGuarda()
+        Dim cNumero = "D" & Guid.NewGuid.ToString("N").Substring(0, 12)
+        Using s As New Screens
+            NuevaFactura(s, cNumero, 1).Close()
+            Assert.Throws(Of Xunit.Sdk.TrueException)(Sub() NuevaFactura(s, cNumero, 1))
+            Assert.Contains("Ya existe la factura recibida " & cNumero & " del emisor B12345674 en el ejercicio 2024.", s.Texto)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A cash-basis invoice (key 07) has a payments tab; a payment added there is found by the
     ''' payments search, filtered by the invoice type among the received invoices' types.
     ''' </summary>
