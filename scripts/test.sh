@@ -8,4 +8,5 @@ scripts/db.sh
 scripts/erp.sh
 [ -x scripts/standins.sh ] && scripts/standins.sh
 export MONO_IOMAP=all LANG=es_ES.UTF-8
-xvfb-run -a dotnet test CyriNex.slnx -nologo --no-build -m:1
+# -noreset: the display stays up between the test hosts, which connect one after another.
+xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" dotnet test CyriNex.slnx -nologo --no-build -m:1
