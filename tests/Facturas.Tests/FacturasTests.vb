@@ -252,13 +252,15 @@ Public Class FacturasTests
     Public Sub BienInversion_SameGood_IsRepeatedOnlyOnAnotherInvoice()
         ' Facturas > Nuevo Bien de Inversión: the invoice is typed in, ibi_ifx_id stays 0.
         Dim cNumero = Numero()
-        For Each cFactura In {cNumero, Numero(), cNumero}
+        Dim aFacturas = {cNumero, Numero(), cNumero}
+        For i = 0 To aFacturas.Length - 1
             Dim oRow = Nuevo(Database.NewData(), "Inv_BienInversion")
-            Rellena(oRow, "ibi_acy_id", 1, "ibi_eminum", cFactura, "ibi_facdat", New Date(2024, 6, 1), "ibi_conbie", "Carretilla elevadora",
+            Rellena(oRow, "ibi_acy_id", 1, "ibi_eminum", aFacturas(i), "ibi_facdat", New Date(2024, 6, 1), "ibi_conbie", "Carretilla elevadora",
                     "ibi_datini", New Date(2024, 7, 1))
             Dim oBien As New BienInversion(Datos(oRow), oRow)
             oBien.M_RefreshControls()
-            If aCreados.Count < 3 Then Guarda(oRow, oBien) Else Assert.Equal("Ya existe el bien Carretilla elevadora en la factura " & cNumero & ".", oBien.M_Save())
+            ' The first two invoices differ; the third repeats the first.
+            If i < 2 Then Guarda(oRow, oBien) Else Assert.Equal("Ya existe el bien Carretilla elevadora en la factura " & cNumero & ".", oBien.M_Save())
         Next
     End Sub
 
