@@ -92,9 +92,9 @@ Partial Public Module Interfaces
 
                         ' Customers flagged cli_NoRoi always get type 5. Otherwise pai_tipo 1
                         ' gives type 1.
-                        If CByte(dr(nCli_RoIBajo)).Equals(1) Then
+                        If CByte(dr(nCli_RoIBajo)) = 1 Then
                             recTipo = 5
-                        ElseIf CByte(dr(nPai_Tipo)).Equals(1) Then
+                        ElseIf CByte(dr(nPai_Tipo)) = 1 Then
                             recTipo = 1
                         Else
                             recTipo = 5
@@ -371,7 +371,7 @@ Partial Public Module Interfaces
                                     If iva.ifv_stn_id <> 2 AndAlso {5, 6}.Contains(CByte(dr(nIDifv_sts))) Then .ife_sto_2 = 2
 
                                     'Rellenar calves 1 2 y 3
-                                    If Not IsDBNull(dr(nq34_003023)) AndAlso Not CByte(dr(nq34_003023)).Equals(0) Then
+                                    If Not IsDBNull(dr(nq34_003023)) AndAlso CByte(dr(nq34_003023)) <> 0 Then
                                         ' A non-zero key from Q_340_Prop fills the three ife_sto
                                         ' slots. A value of 1 counts as the default and 0 as
                                         ' empty. Key 7 always goes first and shifts the others

@@ -172,7 +172,7 @@ Partial Public Module Interfaces
 
                             ' pai_tipo 1 gives issuer status 1, anything else 5. The EU check
                             ' below can still change it to 5.
-                            If CByte(DrFacturas(lPaiTipo)).Equals(1) Then
+                            If CByte(DrFacturas(lPaiTipo)) = 1 Then
                                 nFacSt = 1
                             Else
                                 nFacSt = 5

@@ -527,7 +527,7 @@ Partial Public Module Interfaces
 
                 ' Level 2 tags, from Cabecera through RefExterna, shared by the emitted and
                 ' received invoice batches.
-                aNameSpace2 = New String() {"<Cabecera>", "<PeriodoImpositivo>", "<IDEmisorFactura>", "<NumSerieFacturaEmisor>", "<DesgloseFactura>", "<FechaExpedicionFacturaEmisor>", _
+                aNameSpace2 = New String() {"<Cabecera>", "<PeriodoImpositivo>", "<IDEmisorFactura>", "<NumSerieFacturaEmisor>", "<NumSerieFacturaEmisorResumenFin>", "<DesgloseFactura>", "<FechaExpedicionFacturaEmisor>", _
                                             "<TipoFactura>", "<FechaOperacion>", "<ClaveRegimenEspecialOTrascendencia>", "<ImporteTotal>", "<DescripcionOperacion>", "<Contraparte>", "<TipoDesglose>", "<CuotaDeducible>", _
                                             "<FechaRegContable>", "<TipoRectificativa>", "<FacturasRectificadas>", "<ImporteRectificacion>", "<PeriodoLiquidacion>", "<RefExterna>"}
 

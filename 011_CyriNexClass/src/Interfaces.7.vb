@@ -95,7 +95,7 @@ Partial Public Module Interfaces
                 Date.TryParse(oAlvirioFactura.FacturaExpedida.FechaOperacion, .ife_facope)
                 ' Only an invoice whose shifted type id is 9 keeps the last number of the
                 ' summarized range.
-                If .ife_stf_id.Equals(9) Then .ife_numend = oAlvirioFactura.IDFactura.NumSerieFacturaEmisorResumenFin
+                If .ife_stf_id = 9 Then .ife_numend = oAlvirioFactura.IDFactura.NumSerieFacturaEmisorResumenFin
 
                 ' P_Ivas always starts as an empty list, so an invoice without TipoDesglose still
                 ' has a list and gets no VAT lines.
@@ -441,7 +441,7 @@ Partial Public Module Interfaces
                 .ifr_stp_1 = oAlvirioFactura.FacturaRecibida.ClaveRegimenEspecialOTrascendencia + 1
                 .ifr_faccon = oAlvirioFactura.FacturaRecibida.DescripcionOperacion
                 Date.TryParse(oAlvirioFactura.FacturaRecibida.FechaOperacion, .ifr_facope)
-                If .ifr_stc_id.Equals(9) Then .ifr_numend = oAlvirioFactura.IDFactura.NumSerieFacturaEmisorResumenFin
+                If .ifr_stc_id = 9 Then .ifr_numend = oAlvirioFactura.IDFactura.NumSerieFacturaEmisorResumenFin
                 .ifr_refext = oAlvirioFactura.FacturaRecibida.RefExterna
 
                 If Not oAlvirioFactura.FacturaRecibida.EntidadSucedida Is Nothing Then

@@ -36,11 +36,11 @@ Public Class EnvioTests
     End Sub
 
     ' Inv_EmitidaEdi: a new invoice with one VAT line, saved as its E_OkToSave and ET_F_Edit do.
-    Private Function Emitida(cNumero As String, dFecha As Date, cNifEmisor As String) As Integer
+    Private Function Emitida(cNumero As String, dFecha As Date, cNifEmisor As String, Optional nTipo As Integer = 1, Optional cFin As String = "") As Integer
         Dim oEdit = Database.NewData()
         oEdit.M_DBCreate("Inv_Emitida")
         Dim oRow As DataRow = oEdit.M_DBAppend("Inv_Emitida", True)
-        For Each oPar In {("ife_acy_id", CObj(IdEmpresa)), ("ife_stf_id", 1), ("ife_sto_1", 1), ("ife_eminum", cNumero), ("ife_facdat", dFecha), ("ife_facope", dFecha),
+        For Each oPar In {("ife_acy_id", CObj(IdEmpresa)), ("ife_stf_id", nTipo), ("ife_numend", cFin), ("ife_sto_1", 1), ("ife_eminum", cNumero), ("ife_facdat", dFecha), ("ife_facope", dFecha),
                           ("ife_eminif", cNifEmisor), ("ife_ge1_em", 64), ("ife_recnif", "12345678Z"), ("ife_recnom", "Cliente"), ("ife_ge1_re", 64)}
             oRow(oPar.Item1) = oPar.Item2
         Next
@@ -73,7 +73,8 @@ Public Class EnvioTests
     ''' <summary>
     ''' Two issued invoices, the second with an issuer NIF whose control character is wrong: the
     ''' agency accepts the first with the send's CSV and rejects the second (1104); both answers
-    ''' are written to Inv_Comm and the invoices (the rejected one stays pending, with errors).
+    ''' are written to Inv_Comm and the invoices (the rejected one stays pending, with errors). The
+    ''' first is an F4 summary invoice, sent with the end of its range.
     ''' </summary>
     <Theory>
     <InlineData(1)>
@@ -83,7 +84,7 @@ Public Class EnvioTests
     Public Sub Envio_EmitidasAceptadaYRechazada_GuardaLasRespuestas(nAgencia As Integer)
         Assert.True(oData.M_DBSQLWrite("update Sys_CommCfg set scc_agenci = @agencia where scc_acy_id = @acy", {Database.P("@agencia", nAgencia), Database.P("@acy", IdEmpresa)}))
         Dim cSerie = "E" & Guid.NewGuid.ToString("N").Substring(0, 10)
-        Dim nBuena = Emitida(cSerie & "-1", New Date(2024, 3, 1), "A00000000")
+        Dim nBuena = Emitida(cSerie & "-1", New Date(2024, 3, 1), "A00000000", 9, cSerie & "-9")
         Dim nMala = Emitida(cSerie & "-2", New Date(2024, 3, 2), "A00000001")
 
         Dim oEnvio = Envia().P_ParamsEmitidas
@@ -98,10 +99,11 @@ Public Class EnvioTests
         Assert.Equal("1104", oMala.aeatErrorCodigo)
 
         ' Inv_Comm: answer 1 (Correcto) or 3 (Incorrecto), the agency's text and the send (Sys_Comm, with the CSV).
-        Dim cSql = "select ifm_01001r, ifm_respon, scm_csv, ife_pencom, ife_errfor from Inv_Comm inner join Sys_Comm on ifm_scm_id = scm_id inner join Inv_Emitida on ifm_ifx_id = ife_id where ifm_id = @id"
+        Dim cSql = "select ifm_01001r, ifm_respon, scm_csv, ife_pencom, ife_errfor, scm_reques from Inv_Comm inner join Sys_Comm on ifm_scm_id = scm_id inner join Inv_Emitida on ifm_ifx_id = ife_id where ifm_id = @id"
         Dim aBuena = oData.M_DBSQLExecReader(cSql, {Database.P("@id", oBuena.P_IfmId)})
         Assert.Equal({1, 0, 0}, {CInt(aBuena(0)), CInt(aBuena(3)), CInt(aBuena(4))})
         Assert.Equal(cCsv, CStr(aBuena(2)))
+        Assert.Matches("NumSerieFacturaEmisorResumenFin[^>]*>" & cSerie & "-9<", CStr(aBuena(5)))
         Dim aMala = oData.M_DBSQLExecReader(cSql, {Database.P("@id", oMala.P_IfmId)})
         Assert.Equal({3, 1, 1}, {CInt(aMala(0)), CInt(aMala(3)), CInt(aMala(4))})
         Assert.StartsWith("1104 ", CStr(aMala(1)))

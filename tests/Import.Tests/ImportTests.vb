@@ -138,6 +138,10 @@ Public Class ImportTests
         oVelvovex.M_Save()
         Assert.False(oVelvovex.P_HayError, String.Join(Environment.NewLine, lstMensajes))
         Assert.Equal(21D, CDec(Valor("select ifv_cuota from Inv_EmitidaIva inner join Inv_Emitida on ifv_ife_id = ife_id where ife_acy_id = @acy and ife_eminum = 'A0001'")))
+        ' Document types: NIF-IVA (1) for the Spanish client and supplier, another document (5) abroad.
+        Assert.Equal(1, CInt(Valor("select ife_std_re from Inv_Emitida where ife_acy_id = @acy and ife_eminum = 'A0001'")))
+        Assert.Equal(5, CInt(Valor("select ife_std_re from Inv_Emitida where ife_acy_id = @acy and ife_eminum = 'A0002'")))
+        Assert.Equal(1, CInt(Valor("select ifr_std_em from Inv_Recibida where ifr_acy_id = @acy and ifr_eminum = 'F-77'")))
         Assert.Equal(121D, CDec(Valor("select ice_total from Inv_CobroEmitida inner join Inv_Emitida on ice_ife_id = ife_id where ife_acy_id = @acy and ife_eminum = 'A0001'")))
         Assert.Equal(60.5D, CDec(Valor("select icr_total from Inv_PagoRecibida inner join Inv_Recibida on icr_ifr_id = ifr_id where ifr_acy_id = @acy and ifr_eminum = 'F-77'")))
         Assert.Equal(1, CInt(Valor("select ixp_003001 from Inx_Proc where ixp_acy_id = @acy")))
@@ -147,7 +151,7 @@ Public Class ImportTests
 
     ''' <summary>
     ''' An AEAT SuministroLRFacturasEmitidas document (in its SOAP envelope) read by AeatFile, with the
-    ''' program's es-ES dates.
+    ''' program's es-ES dates; its F4 summary invoice keeps the end of its range.
     ''' </summary>
     <Fact>
     Public Sub AeatXml_FacturasEmitidas()
@@ -158,7 +162,8 @@ Public Class ImportTests
             AddHandler oAeat.E_Message, AddressOf Mensaje
             oAeat.M_Start(IdEmpresa)
             Assert.False(oAeat.P_HayError, String.Join(Environment.NewLine, lstMensajes))
-            Dim oFactura = oAeat.lstFacturasEmitidas.Single
+            Assert.Equal(2, oAeat.lstFacturasEmitidas.Count)
+            Dim oFactura = oAeat.lstFacturasEmitidas(0)
             Assert.Equal("XML-E-1", oFactura.ife_eminum)
             Assert.Equal(New Date(2026, 3, 15), oFactura.ife_facdat)
             Assert.Equal(CByte(3), oFactura.ife_period)
@@ -168,6 +173,9 @@ Public Class ImportTests
             Assert.Equal(42D, oIva.ifv_cuota)
             Assert.Equal(CByte(4), oIva.ifv_stt_id)
             Assert.Equal(FacturaImportacion.Statuses.NotFound, CType(oFactura.P_StatusComm, FacturaImportacion.Statuses))
+            Dim oResumen = oAeat.lstFacturasEmitidas(1)
+            Assert.Equal(CByte(9), oResumen.ife_stf_id)
+            Assert.Equal("XML-F4-9", oResumen.ife_numend)
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = oCultura
         End Try

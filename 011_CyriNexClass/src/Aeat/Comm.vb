@@ -26,7 +26,7 @@ Partial Public Class ETAeat
             ' If either period or year is zero, the settlement period comes from the operation
             ' date instead. For example, an operation dated in March 2024 is reported in year
             ' 2024, period 3.
-            If Not oFacturaEmitida.ife_period.Equals(0) AndAlso Not oFacturaEmitida.ife_ejerci.Equals(0) Then
+            If oFacturaEmitida.ife_period <> 0 AndAlso Not oFacturaEmitida.ife_ejerci.Equals(0) Then
                 oEmitida.PeriodoLiquidacion = ArabaGetFacturaEmitidaPeriodoLiquidacion(oFacturaEmitida.ife_ejerci, oFacturaEmitida.ife_period, oParams.DeclaracionAnual)
             Else
                 oEmitida.PeriodoLiquidacion = ArabaGetFacturaEmitidaPeriodoLiquidacion(oFacturaEmitida.ife_facope.Year, oFacturaEmitida.ife_facope.Month, oParams.DeclaracionAnual)
@@ -90,7 +90,7 @@ Partial Public Class ETAeat
             End If
 
             ' Only invoice type 9 carries the last number of the summarised range.
-            If oFacturaEmitida.ife_stf_id.Equals(9) Then oEmitida.IDFactura.NumSerieFacturaEmisorResumenFin = oFacturaEmitida.ife_numend
+            If oFacturaEmitida.ife_stf_id = 9 Then oEmitida.IDFactura.NumSerieFacturaEmisorResumenFin = oFacturaEmitida.ife_numend
 
             oEmitida.FacturaExpedida.DescripcionOperacion = oFacturaEmitida.ife_faccon
             oEmitida.FacturaExpedida.FechaOperacion = oFacturaEmitida.ife_facope.ToString(alvirioDateFormat)

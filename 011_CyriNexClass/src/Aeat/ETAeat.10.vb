@@ -406,7 +406,7 @@ Partial Public Class ETAeat
 
             ' The stored year and period are used only when both are non-zero. Otherwise they come
             ' from the operation date, so a July operation gives period 7, ordinal 6.
-            If oFacturaEmitida.ife_period.Equals(0) = False AndAlso oFacturaEmitida.ife_ejerci.Equals(0) = False Then
+            If oFacturaEmitida.ife_period <> 0 AndAlso oFacturaEmitida.ife_ejerci.Equals(0) = False Then
                 oRegistroFacturaEmitida.PeriodoLiquidacion = AeatGetFacturaEmitidaPeriodoLiquidacion(oFacturaEmitida.ife_ejerci, oFacturaEmitida.ife_period, oParams.DeclaracionAnual)
             Else
                 oRegistroFacturaEmitida.PeriodoLiquidacion = AeatGetFacturaEmitidaPeriodoLiquidacion(oFacturaEmitida.ife_facope.Year, oFacturaEmitida.ife_facope.Month, oParams.DeclaracionAnual)

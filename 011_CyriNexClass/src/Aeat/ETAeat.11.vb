@@ -22,7 +22,7 @@ Partial Public Class ETAeat
 
             ' The reported period comes from the stored year and period only when both are
             ' non-zero. Otherwise the operation date's year and month are used instead.
-            If Not oFacturaEmitida.ife_period.Equals(0) AndAlso Not oFacturaEmitida.ife_ejerci.Equals(0) Then
+            If oFacturaEmitida.ife_period <> 0 AndAlso Not oFacturaEmitida.ife_ejerci.Equals(0) Then
                 oReturn.PeriodoLiquidacion = AeatGetFacturaEmitidaPeriodoLiquidacion(oFacturaEmitida.ife_ejerci, oFacturaEmitida.ife_period, oParams.DeclaracionAnual)
             Else
                 oReturn.PeriodoLiquidacion = AeatGetFacturaEmitidaPeriodoLiquidacion(oFacturaEmitida.ife_facope.Year, oFacturaEmitida.ife_facope.Month, oParams.DeclaracionAnual)
@@ -77,7 +77,7 @@ Partial Public Class ETAeat
             End If
 
             ' Type 9 covers a range of numbers, so the last number of the range is sent as well.
-            If oFacturaEmitida.ife_stf_id.Equals(9) Then
+            If oFacturaEmitida.ife_stf_id = 9 Then
                 oReturn.IDFactura.NumSerieFacturaEmisorResumenFin = oFacturaEmitida.ife_numend
             End If
 

@@ -78,7 +78,7 @@ Namespace Aeat
 
                 ' Only type 9 sends the last number of the series, in addition to
                 ' NumSerieFacturaEmisor.
-                If oFacturaRecibida.ifr_stc_id.Equals(9) Then oFact.IDFactura.NumSerieFacturaEmisorResumenFin = oFacturaRecibida.ifr_numend
+                If oFacturaRecibida.ifr_stc_id = 9 Then oFact.IDFactura.NumSerieFacturaEmisorResumenFin = oFacturaRecibida.ifr_numend
 
                 ''''''''''''''''''''''''''
                 '' Opcional

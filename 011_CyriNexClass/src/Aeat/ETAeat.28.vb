@@ -303,7 +303,7 @@ Namespace Aeat
                     oFra.FacturaRecibida.ClaveRegimenEspecialOTrascendenciaAdicional2 = oFacturaRecibida.ifr_stp_3 - 1
                 End If
                 ' The end number of the range is sent only when ifr_stc_id is 9.
-                If oFacturaRecibida.ifr_stc_id.Equals(9) Then
+                If oFacturaRecibida.ifr_stc_id = 9 Then
                     oFra.IDFactura.NumSerieFacturaEmisorResumenFin = oFacturaRecibida.ifr_numend
                 End If
                 oFra.FacturaRecibida.DescripcionOperacion = oFacturaRecibida.ifr_faccon

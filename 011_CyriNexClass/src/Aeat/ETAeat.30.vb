@@ -55,7 +55,7 @@ Partial Public Class ETAeat
             }
             ' If either the stored period or the stored year is zero, both come from the operation
             ' date instead. For example, an operation on 15-03 gives period 3 of that year.
-            If Not oFacturaEmitida.ife_period.Equals(0) AndAlso Not oFacturaEmitida.ife_ejerci.Equals(0) Then
+            If oFacturaEmitida.ife_period <> 0 AndAlso Not oFacturaEmitida.ife_ejerci.Equals(0) Then
                 mLRBajaExpedidasType.PeriodoLiquidacion = BizkaiaGetFacturaEmitidaPeriodoLiquidacion(oFacturaEmitida.ife_ejerci, oFacturaEmitida.ife_period, oParams.DeclaracionAnual)
             Else
                 mLRBajaExpedidasType.PeriodoLiquidacion = BizkaiaGetFacturaEmitidaPeriodoLiquidacion(oFacturaEmitida.ife_facope.Year, oFacturaEmitida.ife_facope.Month, oParams.DeclaracionAnual)
@@ -76,7 +76,7 @@ Partial Public Class ETAeat
 
             ' Añadimos la factura como registro al XML
             Dim mLRfacturasEmitidasType As New alvirioBizkaiaServiceFactEmitidas.LRfacturasEmitidasType
-            If Not oFacturaEmitida.ife_period.Equals(0) AndAlso Not oFacturaEmitida.ife_ejerci.Equals(0) Then
+            If oFacturaEmitida.ife_period <> 0 AndAlso Not oFacturaEmitida.ife_ejerci.Equals(0) Then
                 mLRfacturasEmitidasType.PeriodoLiquidacion = BizkaiaGetFacturaEmitidaPeriodoLiquidacion(oFacturaEmitida.ife_ejerci, oFacturaEmitida.ife_period, oParams.DeclaracionAnual)
             Else
                 mLRfacturasEmitidasType.PeriodoLiquidacion = BizkaiaGetFacturaEmitidaPeriodoLiquidacion(oFacturaEmitida.ife_facope.Year, oFacturaEmitida.ife_facope.Month, oParams.DeclaracionAnual)
@@ -145,7 +145,7 @@ Partial Public Class ETAeat
             End If
 
             ' Type 9 also carries the last number of the range in the invoice ID.
-            If oFacturaEmitida.ife_stf_id.Equals(9) Then mLRfacturasEmitidasType.IDFactura.NumSerieFacturaEmisorResumenFin = oFacturaEmitida.ife_numend
+            If oFacturaEmitida.ife_stf_id = 9 Then mLRfacturasEmitidasType.IDFactura.NumSerieFacturaEmisorResumenFin = oFacturaEmitida.ife_numend
 
             mLRfacturasEmitidasType.FacturaExpedida.DescripcionOperacion = oFacturaEmitida.ife_faccon
             mLRfacturasEmitidasType.FacturaExpedida.FechaOperacion = oFacturaEmitida.ife_facope.ToString(alvirioDateFormat)

@@ -180,7 +180,7 @@ Namespace Aeat
                     oLR.FacturaRecibida.ClaveRegimenEspecialOTrascendenciaAdicional2 = CType(oFacturaRecibida.ifr_stp_3 - 1, alvirioGipuzkoaServiceFactRecibidas.IdOperacionesTrascendenciaTributariaType)
                 End If
                 ' Only type 9 carries the closing number of a summarised range.
-                If oFacturaRecibida.ifr_stc_id.Equals(9) Then oLR.IDFactura.NumSerieFacturaEmisorResumenFin = oFacturaRecibida.ifr_numend
+                If oFacturaRecibida.ifr_stc_id = 9 Then oLR.IDFactura.NumSerieFacturaEmisorResumenFin = oFacturaRecibida.ifr_numend
                 oLR.FacturaRecibida.DescripcionOperacion = oFacturaRecibida.ifr_faccon
                 oLR.FacturaRecibida.FechaOperacion = oFacturaRecibida.ifr_facope.ToString(alvirioDateFormat)
                 oLR.FacturaRecibida.FechaRegContable = oFacturaRecibida.ifr_facdat.ToString(alvirioDateFormat)

@@ -87,7 +87,7 @@ Namespace Aeat
                 End If
 
                 ' Only invoice type 9 sends NumSerieFacturaEmisorResumenFin.
-                If oFacturaRecibida.ifr_stc_id.Equals(9) Then
+                If oFacturaRecibida.ifr_stc_id = 9 Then
                     f.IDFactura.NumSerieFacturaEmisorResumenFin = oFacturaRecibida.ifr_numend
                 End If
 
