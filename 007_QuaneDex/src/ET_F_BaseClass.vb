@@ -57,6 +57,8 @@ Partial Public Class ET_F_BaseClass
 
 #Region " Flag de activación de ventanas "
     Private _OkToActivate As Boolean = True
+    ' The window whose Activated ran last (see M_Activate).
+    Private Shared _LastActivated As ET_F_BaseClass
 #End Region
 
 #Region " Botones "
@@ -648,6 +650,8 @@ Partial Public Class ET_F_BaseClass
         RaiseEvent E_FormClosed()
         ' Requires P_App. The name passed here includes the DBId suffix added in Load.
         P_App.M_FormClosed(Me.Name)
+        ' The MDI child that comes back to the front is activated, as on Windows.
+        If Not MdiParent Is Nothing AndAlso TypeOf MdiParent.ActiveMdiChild Is ET_F_BaseClass Then CType(MdiParent.ActiveMdiChild, ET_F_BaseClass).M_Activate()
 
     End Sub
 
@@ -682,6 +686,7 @@ Partial Public Class ET_F_BaseClass
 
         Dim nI As Integer
 
+        _LastActivated = Me
         If P_OkToActivate Then
 
             ' Load resets the counter to 0, so the first activation after loading reports 1.
@@ -705,6 +710,15 @@ Partial Public Class ET_F_BaseClass
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Mono raises no Activated on the MDI child that comes back to the front when another closes
+    ''' or when it is chosen from the window list: its Activated code runs here, once, unless it
+    ''' was the last to run it.
+    ''' </summary>
+    Friend Sub M_Activate()
+        If Not _LastActivated Is Me Then ET_F_BaseClass_Activated(Me, EventArgs.Empty)
     End Sub
 
 #End Region

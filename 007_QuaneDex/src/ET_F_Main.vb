@@ -780,6 +780,8 @@ Public Class ET_F_Main
 
     'evento lanzado por el child al activarse
     Private Sub ET_F_Main_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
+        ' Under Mono the child brought up through the window list gets no Activated of its own.
+        If TypeOf Me.ActiveMdiChild Is ET_F_BaseClass Then CType(Me.ActiveMdiChild, ET_F_BaseClass).M_Activate()
         RaiseEvent E_App_MdiChildActivate()
     End Sub
 

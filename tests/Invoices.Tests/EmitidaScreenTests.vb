@@ -246,6 +246,30 @@ Public Class EmitidaScreenTests
     End Sub
 
     ''' <summary>
+    ''' A capital good added from the invoice's tab (Inv_BienInversionEdi) shows in it as soon as
+    ''' its window closes, and the tab, which holds one at most, offers no other.
+    ''' </summary>
+    <Fact>
+    Public Sub Emitida_BienDeInversionDesdeLaFactura_SeMuestraAlCerrarse()
+        Using s As New Screens
+            Dim oEdi = NuevaFactura(s, "B" & Guid.NewGuid.ToString("N").Substring(0, 12))
+            Dim oPaginas = Screens.Ctl(Of TormeLio.ET_C_PageFrame)(oEdi, "ET_C_PageFrame1")
+            oPaginas.SelectedIndex = 4
+            Application.DoEvents()
+            Screens.GridNew(oEdi, "GrdBienInversion")
+            Dim oBien = CType(s.Main.ActiveMdiChild, Inv_BienInversionEdi)
+            Screens.Teclea(oBien, "TxtBienFechaInicio", New Date(2024, 4, 1))
+            Screens.Teclea(oBien, "TxtBienIdentificacion", "Carretilla elevadora")
+            Assert.True(s.Guarda(), s.Texto)
+            oBien.Close()
+            Application.DoEvents()
+            s.Check()
+            Assert.Equal("Carretilla elevadora", CStr(CType(oEdi.P_Data, DataSet).Tables("TMP_BIENESINVERSION").Rows.Cast(Of DataRow).Single()("ibi_conbie")).TrimEnd)
+            Assert.False(Screens.Ctl(Of TormeLio.ET_C_GridCmd)(oEdi, "GrdBienInversion").bt_New.Enabled)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A summary entry (F4) lists the tickets (F2) it groups: one picked in Inv_EmitidaAgrEdi
     ''' shows its number and total in the grouped tab and is saved with the entry.
     ''' </summary>
