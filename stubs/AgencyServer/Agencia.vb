@@ -277,7 +277,8 @@ Public Module Agencia
         Next
     End Sub
 
-    ''' <summary>RespuestaLinea: the record's identification as sent, its state and error, and the CSV.</summary>
+    ''' <summary>RespuestaLinea: the record's identification as sent, the collections it sent, its state
+    ''' and error, and the CSV.</summary>
     Private Function Linea(ByVal oReg As XElement, ByVal RS As XNamespace, ByVal oRes As Resultado, ByVal cCsv As String) As XElement
         Dim oLinea As New XElement(RS + "RespuestaLinea")
         For Each cNombre In {"PeriodoLiquidacion", "IDFactura", "Contraparte"}
@@ -293,6 +294,9 @@ Public Module Agencia
         If oDeclarado IsNot Nothing Then oLinea.Add(Copiar(oDeclarado, RS + "IdRegistroDeclarado", Nothing))
         Dim cRef = Texto(Descendiente(oReg, "RefExterna"))
         If cRef IsNot Nothing Then oLinea.Add(New XElement(RS + "RefExterna", cRef))
+        ' Collections of issued invoices: DatosPagoCobro holds each sent Cobro as a DatosCobro.
+        Dim aCobros = oReg.Descendants().Where(Function(e) e.Name.LocalName = "Cobro").Select(Function(e) Copiar(e, RS + "DatosCobro", Nothing)).ToList()
+        If aCobros.Count > 0 Then oLinea.Add(New XElement(RS + "DatosPagoCobro", aCobros))
         oLinea.Add(New XElement(RS + "EstadoRegistro", oRes.Estado))
         If oRes.Codigo IsNot Nothing Then
             oLinea.Add(New XElement(RS + "CodigoErrorRegistro", oRes.Codigo))

@@ -1,0 +1,133 @@
+Imports Xunit
+Imports CyriNexClass.Aeat
+Imports CyriNexClass.Facturas
+
+''' <summary>
+''' Com_Envio: the pending collections of issued invoices of a company are sent to the agency its
+''' communications setup names (the local stand-in, scripts/standins.sh) and the answers written
+''' back to each collection.
+''' </summary>
+<Collection("Database")>
+Public Class CobrosTests
+    Implements IDisposable
+
+    Private Const IdEmpresa As Integer = 910902
+    Private ReadOnly oData As BrisaNex.BrisaNex = Database.NewData()
+    Private ReadOnly aKey() As SqlClient.SqlParameter = {Database.P("@acy", IdEmpresa)}
+
+    Public Sub New()
+        ' As _WinMain_E_App_Init: the agency's dd-MM-yyyy dates are read in the program's culture.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        Dim cRaiz As String = AppContext.BaseDirectory
+        While Not IO.File.Exists(IO.Path.Combine(cRaiz, "scripts", "cert.sh"))
+            cRaiz = IO.Path.GetDirectoryName(cRaiz.TrimEnd(IO.Path.DirectorySeparatorChar))
+        End While
+        For Each cScript In {"cert.sh", "standins.sh"}
+            Using oProc = Process.Start(New ProcessStartInfo("bash", IO.Path.Combine(cRaiz, "scripts", cScript)) With {.UseShellExecute = False})
+                oProc.WaitForExit()
+                Assert.Equal(0, oProc.ExitCode)
+            End Using
+        Next
+        Dispose()
+        ' A company of the test's own, with the seed company's certificate and endpoints (AEAT).
+        Assert.True(oData.M_DBSQLWrite("insert into Acc_Company (acy_id, acy_code, acy_name, acy_certyp, acy_cerfil, acy_cerpas) select @acy, 'A00000000', 'Empresa de cobros', acy_certyp, acy_cerfil, acy_cerpas from Acc_Company where acy_id = 1", aKey), oData.P_ErrorDescription)
+        Assert.True(oData.M_DBSQLWrite("insert into Sys_CommCfg (scc_id, scc_acy_id, scc_code, scc_name, scc_mode, scc_agenci) values (@acy, @acy, 'A00000000', 'Empresa de cobros', 2, 1)", aKey), oData.P_ErrorDescription)
+        Assert.True(oData.M_DBSQLWrite("insert into Sys_EndPoint (sep_id, sep_scc_id, sep_002001, sep_demo, sep_endpoi) select @acy * 100 + sep_id, @acy, sep_002001, sep_demo, sep_endpoi from Sys_EndPoint where sep_scc_id = 1", aKey), oData.P_ErrorDescription)
+    End Sub
+
+    ' Inv_EmitidaEdi: a new invoice of the cash-criterion regime (key 07) with one VAT line.
+    Private Function Emitida(cNumero As String, dFecha As Date) As Integer
+        Dim oEdit = Database.NewData()
+        oEdit.M_DBCreate("Inv_Emitida")
+        Dim oRow As DataRow = oEdit.M_DBAppend("Inv_Emitida", True)
+        For Each oPar In {("ife_acy_id", CObj(IdEmpresa)), ("ife_stf_id", 1), ("ife_sto_1", 7), ("ife_eminum", cNumero), ("ife_facdat", dFecha), ("ife_facope", dFecha),
+                          ("ife_eminif", "A00000000"), ("ife_ge1_em", 64), ("ife_recnif", "12345678Z"), ("ife_recnom", "Cliente"), ("ife_ge1_re", 64)}
+            oRow(oPar.Item1) = oPar.Item2
+        Next
+        Dim oEmi As New Emitida(oEdit, oRow)
+        Dim oIva As DataRow = oEdit.M_DBAppend("Inv_EmitidaIva", True)
+        For Each oPar In {("ifv_ife_id", oRow("ife_id")), ("ifv_stv_id", CObj(1)), ("ifv_stt_id", 4), ("ifv_sts_id", 1), ("ifv_sujeta", 1), ("ifv_base", 1000D), ("ifv_cuota", 210D)}
+            oIva(oPar.Item1) = oPar.Item2
+        Next
+        oEmi.M_RefreshControls(True)
+        Assert.Equal(String.Empty, oEmi.M_Save())
+        Assert.True(oEdit.M_DBSave(""), oEdit.P_ErrorDescription)
+        Return CInt(oRow("ife_id"))
+    End Function
+
+    ' Inv_CobroEmitidaEdi: a new collection of the invoice, saved with its pending part.
+    Private Function Cobro(nFactura As Integer, cNumero As String, dFecha As Date, nImporte As Decimal) As Integer
+        Dim oEdit = Database.NewData()
+        oEdit.M_DBCreate("Inv_CobroEmitida")
+        Dim oRow As DataRow = oEdit.M_DBAppend("Inv_CobroEmitida", True)
+        For Each oPar In {("ice_ife_id", CObj(nFactura)), ("ice_eminum", cNumero), ("ice_datope", dFecha), ("ice_total", nImporte), ("ice_stm_id", 1), ("ice_accoun", "ES7921000813610123456789")}
+            oRow(oPar.Item1) = oPar.Item2
+        Next
+        Dim oCobro As New CobroEmitida(oEdit, oRow)
+        Assert.Equal(String.Empty, oCobro.M_Save())
+        Assert.True(oEdit.M_DBSave(""), oEdit.P_ErrorDescription)
+        Return CInt(oRow("ice_id"))
+    End Function
+
+    ' Com_Envio: the pending collections of the company are loaded and sent, as BtEnviar does.
+    Private Function Envia(nPendientes As Integer) As ETAeat.EnviarCobrosEmitidasParams
+        Dim oComm As New ETAeat(Database.NewData(), IdEmpresa, IntPtr.Zero)
+        Dim cAviso As String = String.Empty
+        AddHandler oComm.E_Message, Sub(cMsg As String, nTipo As EventLogEntryType) If nTipo = EventLogEntryType.Error Then cAviso &= cMsg
+        For Each pInfo In GetType(ETAeat.PreparaDatos).GetProperties
+            pInfo.SetValue(oComm.P_PreparaDatos, True, Nothing)
+        Next
+        oComm.CargaCobrosFacturasEmitidasPendientes(IdEmpresa)
+        Assert.Equal(nPendientes, oComm.P_CobrosEmitidasAltas)
+        Dim oEnvio = oComm.M_EnviarCobrosEmitidas(IdEmpresa)
+        Assert.Equal(String.Empty, cAviso)
+        Return oEnvio
+    End Function
+
+    ''' <summary>
+    ''' Two collections of a key-07 invoice and one of an invoice dated after today: the agency
+    ''' accepts the first two with the send's CSV and rejects the third (1107); each answer is
+    ''' written to its collection's Inv_Comm part, and only the rejected one stays pending, with
+    ''' errors, so a second send finds nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub Envio_Cobros_GuardaLasRespuestas()
+        Dim cSerie = "K" & Guid.NewGuid.ToString("N").Substring(0, 10)
+        Dim nFactura = Emitida(cSerie & "-1", New Date(2024, 3, 1))
+        Dim aCobros = {Cobro(nFactura, "C1", New Date(2024, 4, 2), 605D), Cobro(nFactura, "C2", New Date(2024, 5, 3), 605D),
+                       Cobro(Emitida(cSerie & "-2", Date.Today.AddDays(10)), "C3", Date.Today, 100D)}
+
+        Dim oEnvio = Envia(3)
+        Dim cCsv As String = oEnvio.DatosEnvioAlta.Csv
+        Assert.False(String.IsNullOrEmpty(cCsv))
+        Assert.Equal("Con errores", oEnvio.DatosEnvioAlta.errDescription)
+
+        ' Inv_Comm: answer 1 (Correcto) or 3 (Incorrecto) with the agency's text, for the send (Sys_Comm, with the CSV).
+        Dim cSql = "select ifm_01001r, ice_pencom, ice_errfor, scm_csv, ifm_respon from Inv_Comm inner join Sys_Comm on ifm_scm_id = scm_id inner join Inv_CobroEmitida on ifm_ifx_id = ice_id where ice_id = @id"
+        For Each nCobro In aCobros.Take(2)
+            Dim aBuena = oData.M_DBSQLExecReader(cSql, {Database.P("@id", nCobro)})
+            Assert.NotNull(aBuena)
+            Assert.Equal({1, 0, 0}, {CInt(aBuena(0)), CInt(aBuena(1)), CInt(aBuena(2))})
+            Assert.Equal(cCsv, CStr(aBuena(3)))
+        Next
+        Dim aMala = oData.M_DBSQLExecReader(cSql, {Database.P("@id", aCobros(2))})
+        Assert.NotNull(aMala)
+        Assert.Equal({3, 1, 1}, {CInt(aMala(0)), CInt(aMala(1)), CInt(aMala(2))})
+        Assert.StartsWith("1107 ", CStr(aMala(4)))
+
+        Envia(0)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        oData.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id in (select ice_id from Inv_CobroEmitida inner join Inv_Emitida on ice_ife_id = ife_id where ife_acy_id = @acy)", aKey)
+        oData.M_DBSQLWrite("delete from Inv_CobroEmitida where ice_ife_id in (select ife_id from Inv_Emitida where ife_acy_id = @acy)", aKey)
+        oData.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id in (select ife_id from Inv_Emitida where ife_acy_id = @acy)", aKey)
+        oData.M_DBSQLWrite("delete from Inv_EmitidaIva where ifv_ife_id in (select ife_id from Inv_Emitida where ife_acy_id = @acy)", aKey)
+        oData.M_DBSQLWrite("delete from Inv_Emitida where ife_acy_id = @acy", aKey)
+        oData.M_DBSQLWrite("delete from Sys_Comm where scm_acy_id = @acy", aKey)
+        oData.M_DBSQLWrite("delete from Sys_EndPoint where sep_scc_id = @acy", aKey)
+        oData.M_DBSQLWrite("delete from Sys_CommCfg where scc_acy_id = @acy", aKey)
+        oData.M_DBSQLWrite("delete from Acc_Company where acy_id = @acy", aKey)
+    End Sub
+
+End Class
