@@ -199,17 +199,28 @@ Public Module Agencia
         Dim cCsv = NuevoCsv()
         Dim aLineas As New List(Of XElement)
         Dim aClavesEnvio As New HashSet(Of String)
+        Dim aBajasBienes As New List(Of Registro)
         Dim nAceptados, nRechazados As Integer
         For Each oReg In aRegistros
             Dim oRes = Comprobar(oReg, oLibro, bBaja)
             Dim cClave = Identidad(oReg)
-            If oRes.Estado <> "Incorrecto" AndAlso oLibro.Partes Is Nothing AndAlso Not aClavesEnvio.Add(cClave) Then
+            ' A capital good's cancellation carries the invoice and the year only
+            ' (AeatGetBienInversionBaja), one line per good: it cancels the goods kept for that
+            ' invoice in that year, and a further line of the send finds those it cancelled.
+            Dim bBajaBienes = bBaja AndAlso cLibro = "BienesInversion" AndAlso Descendiente(oReg, "IdentificacionBien") Is Nothing
+            If oRes.Estado <> "Incorrecto" AndAlso oLibro.Partes Is Nothing AndAlso Not aClavesEnvio.Add(cClave) AndAlso Not bBajaBienes Then
                 oRes = Resultado.Incorrecto("3000", "Registro duplicado en el mismo envío")
             End If
             Dim oExiste As Registro = Nothing
+            Dim aBienes As List(Of Registro) = Nothing
             If oRes.Estado <> "Incorrecto" AndAlso oLibro.Partes Is Nothing Then
                 oExiste = oAlmacen.Buscar(cAgencia, cLibro, cTitular, cClave)
-                Dim bVigente = oExiste IsNot Nothing AndAlso oExiste.Estado <> "Anulada"
+                If bBajaBienes Then
+                    Dim cEjercicio = Texto(Hijo(Hijo(oReg, "PeriodoLiquidacion"), "Ejercicio"))
+                    aBienes = oAlmacen.Listar(cAgencia, cLibro, cTitular).FindAll(Function(r) r.Clave.StartsWith(cClave & "|B:") AndAlso r.Ejercicio = cEjercicio AndAlso (r.Estado <> "Anulada" OrElse aBajasBienes.Contains(r)))
+                    oExiste = aBienes.FirstOrDefault()
+                End If
+                Dim bVigente = oExiste IsNot Nothing AndAlso (oExiste.Estado <> "Anulada" OrElse aBajasBienes.Contains(oExiste))
                 If bBaja AndAlso Not bVigente Then
                     oRes = Resultado.Incorrecto("3002", "No existe el registro que se quiere dar de baja")
                 ElseIf Not bBaja AndAlso cTipoCom = "A0" AndAlso bVigente Then
@@ -223,7 +234,10 @@ Public Module Agencia
                 nRechazados += 1
             Else
                 nAceptados += 1
-                Guardar(oReg, oLibro, oExiste, bBaja, oRes, cAgencia, cLibro, cTitular, cClave, cCsv, dAhora)
+                For Each oGuardar In If(aBienes, New List(Of Registro) From {oExiste})
+                    Guardar(oReg, oLibro, oGuardar, bBaja, oRes, cAgencia, cLibro, cTitular, cClave, cCsv, dAhora)
+                Next
+                If aBienes IsNot Nothing Then aBajasBienes.AddRange(aBienes)
             End If
             aLineas.Add(Linea(oReg, RS, oRes, cCsv))
         Next
