@@ -511,8 +511,8 @@ Namespace Aeat
                 End If
             End Sub
 
-            Private Function AeatGetAgenciaViajesBaja(ByRef oParams As EnviarAgenciaViajesParams, ByRef oAgenciaViajes As AgenciaViajes) As alvirioServiceOpTributarias.LRBajaOperacionIntracomunitariaType
-                Dim oAgenciaViajesBaja As New alvirioServiceOpTributarias.LRBajaOperacionIntracomunitariaType
+            Private Function AeatGetAgenciaViajesBaja(ByRef oParams As EnviarAgenciaViajesParams, ByRef oAgenciaViajes As AgenciaViajes) As alvirioServiceOpTributarias.LRBajaAgenciasViajesType
+                Dim oAgenciaViajesBaja As New alvirioServiceOpTributarias.LRBajaAgenciasViajesType
 
 
                 Return oAgenciaViajesBaja
