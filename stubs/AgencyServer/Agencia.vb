@@ -194,9 +194,6 @@ Public Module Agencia
         If aRegistros.Count > MaxRegistros Then
             Throw New FaltaSoap("Client", String.Format("Codigo[4109].El número de registros ({0}) supera el máximo de {1}", aRegistros.Count, MaxRegistros))
         End If
-        ' The travel agencies' cancellation comes without Contraparte or period (the program fills
-        ' none): what a cancellation leaves out matches any value.
-        If bBaja AndAlso Not oLibro.ConIDFactura Then aRegistros = aRegistros.SelectMany(Function(r) EnVigor(r, cAgencia, cLibro, cTitular)).ToList()
 
         Dim dAhora = DateTime.Now
         Dim cCsv = NuevoCsv()
@@ -257,17 +254,6 @@ Public Module Agencia
         oRespuesta.Add(aLineas)
         Console.WriteLine("  {0} {1} titular {2}: {3} aceptados, {4} rechazados", If(bBaja, "baja", "alta/modif."), cLibro, cTitular, nAceptados, nRechazados)
         Return oRespuesta
-    End Function
-
-    ''' <summary>The records a cancellation without Contraparte stands for: those of the book still
-    ''' in force (of its year, if it has a period), each answered on its own line; with a
-    ''' Contraparte, or none in force, the record itself.</summary>
-    Private Function EnVigor(ByVal oReg As XElement, ByVal cAgencia As String, ByVal cLibro As String, ByVal cTitular As String) As IEnumerable(Of XElement)
-        If Hijo(oReg, "Contraparte") IsNot Nothing Then Return {oReg}
-        Dim cEjercicio = Texto(Descendiente(Hijo(oReg, "PeriodoLiquidacion"), "Ejercicio"))
-        Dim aVigentes = oAlmacen.Listar(cAgencia, cLibro, cTitular).Where(Function(r) r.Estado <> "Anulada" AndAlso (cEjercicio Is Nothing OrElse r.Ejercicio = cEjercicio)).
-            Select(Function(r) New XElement(r.Datos)).ToList()
-        Return If(aVigentes.Count > 0, aVigentes, {oReg})
     End Function
 
     Private Sub Guardar(ByVal oReg As XElement, ByVal oLibro As Libro, ByVal oExiste As Registro, ByVal bBaja As Boolean,

@@ -204,6 +204,7 @@ Partial Public Class ETAeat
             ' Timestamps that fail to parse become Date.MinValue.
             Date.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, oSfd.aeatFechaPresentacion)
             Date.TryParse(oAlvirioFactura.EstadoFactura.TimestampUltimaModificacion, oSfd.aeatFechaUltimaModificacion)
+            oSfd.aeatEstado = oAlvirioFactura.EstadoFactura.EstadoRegistro.ToString
             oSfd.aeatErrorCodigo = oAlvirioFactura.EstadoFactura.CodigoErrorRegistro
             oSfd.aeatErrorDescripcion = oAlvirioFactura.EstadoFactura.DescripcionErrorRegistro
             Return oSfd
