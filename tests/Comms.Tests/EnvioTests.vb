@@ -56,7 +56,7 @@ Public Class EnvioTests
     End Function
 
     ' Com_Envio: what is pending of the company is loaded and sent, as BtEnviar does.
-    Private Function Envia() As ETAeat
+    Private Function Envia(Optional nAltas As Integer = 2) As ETAeat
         Dim oComm As New ETAeat(Database.NewData(), IdEmpresa, IntPtr.Zero)
         Dim cAviso As String = String.Empty
         AddHandler oComm.E_Message, Sub(cMsg As String, nTipo As EventLogEntryType) If nTipo = EventLogEntryType.Error Then cAviso &= cMsg
@@ -64,7 +64,7 @@ Public Class EnvioTests
             pInfo.SetValue(oComm.P_PreparaDatos, True, Nothing)
         Next
         oComm.CargaFacturasEmitidasPendientes(IdEmpresa)
-        Assert.Equal(2, oComm.P_FacturasEmitidasAltas)
+        Assert.Equal(nAltas, oComm.P_FacturasEmitidasAltas)
         Assert.NotNull(oComm.M_EnviarFacturasEmitidas(IdEmpresa))
         Assert.Equal(String.Empty, cAviso)
         Return oComm
@@ -129,6 +129,36 @@ Public Class EnvioTests
         Assert.Equal(cSerie & "-1", lst(0).ife_eminum)
         Assert.Equal(cCsv, lst(0).aeatCSV)
         Assert.Equal("Correcta", lst(0).aeatEstado)
+    End Sub
+
+    ''' <summary>
+    ''' Inv_EmitidaEdi's "Nuevo parte de anulación" on an accepted invoice, saved, then Com_Envio:
+    ''' the cancellation's answer reaches its part with the send, the invoice is no longer pending
+    ''' and a later send finds nothing to cancel.
+    ''' </summary>
+    <Fact>
+    Public Sub Envio_BajaEmitidaAceptada_GuardaLaRespuesta()
+        Dim cSerie = "B" & Guid.NewGuid.ToString("N").Substring(0, 10)
+        Dim nId = Emitida(cSerie & "-1", New Date(2024, 6, 3), "A00000000")
+        Emitida(cSerie & "-2", New Date(2024, 6, 4), "A00000000")
+        Envia()
+
+        Dim oEdit = Database.NewData()
+        oEdit.M_DBCreate("Inv_Emitida", nId)
+        Dim oEmi As New Emitida(oEdit, oEdit.Tables("Inv_Emitida").Rows(0))
+        Assert.True(oEmi.M_NuevoParteBaja())
+        Assert.Equal(String.Empty, oEmi.M_Save())
+        Assert.True(oEdit.M_DBSave(""), oEdit.P_ErrorDescription)
+
+        Dim oComm = Envia(0)
+        Assert.Equal(1, oComm.P_FacturasEmitidasBaja)
+        Dim cSql = "select ifm_01001r, ife_pencom, scm_csv from Inv_Comm inner join Sys_Comm on ifm_scm_id = scm_id inner join Inv_Emitida on ifm_ifx_id = ife_id where ifm_id = @id"
+        Dim aBaja = oData.M_DBSQLExecReader(cSql, {Database.P("@id", oEmi.P_IfmId)})
+        Assert.Equal(3, aBaja.Count)
+        Assert.Equal({1, 0}, {CInt(aBaja(0)), CInt(aBaja(1))})
+        Assert.Equal(oComm.P_ParamsEmitidas.DatosEnvioBaja.Csv, CStr(aBaja(2)))
+        oComm.CargaFacturasEmitidasPendientes(IdEmpresa)
+        Assert.Equal(0, oComm.P_FacturasEmitidasBaja)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -2907,6 +2907,11 @@ Namespace alvirioServiceFactEmitidas
     End Property
   End Class
 
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroInformacion.xsd")>  _
     Public Class IDFacturaExpedidaBCType
 
         Private iDEmisorFacturaField As IDFacturaExpedidaBCTypeIDEmisorFactura
@@ -2941,6 +2946,11 @@ Namespace alvirioServiceFactEmitidas
         End Property
     End Class
 
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3056.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="https://www2.agenciatributaria.gob.es/static_files/common/internet/dep/aplicaciones/es/aeat/ssii/fact/ws/SuministroInformacion.xsd")>  _
     Public Class IDFacturaExpedidaBCTypeIDEmisorFactura
 
         Private nIFField As String
