@@ -136,8 +136,9 @@ Public Module Comprobaciones
                 If Not FechaValida(cValor, dFecha) Then
                     Return Resultado.Incorrecto("1106", "La fecha '{0}' del campo {1} no es válida (dd-mm-aaaa)", cValor, cNombre)
                 End If
-                If cNombre = "FechaExpedicionFacturaEmisor" AndAlso dFecha > Date.Today Then
-                    Return Resultado.Incorrecto("1107", "La fecha de expedición {0} es posterior a la fecha actual", cValor)
+                ' The invoice's date, and a collection's or payment's (Fecha), can't be after today.
+                If (cNombre = "FechaExpedicionFacturaEmisor" OrElse cNombre = "Fecha") AndAlso dFecha > Date.Today Then
+                    Return Resultado.Incorrecto("1107", "La fecha {0} del campo {1} es posterior a la fecha actual", cValor, cNombre)
                 End If
             ElseIf ReCampoImporte.IsMatch(cNombre) Then
                 If Not ReImporte.IsMatch(cValor) Then

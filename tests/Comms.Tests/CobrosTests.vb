@@ -85,7 +85,7 @@ Public Class CobrosTests
     End Function
 
     ''' <summary>
-    ''' Two collections of a key-07 invoice and one of an invoice dated after today: the agency
+    ''' Three collections of a key-07 invoice, the third dated after today: the agency
     ''' accepts the first two with the send's CSV and rejects the third (1107); each answer is
     ''' written to its collection's Inv_Comm part, and only the rejected one stays pending, with
     ''' errors, so a second send finds nothing.
@@ -95,7 +95,7 @@ Public Class CobrosTests
         Dim cSerie = "K" & Guid.NewGuid.ToString("N").Substring(0, 10)
         Dim nFactura = Emitida(cSerie & "-1", New Date(2024, 3, 1))
         Dim aCobros = {Cobro(nFactura, "C1", New Date(2024, 4, 2), 605D), Cobro(nFactura, "C2", New Date(2024, 5, 3), 605D),
-                       Cobro(Emitida(cSerie & "-2", Date.Today.AddDays(10)), "C3", Date.Today, 100D)}
+                       Cobro(nFactura, "C3", Date.Today.AddDays(10), 100D)}
 
         Dim oEnvio = Envia(3)
         Dim cCsv As String = oEnvio.DatosEnvioAlta.Csv
