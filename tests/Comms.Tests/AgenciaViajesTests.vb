@@ -15,21 +15,8 @@ Public Class AgenciaViajesTests
     Private ReadOnly aKey() As SqlClient.SqlParameter = {Database.P("@acy", IdEmpresa)}
 
     Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
-        Dim cRaiz As String = AppContext.BaseDirectory
-        While Not IO.File.Exists(IO.Path.Combine(cRaiz, "scripts", "cert.sh"))
-            cRaiz = IO.Path.GetDirectoryName(cRaiz.TrimEnd(IO.Path.DirectorySeparatorChar))
-        End While
-        For Each cScript In {"cert.sh", "standins.sh"}
-            Using oProc = Process.Start(New ProcessStartInfo("bash", IO.Path.Combine(cRaiz, "scripts", cScript)) With {.UseShellExecute = False})
-                oProc.WaitForExit()
-                Assert.Equal(0, oProc.ExitCode)
-            End Using
-        Next
         Dispose()
-        Assert.True(oData.M_DBSQLWrite("insert into Acc_Company (acy_id, acy_code, acy_name, acy_certyp, acy_cerfil, acy_cerpas) select @acy, 'A00000000', 'Empresa de viajes', acy_certyp, acy_cerfil, acy_cerpas from Acc_Company where acy_id = 1", aKey), oData.P_ErrorDescription)
-        Assert.True(oData.M_DBSQLWrite("insert into Sys_CommCfg (scc_id, scc_acy_id, scc_code, scc_name, scc_mode, scc_agenci) values (@acy, @acy, 'A00000000', 'Empresa de viajes', 2, 1)", aKey), oData.P_ErrorDescription)
-        Assert.True(oData.M_DBSQLWrite("insert into Sys_EndPoint (sep_id, sep_scc_id, sep_002001, sep_demo, sep_endpoi) select @acy * 100 + sep_id, @acy, sep_002001, sep_demo, sep_endpoi from Sys_EndPoint where sep_scc_id = 1", aKey), oData.P_ErrorDescription)
+        EmpresaDeEnvios.Crea(oData, IdEmpresa, "Empresa de viajes")
     End Sub
 
     ' Com_Envio: what is pending of the company is loaded and sent, as BtEnviar does.
@@ -83,10 +70,7 @@ Public Class AgenciaViajesTests
     Public Sub Dispose() Implements IDisposable.Dispose
         oData.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id in (select iav_id from Inv_AgenciaViajes where iav_acy_id = @acy)", aKey)
         oData.M_DBSQLWrite("delete from Inv_AgenciaViajes where iav_acy_id = @acy", aKey)
-        oData.M_DBSQLWrite("delete from Sys_Comm where scm_acy_id = @acy", aKey)
-        oData.M_DBSQLWrite("delete from Sys_EndPoint where sep_scc_id = @acy", aKey)
-        oData.M_DBSQLWrite("delete from Sys_CommCfg where scc_acy_id = @acy", aKey)
-        oData.M_DBSQLWrite("delete from Acc_Company where acy_id = @acy", aKey)
+        EmpresaDeEnvios.Borra(oData, IdEmpresa)
     End Sub
 
 End Class

@@ -16,44 +16,9 @@ Public Class CobrosTests
     Private ReadOnly aKey() As SqlClient.SqlParameter = {Database.P("@acy", IdEmpresa)}
 
     Public Sub New()
-        ' As _WinMain_E_App_Init: the agency's dd-MM-yyyy dates are read in the program's culture.
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
-        Dim cRaiz As String = AppContext.BaseDirectory
-        While Not IO.File.Exists(IO.Path.Combine(cRaiz, "scripts", "cert.sh"))
-            cRaiz = IO.Path.GetDirectoryName(cRaiz.TrimEnd(IO.Path.DirectorySeparatorChar))
-        End While
-        For Each cScript In {"cert.sh", "standins.sh"}
-            Using oProc = Process.Start(New ProcessStartInfo("bash", IO.Path.Combine(cRaiz, "scripts", cScript)) With {.UseShellExecute = False})
-                oProc.WaitForExit()
-                Assert.Equal(0, oProc.ExitCode)
-            End Using
-        Next
         Dispose()
-        ' A company of the test's own, with the seed company's certificate and endpoints (AEAT).
-        Assert.True(oData.M_DBSQLWrite("insert into Acc_Company (acy_id, acy_code, acy_name, acy_certyp, acy_cerfil, acy_cerpas) select @acy, 'A00000000', 'Empresa de cobros', acy_certyp, acy_cerfil, acy_cerpas from Acc_Company where acy_id = 1", aKey), oData.P_ErrorDescription)
-        Assert.True(oData.M_DBSQLWrite("insert into Sys_CommCfg (scc_id, scc_acy_id, scc_code, scc_name, scc_mode, scc_agenci) values (@acy, @acy, 'A00000000', 'Empresa de cobros', 2, 1)", aKey), oData.P_ErrorDescription)
-        Assert.True(oData.M_DBSQLWrite("insert into Sys_EndPoint (sep_id, sep_scc_id, sep_002001, sep_demo, sep_endpoi) select @acy * 100 + sep_id, @acy, sep_002001, sep_demo, sep_endpoi from Sys_EndPoint where sep_scc_id = 1", aKey), oData.P_ErrorDescription)
+        EmpresaDeEnvios.Crea(oData, IdEmpresa, "Empresa de cobros")
     End Sub
-
-    ' Inv_EmitidaEdi: a new invoice of the cash-criterion regime (key 07) with one VAT line.
-    Private Function Emitida(cNumero As String, dFecha As Date) As Integer
-        Dim oEdit = Database.NewData()
-        oEdit.M_DBCreate("Inv_Emitida")
-        Dim oRow As DataRow = oEdit.M_DBAppend("Inv_Emitida", True)
-        For Each oPar In {("ife_acy_id", CObj(IdEmpresa)), ("ife_stf_id", 1), ("ife_sto_1", 7), ("ife_eminum", cNumero), ("ife_facdat", dFecha), ("ife_facope", dFecha),
-                          ("ife_eminif", "A00000000"), ("ife_ge1_em", 64), ("ife_recnif", "12345678Z"), ("ife_recnom", "Cliente"), ("ife_ge1_re", 64)}
-            oRow(oPar.Item1) = oPar.Item2
-        Next
-        Dim oEmi As New Emitida(oEdit, oRow)
-        Dim oIva As DataRow = oEdit.M_DBAppend("Inv_EmitidaIva", True)
-        For Each oPar In {("ifv_ife_id", oRow("ife_id")), ("ifv_stv_id", CObj(1)), ("ifv_stt_id", 4), ("ifv_sts_id", 1), ("ifv_sujeta", 1), ("ifv_base", 1000D), ("ifv_cuota", 210D)}
-            oIva(oPar.Item1) = oPar.Item2
-        Next
-        oEmi.M_RefreshControls(True)
-        Assert.Equal(String.Empty, oEmi.M_Save())
-        Assert.True(oEdit.M_DBSave(""), oEdit.P_ErrorDescription)
-        Return CInt(oRow("ife_id"))
-    End Function
 
     ' Inv_CobroEmitidaEdi: a new collection of the invoice, saved with its pending part.
     Private Function Cobro(nFactura As Integer, cNumero As String, dFecha As Date, nImporte As Decimal) As Integer
@@ -93,7 +58,8 @@ Public Class CobrosTests
     <Fact>
     Public Sub Envio_Cobros_GuardaLasRespuestas()
         Dim cSerie = "K" & Guid.NewGuid.ToString("N").Substring(0, 10)
-        Dim nFactura = Emitida(cSerie & "-1", New Date(2024, 3, 1))
+        ' An invoice of the cash-criterion regime (key 07), whose collections are sent.
+        Dim nFactura = EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-1", New Date(2024, 3, 1), "A00000000", nClave:=7, nBase:=1000D)
         Dim aCobros = {Cobro(nFactura, "C1", New Date(2024, 4, 2), 605D), Cobro(nFactura, "C2", New Date(2024, 5, 3), 605D),
                        Cobro(nFactura, "C3", Date.Today.AddDays(10), 100D)}
 
@@ -124,10 +90,7 @@ Public Class CobrosTests
         oData.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id in (select ife_id from Inv_Emitida where ife_acy_id = @acy)", aKey)
         oData.M_DBSQLWrite("delete from Inv_EmitidaIva where ifv_ife_id in (select ife_id from Inv_Emitida where ife_acy_id = @acy)", aKey)
         oData.M_DBSQLWrite("delete from Inv_Emitida where ife_acy_id = @acy", aKey)
-        oData.M_DBSQLWrite("delete from Sys_Comm where scm_acy_id = @acy", aKey)
-        oData.M_DBSQLWrite("delete from Sys_EndPoint where sep_scc_id = @acy", aKey)
-        oData.M_DBSQLWrite("delete from Sys_CommCfg where scc_acy_id = @acy", aKey)
-        oData.M_DBSQLWrite("delete from Acc_Company where acy_id = @acy", aKey)
+        EmpresaDeEnvios.Borra(oData, IdEmpresa)
     End Sub
 
 End Class

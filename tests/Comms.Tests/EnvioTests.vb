@@ -16,44 +16,9 @@ Public Class EnvioTests
     Private ReadOnly aKey() As SqlClient.SqlParameter = {Database.P("@acy", IdEmpresa)}
 
     Public Sub New()
-        ' As _WinMain_E_App_Init: the agency's dd-MM-yyyy dates are read in the program's culture.
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
-        Dim cRaiz As String = AppContext.BaseDirectory
-        While Not IO.File.Exists(IO.Path.Combine(cRaiz, "scripts", "cert.sh"))
-            cRaiz = IO.Path.GetDirectoryName(cRaiz.TrimEnd(IO.Path.DirectorySeparatorChar))
-        End While
-        For Each cScript In {"cert.sh", "standins.sh"}
-            Using oProc = Process.Start(New ProcessStartInfo("bash", IO.Path.Combine(cRaiz, "scripts", cScript)) With {.UseShellExecute = False})
-                oProc.WaitForExit()
-                Assert.Equal(0, oProc.ExitCode)
-            End Using
-        Next
         Dispose()
-        ' A company of the test's own, with the seed company's certificate and endpoints.
-        Assert.True(oData.M_DBSQLWrite("insert into Acc_Company (acy_id, acy_code, acy_name, acy_certyp, acy_cerfil, acy_cerpas) select @acy, 'A00000000', 'Empresa de envios', acy_certyp, acy_cerfil, acy_cerpas from Acc_Company where acy_id = 1", aKey), oData.P_ErrorDescription)
-        Assert.True(oData.M_DBSQLWrite("insert into Sys_CommCfg (scc_id, scc_acy_id, scc_code, scc_name, scc_mode, scc_agenci) values (@acy, @acy, 'A00000000', 'Empresa de envios', 2, 1)", aKey), oData.P_ErrorDescription)
-        Assert.True(oData.M_DBSQLWrite("insert into Sys_EndPoint (sep_id, sep_scc_id, sep_002001, sep_demo, sep_endpoi) select @acy * 100 + sep_id, @acy, sep_002001, sep_demo, sep_endpoi from Sys_EndPoint where sep_scc_id = 1", aKey), oData.P_ErrorDescription)
+        EmpresaDeEnvios.Crea(oData, IdEmpresa, "Empresa de envios")
     End Sub
-
-    ' Inv_EmitidaEdi: a new invoice with one VAT line, saved as its E_OkToSave and ET_F_Edit do.
-    Private Function Emitida(cNumero As String, dFecha As Date, cNifEmisor As String, Optional nTipo As Integer = 1, Optional cFin As String = "") As Integer
-        Dim oEdit = Database.NewData()
-        oEdit.M_DBCreate("Inv_Emitida")
-        Dim oRow As DataRow = oEdit.M_DBAppend("Inv_Emitida", True)
-        For Each oPar In {("ife_acy_id", CObj(IdEmpresa)), ("ife_stf_id", nTipo), ("ife_numend", cFin), ("ife_sto_1", 1), ("ife_eminum", cNumero), ("ife_facdat", dFecha), ("ife_facope", dFecha),
-                          ("ife_eminif", cNifEmisor), ("ife_ge1_em", 64), ("ife_recnif", "12345678Z"), ("ife_recnom", "Cliente"), ("ife_ge1_re", 64)}
-            oRow(oPar.Item1) = oPar.Item2
-        Next
-        Dim oEmi As New Emitida(oEdit, oRow)
-        Dim oIva As DataRow = oEdit.M_DBAppend("Inv_EmitidaIva", True)
-        For Each oPar In {("ifv_ife_id", oRow("ife_id")), ("ifv_stv_id", CObj(1)), ("ifv_stt_id", 4), ("ifv_sts_id", 1), ("ifv_sujeta", 1), ("ifv_base", 100D), ("ifv_cuota", 21D)}
-            oIva(oPar.Item1) = oPar.Item2
-        Next
-        oEmi.M_RefreshControls(True)
-        Assert.Equal(String.Empty, oEmi.M_Save())
-        Assert.True(oEdit.M_DBSave(""), oEdit.P_ErrorDescription)
-        Return CInt(oRow("ife_id"))
-    End Function
 
     ' Com_Envio: what is pending of the company is loaded and sent, as BtEnviar does.
     Private Function Envia(Optional nAltas As Integer = 2) As ETAeat
@@ -84,8 +49,8 @@ Public Class EnvioTests
     Public Sub Envio_EmitidasAceptadaYRechazada_GuardaLasRespuestas(nAgencia As Integer)
         Assert.True(oData.M_DBSQLWrite("update Sys_CommCfg set scc_agenci = @agencia where scc_acy_id = @acy", {Database.P("@agencia", nAgencia), Database.P("@acy", IdEmpresa)}))
         Dim cSerie = "E" & Guid.NewGuid.ToString("N").Substring(0, 10)
-        Dim nBuena = Emitida(cSerie & "-1", New Date(2024, 3, 1), "A00000000", 9, cSerie & "-9")
-        Dim nMala = Emitida(cSerie & "-2", New Date(2024, 3, 2), "A00000001")
+        Dim nBuena = EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-1", New Date(2024, 3, 1), "A00000000", 9, cSerie & "-9")
+        Dim nMala = EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-2", New Date(2024, 3, 2), "A00000001")
 
         Dim oEnvio = Envia().P_ParamsEmitidas
         Dim cCsv As String = oEnvio.DatosEnvioAlta.Csv
@@ -116,8 +81,8 @@ Public Class EnvioTests
     <Fact>
     Public Sub Consulta_Emitidas_DevuelveLaAceptada()
         Dim cSerie = "C" & Guid.NewGuid.ToString("N").Substring(0, 10)
-        Emitida(cSerie & "-1", New Date(2024, 5, 3), "A00000000")
-        Emitida(cSerie & "-2", New Date(2024, 5, 4), "A00000001")
+        EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-1", New Date(2024, 5, 3), "A00000000")
+        EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-2", New Date(2024, 5, 4), "A00000001")
         Dim cCsv As String = Envia().P_ParamsEmitidas.DatosEnvioAlta.Csv
 
         Dim oConsulta = New ETAeat(Database.NewData(), IdEmpresa, IntPtr.Zero).M_ConsultaFacturasEmitidas(IdEmpresa, 2024, 5)
@@ -139,8 +104,8 @@ Public Class EnvioTests
     <Fact>
     Public Sub Envio_BajaEmitidaAceptada_GuardaLaRespuesta()
         Dim cSerie = "B" & Guid.NewGuid.ToString("N").Substring(0, 10)
-        Dim nId = Emitida(cSerie & "-1", New Date(2024, 6, 3), "A00000000")
-        Emitida(cSerie & "-2", New Date(2024, 6, 4), "A00000000")
+        Dim nId = EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-1", New Date(2024, 6, 3), "A00000000")
+        EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-2", New Date(2024, 6, 4), "A00000000")
         Envia()
 
         Dim oEdit = Database.NewData()
@@ -165,10 +130,7 @@ Public Class EnvioTests
         oData.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id in (select ife_id from Inv_Emitida where ife_acy_id = @acy)", aKey)
         oData.M_DBSQLWrite("delete from Inv_EmitidaIva where ifv_ife_id in (select ife_id from Inv_Emitida where ife_acy_id = @acy)", aKey)
         oData.M_DBSQLWrite("delete from Inv_Emitida where ife_acy_id = @acy", aKey)
-        oData.M_DBSQLWrite("delete from Sys_Comm where scm_acy_id = @acy", aKey)
-        oData.M_DBSQLWrite("delete from Sys_EndPoint where sep_scc_id = @acy", aKey)
-        oData.M_DBSQLWrite("delete from Sys_CommCfg where scc_acy_id = @acy", aKey)
-        oData.M_DBSQLWrite("delete from Acc_Company where acy_id = @acy", aKey)
+        EmpresaDeEnvios.Borra(oData, IdEmpresa)
     End Sub
 
 End Class
