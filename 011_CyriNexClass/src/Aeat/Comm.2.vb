@@ -322,7 +322,7 @@ Partial Public Class ETAeat
                 oDatosEnvio.XmlResponse = ex.ToString
             End Try
 
-            Dim intId As Integer = GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
+            Dim intId As Integer = GeneraNuevoEnvio(oParams.acy_id, 7, oDatosEnvio)
             If intId > 0 AndAlso Not oResp Is Nothing Then
                 Dim blnErrors As Boolean
                 Dim datPresentacion As DateTime

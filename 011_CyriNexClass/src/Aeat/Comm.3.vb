@@ -214,7 +214,7 @@ Partial Public Class ETAeat
 
             ' The submission is registered whether or not the call succeeded. Per-line results are
             ' written only when both an id and a reply exist.
-            Dim lEnvioId As Integer = Me.GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
+            Dim lEnvioId As Integer = Me.GeneraNuevoEnvio(oParams.acy_id, 3, oDatosEnvio)
 
             If lEnvioId > 0 AndAlso Not oSoapResp Is Nothing Then
                 Dim dPresentacion As Date

@@ -228,7 +228,7 @@ Namespace Aeat
 
 
                 ' Grabar envio
-                Dim id_envio As Integer = GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
+                Dim id_envio As Integer = GeneraNuevoEnvio(oParams.acy_id, 7, oDatosEnvio)
 
                 ' Actualizamos datos en las facturas ( dsEnvio )
                 If id_envio > 0 AndAlso Not respuesta Is Nothing Then ' Hay que actualizar el envio de las facturas con los datos de la respuesta

@@ -70,7 +70,7 @@ Partial Public Class ETAeat
                 oDatosEnvio.XmlResponse = ex.ToString
             End Try
 
-            Dim nEnvio As Integer = GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
+            Dim nEnvio As Integer = GeneraNuevoEnvio(oParams.acy_id, 3, oDatosEnvio)
             ' Records are updated only when the send was stored and the service answered. After an
             ' exception the send is still saved with its error, and the records keep their
             ' previous values.

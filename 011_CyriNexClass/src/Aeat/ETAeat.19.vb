@@ -472,7 +472,7 @@ Partial Public Class ETAeat
                 oDatosEnvio.XmlResponse = ex.ToString
             End Try
 
-            Dim ajl_id As Integer = GeneraNuevoEnvio(oParams.acy_id, 1, oDatosEnvio)
+            Dim ajl_id As Integer = GeneraNuevoEnvio(oParams.acy_id, 2, oDatosEnvio)
 
             If ajl_id > 0 AndAlso Not oRespuesta Is Nothing Then
 

@@ -470,7 +470,7 @@ Namespace Aeat
 					oDatosEnvio.XmlResponse = ex.ToString
 				End Try
 
-				id_alvirio_envio = GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
+				id_alvirio_envio = GeneraNuevoEnvio(oParams.acy_id, 7, oDatosEnvio)
 
 				If id_alvirio_envio > 0 AndAlso oRespuesta IsNot Nothing Then
 

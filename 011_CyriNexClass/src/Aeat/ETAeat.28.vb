@@ -188,7 +188,7 @@ Namespace Aeat
                     oDatosEnvio.XmlResponse = ex.ToString
                 End Try
 
-                Dim nEnvio As Integer = GeneraNuevoEnvio(oParams.acy_id, 1, oDatosEnvio)
+                Dim nEnvio As Integer = GeneraNuevoEnvio(oParams.acy_id, 2, oDatosEnvio)
                 If nEnvio > 0 Then
                     If oResp IsNot Nothing Then
                         Dim lConErrores As Boolean

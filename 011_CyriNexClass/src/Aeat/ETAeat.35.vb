@@ -73,7 +73,7 @@ Namespace Aeat
                 ' i is reused here to hold the value returned for the new send record. The send is
                 ' recorded whether the call failed or not, but result rows are written only when
                 ' that value is positive and a response arrived.
-                i = GeneraNuevoEnvio(oParams.acy_id, 1, oDatosEnvio)
+                i = GeneraNuevoEnvio(oParams.acy_id, 2, oDatosEnvio)
                 'si es correcto actualizamos
                 Dim lHayErrores As Boolean
                 If i > 0 AndAlso oResp IsNot Nothing Then

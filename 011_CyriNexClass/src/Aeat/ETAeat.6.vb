@@ -235,7 +235,7 @@ Partial Public Class ETAeat
 			End Try
 
 			' #Sea cual sea el resultado, si existe el envio lo registro...#
-			Dim ID As Integer = GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
+			Dim ID As Integer = GeneraNuevoEnvio(oParams.acy_id, 7, oDatosEnvio)
 
 			' #Actualizo los registros...#
 			If (ID > 0 AndAlso oRespuesta IsNot Nothing) Then

@@ -86,8 +86,8 @@ Partial Public Class ETAeat : Implements IDisposable
             End Try
             ' The submission is recorded even when the call failed, carrying the error code and
             ' the exception text. Per-line results are written only when both the record and a
-            ' response exist. The value 6 is shared with AeatEnviarCobrosMetalicoAltaModif.
-            Dim Idx As Integer = GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
+            ' response exist.
+            Dim Idx As Integer = GeneraNuevoEnvio(oParams.acy_id, 3, oDatosEnvio)
 
             If Idx > 0 AndAlso oRespuesta IsNot Nothing Then
                 Dim aSb As New Text.StringBuilder

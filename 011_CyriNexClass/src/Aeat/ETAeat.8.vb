@@ -526,7 +526,7 @@ Namespace Aeat
                 End Try
 
                 'si hay que regitrar en la bd
-                aeat_id = GeneraNuevoEnvio(oParams.acy_id, 1, oDatosEnvio)
+                aeat_id = GeneraNuevoEnvio(oParams.acy_id, 2, oDatosEnvio)
 
                 If aeat_id > 0 AndAlso oResponse IsNot Nothing Then
 

@@ -277,7 +277,7 @@ Partial Public Class ETAeat
 
             ' The submission is recorded whatever the outcome. Per-line updates run only when that
             ' record got a positive id and a response arrived.
-            Dim nId As Integer = GeneraNuevoEnvio(oParams.acy_id, 6, oDatosEnvio)
+            Dim nId As Integer = GeneraNuevoEnvio(oParams.acy_id, 3, oDatosEnvio)
             If (nId > 0) AndAlso (aAlvirioResponse IsNot Nothing) Then
                 Dim dFechaPresentacion As Date
                 Dim dFechaFactura As Date
