@@ -140,6 +140,7 @@ Partial Public Class ETAeat
             Date.TryParse(cFecha, oBien.aeatFechaUltimaModificacion)
             oBien.aeatErrorCodigo = oAlvirioFactura.EstadoFactura.CodigoErrorRegistro
             oBien.aeatErrorDescripcion = oAlvirioFactura.EstadoFactura.DescripcionErrorRegistro
+            oBien.aeatEstado = oAlvirioFactura.EstadoFactura.EstadoRegistro.ToString
 
             Return oBien
         End Function

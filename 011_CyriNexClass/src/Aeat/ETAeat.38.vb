@@ -83,6 +83,7 @@ Namespace Aeat
                 Date.TryParse(oAlvirioFactura.EstadoFactura.TimestampUltimaModificacion, oFra.aeatFechaUltimaModificacion)
                 oFra.aeatErrorCodigo = oAlvirioFactura.EstadoFactura.CodigoErrorRegistro
                 oFra.aeatErrorDescripcion = oAlvirioFactura.EstadoFactura.DescripcionErrorRegistro
+                oFra.aeatEstado = oAlvirioFactura.EstadoFactura.EstadoRegistro.ToString
 
                 Return oFra
 

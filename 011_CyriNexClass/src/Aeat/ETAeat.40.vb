@@ -35,7 +35,7 @@ Partial Public Class ETAeat
                 ReDim .RegistroLRBajaOperacionesSeguros(aFras.Count - 1)
                 i = 0
                 For Each oOpSeguro In aFras
-                    .RegistroLRBajaOperacionesSeguros.SetValue(AeatGetOpSeguroBaja(oParams, oOpSeguro), i)
+                    .RegistroLRBajaOperacionesSeguros.SetValue(GipuzkoaGetOpSeguroBaja(oParams, oOpSeguro), i)
                     i += 1
                 Next
             End With
@@ -137,8 +137,37 @@ Partial Public Class ETAeat
             End If
         End Sub
 
-        Private Function GipuzkoaGetOpSeguroBaja(ByRef oParams As EnviarOpSeguroParams, ByRef oOpSeguro As OpSeguro) As alvirioGipuzkoaServiceOpTributarias.LRBajaOperacionIntracomunitariaType
-            Return New alvirioGipuzkoaServiceOpTributarias.LRBajaOperacionIntracomunitariaType
+        Private Function GipuzkoaGetOpSeguroBaja(ByRef oParams As EnviarOpSeguroParams, ByRef oOpSeguro As OpSeguro) As alvirioGipuzkoaServiceOpTributarias.LRBajaRegistroLROperacionesSegurosType
+            ' Built as GipuzkoaGetOpSeguro, without the amount.
+            Dim oBaja As New alvirioGipuzkoaServiceOpTributarias.LRBajaRegistroLROperacionesSegurosType
+            With oBaja
+                .PeriodoLiquidacion = New CyriNexClass.alvirioGipuzkoaServiceOpTributarias.RegistroAlvirioPeriodoLiquidacion
+                .PeriodoLiquidacion.Ejercicio = oOpSeguro.ios_year.ToString
+                .PeriodoLiquidacion.Periodo = CyriNexClass.alvirioGipuzkoaServiceOpTributarias.TipoPeriodoType.Item0A
+                If oOpSeguro.ios_stu_id.Equals(CByte(2)) Then
+                    .ClaveOperacion = CyriNexClass.alvirioGipuzkoaServiceOpTributarias.ClaveOperacionType.B
+                Else
+                    .ClaveOperacion = CyriNexClass.alvirioGipuzkoaServiceOpTributarias.ClaveOperacionType.A
+                End If
+                Dim oCn As New alvirioGipuzkoaServiceOpTributarias.PersonaFisicaJuridicaType With {
+                    .NombreRazon = oOpSeguro.ios_recnom
+                }
+                If Not String.IsNullOrEmpty(oOpSeguro.ios_nifrep) Then
+                    oCn.NIFRepresentante = oOpSeguro.ios_nifrep
+                End If
+                If oOpSeguro.ios_ge1_re = 64 Then
+                    oCn.Item = oOpSeguro.ios_recnif
+                Else
+                    oCn.Item = New alvirioGipuzkoaServiceOpTributarias.IDOtroType With {
+                        .CodigoPaisSpecified = True,
+                        .CodigoPais = GipuzkoaOpSeguroGetPais(oOpSeguro.ios_ge1_re),
+                        .IDType = CType(oOpSeguro.ios_std_re - 1, alvirioGipuzkoaServiceOpTributarias.PersonaFisicaJuridicaIDTypeType),
+                        .ID = oOpSeguro.ios_recnif
+                    }
+                End If
+                .Contraparte = oCn
+            End With
+            Return oBaja
         End Function
         Private Function GipuzkoaGetOpSeguro(ByRef oParams As EnviarOpSeguroParams, ByRef oOpSeguro As OpSeguro) As CyriNexClass.alvirioGipuzkoaServiceOpTributarias.LROperacionesSegurosType
             Dim oLROperacionesSeguros As New CyriNexClass.alvirioGipuzkoaServiceOpTributarias.LROperacionesSegurosType
