@@ -269,6 +269,8 @@ Public Class ET_C_Rdo
                 If ctl.GetType Is GetType(ET_C_RadioButton) Then
                     ctl.Location() = P
                     ctl.Font = f
+                    ' Mono keeps an AutoSize button at its default width, so it takes its preferred size here.
+                    If ctl.AutoSize Then ctl.Size = ctl.PreferredSize
                     If Me._Direction = Orientation.Vertical Then
                         ' Vertical step is the height plus the left and right margins. For
                         ' example, height 17 and margins of 3 give 5, 28, 51 with no caption.
