@@ -395,8 +395,14 @@ Partial Public Class ETAeat
             End With
         End Sub
 
-        Private Function ArabaGetAgenciaViajesBaja(ByRef oParams As EnviarAgenciaViajesParams, ByRef oAgenciaViajes As Facturas.AgenciaViajes) As alvirioArabaServiceOpTributarias.LRBajaOperacionIntracomunitariaType
-            Dim oBaja As New alvirioArabaServiceOpTributarias.LRBajaOperacionIntracomunitariaType
+        Private Function ArabaGetAgenciaViajesBaja(ByRef oParams As EnviarAgenciaViajesParams, ByRef oAgenciaViajes As Facturas.AgenciaViajes) As alvirioArabaServiceOpTributarias.LRBajaAgenciasViajesType
+            Dim oBaja As New alvirioArabaServiceOpTributarias.LRBajaAgenciasViajesType
+
+            ' The record is identified as in ArabaGetAgenciaViajes: period and counterpart.
+            With ArabaGetAgenciaViajes(oParams, oAgenciaViajes)
+                oBaja.PeriodoLiquidacion = .PeriodoLiquidacion
+                oBaja.Contraparte = .Contraparte
+            End With
 
             Return oBaja
         End Function

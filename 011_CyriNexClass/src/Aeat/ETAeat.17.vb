@@ -515,6 +515,7 @@ Namespace Aeat
                     Date.TryParse(oAlvirioFactura.EstadoFactura.TimestampUltimaModificacion, .aeatFechaUltimaModificacion)
                     .aeatErrorCodigo = oAlvirioFactura.EstadoFactura.CodigoErrorRegistro
                     .aeatErrorDescripcion = oAlvirioFactura.EstadoFactura.DescripcionErrorRegistro
+                    .aeatEstado = oAlvirioFactura.EstadoFactura.EstadoRegistro.ToString
 
 
                 End With

@@ -94,7 +94,7 @@ Partial Public Class ETAeat
                                                                       ' becomes 2021. A record matches on year, invoice
                                                                       ' number and issuer NIF all together.
                                                                       Return fra.ice_year = CShort(row.IDFactura.FechaExpedicionFacturaEmisor.Substring(6)) _
-                                                                          AndAlso fra.ice_eminum = row.IDFactura.NumSerieFacturaEmisor _
+                                                                          AndAlso fra.aeatFacturaRef = row.IDFactura.NumSerieFacturaEmisor _
                                                                           AndAlso fra.P_FacturaEmitida.ife_eminif = row.IDFactura.IDEmisorFactura.NIF
                                                                   End Function)
 

@@ -94,6 +94,7 @@ Namespace Aeat
 
                     .aeatErrorCodigo = oAlvirioFactura.EstadoFactura.CodigoErrorRegistro
                     .aeatErrorDescripcion = oAlvirioFactura.EstadoFactura.DescripcionErrorRegistro
+                    .aeatEstado = oAlvirioFactura.EstadoFactura.EstadoRegistro.ToString
                 End With
 
                 Return oFactura

@@ -31,7 +31,7 @@ Namespace Aeat
                     ' at 0 and fills the slots in list order.
                     .RegistroLRBajaOperacionesSeguros = New alvirioArabaServiceOpTributarias.LRBajaRegistroLROperacionesSegurosType(aFras.Count - 1) {}
                     For Each oFra As OpSeguro In aFras
-                        oAlvirioRequest.RegistroLRBajaOperacionesSeguros.SetValue(AeatGetOpSeguroBaja(oParams, oFra), i)
+                        oAlvirioRequest.RegistroLRBajaOperacionesSeguros.SetValue(ArabaGetOpSeguroBaja(oParams, oFra), i)
                         i += 1
                     Next
                 End With
@@ -132,8 +132,13 @@ Namespace Aeat
 
             End Sub
 
-            Private Function ArabaGetOpSeguroBaja(ByRef oParams As EnviarOpSeguroParams, ByRef oOpSeguro As OpSeguro) As alvirioArabaServiceOpTributarias.LRBajaOperacionIntracomunitariaType
-                Return New alvirioArabaServiceOpTributarias.LRBajaOperacionIntracomunitariaType
+            Private Function ArabaGetOpSeguroBaja(ByRef oParams As EnviarOpSeguroParams, ByRef oOpSeguro As OpSeguro) As alvirioArabaServiceOpTributarias.LRBajaRegistroLROperacionesSegurosType
+                ' The record is identified as in ArabaGetOpSeguro: period, key and counterpart.
+                Dim oAlta As alvirioArabaServiceOpTributarias.LROperacionesSegurosType = ArabaGetOpSeguro(oParams, oOpSeguro)
+                Return New alvirioArabaServiceOpTributarias.LRBajaRegistroLROperacionesSegurosType With {
+                    .PeriodoLiquidacion = oAlta.PeriodoLiquidacion,
+                    .ClaveOperacion = oAlta.ClaveOperacion,
+                    .Contraparte = oAlta.Contraparte}
             End Function
 
             Private Function ArabaGetOpSeguro(ByRef oParams As EnviarOpSeguroParams, ByRef oOpSeguro As OpSeguro) As alvirioArabaServiceOpTributarias.LROperacionesSegurosType
