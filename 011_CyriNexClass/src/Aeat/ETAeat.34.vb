@@ -142,7 +142,7 @@ Namespace Aeat
                     ReDim .RegistroLRBajaOperacionesSeguros(0 To aFras.Count() - 1)
                     Dim i As Integer = 0
                     For Each o As OpSeguro In aFras
-                        alvirioObj.RegistroLRBajaOperacionesSeguros.SetValue(AeatGetOpSeguroBaja(oParams, o), i)
+                        alvirioObj.RegistroLRBajaOperacionesSeguros.SetValue(BizkaiaGetOpSeguroBaja(oParams, o), i)
                         i += 1
                     Next
                 End With
@@ -236,8 +236,24 @@ Namespace Aeat
                 End If
             End Sub
 
-            Private Function BizkaiaGetOpSeguroBaja(ByRef oParams As EnviarOpSeguroParams, ByRef oOpSeguro As OpSeguro) As LRBajaOperacionIntracomunitariaType
-                Dim reg As New LRBajaOperacionIntracomunitariaType
+            Private Function BizkaiaGetOpSeguroBaja(ByRef oParams As EnviarOpSeguroParams, ByRef oOpSeguro As OpSeguro) As LRBajaRegistroLROperacionesSegurosType
+                Dim reg As New LRBajaRegistroLROperacionesSegurosType
+                ' The record is identified as in BizkaiaGetOpSeguro: period, key and counterpart.
+                reg.PeriodoLiquidacion = New RegistroAlvirioPeriodoLiquidacion() With {.Ejercicio = oOpSeguro.ios_year.ToString, .Periodo = TipoPeriodoType.Item0A}
+                If oOpSeguro.ios_stu_id.Equals(CByte(2)) Then
+                    reg.ClaveOperacion = ClaveOperacionType.B
+                Else
+                    reg.ClaveOperacion = ClaveOperacionType.A
+                End If
+                Dim p As New PersonaFisicaJuridicaType()
+                p.NombreRazon = oOpSeguro.ios_recnom
+                If String.IsNullOrEmpty(oOpSeguro.ios_nifrep) = False Then p.NIFRepresentante = oOpSeguro.ios_nifrep
+                If oOpSeguro.ios_ge1_re = 64 Then
+                    p.Item = oOpSeguro.ios_recnif
+                Else
+                    p.Item = New IDOtroType() With {.CodigoPaisSpecified = True, .CodigoPais = BizkaiaOpSeguroGetPais(oOpSeguro.ios_ge1_re), .IDType = CType(oOpSeguro.ios_std_re - 1, PersonaFisicaJuridicaIDTypeType), .ID = oOpSeguro.ios_recnif}
+                End If
+                reg.Contraparte = p
                 Return reg
             End Function
 
