@@ -295,7 +295,7 @@ Partial Public Class ETAeat
                     ' skipped.
                     Dim oCobroEmitida As Facturas.CobroEmitida = oParams.lstCobrosEmitidas.Find(
                         Function(x) x.ice_eminif.Equals(oRespuesta.IDFactura.IDEmisorFactura.NIF) AndAlso
-                                    x.ice_eminum.Equals(oRespuesta.IDFactura.NumSerieFacturaEmisor) AndAlso
+                                    x.aeatFacturaRef.Equals(oRespuesta.IDFactura.NumSerieFacturaEmisor) AndAlso
                                     x.ice_facdat.Equals(dFechaFactura)
                         )
                     If oCobroEmitida IsNot Nothing Then
