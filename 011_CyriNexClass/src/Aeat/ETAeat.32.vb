@@ -150,6 +150,7 @@ Partial Public Class ETAeat
             DateTime.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, oOpIntracom.aeatFechaPresentacion)
             DateTime.TryParse(oAlvirioFactura.EstadoFactura.TimestampUltimaModificacion, oOpIntracom.aeatFechaUltimaModificacion)
             oOpIntracom.aeatErrorCodigo = oAlvirioFactura.EstadoFactura.CodigoErrorRegistro
+            oOpIntracom.aeatEstado = oAlvirioFactura.EstadoFactura.EstadoRegistro.ToString
             oOpIntracom.aeatErrorDescripcion = oAlvirioFactura.EstadoFactura.DescripcionErrorRegistro
             Return oOpIntracom
         End Function

@@ -213,6 +213,7 @@ Partial Public Class ETAeat
             Date.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, oFactura.aeatFechaPresentacion)
             Date.TryParse(oAlvirioFactura.EstadoFactura.TimestampUltimaModificacion, oFactura.aeatFechaUltimaModificacion)
             oFactura.aeatErrorCodigo = oAlvirioFactura.EstadoFactura.CodigoErrorRegistro
+            oFactura.aeatEstado = oAlvirioFactura.EstadoFactura.EstadoRegistro.ToString
             oFactura.aeatErrorDescripcion = oAlvirioFactura.EstadoFactura.DescripcionErrorRegistro
             Return oFactura
         End Function

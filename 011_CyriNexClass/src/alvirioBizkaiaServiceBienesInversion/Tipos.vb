@@ -5,6 +5,7 @@ Imports System.Xml.Serialization
 
 Namespace alvirioBizkaiaServiceBienesInversion
 
+    <System.Xml.Serialization.XmlTypeAttribute(Namespace:="http://www.bizkaia.eus/ogasuna/alvirio/documentos/SuministroInformacion.xsd")>
     Public Class BienDeInversionType
 
         Private identificacionBienField As String
