@@ -124,32 +124,9 @@ Partial Public Class ETAeat
         End Sub
 
         Private Function GipuzkoaGetAgenciaViajesBaja(ByRef oParams As EnviarAgenciaViajesParams, ByRef oAgenciaViajes As Facturas.AgenciaViajes) As alvirioGipuzkoaServiceOpTributarias.LRBajaAgenciasViajesType
-            Dim Req As New alvirioGipuzkoaServiceOpTributarias.LRBajaAgenciasViajesType
             ' The record is identified as in GipuzkoaGetAgenciaViajes: period and counterpart.
-            With Req
-                .PeriodoLiquidacion = New alvirioGipuzkoaServiceOpTributarias.RegistroAlvirioPeriodoLiquidacion() With {
-                    .Ejercicio = oAgenciaViajes.iav_year.ToString,
-                    .Periodo = alvirioGipuzkoaServiceOpTributarias.TipoPeriodoType.Item0A
-                }
-                Dim oCont As New alvirioGipuzkoaServiceOpTributarias.PersonaFisicaJuridicaType With {
-                    .NombreRazon = oAgenciaViajes.iav_recnom
-                }
-                If Not String.IsNullOrEmpty(oAgenciaViajes.iav_nifrep) Then
-                    oCont.NIFRepresentante = oAgenciaViajes.iav_nifrep
-                End If
-                If oAgenciaViajes.iav_ge1_re = 64 Then
-                    oCont.Item = oAgenciaViajes.iav_recnif
-                Else
-                    oCont.Item = New alvirioGipuzkoaServiceOpTributarias.IDOtroType With {
-                        .CodigoPaisSpecified = True,
-                        .CodigoPais = GipuzkoaAgenciaViajesGetPais(oAgenciaViajes.iav_ge1_re),
-                        .IDType = CType(oAgenciaViajes.iav_std_re - 1, alvirioGipuzkoaServiceOpTributarias.PersonaFisicaJuridicaIDTypeType),
-                        .ID = oAgenciaViajes.iav_recnif
-                    }
-                End If
-                .Contraparte = oCont
-            End With
-            Return Req
+            Dim oAlta = GipuzkoaGetAgenciaViajes(oParams, oAgenciaViajes)
+            Return New alvirioGipuzkoaServiceOpTributarias.LRBajaAgenciasViajesType With {.PeriodoLiquidacion = oAlta.PeriodoLiquidacion, .Contraparte = oAlta.Contraparte}
         End Function
 
         Private Function GipuzkoaGetAgenciaViajes(ByRef oParams As EnviarAgenciaViajesParams, ByRef oAgenciaViajes As Facturas.AgenciaViajes) As alvirioGipuzkoaServiceOpTributarias.LRAgenciasViajesType

@@ -261,24 +261,9 @@ Namespace Aeat
 			Private Function BizkaiaGetAgenciaViajesBaja(ByRef oParams As EnviarAgenciaViajesParams, ByRef oAgenciaViajes As Facturas.AgenciaViajes) _
 			 As alvirioBizkaiaServiceOpTributarias.LRBajaAgenciasViajesType
 
-				Dim oBien As New alvirioBizkaiaServiceOpTributarias.LRBajaAgenciasViajesType
-
 				' The record is identified as in BizkaiaGetAgenciaViajes: period and counterpart.
-				With oBien
-					.PeriodoLiquidacion = New alvirioBizkaiaServiceOpTributarias.RegistroAlvirioPeriodoLiquidacion With {.Ejercicio = oAgenciaViajes.iav_year.ToString, .Periodo = alvirioBizkaiaServiceOpTributarias.TipoPeriodoType.Item0A}
-					Dim oIFJ As New alvirioBizkaiaServiceOpTributarias.PersonaFisicaJuridicaType With {.NombreRazon = oAgenciaViajes.iav_recnom}
-					If Not String.IsNullOrEmpty(oAgenciaViajes.iav_nifrep) Then oIFJ.NIFRepresentante = oAgenciaViajes.iav_nifrep
-					If oAgenciaViajes.iav_ge1_re = 64 Then
-						oIFJ.Item = oAgenciaViajes.iav_recnif
-					Else
-						oIFJ.Item = New alvirioBizkaiaServiceOpTributarias.IDOtroType With {
-						 .CodigoPaisSpecified = True, .CodigoPais = BizkaiaAgenciaViajesGetPais(oAgenciaViajes.iav_ge1_re),
-						 .IDType = oAgenciaViajes.iav_std_re - 1, .ID = oAgenciaViajes.iav_recnif}
-					End If
-					.Contraparte = oIFJ
-				End With
-
-				Return oBien
+				Dim oAlta = BizkaiaGetAgenciaViajes(oParams, oAgenciaViajes)
+				Return New alvirioBizkaiaServiceOpTributarias.LRBajaAgenciasViajesType With {.PeriodoLiquidacion = oAlta.PeriodoLiquidacion, .Contraparte = oAlta.Contraparte}
 			End Function
 
 

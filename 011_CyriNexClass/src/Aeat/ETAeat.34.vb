@@ -237,24 +237,9 @@ Namespace Aeat
             End Sub
 
             Private Function BizkaiaGetOpSeguroBaja(ByRef oParams As EnviarOpSeguroParams, ByRef oOpSeguro As OpSeguro) As LRBajaRegistroLROperacionesSegurosType
-                Dim reg As New LRBajaRegistroLROperacionesSegurosType
                 ' The record is identified as in BizkaiaGetOpSeguro: period, key and counterpart.
-                reg.PeriodoLiquidacion = New RegistroAlvirioPeriodoLiquidacion() With {.Ejercicio = oOpSeguro.ios_year.ToString, .Periodo = TipoPeriodoType.Item0A}
-                If oOpSeguro.ios_stu_id.Equals(CByte(2)) Then
-                    reg.ClaveOperacion = ClaveOperacionType.B
-                Else
-                    reg.ClaveOperacion = ClaveOperacionType.A
-                End If
-                Dim p As New PersonaFisicaJuridicaType()
-                p.NombreRazon = oOpSeguro.ios_recnom
-                If String.IsNullOrEmpty(oOpSeguro.ios_nifrep) = False Then p.NIFRepresentante = oOpSeguro.ios_nifrep
-                If oOpSeguro.ios_ge1_re = 64 Then
-                    p.Item = oOpSeguro.ios_recnif
-                Else
-                    p.Item = New IDOtroType() With {.CodigoPaisSpecified = True, .CodigoPais = BizkaiaOpSeguroGetPais(oOpSeguro.ios_ge1_re), .IDType = CType(oOpSeguro.ios_std_re - 1, PersonaFisicaJuridicaIDTypeType), .ID = oOpSeguro.ios_recnif}
-                End If
-                reg.Contraparte = p
-                Return reg
+                Dim oAlta = BizkaiaGetOpSeguro(oParams, oOpSeguro)
+                Return New LRBajaRegistroLROperacionesSegurosType With {.PeriodoLiquidacion = oAlta.PeriodoLiquidacion, .ClaveOperacion = oAlta.ClaveOperacion, .Contraparte = oAlta.Contraparte}
             End Function
 
             Private Function BizkaiaGetOpSeguro(ByRef oParams As EnviarOpSeguroParams, ByRef oOpSeguro As OpSeguro) As LROperacionesSegurosType

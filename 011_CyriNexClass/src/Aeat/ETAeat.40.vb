@@ -138,36 +138,9 @@ Partial Public Class ETAeat
         End Sub
 
         Private Function GipuzkoaGetOpSeguroBaja(ByRef oParams As EnviarOpSeguroParams, ByRef oOpSeguro As OpSeguro) As alvirioGipuzkoaServiceOpTributarias.LRBajaRegistroLROperacionesSegurosType
-            ' Built as GipuzkoaGetOpSeguro, without the amount.
-            Dim oBaja As New alvirioGipuzkoaServiceOpTributarias.LRBajaRegistroLROperacionesSegurosType
-            With oBaja
-                .PeriodoLiquidacion = New CyriNexClass.alvirioGipuzkoaServiceOpTributarias.RegistroAlvirioPeriodoLiquidacion
-                .PeriodoLiquidacion.Ejercicio = oOpSeguro.ios_year.ToString
-                .PeriodoLiquidacion.Periodo = CyriNexClass.alvirioGipuzkoaServiceOpTributarias.TipoPeriodoType.Item0A
-                If oOpSeguro.ios_stu_id.Equals(CByte(2)) Then
-                    .ClaveOperacion = CyriNexClass.alvirioGipuzkoaServiceOpTributarias.ClaveOperacionType.B
-                Else
-                    .ClaveOperacion = CyriNexClass.alvirioGipuzkoaServiceOpTributarias.ClaveOperacionType.A
-                End If
-                Dim oCn As New alvirioGipuzkoaServiceOpTributarias.PersonaFisicaJuridicaType With {
-                    .NombreRazon = oOpSeguro.ios_recnom
-                }
-                If Not String.IsNullOrEmpty(oOpSeguro.ios_nifrep) Then
-                    oCn.NIFRepresentante = oOpSeguro.ios_nifrep
-                End If
-                If oOpSeguro.ios_ge1_re = 64 Then
-                    oCn.Item = oOpSeguro.ios_recnif
-                Else
-                    oCn.Item = New alvirioGipuzkoaServiceOpTributarias.IDOtroType With {
-                        .CodigoPaisSpecified = True,
-                        .CodigoPais = GipuzkoaOpSeguroGetPais(oOpSeguro.ios_ge1_re),
-                        .IDType = CType(oOpSeguro.ios_std_re - 1, alvirioGipuzkoaServiceOpTributarias.PersonaFisicaJuridicaIDTypeType),
-                        .ID = oOpSeguro.ios_recnif
-                    }
-                End If
-                .Contraparte = oCn
-            End With
-            Return oBaja
+            ' The record is identified as in GipuzkoaGetOpSeguro: period, key and counterpart.
+            Dim oAlta = GipuzkoaGetOpSeguro(oParams, oOpSeguro)
+            Return New alvirioGipuzkoaServiceOpTributarias.LRBajaRegistroLROperacionesSegurosType With {.PeriodoLiquidacion = oAlta.PeriodoLiquidacion, .ClaveOperacion = oAlta.ClaveOperacion, .Contraparte = oAlta.Contraparte}
         End Function
         Private Function GipuzkoaGetOpSeguro(ByRef oParams As EnviarOpSeguroParams, ByRef oOpSeguro As OpSeguro) As CyriNexClass.alvirioGipuzkoaServiceOpTributarias.LROperacionesSegurosType
             Dim oLROperacionesSeguros As New CyriNexClass.alvirioGipuzkoaServiceOpTributarias.LROperacionesSegurosType
