@@ -3,8 +3,9 @@ Imports CyriNexClass.Aeat
 Imports CyriNexClass.Facturas
 
 ''' <summary>
-''' Com_Envio with a travel agency's operation (AEAT): sent and accepted, then cancelled with the
-''' part its editor's Comunicaciones grid adds; the cancellation's answer reaches that part.
+''' Com_Envio with a travel agency's operation and an insurance one, on each agency: sent and
+''' accepted, then cancelled with the part its editor's Comunicaciones grid adds; the
+''' cancellation's answer reaches that part.
 ''' </summary>
 <Collection("Database")>
 Public Class AgenciaViajesTests
@@ -16,11 +17,10 @@ Public Class AgenciaViajesTests
 
     Public Sub New()
         Dispose()
-        EmpresaDeEnvios.Crea(oData, IdEmpresa, "Empresa de viajes")
     End Sub
 
     ' Com_Envio: what is pending of the company is loaded and sent, as BtEnviar does.
-    Private Function Envia() As ETAeat.EnviarAgenciaViajesParams
+    Private Function Envia(Of T)(fEnviar As Func(Of ETAeat, T)) As T
         Dim oComm As New ETAeat(Database.NewData(), IdEmpresa, IntPtr.Zero)
         Dim cAviso As String = String.Empty
         AddHandler oComm.E_Message, Sub(cMsg As String, nTipo As EventLogEntryType) If nTipo = EventLogEntryType.Error Then cAviso &= cMsg
@@ -28,48 +28,69 @@ Public Class AgenciaViajesTests
             pInfo.SetValue(oComm.P_PreparaDatos, True, Nothing)
         Next
         oComm.CargaAgenciaViajesPendientes(IdEmpresa)
-        Dim oEnvio = oComm.M_EnviarAgenciaViajes(IdEmpresa)
+        oComm.CargaOpSeguroPendientes(IdEmpresa)
+        Dim oEnvio = fEnviar(oComm)
         Assert.Equal(String.Empty, cAviso)
         Return oEnvio
     End Function
 
-    ''' <summary>
-    ''' The cancellation is accepted: its Inv_Comm part gets answer 1 and the send's id (the
-    ''' Sys_Comm row with its CSV), the record is no longer pending and nothing is left to send.
-    ''' </summary>
-    <Fact>
-    Public Sub Baja_AgenciaViajesAceptada_LlegaASuParte()
-        ' A counterpart of this run only: the agency keeps what earlier runs left.
+    ' Inv_AgenciaViajesEdi, Inv_OpSeguroEdi: a new operation with a counterpart of this run only
+    ' (the agency keeps what earlier runs left), saved with its part of alta.
+    Private Function Nueva(cTabla As String, cPre As String, fRegistro As Func(Of BrisaNex.BrisaNex, DataRow, InvRegistro), ParamArray aCampos() As (String, Object)) As Integer
         Dim nDni = New Random().Next(10000000, 99999999)
-        Dim cNif = nDni.ToString & "TRWAGMYFPDXBNJZSQVHLCKE"(nDni Mod 23)
-        ' Inv_AgenciaViajesEdi: a new operation, saved with its part of alta.
         Dim oEdit = Database.NewData()
-        oEdit.M_DBCreate("Inv_AgenciaViajes")
-        Dim oRow As DataRow = oEdit.M_DBAppend("Inv_AgenciaViajes", True)
-        For Each oPar In {("iav_acy_id", CObj(IdEmpresa)), ("iav_year", 2024), ("iav_recnif", cNif), ("iav_recnom", "Cliente"), ("iav_ge1_re", 64), ("iav_factot", 7000D)}
+        oEdit.M_DBCreate(cTabla)
+        Dim oRow As DataRow = oEdit.M_DBAppend(cTabla, True)
+        For Each oPar In aCampos.Concat({(cPre & "acy_id", CObj(IdEmpresa)), (cPre & "year", 2024), (cPre & "recnif", nDni.ToString & "TRWAGMYFPDXBNJZSQVHLCKE"(nDni Mod 23)),
+                                         (cPre & "recnom", "Cliente"), (cPre & "ge1_re", 64), (cPre & "factot", 7000D)})
             oRow(oPar.Item1) = oPar.Item2
         Next
-        Assert.Equal(String.Empty, New AgenciaViajes(oEdit, oRow).M_Save())
+        Assert.Equal(String.Empty, fRegistro(oEdit, oRow).M_Save())
         Assert.True(oEdit.M_DBSave(""), oEdit.P_ErrorDescription)
-        Dim nId = CInt(oRow("iav_id"))
-        Assert.Equal("Correcto", Envia().lstAgenciaViajes.Find(Function(v) v.iav_id = nId).aeatEstado)
+        Return CInt(oRow(cPre & "id"))
+    End Function
 
-        ' Its editor, reopened: Nuevo parte de anulación, saved.
+    ' Its editor, reopened: Nuevo parte de anulación, saved.
+    Private Function Baja(cTabla As String, nId As Integer, fRegistro As Func(Of BrisaNex.BrisaNex, DataRow, InvRegistro)) As Integer
         Dim oBaja = Database.NewData()
-        Dim oViaje As New AgenciaViajes(oBaja, oBaja.M_DBCreate("Inv_AgenciaViajes", nId).Rows.Find(nId))
-        Assert.True(oViaje.M_NuevoParteBaja())
+        Dim oRegistro = fRegistro(oBaja, oBaja.M_DBCreate(cTabla, nId).Rows.Find(nId))
+        Assert.True(oRegistro.M_NuevoParteBaja())
         Assert.True(oBaja.M_DBSave(""), oBaja.P_ErrorDescription)
-        Dim cCsv As String = Envia().DatosEnvioBaja.Csv
-        Assert.False(String.IsNullOrEmpty(cCsv))
+        Return oRegistro.P_IfmId
+    End Function
 
-        Dim aParte = oData.M_DBSQLExecReader("select ifm_01001r, scm_csv, iav_pencom from Inv_Comm inner join Sys_Comm on ifm_scm_id = scm_id inner join Inv_AgenciaViajes on ifm_ifx_id = iav_id where ifm_id = @id", {Database.P("@id", oViaje.P_IfmId)})
-        Assert.Equal({"1", cCsv, "0"}, aParte.Select(Function(o) CStr(o)))
-        Assert.Empty(Envia().lstAgenciaViajes)
+    ''' <summary>
+    ''' The cancellations are accepted: their Inv_Comm parts get answer 1 and the send's id (the
+    ''' Sys_Comm row with its CSV), the records are no longer pending and nothing is left to send.
+    ''' </summary>
+    <Theory, InlineData(1), InlineData(3), InlineData(4), InlineData(5)>
+    Public Sub Baja_ViajesYSegurosAceptadas_LleganASusPartes(nAgencia As Integer)
+        EmpresaDeEnvios.Crea(oData, IdEmpresa, "Empresa de viajes", nAgencia)
+        Dim fViaje As Func(Of BrisaNex.BrisaNex, DataRow, InvRegistro) = Function(oEdit, oRow) New AgenciaViajes(oEdit, oRow)
+        Dim fSeguro As Func(Of BrisaNex.BrisaNex, DataRow, InvRegistro) = Function(oEdit, oRow) New OpSeguro(oEdit, oRow)
+        Dim nViaje = Nueva("Inv_AgenciaViajes", "iav_", fViaje)
+        Dim nSeguro = Nueva("Inv_OpSeguro", "ios_", fSeguro, ("ios_stu_id", 2))
+        Assert.Equal("Correcto", Envia(Function(o) o.M_EnviarAgenciaViajes(IdEmpresa)).lstAgenciaViajes.Find(Function(v) v.iav_id = nViaje).aeatEstado)
+        Assert.Equal("Correcto", Envia(Function(o) o.M_EnviarOpSeguro(IdEmpresa)).lstOpSeguro.Find(Function(v) v.ios_id = nSeguro).aeatEstado)
+
+        Dim nParteViaje = Baja("Inv_AgenciaViajes", nViaje, fViaje)
+        Dim nParteSeguro = Baja("Inv_OpSeguro", nSeguro, fSeguro)
+        Dim cCsvViaje As String = Envia(Function(o) o.M_EnviarAgenciaViajes(IdEmpresa)).DatosEnvioBaja.Csv
+        Dim cCsvSeguro As String = Envia(Function(o) o.M_EnviarOpSeguro(IdEmpresa)).DatosEnvioBaja.Csv
+        Assert.False(String.IsNullOrEmpty(cCsvViaje) OrElse String.IsNullOrEmpty(cCsvSeguro))
+
+        Dim aViaje = oData.M_DBSQLExecReader("select ifm_01001r, scm_csv, iav_pencom from Inv_Comm inner join Sys_Comm on ifm_scm_id = scm_id inner join Inv_AgenciaViajes on ifm_ifx_id = iav_id where ifm_id = @id", {Database.P("@id", nParteViaje)})
+        Assert.Equal({"1", cCsvViaje, "0"}, aViaje.Select(Function(o) CStr(o)))
+        Dim aSeguro = oData.M_DBSQLExecReader("select ifm_01001r, scm_csv, ios_pencom from Inv_Comm inner join Sys_Comm on ifm_scm_id = scm_id inner join Inv_OpSeguro on ifm_ifx_id = ios_id where ifm_id = @id", {Database.P("@id", nParteSeguro)})
+        Assert.Equal({"1", cCsvSeguro, "0"}, aSeguro.Select(Function(o) CStr(o)))
+        Assert.Empty(Envia(Function(o) o.M_EnviarAgenciaViajes(IdEmpresa)).lstAgenciaViajes)
+        Assert.Empty(Envia(Function(o) o.M_EnviarOpSeguro(IdEmpresa)).lstOpSeguro)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        oData.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id in (select iav_id from Inv_AgenciaViajes where iav_acy_id = @acy)", aKey)
+        oData.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id in (select iav_id from Inv_AgenciaViajes where iav_acy_id = @acy) or ifm_ifx_id in (select ios_id from Inv_OpSeguro where ios_acy_id = @acy)", aKey)
         oData.M_DBSQLWrite("delete from Inv_AgenciaViajes where iav_acy_id = @acy", aKey)
+        oData.M_DBSQLWrite("delete from Inv_OpSeguro where ios_acy_id = @acy", aKey)
         EmpresaDeEnvios.Borra(oData, IdEmpresa)
     End Sub
 

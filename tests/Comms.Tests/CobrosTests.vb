@@ -84,6 +84,29 @@ Public Class CobrosTests
         Envia(0)
     End Sub
 
+    ''' <summary>
+    ''' On the regional agencies, collections of two key-07 invoices: both are accepted and the
+    ''' answer written to each collection's part, the send is stored under its own book (3,
+    ''' Cobros de facturas emitidas), and a second send finds nothing.
+    ''' </summary>
+    <Theory, InlineData(3), InlineData(4), InlineData(5)>
+    Public Sub Envio_CobrosForales_GuardaLasRespuestas(nAgencia As Integer)
+        Assert.True(oData.M_DBSQLWrite("update Sys_CommCfg set scc_agenci = @agencia where scc_acy_id = @acy", {Database.P("@acy", IdEmpresa), Database.P("@agencia", nAgencia)}))
+        Dim cSerie = "K" & Guid.NewGuid.ToString("N").Substring(0, 10)
+        Dim aCobros = {Cobro(EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-1", New Date(2024, 3, 1), "A00000000", nClave:=7, nBase:=1000D), "C1", New Date(2024, 4, 2), 605D),
+                       Cobro(EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-2", New Date(2024, 3, 2), "A00000000", nClave:=7, nBase:=1000D), "C2", New Date(2024, 5, 3), 605D)}
+
+        Dim cCsv As String = Envia(2).DatosEnvioAlta.Csv
+        Assert.False(String.IsNullOrEmpty(cCsv))
+        For Each nCobro In aCobros
+            Dim aParte = oData.M_DBSQLExecReader("select ifm_01001r, ice_pencom, scm_csv, scm_002001 from Inv_Comm inner join Sys_Comm on ifm_scm_id = scm_id inner join Inv_CobroEmitida on ifm_ifx_id = ice_id where ice_id = @id", {Database.P("@id", nCobro)})
+            Assert.NotNull(aParte)
+            Assert.Equal({"1", "0", cCsv, "3"}, aParte.Select(Function(o) CStr(o)))
+        Next
+
+        Envia(0)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         oData.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id in (select ice_id from Inv_CobroEmitida inner join Inv_Emitida on ice_ife_id = ife_id where ife_acy_id = @acy)", aKey)
         oData.M_DBSQLWrite("delete from Inv_CobroEmitida where ice_ife_id in (select ife_id from Inv_Emitida where ife_acy_id = @acy)", aKey)

@@ -8,7 +8,7 @@ Imports CyriNexClass.Facturas
 ''' </summary>
 Friend NotInheritable Class EmpresaDeEnvios
 
-    Public Shared Sub Crea(oData As BrisaNex.BrisaNex, nEmpresa As Integer, cNombre As String)
+    Public Shared Sub Crea(oData As BrisaNex.BrisaNex, nEmpresa As Integer, cNombre As String, Optional nAgencia As Integer = 1)
         ' As _WinMain_E_App_Init: the agency's dd-MM-yyyy dates are read in the program's culture.
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
         Dim cRaiz As String = AppContext.BaseDirectory
@@ -21,9 +21,9 @@ Friend NotInheritable Class EmpresaDeEnvios
                 Assert.Equal(0, oProc.ExitCode)
             End Using
         Next
-        Dim aKey() As SqlClient.SqlParameter = {Database.P("@acy", nEmpresa), Database.P("@nombre", cNombre)}
+        Dim aKey() As SqlClient.SqlParameter = {Database.P("@acy", nEmpresa), Database.P("@nombre", cNombre), Database.P("@agencia", nAgencia)}
         Assert.True(oData.M_DBSQLWrite("insert into Acc_Company (acy_id, acy_code, acy_name, acy_certyp, acy_cerfil, acy_cerpas) select @acy, 'A00000000', @nombre, acy_certyp, acy_cerfil, acy_cerpas from Acc_Company where acy_id = 1", aKey), oData.P_ErrorDescription)
-        Assert.True(oData.M_DBSQLWrite("insert into Sys_CommCfg (scc_id, scc_acy_id, scc_code, scc_name, scc_mode, scc_agenci) values (@acy, @acy, 'A00000000', @nombre, 2, 1)", aKey), oData.P_ErrorDescription)
+        Assert.True(oData.M_DBSQLWrite("insert into Sys_CommCfg (scc_id, scc_acy_id, scc_code, scc_name, scc_mode, scc_agenci) values (@acy, @acy, 'A00000000', @nombre, 2, @agencia)", aKey), oData.P_ErrorDescription)
         Assert.True(oData.M_DBSQLWrite("insert into Sys_EndPoint (sep_id, sep_scc_id, sep_002001, sep_demo, sep_endpoi) select @acy * 100 + sep_id, @acy, sep_002001, sep_demo, sep_endpoi from Sys_EndPoint where sep_scc_id = 1", aKey), oData.P_ErrorDescription)
     End Sub
 
