@@ -512,31 +512,9 @@ Namespace Aeat
             End Sub
 
             Private Function AeatGetAgenciaViajesBaja(ByRef oParams As EnviarAgenciaViajesParams, ByRef oAgenciaViajes As AgenciaViajes) As alvirioServiceOpTributarias.LRBajaAgenciasViajesType
-                Dim oAgenciaViajesBaja As New alvirioServiceOpTributarias.LRBajaAgenciasViajesType
-
                 ' The record is identified as in AeatGetAgenciaViajes: period and counterpart.
-                With oAgenciaViajesBaja
-                    .PeriodoLiquidacion = New alvirioServiceOpTributarias.RegistroAlvirioPeriodoLiquidacion() With {
-                                            .Ejercicio = oAgenciaViajes.iav_year.ToString,
-                                            .Periodo = alvirioServiceOpTributarias.TipoPeriodoType.Item0A}
-                    Dim oReceptor As New alvirioServiceOpTributarias.PersonaFisicaJuridicaType With {
-                                        .NombreRazon = oAgenciaViajes.iav_recnom}
-                    If Not String.IsNullOrEmpty(oAgenciaViajes.iav_nifrep) Then
-                        oReceptor.NIFRepresentante = oAgenciaViajes.iav_nifrep
-                    End If
-                    If oAgenciaViajes.iav_ge1_re = 64 Then
-                        oReceptor.Item = oAgenciaViajes.iav_recnif
-                    Else
-                        oReceptor.Item = New alvirioServiceOpTributarias.IDOtroType() With {
-                                         .CodigoPaisSpecified = True,
-                                         .CodigoPais = AeatAgenciaViajesGetPais(oAgenciaViajes.iav_ge1_re),
-                                         .IDType = oAgenciaViajes.iav_std_re - 1,
-                                         .ID = oAgenciaViajes.iav_recnif}
-                    End If
-                    .Contraparte = oReceptor
-                End With
-
-                Return oAgenciaViajesBaja
+                Dim oAlta = AeatGetAgenciaViajes(oParams, oAgenciaViajes)
+                Return New alvirioServiceOpTributarias.LRBajaAgenciasViajesType With {.PeriodoLiquidacion = oAlta.PeriodoLiquidacion, .Contraparte = oAlta.Contraparte}
             End Function
 
             Private Function AeatGetAgenciaViajes(ByRef oParams As EnviarAgenciaViajesParams, ByRef oAgenciaViajes As AgenciaViajes) As alvirioServiceOpTributarias.LRAgenciasViajesType
