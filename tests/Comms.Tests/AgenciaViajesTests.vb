@@ -21,17 +21,11 @@ Public Class AgenciaViajesTests
 
     ' Com_Envio: what is pending of the company is loaded and sent, as BtEnviar does.
     Private Function Envia(Of T)(fEnviar As Func(Of ETAeat, T)) As T
-        Dim oComm As New ETAeat(Database.NewData(), IdEmpresa, IntPtr.Zero)
-        Dim cAviso As String = String.Empty
-        AddHandler oComm.E_Message, Sub(cMsg As String, nTipo As EventLogEntryType) If nTipo = EventLogEntryType.Error Then cAviso &= cMsg
-        For Each pInfo In GetType(ETAeat.PreparaDatos).GetProperties
-            pInfo.SetValue(oComm.P_PreparaDatos, True, Nothing)
-        Next
-        oComm.CargaAgenciaViajesPendientes(IdEmpresa)
-        oComm.CargaOpSeguroPendientes(IdEmpresa)
-        Dim oEnvio = fEnviar(oComm)
-        Assert.Equal(String.Empty, cAviso)
-        Return oEnvio
+        Return EmpresaDeEnvios.Envia(IdEmpresa, Function(oComm)
+                                                    oComm.CargaAgenciaViajesPendientes(IdEmpresa)
+                                                    oComm.CargaOpSeguroPendientes(IdEmpresa)
+                                                    Return fEnviar(oComm)
+                                                End Function)
     End Function
 
     ' Inv_AgenciaViajesEdi, Inv_OpSeguroEdi: a new operation with a counterpart of this run only

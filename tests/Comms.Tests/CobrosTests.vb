@@ -36,17 +36,11 @@ Public Class CobrosTests
 
     ' Com_Envio: the pending collections of the company are loaded and sent, as BtEnviar does.
     Private Function Envia(nPendientes As Integer) As ETAeat.EnviarCobrosEmitidasParams
-        Dim oComm As New ETAeat(Database.NewData(), IdEmpresa, IntPtr.Zero)
-        Dim cAviso As String = String.Empty
-        AddHandler oComm.E_Message, Sub(cMsg As String, nTipo As EventLogEntryType) If nTipo = EventLogEntryType.Error Then cAviso &= cMsg
-        For Each pInfo In GetType(ETAeat.PreparaDatos).GetProperties
-            pInfo.SetValue(oComm.P_PreparaDatos, True, Nothing)
-        Next
-        oComm.CargaCobrosFacturasEmitidasPendientes(IdEmpresa)
-        Assert.Equal(nPendientes, oComm.P_CobrosEmitidasAltas)
-        Dim oEnvio = oComm.M_EnviarCobrosEmitidas(IdEmpresa)
-        Assert.Equal(String.Empty, cAviso)
-        Return oEnvio
+        Return EmpresaDeEnvios.Envia(IdEmpresa, Function(oComm)
+                                                    oComm.CargaCobrosFacturasEmitidasPendientes(IdEmpresa)
+                                                    Assert.Equal(nPendientes, oComm.P_CobrosEmitidasAltas)
+                                                    Return oComm.M_EnviarCobrosEmitidas(IdEmpresa)
+                                                End Function)
     End Function
 
     ''' <summary>

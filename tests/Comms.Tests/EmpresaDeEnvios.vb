@@ -1,9 +1,10 @@
 Imports Xunit
+Imports CyriNexClass.Aeat
 Imports CyriNexClass.Facturas
 
 ''' <summary>
 ''' What the send tests share: a company of the test's own, with the seed company's certificate and
-''' endpoints (the local stand-in, scripts/standins.sh; the certificate, scripts/cert.sh), and the
+''' endpoints (the local stand-in, scripts/standins.sh; the certificate, scripts/cert.sh), the send, and the
 ''' issued invoices they send.
 ''' </summary>
 Friend NotInheritable Class EmpresaDeEnvios
@@ -35,6 +36,22 @@ Friend NotInheritable Class EmpresaDeEnvios
         oData.M_DBSQLWrite("delete from Sys_CommCfg where scc_acy_id = @acy", aKey)
         oData.M_DBSQLWrite("delete from Acc_Company where acy_id = @acy", aKey)
     End Sub
+
+    ''' <summary>
+    ''' Com_Envio: fEnviar loads what is pending of the company and sends it, as BtEnviar does, with
+    ''' every kind prepared; the program reports no error.
+    ''' </summary>
+    Public Shared Function Envia(Of T)(nEmpresa As Integer, fEnviar As Func(Of ETAeat, T)) As T
+        Dim oComm As New ETAeat(Database.NewData(), nEmpresa, IntPtr.Zero)
+        Dim cAviso As String = String.Empty
+        AddHandler oComm.E_Message, Sub(cMsg As String, nTipo As EventLogEntryType) If nTipo = EventLogEntryType.Error Then cAviso &= cMsg
+        For Each pInfo In GetType(ETAeat.PreparaDatos).GetProperties
+            pInfo.SetValue(oComm.P_PreparaDatos, True, Nothing)
+        Next
+        Dim oEnvio = fEnviar(oComm)
+        Assert.Equal(String.Empty, cAviso)
+        Return oEnvio
+    End Function
 
     ''' <summary>Inv_EmitidaEdi: a new invoice with one VAT line, saved as its E_OkToSave and ET_F_Edit do.</summary>
     Public Shared Function Emitida(nEmpresa As Integer, cNumero As String, dFecha As Date, cNifEmisor As String, Optional nTipo As Integer = 1, Optional cFin As String = "",

@@ -22,17 +22,12 @@ Public Class EnvioTests
 
     ' Com_Envio: what is pending of the company is loaded and sent, as BtEnviar does.
     Private Function Envia(Optional nAltas As Integer = 2) As ETAeat
-        Dim oComm As New ETAeat(Database.NewData(), IdEmpresa, IntPtr.Zero)
-        Dim cAviso As String = String.Empty
-        AddHandler oComm.E_Message, Sub(cMsg As String, nTipo As EventLogEntryType) If nTipo = EventLogEntryType.Error Then cAviso &= cMsg
-        For Each pInfo In GetType(ETAeat.PreparaDatos).GetProperties
-            pInfo.SetValue(oComm.P_PreparaDatos, True, Nothing)
-        Next
-        oComm.CargaFacturasEmitidasPendientes(IdEmpresa)
-        Assert.Equal(nAltas, oComm.P_FacturasEmitidasAltas)
-        Assert.NotNull(oComm.M_EnviarFacturasEmitidas(IdEmpresa))
-        Assert.Equal(String.Empty, cAviso)
-        Return oComm
+        Return EmpresaDeEnvios.Envia(IdEmpresa, Function(oComm)
+                                                    oComm.CargaFacturasEmitidasPendientes(IdEmpresa)
+                                                    Assert.Equal(nAltas, oComm.P_FacturasEmitidasAltas)
+                                                    Assert.NotNull(oComm.M_EnviarFacturasEmitidas(IdEmpresa))
+                                                    Return oComm
+                                                End Function)
     End Function
 
     ''' <summary>
