@@ -87,7 +87,7 @@ namespace DataDynamics.DynamiCube.Interop
         /// CancelDisplay is in/out, so a handler can write to it before returning and the control
         /// reads it back.
         /// </summary>
-        [DispId(608)]
+        [DispId(-608)]
         [PreserveSig]
         [MethodImpl(MethodImplOptions.InternalCall)]
         void Error([In] short Number, [In][MarshalAs(UnmanagedType.Interface)] ReturnString Description, [In] int Scode, [In][MarshalAs(UnmanagedType.BStr)] string Source, [In][MarshalAs(UnmanagedType.BStr)] string HelpFile, [In] int HelpContext, [In][Out][MarshalAs(UnmanagedType.Interface)] ReturnBool CancelDisplay);
