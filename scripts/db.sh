@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Starts the program's PostgreSQL server (a cluster of its own, on 127.0.0.1:55432), creates the
-# database and its user, and loads 010_CyriNex/src/Script0.sql when the database is new.
+# database and its user, and loads CyriNex/src/Script0.sql when the database is new.
 # "db.sh reset" drops the database and loads the script again. Safe to run again.
 set -euo pipefail
 cd "$(dirname "$0")/.."
@@ -10,7 +10,7 @@ PORT=${CYRINEX_DB_PORT:-55432}
 DB=cyrinex
 DBUSER=cyrinex
 DBPASS=cyrinex
-SCRIPT=010_CyriNex/src/Script0.sql
+SCRIPT=CyriNex/src/Script0.sql
 
 if [ "$(id -u)" = 0 ]; then
     DATA=/var/lib/postgresql/cyrinex

@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# The ERP "Velvovex" that the importer reads over ODBC (011 Interfaces, Velvovex): a database
+# The ERP "Velvovex" that the importer reads over ODBC (CyriNexClass Interfaces, Velvovex): a database
 # "velvovex" on the PostgreSQL server of scripts/db.sh, loaded from scripts/velvovex.sql when new,
 # an ODBC data source "Velvovex" (unixODBC + odbc-postgresql) pointing at it, and the company
 # record acy_id 1 of CyriNex naming that data source (Acc_Company.acy_odbcro).

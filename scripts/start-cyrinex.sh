@@ -3,11 +3,11 @@
 # program under Mono (under Xvfb when there is no display).
 set -euo pipefail
 cd "$(dirname "$0")/.."
-[ -f 010_CyriNex/src/bin/Debug/CyriNex.exe ] || scripts/setup.sh
+[ -f CyriNex/src/bin/Debug/CyriNex.exe ] || scripts/setup.sh
 scripts/db.sh
 scripts/erp.sh
 scripts/standins.sh
-cd 010_CyriNex/src/bin/Debug
+cd CyriNex/src/bin/Debug
 # The import batch is also written to c:\syvovan (a folder beside the program here).
 mkdir -p 'c:/syvovan'
 export MONO_IOMAP=all LANG=es_ES.UTF-8

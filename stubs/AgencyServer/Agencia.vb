@@ -1,5 +1,5 @@
 ' Stand-in for the tax agencies' SOAP web services, written from the project's proxies
-' (011_CyriNexClass/src/alvirio*): the operations. Names and namespaces follow the proxies'
+' (CyriNexClass/src/alvirio*): the operations. Names and namespaces follow the proxies'
 ' pattern: <base>/SuministroLR.xsd SuministroLR<X> / BajaLR<X> -> <base>/RespuestaSuministro.xsd
 ' RespuestaLR<X> / RespuestaLRBaja<X>; <base>/ConsultaLR.xsd ConsultaLR<X> (ConsultaCobros,
 ' ConsultaPagos, ConsultaInmueblesAdicionales) -> <base>/RespuestaConsultaLR.xsd Respuesta<name>.

@@ -1,5 +1,5 @@
 ' Stand-in for the tax agencies' SOAP web services, written from the project's proxies
-' (011_CyriNexClass/src/alvirio*): the in-memory register of the records the agencies accepted.
+' (CyriNexClass/src/alvirio*): the in-memory register of the records the agencies accepted.
 
 ''' <summary>One record as the agency keeps it: the submitted XML and its presentation data.</summary>
 Public Class Registro

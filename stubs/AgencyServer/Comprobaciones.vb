@@ -1,5 +1,5 @@
 ' Stand-in for the tax agencies' SOAP web services, written from the project's proxies
-' (011_CyriNexClass/src/alvirio*): the checks made on each submitted record.
+' (CyriNexClass/src/alvirio*): the checks made on each submitted record.
 Imports System.Globalization
 Imports System.Text.RegularExpressions
 

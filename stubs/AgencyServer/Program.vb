@@ -1,5 +1,5 @@
 ' Stand-in for the tax agencies' SOAP web services (AEAT, which also serves Navarra, Araba,
-' Bizkaia and Gipuzkoa), written from the project's proxies (011_CyriNexClass/src/alvirio*):
+' Bizkaia and Gipuzkoa), written from the project's proxies (CyriNexClass/src/alvirio*):
 ' SOAP 1.1, document/literal, bare, SOAPAction "". It listens on 127.0.0.1 only, accepts any
 ' path and dispatches on the element inside soap:Body. Records are kept in memory.
 Imports System.IO

@@ -6,7 +6,7 @@ Imports System.Globalization
 
 Namespace C1.Win.C1Input
 
-    ' The designers store ShortDate as the number 18 (010's date fields), so it keeps it.
+    ' The designers store ShortDate as the number 18 (CyriNex's date fields), so it keeps it.
     Public Enum FormatTypeEnum
         ShortDate = 18
         ShortTime

@@ -1,5 +1,5 @@
 ' Stand-in for MRG.Controls.UI.LoadingCircle (no package serves it), written from the calls of
-' 010_CyriNex/src/_DB_Setting: a control that draws a circle of spokes and turns it while Active.
+' CyriNex/src/_DB_Setting: a control that draws a circle of spokes and turns it while Active.
 ' Only the members the project uses.
 
 Namespace MRG.Controls.UI

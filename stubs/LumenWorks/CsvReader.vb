@@ -1,5 +1,5 @@
 ' Stand-in for LumenWorks.Framework.IO.Csv.CsvReader (no package serves it), written from the
-' calls of 011_CyriNexClass/src/Interfaces.8.vb, .9.vb and .10.vb: reads delimited text through
+' calls of CyriNexClass/src/Interfaces.8.vb, .9.vb and .10.vb: reads delimited text through
 ' Microsoft.VisualBasic.FileIO.TextFieldParser. Only the members the project uses.
 Imports System.IO
 Imports Microsoft.VisualBasic.FileIO

@@ -1,5 +1,5 @@
 ' Stand-in for the MetroFramework Windows Forms library (no package serves it), written from the
-' calls of 005_CyriNexConfig: its forms, controls, enums and MetroMessageBox on the plain
+' calls of CyriNexConfig: its forms, controls, enums and MetroMessageBox on the plain
 ' Windows Forms classes. Only the members the project uses.
 
 Namespace MetroFramework

@@ -3,7 +3,7 @@ Imports CyriNexClass.Facturas
 Imports Xunit
 
 ''' <summary>
-''' The import jobs of 011 Interfaces: a CSV or AEAT XML file, or the ERP Velvovex over ODBC, read
+''' The import jobs of CyriNexClass Interfaces: a CSV or AEAT XML file, or the ERP Velvovex over ODBC, read
 ''' into the lists the review shows, checked for duplicates and saved into the Inv_* tables with
 ''' their import process (Inx_Proc, Inx_X). Each test works on a company of its own.
 ''' </summary>
