@@ -432,7 +432,7 @@ CREATE TABLE Inv_EmitidaIva (
     ifv_syu_cr integer NOT NULL DEFAULT 1, ifv_dat_cr timestamp NOT NULL DEFAULT localtimestamp,
     ifv_syu_mo integer NOT NULL DEFAULT 1, ifv_dat_mo timestamp NOT NULL DEFAULT localtimestamp);
 
--- Comparte el prefijo ifr_ con Inv_Recibida (Inv_EmitidaEdi.3.vb).
+-- Comparte el prefijo ifr_ con Inv_Recibida (Inv_EmitidaEdi.ControlesPaginas.vb).
 CREATE TABLE Inv_EmitidaRec (
     ifr_id integer PRIMARY KEY, ifr_ife_id integer NOT NULL DEFAULT 0, ifr_str_id smallint NOT NULL DEFAULT 0,
     ifr_recbas numeric(14,2) NOT NULL DEFAULT 0, ifr_reccuo numeric(14,2) NOT NULL DEFAULT 0, ifr_recacu numeric(14,2) NOT NULL DEFAULT 0);
