@@ -1,4 +1,4 @@
--- Velvovex: the ERP that the importer reads over ODBC (CyriNexClass Interfaces.3-6.vb, Velvovex), as a
+-- Velvovex: the ERP that the importer reads over ODBC (CyriNexClass Velvovex.*.vb and Interfaces.VelvovexPagosAeatFile.vb), as a
 -- PostgreSQL database of its own. Only the tables and columns those queries use, and a few rows of
 -- each kind for company B00000000 (Acc_Company acy_id 1 of CyriNex). scripts/erp.sh loads it and
 -- sets the database's search_path to dbo, the schema the queries name.
