@@ -1785,9 +1785,9 @@ Partial Public Class BrisaNex
 
         lOk = True
         dActualDateTime = Now()
-        Dim aux1 As String = "lo"
-        Dim aux2 As String = "coc_logo"
-        Dim aux3 As Type = Type.GetType("System.DateTime")
+        Dim cParamPrefix As String = "lo"
+        Dim cLogoField As String = "coc_logo"
+        Dim typeDateTime As Type = Type.GetType("System.DateTime")
         Dim strParamId As String = "@loid"
         Dim strInsert As String = Me.GetET_DB().strInsert2
         Dim strUpdate As String = Me.GetET_DB().strUpdate2
@@ -1907,15 +1907,15 @@ Partial Public Class BrisaNex
 
                                     lIsDBNull = IsDBNull(oRow(campo))
 
-                                    oParam(campo) = Me.GetET_DB().DBGetParameter(aux1 & campoActual, oRow(campo))
+                                    oParam(campo) = Me.GetET_DB().DBGetParameter(cParamPrefix & campoActual, oRow(campo))
 
                                     'La lista de campos y valores se calcula en la primera vuelta
                                     If String.IsNullOrEmpty(strOnlyINSERT) Then
                                         strFields = strFields & "," & Space(1) & campoActual
-                                        strValues = strValues & "," & Space(1) & "@" & aux1 & campoActual
+                                        strValues = strValues & "," & Space(1) & "@" & cParamPrefix & campoActual
                                     End If
 
-                                    If Array.IndexOf(New String() {aux2}, campoActual) > -1 AndAlso _AppCfg.P_DBType = ET_AppCfg.dbType.SQL Then
+                                    If Array.IndexOf(New String() {cLogoField}, campoActual) > -1 AndAlso _AppCfg.P_DBType = ET_AppCfg.dbType.SQL Then
                                         CType(oParam(campo), ET_SQL.ET_SQLParameter).SQLDbType = SqlDbType.Image
                                     End If
 
@@ -1925,7 +1925,7 @@ Partial Public Class BrisaNex
                                             oParam(campo).Value = String.Empty
                                         ElseIf TipoColumna Is GetType(TimeSpan) Then
                                             oParam(campo).Value = String.Empty
-                                        ElseIf TipoColumna Is aux3 Then
+                                        ElseIf TipoColumna Is typeDateTime Then
                                             oParam(campo).Value = Me.P_EmptyDate
                                         ElseIf TipoColumna Is GetType(Boolean) Then
                                             oParam(campo).Value = False
@@ -1950,7 +1950,7 @@ Partial Public Class BrisaNex
 
                                 ReDim oParam(nColumnCount - 4)
 
-                                oParam(0) = Me.GetET_DB().DBGetParameter(aux1 & cKeyFld, oRow.Item(0))
+                                oParam(0) = Me.GetET_DB().DBGetParameter(cParamPrefix & cKeyFld, oRow.Item(0))
 
                                 cOperation = String.Empty
 
@@ -1960,20 +1960,20 @@ Partial Public Class BrisaNex
 
                                     TipoColumna = pTable.Columns(campo).DataType
 
-                                    oParam(campo) = Me.GetET_DB().DBGetParameter(aux1 & campoActual, oRow.Item(campo))
+                                    oParam(campo) = Me.GetET_DB().DBGetParameter(cParamPrefix & campoActual, oRow.Item(campo))
 
                                     If pTable.Columns(campo).DataType Is GetType(Byte()) AndAlso _AppCfg.P_DBType = ET_AppCfg.dbType.SQL Then
                                         CType(oParam(campo), ET_SQL.ET_SQLParameter).SQLDbType = SqlDbType.Image
                                     End If
 
                                     If String.IsNullOrEmpty(strOnlyUPDATE) Then
-                                        cOperation = cOperation & "," & Space(1) & campoActual & " = @" & aux1 & campoActual
+                                        cOperation = cOperation & "," & Space(1) & campoActual & " = @" & cParamPrefix & campoActual
                                     End If
 
                                 Next campo
 
                                 If String.IsNullOrEmpty(strOnlyUPDATE) Then
-                                    strOnlyUPDATE = String.Format(strUpdate, cTableToSave, cOperation.Substring(1), cKeyFld & " = @" & aux1 & cKeyFld)
+                                    strOnlyUPDATE = String.Format(strUpdate, cTableToSave, cOperation.Substring(1), cKeyFld & " = @" & cParamPrefix & cKeyFld)
                                 End If
 
                                 cOperation = strOnlyUPDATE
