@@ -77,7 +77,7 @@ Public Class Com_EnvioMetalico
                         XmlResponse = CType(oComEnvio.oComm.P_ParamsCobrosMetalico, Aeat.ETAeat.Params).DatosEnvioAlta.XmlResponse
                     End If
                     If oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico IsNot Nothing Then
-                        lstMetalico = oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = 10)
+                        lstMetalico = oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = EnumClass.Comm.StatusComm.Simulate)
                     End If
 
                 Case 61 'modificaciones
@@ -85,7 +85,7 @@ Public Class Com_EnvioMetalico
                         XmlResponse = CType(oComEnvio.oComm.P_ParamsCobrosMetalico, Aeat.ETAeat.Params).DatosEnvioModif.XmlResponse
                     End If
                     If oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico IsNot Nothing Then
-                        lstMetalico = oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = 11)
+                        lstMetalico = oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = EnumClass.Comm.StatusComm.Update)
                     End If
 
                 Case 62 'bajas
@@ -93,7 +93,7 @@ Public Class Com_EnvioMetalico
                         XmlResponse = CType(oComEnvio.oComm.P_ParamsCobrosMetalico, Aeat.ETAeat.Params).DatosEnvioBaja.XmlResponse
                     End If
                     If oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico IsNot Nothing Then
-                        lstMetalico = oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = 12)
+                        lstMetalico = oComEnvio.oComm.P_ParamsCobrosMetalico.lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = EnumClass.Comm.StatusComm.Delete)
                     End If
 
             End Select
@@ -110,22 +110,22 @@ Public Class Com_EnvioMetalico
 
                     Case 60 'altas
 
-                        lstMetalico = oComEnvio.oComm.P_lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = 10)
+                        lstMetalico = oComEnvio.oComm.P_lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = EnumClass.Comm.StatusComm.Simulate)
 
                     Case 61 'modificaciones
 
-                        lstMetalico = oComEnvio.oComm.P_lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = 11)
+                        lstMetalico = oComEnvio.oComm.P_lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = EnumClass.Comm.StatusComm.Update)
 
                     Case 62 'bajas
 
-                        lstMetalico = oComEnvio.oComm.P_lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = 12)
+                        lstMetalico = oComEnvio.oComm.P_lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = EnumClass.Comm.StatusComm.Delete)
 
                 End Select
 
                 ' In the 60/61/62 branches every record already has P_StatusComm 10, 11 or 12, so
                 ' only the 600 list can pass this test. Only the first record's status is checked.
                 ' After that, every record with P_IfmId 0 is loaded.
-                If lstMetalico.Count > 0 AndAlso lstMetalico(0).P_StatusComm = 0 Then
+                If lstMetalico.Count > 0 AndAlso lstMetalico(0).P_StatusComm = EnumClass.Comm.StatusComm.Source Then
 
                     P_App.M_BarMessage("Cargando datos de cobros en metálico...")
                     For Each o As Facturas.CobroMetalico In lstMetalico

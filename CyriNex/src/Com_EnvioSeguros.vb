@@ -79,7 +79,7 @@ Public Class Com_EnvioSeguros
                     If Not (oComEnvio.oComm.P_ParamsOpSeguro.lstOpSeguro Is Nothing) Then
                         ' Each view id keeps only its own communication status: 80 keeps 10, 81
                         ' keeps 11 and 82 keeps 12. View 800 takes the list unfiltered.
-                        lstSeguros = oComEnvio.oComm.P_ParamsOpSeguro.lstOpSeguro.FindAll(Function(x) x.P_StatusComm = 10)
+                        lstSeguros = oComEnvio.oComm.P_ParamsOpSeguro.lstOpSeguro.FindAll(Function(x) x.P_StatusComm = EnumClass.Comm.StatusComm.Simulate)
                     End If
 
                 Case 81
@@ -88,7 +88,7 @@ Public Class Com_EnvioSeguros
                     End If
                     'todos con estado OK y comunicacion OK
                     If Not (oComEnvio.oComm.P_ParamsOpSeguro.lstOpSeguro Is Nothing) Then
-                        lstSeguros = oComEnvio.oComm.P_ParamsOpSeguro.lstOpSeguro.FindAll(Function(x) x.P_StatusComm = 11)
+                        lstSeguros = oComEnvio.oComm.P_ParamsOpSeguro.lstOpSeguro.FindAll(Function(x) x.P_StatusComm = EnumClass.Comm.StatusComm.Update)
                     End If
 
                 Case 82
@@ -97,7 +97,7 @@ Public Class Com_EnvioSeguros
                     End If
                     'todos con estado OK y comunicacion OK
                     If Not (oComEnvio.oComm.P_ParamsOpSeguro.lstOpSeguro Is Nothing) Then
-                        lstSeguros = oComEnvio.oComm.P_ParamsOpSeguro.lstOpSeguro.FindAll(Function(x) x.P_StatusComm = 12)
+                        lstSeguros = oComEnvio.oComm.P_ParamsOpSeguro.lstOpSeguro.FindAll(Function(x) x.P_StatusComm = EnumClass.Comm.StatusComm.Delete)
                     End If
             End Select
 
@@ -112,22 +112,22 @@ Public Class Com_EnvioSeguros
 
                     Case 80
                         'todos con estado OK y comunicacion OK
-                        lstSeguros = oComEnvio.oComm.P_lstOpSeguros.FindAll(Function(x) x.P_StatusComm = 10)
+                        lstSeguros = oComEnvio.oComm.P_lstOpSeguros.FindAll(Function(x) x.P_StatusComm = EnumClass.Comm.StatusComm.Simulate)
 
                     Case 81
                         'todos con estado OK y comunicacion OK
-                        lstSeguros = oComEnvio.oComm.P_lstOpSeguros.FindAll(Function(x) x.P_StatusComm = 11)
+                        lstSeguros = oComEnvio.oComm.P_lstOpSeguros.FindAll(Function(x) x.P_StatusComm = EnumClass.Comm.StatusComm.Update)
 
                     Case 82
                         'todos con estado OK y comunicacion OK
-                        lstSeguros = oComEnvio.oComm.P_lstOpSeguros.FindAll(Function(x) x.P_StatusComm = 12)
+                        lstSeguros = oComEnvio.oComm.P_lstOpSeguros.FindAll(Function(x) x.P_StatusComm = EnumClass.Comm.StatusComm.Delete)
 
                 End Select
 
                 ' Only the first element's P_StatusComm is checked. After the 80/81/82 filters
                 ' every element has status 10, 11 or 12, so this load can only run for the
                 ' unfiltered list.
-                If lstSeguros.Count > 0 AndAlso lstSeguros(0).P_StatusComm = 0 Then
+                If lstSeguros.Count > 0 AndAlso lstSeguros(0).P_StatusComm = EnumClass.Comm.StatusComm.Source Then
                     'cargamos lss propiedades de cada factura ojo solo las que esten con estado ok
                     P_App.M_BarMessage("Cargando datos de op. seguros...")
                     For Each ln As Facturas.OpSeguro In lstSeguros
