@@ -494,11 +494,11 @@ Partial Public Class Sys_Usr_Edi
 
             ' A value of 0 means no user was chosen in the combo.
             If nUsuV = 0 Then
-                Preguntas.Pregunta(4, "", "")
+                Preguntas.Pregunta(ET_User_Exception.ET_NO_LANGUAGE, "", "")
                 Exit Sub
             End If
 
-            If Preguntas.Pregunta(5, sText, "") = MsgBoxResult.No Then
+            If Preguntas.Pregunta(ET_User_Exception.ET_USR_COLOR_COPY, sText, "") = MsgBoxResult.No Then
                 Exit Sub
             End If
 
