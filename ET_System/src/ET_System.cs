@@ -12,15 +12,15 @@ namespace ET_System
         /// </summary>
         public bool ET_Sys_ValBankAccount(string cBankAccount, int nCountryId)
         {
-            int matchExpr1 = nCountryId;
-            bool anyMatch2 = false;
-            if (!anyMatch2 && Conversion.Val(matchExpr1) == 64.0)
+            int nCountry = nCountryId;
+            bool lSpain = false;
+            if (!lSpain && Conversion.Val(nCountry) == 64.0)
             {
-                anyMatch2 = true;
+                lSpain = true;
             }
 
-            bool matchVal = !anyMatch2 || Conversions.ToBoolean(ValBankAccount64(cBankAccount));
-            return matchVal;
+            bool lValid = !lSpain || Conversions.ToBoolean(ValBankAccount64(cBankAccount));
+            return lValid;
         }
 
         /// <summary>
@@ -64,34 +64,34 @@ namespace ET_System
             cBranch = Strings.Mid(cBankAccount, 5, 4);
             cDigit = Strings.Mid(cBankAccount, 9, 2);
             cNumber = Strings.Mid(cBankAccount, 11, 10);
-            var matchExpr3 = cDigit;
-            bool anyMatch4 = false;
-            if (!anyMatch4)
+            var cControl = cDigit;
+            bool lControlStars = false;
+            if (!lControlStars)
             {
-                var listVal5 = new string[1];
-                listVal5[0] = "**";
-                foreach (var matchVal in listVal5)
+                var aControlBlanks = new string[1];
+                aControlBlanks[0] = "**";
+                foreach (var cBlank in aControlBlanks)
                 {
-                    if (ObjectType.ObjTst(matchExpr3, matchVal, true) == 0)
+                    if (ObjectType.ObjTst(cControl, cBlank, true) == 0)
                     {
-                        anyMatch4 = true;
+                        lControlStars = true;
                         break;
                     }
                 }
             }
 
-            var matchExpr6 = cNumber;
-            bool anyMatch7 = false;
-            if (!anyMatch7)
+            var cAccount = cNumber;
+            bool lAccountBlank = false;
+            if (!lAccountBlank)
             {
-                var listVal8 = new string[2];
-                listVal8[0] = "**********";
-                listVal8[1] = "0000000000";
-                foreach (var matchVal in listVal8)
+                var aAccountBlanks = new string[2];
+                aAccountBlanks[0] = "**********";
+                aAccountBlanks[1] = "0000000000";
+                foreach (var cBlank in aAccountBlanks)
                 {
-                    if (ObjectType.ObjTst(matchExpr6, matchVal, true) == 0)
+                    if (ObjectType.ObjTst(cAccount, cBlank, true) == 0)
                     {
-                        anyMatch7 = true;
+                        lAccountBlank = true;
                         break;
                     }
                 }
@@ -99,8 +99,8 @@ namespace ET_System
 
             // A "**" control pair with an all-stars or all-zeros number is accepted unchecked,
             // before the digit tests that would otherwise reject it.
-            bool matchVal9 = anyMatch4 && anyMatch7;
-            if (matchVal9)
+            bool lSkipCheck = lControlStars && lAccountBlank;
+            if (lSkipCheck)
             {
                 return true;
             }
@@ -197,19 +197,19 @@ namespace ET_System
             // digits are joined and compared with the stored pair.
             cString = Conversion.Str(nDigit1).Trim() + Conversion.Str(nDigit2).Trim();
 
-            var matchExpr5 = cString;
-            bool anyMatch6 = false;
-            if (!anyMatch6)
+            var cComputed = cString;
+            bool lControlOk = false;
+            if (!lControlOk)
             {
-                var listVal7 = matchExpr5;
-                if (ObjectType.ObjTst(listVal7, cDigit, true) == 0)
+                var cComputedPair = cComputed;
+                if (ObjectType.ObjTst(cComputedPair, cDigit, true) == 0)
                 {
-                    anyMatch6 = true;
+                    lControlOk = true;
                 }
             }
 
-            bool matchVal8 = anyMatch6;
-            if (matchVal8)
+            bool lValid = lControlOk;
+            if (lValid)
             {
                 return true;
             }
