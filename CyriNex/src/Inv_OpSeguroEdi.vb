@@ -207,7 +207,7 @@ Public Class Inv_OpSeguroEdi
       If CType(oRow("ifm_scm_id"), Int32) > 0 Then
         oRowTmp("respuesta") = P_App.M_GetSysTab2(Of String)(1001, CType(oRow("ifm_01001r"), Int16), 3)
         oRowTmp("ifm_respon") = oRow("ifm_respon")
-        oRowTmp("fecha_comm") = GetFechaComm(CType(oRow, DataRow).Field(Of Int32)("ifm_scm_id"))
+        oRowTmp("fecha_comm") = GetFechaComm(oRow.Field(Of Int32)("ifm_scm_id"))
       Else
         oRowTmp("respuesta") = String.Empty
         oRowTmp("ifm_respon") = String.Empty
