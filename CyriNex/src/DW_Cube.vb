@@ -865,7 +865,7 @@ Public Class DW_Cube : Inherits ET_F_BaseClass
 
         ' P_DBId is first used above to read the window caption, then kept as the cube id and
         ' cleared.
-        Me._CubeId = CInt(Me.P_DBId)
+        Me._CubeId = Me.P_DBId
         Me.P_DBId = 0
         ' The cube id suffix gives each cube's window a distinct Name, e.g. DW_Cube3 for cube 3.
         Me.Name = Me.Name & Me._CubeId.ToString.TrimEnd
