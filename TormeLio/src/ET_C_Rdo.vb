@@ -346,9 +346,7 @@ Public Class ET_C_Rdo
 
     End Sub
 
-    ''' 10/10/2007  La version anterior de M_InitializeControl() en este
-    '''             control con cargaba el valor del campo.
-    '''            Se ha actualizado para que si cargue + mantis #5386
+    ''' Vuelve a la primera opción, registra el control y carga el valor inicial del campo.
     ''' Set Initial Value
     ''' -------------------------------------------------------------------------------------
     ''' 
