@@ -17,8 +17,8 @@ Namespace Facturas
 
     ''' <summary>
     ''' Base de los registros de las tablas Inv_*. Cada propiedad con el nombre de una columna es esa
-    ''' columna. Con una fila (pantallas de 010) las propiedades se leen de ella y los cálculos se
-    ''' escriben en ella; sin fila (envíos e importaciones de 011) se cargan con M_Load.
+    ''' columna. Con una fila (pantallas de CyriNex) las propiedades se leen de ella y los cálculos se
+    ''' escriben en ella; sin fila (envíos e importaciones de CyriNexClass) se cargan con M_Load.
     ''' El estado de comunicación es el del último parte de Inv_Comm (ifm_001001, Sys_Tab2 1001):
     ''' 9 no enviar, 10 pendiente de alta, 11 de modificación, 12 de baja; la respuesta de la AEAT
     ''' (ifm_01001r) es 1 correcto, 2 aceptado con errores, 3 incorrecto.
