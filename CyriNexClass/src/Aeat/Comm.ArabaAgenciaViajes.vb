@@ -219,7 +219,7 @@ Partial Public Class ETAeat
                 Dim nId As Integer
                 ' The submission is recorded whether the call succeeded or failed. Per-record
                 ' updates below need its id (nId > 0) and a response.
-                nId = GeneraNuevoEnvio(oParams.acy_id, CByte(9), oDatosEnvio)
+                nId = GeneraNuevoEnvio(oParams.acy_id, 9, oDatosEnvio)
 
                 If nId > 0 AndAlso Not oResp Is Nothing Then
                     Dim dFechaPresentacion As Date
@@ -339,7 +339,7 @@ Partial Public Class ETAeat
                 Dim nId As Integer
                 ' The cancellation is recorded even if the call failed. Per-record updates need a
                 ' positive id and a response.
-                nId = GeneraNuevoEnvio(oParams.acy_id, CByte(9), oDatosEnvio)
+                nId = GeneraNuevoEnvio(oParams.acy_id, 9, oDatosEnvio)
 
                 If nId > 0 AndAlso Not oResp Is Nothing Then
                     Dim dFechaPresentacion As Date

@@ -42,7 +42,7 @@ Partial Public Class ETAeat
             For Each dtrPendiente As DataRow In tbPendientes.Rows
                 Dim olnv As New Inmueble(Me.P_Data)
                 olnv.imb_id = dtrPendiente.Field(Of Integer)(0)
-                CType(olnv, Inmueble).M_Load()
+                olnv.M_Load()
                 ' A load failure shows up only through the shared P_ErrorDescription. The first
                 ' failing record stops the loop, but records already added stay in the list and
                 ' are still counted and sent.
@@ -187,7 +187,7 @@ Partial Public Class ETAeat
         For Each iRow As DataRow In iTabla.Rows
             Dim iOpIntra As New OpIntracomunitaria(Me.P_Data)
             iOpIntra.iop_id = CInt(iRow(0))
-            CType(iOpIntra, OpIntracomunitaria).M_Load()
+            iOpIntra.M_Load()
             Me.P_lstOpIntracom.Add(iOpIntra)
         Next
 
@@ -297,7 +297,7 @@ Partial Public Class ETAeat
         For Each iRow As DataRow In iTabla.Rows
             Dim oPagoGas As New PagoRecibida(Me.P_Data)
             oPagoGas.icr_id = CInt(iRow(0))
-            CType(oPagoGas, PagoRecibida).M_Load()
+            oPagoGas.M_Load()
             Me.P_lstPagosRecibidas.Add(oPagoGas)
         Next
 
@@ -404,7 +404,7 @@ Partial Public Class ETAeat
         For Each iRow As DataRow In iTabla.Rows
             Dim oOpSeg As New OpSeguro(Me.P_Data)
             oOpSeg.ios_id = CInt(iRow(0))
-            CType(oOpSeg, OpSeguro).M_Load()
+            oOpSeg.M_Load()
             Me.P_lstOpSeguros.Add(oOpSeg)
         Next
 
