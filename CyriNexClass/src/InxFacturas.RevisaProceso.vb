@@ -176,9 +176,9 @@ Partial Public Module Interfaces
                     Else
                         ' Only status 12 is rewritten, and only when the lookup returned no
                         ' duplicates; every other non-zero status is kept as imported.
-                        If oFactura.P_StatusComm = 12 AndAlso oFactura.P_FacturasDuplicadas.Count = 0 Then
+                        If oFactura.P_StatusComm = InvRegistro.valPendienteBaja AndAlso oFactura.P_FacturasDuplicadas.Count = 0 Then
                             '...No hay duplicados en el ALVIRIO.
-                            oFactura.P_StatusComm = 9
+                            oFactura.P_StatusComm = InvRegistro.valNoEnviar
                         End If
                     End If
 
@@ -292,9 +292,9 @@ Partial Public Module Interfaces
                             oFactura.ifr_id = oFactura.ifr_id * -1
                         End If
                     Else
-                        If oFactura.P_StatusComm = 12 AndAlso oFactura.P_FacturasDuplicadas.Count = 0 Then
+                        If oFactura.P_StatusComm = InvRegistro.valPendienteBaja AndAlso oFactura.P_FacturasDuplicadas.Count = 0 Then
                             '...No hay duplicados en el ALVIRIO.
-                            oFactura.P_StatusComm = 9
+                            oFactura.P_StatusComm = InvRegistro.valNoEnviar
                         End If
                     End If
 
@@ -364,9 +364,9 @@ Partial Public Module Interfaces
                             oCobro.ice_id = oCobro.ice_id * -1
                         End If
                     Else
-                        If oCobro.P_StatusComm = 12 AndAlso oCobro.P_CobrosDuplicados.Count = 0 Then
+                        If oCobro.P_StatusComm = InvRegistro.valPendienteBaja AndAlso oCobro.P_CobrosDuplicados.Count = 0 Then
                             '...No hay duplicados en el ALVIRIO.
-                            oCobro.P_StatusComm = 9
+                            oCobro.P_StatusComm = InvRegistro.valNoEnviar
                         End If
                     End If
 
@@ -430,9 +430,9 @@ Partial Public Module Interfaces
                             oPago.icr_id = oPago.icr_id * -1
                         End If
                     Else
-                        If oPago.P_StatusComm = 12 AndAlso oPago.P_PagosDuplicados.Count = 0 Then
+                        If oPago.P_StatusComm = InvRegistro.valPendienteBaja AndAlso oPago.P_PagosDuplicados.Count = 0 Then
                             '...No hay duplicados en el ALVIRIO.
-                            oPago.P_StatusComm = 9
+                            oPago.P_StatusComm = InvRegistro.valNoEnviar
                         End If
                     End If
 
@@ -475,9 +475,9 @@ Partial Public Module Interfaces
                             oCobro.icm_id = oCobro.icm_id * -1
                         End If
                     Else
-                        If oCobro.P_StatusComm = 12 AndAlso oCobro.P_CobrosMetalicoDuplidados.Count = 0 Then
+                        If oCobro.P_StatusComm = InvRegistro.valPendienteBaja AndAlso oCobro.P_CobrosMetalicoDuplidados.Count = 0 Then
                             '...No hay duplicados en el ALVIRIO.
-                            oCobro.P_StatusComm = 9
+                            oCobro.P_StatusComm = InvRegistro.valNoEnviar
                         End If
                     End If
 
@@ -528,9 +528,9 @@ Partial Public Module Interfaces
                             oOpIntracom.iop_id = oOpIntracom.iop_id * -1
                         End If
                     Else
-                        If oOpIntracom.P_StatusComm = 12 AndAlso oOpIntracom.P_OpIntracomDuplicados.Count = 0 Then
+                        If oOpIntracom.P_StatusComm = InvRegistro.valPendienteBaja AndAlso oOpIntracom.P_OpIntracomDuplicados.Count = 0 Then
                             '...No hay duplicados en el ALVIRIO.
-                            oOpIntracom.P_StatusComm = 9
+                            oOpIntracom.P_StatusComm = InvRegistro.valNoEnviar
                         End If
                     End If
 
@@ -571,9 +571,9 @@ Partial Public Module Interfaces
                                 oOpSeguro.P_StatusComm = Facturas.FacturaImportacion.Statuses.Found
                         End Select
                     Else
-                        If oOpSeguro.P_StatusComm = 12 AndAlso oOpSeguro.P_SegurosDuplidados.Count = 0 Then
+                        If oOpSeguro.P_StatusComm = InvRegistro.valPendienteBaja AndAlso oOpSeguro.P_SegurosDuplidados.Count = 0 Then
                             '...No hay duplicados en el ALVIRIO.
-                            oOpSeguro.P_StatusComm = 9
+                            oOpSeguro.P_StatusComm = InvRegistro.valNoEnviar
                         End If
                     End If
 

@@ -217,7 +217,7 @@ Partial Public Module Interfaces
                             If CByte(DrFacturas(lSerie)) = 1 Then nFac.ifr_stp_1 = 7
                             ' Column 12 is f2f_003027. A zero keeps ifr_stc_id at 1.
                             If CByte(DrFacturas(12)) <> 0 Then nFac.ifr_stc_id = CByte(DrFacturas(12))
-                            If CByte(DrFacturas(lAnulada)) = 1 Then nFac.P_StatusComm = 12
+                            If CByte(DrFacturas(lAnulada)) = 1 Then nFac.P_StatusComm = InvRegistro.valPendienteBaja
                             If lCambioCajaCriterio > -1 Then
                                 If CByte(DrFacturas(lCambioCajaCriterio)) = 2 Then
                                     nFac.ifr_ejerci = nFac.ifr_facope.Year

@@ -528,15 +528,15 @@ Namespace Aeat
                 Next
 
                 Dim elesAlta As List(Of CyriNexClass.Facturas.AgenciaViajes) = oParam.lstAgenciaViajes.FindAll(Function(ByVal x As CyriNexClass.Facturas.AgenciaViajes)
-                                                                                                                   Return (x.P_StatusComm = 10)
+                                                                                                                   Return (x.P_StatusComm = InvRegistro.valPendienteAlta)
                                                                                                                End Function)
 
                 Dim elesModif As List(Of CyriNexClass.Facturas.AgenciaViajes) = oParam.lstAgenciaViajes.FindAll(Function(ByVal x As CyriNexClass.Facturas.AgenciaViajes)
-                                                                                                                    Return (x.P_StatusComm = 11)
+                                                                                                                    Return (x.P_StatusComm = InvRegistro.valPendienteModif)
                                                                                                                 End Function)
 
                 Dim elesBaja As List(Of CyriNexClass.Facturas.AgenciaViajes) = oParam.lstAgenciaViajes.FindAll(Function(ByVal x As CyriNexClass.Facturas.AgenciaViajes)
-                                                                                                                   Return (x.P_StatusComm = 12)
+                                                                                                                   Return (x.P_StatusComm = InvRegistro.valPendienteBaja)
                                                                                                                End Function)
 
                 ' Aeat and Navarra share one path. Each other office has its own send methods, and

@@ -194,9 +194,9 @@ Namespace Aeat
                 Next
                 ' Status 10 goes to the new list, 11 to the changed list and 12 to the removed
                 ' list. Records with any other status are not sent.
-                Dim lstAlta As List(Of BienInversion) = oParam.lstBienesInversion.FindAll(Function(x) x.P_StatusComm = 10)
-                Dim lstModif As List(Of BienInversion) = oParam.lstBienesInversion.FindAll(Function(x) x.P_StatusComm = 11)
-                Dim lstBaja As List(Of BienInversion) = oParam.lstBienesInversion.FindAll(Function(x) x.P_StatusComm = 12)
+                Dim lstAlta As List(Of BienInversion) = oParam.lstBienesInversion.FindAll(Function(x) x.P_StatusComm = InvRegistro.valPendienteAlta)
+                Dim lstModif As List(Of BienInversion) = oParam.lstBienesInversion.FindAll(Function(x) x.P_StatusComm = InvRegistro.valPendienteModif)
+                Dim lstBaja As List(Of BienInversion) = oParam.lstBienesInversion.FindAll(Function(x) x.P_StatusComm = InvRegistro.valPendienteBaja)
 
                 ' Navarra uses the same path as Aeat. The trailing 0 or 1 tells the shared routine
                 ' whether it is sending new or changed records. Each kind is sent only when it has

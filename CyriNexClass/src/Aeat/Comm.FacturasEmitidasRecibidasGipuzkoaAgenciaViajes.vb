@@ -25,9 +25,9 @@ Partial Public Class ETAeat
 
 				' Status 10, 11 and 12 select new, modified and cancelled invoices; invoices with
 				' any other status are not sent.
-				Dim aAltas As List(Of Facturas.Emitida) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = 10)
-				Dim aMods As List(Of Facturas.Emitida) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = 11)
-				Dim aBajs As List(Of Facturas.Emitida) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = 12)
+				Dim aAltas As List(Of Facturas.Emitida) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteAlta)
+				Dim aMods As List(Of Facturas.Emitida) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteModif)
+				Dim aBajs As List(Of Facturas.Emitida) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteBaja)
 
 				Select Case P_AgenciaTributaria
 					' Navarre is routed through the same calls as the state agency.
@@ -73,9 +73,9 @@ Partial Public Class ETAeat
 				If oFra.P_IfmId = 0 Then Call oFra.M_Load()
 			Next
 
-			Dim aAltas As List(Of Facturas.Recibida) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = 10)
-			Dim aMods As List(Of Facturas.Recibida) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = 11)
-			Dim aBajs As List(Of Facturas.Recibida) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = 12)
+			Dim aAltas As List(Of Facturas.Recibida) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteAlta)
+			Dim aMods As List(Of Facturas.Recibida) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteModif)
+			Dim aBajs As List(Of Facturas.Recibida) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteBaja)
 
 			Select Case P_AgenciaTributaria
 				Case AgenciaTributaria.Aeat, AgenciaTributaria.Navarra

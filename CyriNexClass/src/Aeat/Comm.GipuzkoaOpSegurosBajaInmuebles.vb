@@ -204,9 +204,9 @@ Partial Public Class ETAeat
                 ' Status 10 means new, 11 means modification and 12 means cancellation. Entries
                 ' with any other status are not sent. The last argument below is 0 for new and 1
                 ' for modification.
-                Dim lstAlta As List(Of Inmueble) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = 10)
-                Dim lstModif As List(Of Inmueble) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = 11)
-                Dim lstBaja As List(Of Inmueble) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = 12)
+                Dim lstAlta As List(Of Inmueble) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = InvRegistro.valPendienteAlta)
+                Dim lstModif As List(Of Inmueble) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = InvRegistro.valPendienteModif)
+                Dim lstBaja As List(Of Inmueble) = oParam.lstFacturas.FindAll(Function(x) x.P_StatusComm = InvRegistro.valPendienteBaja)
 
                 ' Navarra uses the same path as the state agency. Other agencies send nothing for
                 ' rentals.
@@ -240,9 +240,9 @@ Partial Public Class ETAeat
             Next
 
             ' Same split as for rentals: 10 is new, 11 is modification, 12 is cancellation.
-            Dim lstAlta As List(Of OpIntracomunitaria) = oParam.lstOpIntracom.FindAll(Function(x) x.P_StatusComm = 10)
-            Dim lstModif As List(Of OpIntracomunitaria) = oParam.lstOpIntracom.FindAll(Function(x) x.P_StatusComm = 11)
-            Dim lstBaja As List(Of OpIntracomunitaria) = oParam.lstOpIntracom.FindAll(Function(x) x.P_StatusComm = 12)
+            Dim lstAlta As List(Of OpIntracomunitaria) = oParam.lstOpIntracom.FindAll(Function(x) x.P_StatusComm = InvRegistro.valPendienteAlta)
+            Dim lstModif As List(Of OpIntracomunitaria) = oParam.lstOpIntracom.FindAll(Function(x) x.P_StatusComm = InvRegistro.valPendienteModif)
+            Dim lstBaja As List(Of OpIntracomunitaria) = oParam.lstOpIntracom.FindAll(Function(x) x.P_StatusComm = InvRegistro.valPendienteBaja)
 
             ' Each agency is sent new, then modified, then cancelled entries, and each kind goes
             ' only when its P_PreparaDatos flag is set.
@@ -310,9 +310,9 @@ Partial Public Class ETAeat
                 End If
             Next
 
-            Dim lstAlta As List(Of PagoRecibida) = oParam.lstPagosRecibidas.FindAll(Function(x) x.P_StatusComm = 10)
-            Dim lstModif As List(Of PagoRecibida) = oParam.lstPagosRecibidas.FindAll(Function(x) x.P_StatusComm = 11)
-            Dim lstBaja As List(Of PagoRecibida) = oParam.lstPagosRecibidas.FindAll(Function(x) x.P_StatusComm = 12)
+            Dim lstAlta As List(Of PagoRecibida) = oParam.lstPagosRecibidas.FindAll(Function(x) x.P_StatusComm = InvRegistro.valPendienteAlta)
+            Dim lstModif As List(Of PagoRecibida) = oParam.lstPagosRecibidas.FindAll(Function(x) x.P_StatusComm = InvRegistro.valPendienteModif)
+            Dim lstBaja As List(Of PagoRecibida) = oParam.lstPagosRecibidas.FindAll(Function(x) x.P_StatusComm = InvRegistro.valPendienteBaja)
 
             ' Only status 10 entries are sent for payments, and unlike the other kinds there is no
             ' P_PreparaDatos check.

@@ -99,13 +99,13 @@ Namespace Aeat
                     ' Status 10 counts as Alta, 11 as Modif and 12 as Baja. A count is filled only
                     ' when its flag is on. For example, statuses 10, 10, 12 with Alta and Baja
                     ' enabled give Altas = 2, Modif = 0, Baja = 1.
-                    P_CobrosMetalicoAltas = P_lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = 10).Count
+                    P_CobrosMetalicoAltas = P_lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteAlta).Count
                 End If
                 If P_PreparaDatos.CobrosMetalicoModif Then
-                    P_CobrosMetalicoModif = P_lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = 11).Count
+                    P_CobrosMetalicoModif = P_lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteModif).Count
                 End If
                 If P_PreparaDatos.CobrosMetalicoBaja Then
-                    P_CobrosMetalicoBaja = P_lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = 12).Count
+                    P_CobrosMetalicoBaja = P_lstCobrosMetalico.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteBaja).Count
                 End If
             End If
         End Sub
@@ -222,13 +222,13 @@ Namespace Aeat
                 RaiseEvent E_Message("Contando fras emitidas...", EventLogEntryType.Information)
 
                 If P_PreparaDatos.FacturasEmitidasAlta Then
-                    P_FacturasEmitidasAltas = P_lstFacturasEmitidas.FindAll(Function(x) x.P_StatusComm = 10).Count
+                    P_FacturasEmitidasAltas = P_lstFacturasEmitidas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteAlta).Count
                 End If
                 If P_PreparaDatos.FacturasEmitidasModif Then
-                    P_FacturasEmitidasModif = P_lstFacturasEmitidas.FindAll(Function(x) x.P_StatusComm = 11).Count
+                    P_FacturasEmitidasModif = P_lstFacturasEmitidas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteModif).Count
                 End If
                 If P_PreparaDatos.FacturasEmitidasBaja Then
-                    P_FacturasEmitidasBaja = P_lstFacturasEmitidas.FindAll(Function(x) x.P_StatusComm = 12).Count
+                    P_FacturasEmitidasBaja = P_lstFacturasEmitidas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteBaja).Count
                 End If
             End If
         End Sub
@@ -329,13 +329,13 @@ Namespace Aeat
                     Next
                     RaiseEvent E_Message("Contando fras recibidas...", EventLogEntryType.Information)
                     If P_PreparaDatos.FacturasRecibidasAlta Then
-                        P_FacturasRecibidasAltas = P_lstFacturasRecibidas.FindAll(Function(x) x.P_StatusComm = 10).Count
+                        P_FacturasRecibidasAltas = P_lstFacturasRecibidas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteAlta).Count
                     End If
                     If P_PreparaDatos.FacturasRecibidasModif Then
-                        P_FacturasRecibidasModif = P_lstFacturasRecibidas.FindAll(Function(x) x.P_StatusComm = 11).Count
+                        P_FacturasRecibidasModif = P_lstFacturasRecibidas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteModif).Count
                     End If
                     If P_PreparaDatos.FacturasRecibidasBaja Then
-                        P_FacturasRecibidasBaja = P_lstFacturasRecibidas.FindAll(Function(x) x.P_StatusComm = 12).Count
+                        P_FacturasRecibidasBaja = P_lstFacturasRecibidas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteBaja).Count
                     End If
                 Else
                     RaiseEvent E_Message("Error conectando a BBDD " & P_Data.P_ErrorDescription, EventLogEntryType.Error)

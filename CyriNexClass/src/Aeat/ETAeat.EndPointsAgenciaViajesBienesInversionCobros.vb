@@ -233,13 +233,13 @@ Namespace Aeat
             ' The list holds every pending record whatever its kind, but a kind that is not
             ' selected counts as zero even when records of that kind are pending.
             If P_PreparaDatos.ViajesAlta Then
-                P_AgenciaViajesAltas = P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = 10).Count
+                P_AgenciaViajesAltas = P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteAlta).Count
             End If
             If P_PreparaDatos.ViajesModif Then
-                P_AgenciaViajesModif = P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = 11).Count
+                P_AgenciaViajesModif = P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteModif).Count
             End If
             If P_PreparaDatos.ViajesBaja Then
-                P_AgenciaViajesBaja = P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = 12).Count
+                P_AgenciaViajesBaja = P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteBaja).Count
             End If
         End Sub
 
@@ -328,13 +328,13 @@ Namespace Aeat
 
             ' Only selected kinds are counted, while the list keeps every pending record.
             If P_PreparaDatos.BienesInversionAlta Then
-                P_BienesInversionAltas = P_lstBienesInversion.FindAll(Function(x) x.P_StatusComm = 10).Count
+                P_BienesInversionAltas = P_lstBienesInversion.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteAlta).Count
             End If
             If P_PreparaDatos.BienesInversionModif Then
-                P_BienesInversionModif = P_lstBienesInversion.FindAll(Function(x) x.P_StatusComm = 11).Count
+                P_BienesInversionModif = P_lstBienesInversion.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteModif).Count
             End If
             If P_PreparaDatos.BienesInversionBaja Then
-                P_BienesInversionBaja = P_lstBienesInversion.FindAll(Function(x) x.P_StatusComm = 12).Count
+                P_BienesInversionBaja = P_lstBienesInversion.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteBaja).Count
             End If
         End Sub
 
@@ -421,13 +421,13 @@ Namespace Aeat
 
             ' Only selected kinds are counted, while the list keeps every pending collection.
             If P_PreparaDatos.CobrosFacturasEmitidasAlta Then
-                P_CobrosEmitidasAltas = P_lstCobrosEmitidas.FindAll(Function(x) x.P_StatusComm = 10).Count
+                P_CobrosEmitidasAltas = P_lstCobrosEmitidas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteAlta).Count
             End If
             If P_PreparaDatos.CobrosFacturasEmitidasModif Then
-                P_CobrosEmitidasModif = P_lstCobrosEmitidas.FindAll(Function(x) x.P_StatusComm = 11).Count
+                P_CobrosEmitidasModif = P_lstCobrosEmitidas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteModif).Count
             End If
             If P_PreparaDatos.CobrosFacturasEmitidasBaja Then
-                P_CobrosEmitidasBaja = P_lstCobrosEmitidas.FindAll(Function(x) x.P_StatusComm = 12).Count
+                P_CobrosEmitidasBaja = P_lstCobrosEmitidas.FindAll(Function(x) x.P_StatusComm = Facturas.InvRegistro.valPendienteBaja).Count
             End If
         End Sub
 

@@ -63,13 +63,13 @@ Partial Public Class ETAeat
         ' for modifications, 12 for bajas. Records with any other status stay in the list but
         ' appear in no counter.
         If Me.P_PreparaDatos.InmueblesAlta = True Then
-            Me.P_InmueblesAltas = Me.P_lstInmuebles.FindAll(Function(x As Inmueble) x.P_StatusComm = 10).Count
+            Me.P_InmueblesAltas = Me.P_lstInmuebles.FindAll(Function(x As Inmueble) x.P_StatusComm = InvRegistro.valPendienteAlta).Count
         End If
         If Me.P_PreparaDatos.InmueblesModif = True Then
-            Me.P_InmueblesModif = Me.P_lstInmuebles.FindAll(Function(x As Inmueble) x.P_StatusComm = 11).Count
+            Me.P_InmueblesModif = Me.P_lstInmuebles.FindAll(Function(x As Inmueble) x.P_StatusComm = InvRegistro.valPendienteModif).Count
         End If
         If Me.P_PreparaDatos.InmueblesBaja = True Then
-            Me.P_InmueblesBaja = Me.P_lstInmuebles.FindAll(Function(x As Inmueble) x.P_StatusComm = 12).Count
+            Me.P_InmueblesBaja = Me.P_lstInmuebles.FindAll(Function(x As Inmueble) x.P_StatusComm = InvRegistro.valPendienteBaja).Count
         End If
     End Sub
 
@@ -193,9 +193,9 @@ Partial Public Class ETAeat
 
         ' Same status mapping as for properties: 10 for altas, 11 for modifications, 12 for bajas,
         ' each counted only when its kind is requested.
-        If Me.P_PreparaDatos.OpIntracomAlta Then Me.P_OpIntracomAltas = Me.P_lstOpIntracom.FindAll(Function(x As OpIntracomunitaria) x.P_StatusComm = 10).Count
-        If Me.P_PreparaDatos.OpIntracomModif Then Me.P_OpIntracomModif = Me.P_lstOpIntracom.FindAll(Function(x As OpIntracomunitaria) x.P_StatusComm = 11).Count
-        If Me.P_PreparaDatos.OpIntracomBaja Then Me.P_OpIntracomBaja = Me.P_lstOpIntracom.FindAll(Function(x As OpIntracomunitaria) x.P_StatusComm = 12).Count
+        If Me.P_PreparaDatos.OpIntracomAlta Then Me.P_OpIntracomAltas = Me.P_lstOpIntracom.FindAll(Function(x As OpIntracomunitaria) x.P_StatusComm = InvRegistro.valPendienteAlta).Count
+        If Me.P_PreparaDatos.OpIntracomModif Then Me.P_OpIntracomModif = Me.P_lstOpIntracom.FindAll(Function(x As OpIntracomunitaria) x.P_StatusComm = InvRegistro.valPendienteModif).Count
+        If Me.P_PreparaDatos.OpIntracomBaja Then Me.P_OpIntracomBaja = Me.P_lstOpIntracom.FindAll(Function(x As OpIntracomunitaria) x.P_StatusComm = InvRegistro.valPendienteBaja).Count
     End Sub
 
     Function M_ConsultaOpIntracom(acy_id As Integer, Ejercicio As Integer, Periodo As Byte) As ConsultarOpIntracomParams
@@ -302,9 +302,9 @@ Partial Public Class ETAeat
         Next
 
         ' Counted as for the other kinds: 10 for altas, 11 for modifications, 12 for bajas.
-        If Me.P_PreparaDatos.PagosFacturasRecibidasAlta Then Me.P_PagosRecibidasAltas = Me.P_lstPagosRecibidas.FindAll(Function(x As PagoRecibida) x.P_StatusComm = 10).Count
-        If Me.P_PreparaDatos.PagosFacturasRecibidasModif Then Me.P_PagosRecibidasModif = Me.P_lstPagosRecibidas.FindAll(Function(x As PagoRecibida) x.P_StatusComm = 11).Count
-        If Me.P_PreparaDatos.PagosFacturasRecibidasBaja Then Me.P_PagosRecibidasBaja = Me.P_lstPagosRecibidas.FindAll(Function(x As PagoRecibida) x.P_StatusComm = 12).Count
+        If Me.P_PreparaDatos.PagosFacturasRecibidasAlta Then Me.P_PagosRecibidasAltas = Me.P_lstPagosRecibidas.FindAll(Function(x As PagoRecibida) x.P_StatusComm = InvRegistro.valPendienteAlta).Count
+        If Me.P_PreparaDatos.PagosFacturasRecibidasModif Then Me.P_PagosRecibidasModif = Me.P_lstPagosRecibidas.FindAll(Function(x As PagoRecibida) x.P_StatusComm = InvRegistro.valPendienteModif).Count
+        If Me.P_PreparaDatos.PagosFacturasRecibidasBaja Then Me.P_PagosRecibidasBaja = Me.P_lstPagosRecibidas.FindAll(Function(x As PagoRecibida) x.P_StatusComm = InvRegistro.valPendienteBaja).Count
 
     End Sub
 
@@ -409,9 +409,9 @@ Partial Public Class ETAeat
         Next
 
         ' Counted as for the other kinds: 10 for altas, 11 for modifications, 12 for bajas.
-        If Me.P_PreparaDatos.SegurosAlta Then Me.P_OpSegurosAltas = Me.P_lstOpSeguros.FindAll(Function(x As OpSeguro) x.P_StatusComm = 10).Count
-        If Me.P_PreparaDatos.SegurosModif Then Me.P_OpSegurosModif = Me.P_lstOpSeguros.FindAll(Function(x As OpSeguro) x.P_StatusComm = 11).Count
-        If Me.P_PreparaDatos.SegurosBaja Then Me.P_OpSegurosBaja = Me.P_lstOpSeguros.FindAll(Function(x As OpSeguro) x.P_StatusComm = 12).Count
+        If Me.P_PreparaDatos.SegurosAlta Then Me.P_OpSegurosAltas = Me.P_lstOpSeguros.FindAll(Function(x As OpSeguro) x.P_StatusComm = InvRegistro.valPendienteAlta).Count
+        If Me.P_PreparaDatos.SegurosModif Then Me.P_OpSegurosModif = Me.P_lstOpSeguros.FindAll(Function(x As OpSeguro) x.P_StatusComm = InvRegistro.valPendienteModif).Count
+        If Me.P_PreparaDatos.SegurosBaja Then Me.P_OpSegurosBaja = Me.P_lstOpSeguros.FindAll(Function(x As OpSeguro) x.P_StatusComm = InvRegistro.valPendienteBaja).Count
 
     End Sub
 
