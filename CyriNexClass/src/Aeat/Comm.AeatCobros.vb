@@ -100,8 +100,8 @@ Partial Public Class ETAeat : Implements IDisposable
                     tsAeatEnvio = Date.Now
                 End If
 
-                For Each o2 In oRespuesta.RespuestaLinea
-                    DateTime.TryParse(o2.IDFactura.FechaExpedicionFacturaEmisor, dFechaExpedicion)
+                For Each oLinea In oRespuesta.RespuestaLinea
+                    DateTime.TryParse(oLinea.IDFactura.FechaExpedicionFacturaEmisor, dFechaExpedicion)
                     ' A response line is matched to a local receipt by payment date, amount and
                     ' invoice number. Only the first DatosPagoCobro and its first DatosCobro are
                     ' read, so a line without them throws here. If two local receipts share all
@@ -109,21 +109,21 @@ Partial Public Class ETAeat : Implements IDisposable
                     ' and get no database row.
                     Dim oCobroMetalico As Facturas.CobroEmitida = oParams.lstCobrosEmitidas.Find(
                       Function(n As Facturas.CobroEmitida)
-                          Return (n.ice_datope = CDate(o2.DatosPagoCobro(0).DatosCobro(0).Fecha) AndAlso
-                          n.ice_total = alvirioGetValue(o2.DatosPagoCobro(0).DatosCobro(0).Importe) AndAlso
-                          String.Equals(n.aeatFacturaRef, o2.IDFactura.NumSerieFacturaEmisor))
+                          Return (n.ice_datope = CDate(oLinea.DatosPagoCobro(0).DatosCobro(0).Fecha) AndAlso
+                          n.ice_total = alvirioGetValue(oLinea.DatosPagoCobro(0).DatosCobro(0).Importe) AndAlso
+                          String.Equals(n.aeatFacturaRef, oLinea.IDFactura.NumSerieFacturaEmisor))
                       End Function)
 
                     If (oCobroMetalico IsNot Nothing) Then
-                        oCobroMetalico.aeatErrorCodigo = o2.CodigoErrorRegistro
-                        oCobroMetalico.aeatErrorDescripcion = o2.DescripcionErrorRegistro
-                        oCobroMetalico.aeatEstado = o2.EstadoRegistro.ToString
+                        oCobroMetalico.aeatErrorCodigo = oLinea.CodigoErrorRegistro
+                        oCobroMetalico.aeatErrorDescripcion = oLinea.DescripcionErrorRegistro
+                        oCobroMetalico.aeatEstado = oLinea.EstadoRegistro.ToString
 
                         oCobroMetalico.aeatFechaPresentacion = tsAeatEnvio
-                        aSb.Append(oCobroMetalico.M_GetConsultaRegistroEnvio(Idx, o2.EstadoRegistro, o2.CodigoErrorRegistro & Space(1) & o2.DescripcionErrorRegistro))
+                        aSb.Append(oCobroMetalico.M_GetConsultaRegistroEnvio(Idx, oLinea.EstadoRegistro, oLinea.CodigoErrorRegistro & Space(1) & oLinea.DescripcionErrorRegistro))
                         ' One rejected line is enough to mark the whole submission. errCode stays
                         ' empty, so errDescription is the only sign of partial failure.
-                        If HayError = False AndAlso o2.EstadoRegistro = alvirioServiceCobroEmitidas.EstadoRegistroType.Incorrecto Then HayError = True
+                        If HayError = False AndAlso oLinea.EstadoRegistro = alvirioServiceCobroEmitidas.EstadoRegistroType.Incorrecto Then HayError = True
                     End If
 
                 Next
@@ -219,9 +219,9 @@ Partial Public Class ETAeat : Implements IDisposable
                         oParam.XmlResponse &= Object2Xml(oAlvirioRespuesta)
                         bMasDatos = oAlvirioRespuesta.RegistroRespuestaConsultaCobros.Count = K_MaxFacturas
                         oParam.lstCobrosEmitidas = New List(Of Facturas.CobroEmitida)
-                        Dim item2 As Short
+                        Dim nEjercicio As Short
                         For Each item As alvirioServiceCobroEmitidas.RegistroRespuestaConsultaCobrosType In oAlvirioRespuesta.RegistroRespuestaConsultaCobros
-                            oParam.lstCobrosEmitidas.Add(AeatCobroEmitida2CobroEmitida(item, oParam.acy_id, item2))
+                            oParam.lstCobrosEmitidas.Add(AeatCobroEmitida2CobroEmitida(item, oParam.acy_id, nEjercicio))
                         Next
                         If bMasDatos Then
                             oAlvirioParam.FiltroConsultaCobros.ClavePaginacion = registro
@@ -457,17 +457,17 @@ Partial Public Class ETAeat : Implements IDisposable
                 Dim nEjercicio As Short = aFras(0).icm_year
                 Dim nIdPais As Short
                 Dim sNif As String
-                For Each o2 In oRespuesta.RespuestaLinea
+                For Each oLinea In oRespuesta.RespuestaLinea
 
                     ' Item is either an IDOtroType or a plain NIF string. Anything that is not
                     ' IDOtroType, including Nothing, is treated as a NIF with country 64. If
                     ' Contraparte itself is Nothing, this line throws.
-                    If Not TypeOf o2.Contraparte.Item Is alvirioServiceOpTributarias.IDOtroType Then
+                    If Not TypeOf oLinea.Contraparte.Item Is alvirioServiceOpTributarias.IDOtroType Then
                         nIdPais = 64
-                        sNif = o2.Contraparte.Item
+                        sNif = oLinea.Contraparte.Item
                     Else
 
-                        Dim oIDOtro As alvirioServiceOpTributarias.IDOtroType = o2.Contraparte.Item
+                        Dim oIDOtro As alvirioServiceOpTributarias.IDOtroType = oLinea.Contraparte.Item
                         sNif = oIDOtro.ID
                         nIdPais = AeatCobroMetalicoGetPaisIso(oIDOtro.CodigoPais)
                         oIDOtro = Nothing
@@ -483,15 +483,15 @@ Partial Public Class ETAeat : Implements IDisposable
 
                     ' Actualizamos con los datos que nos manda aeat
                     If oCobroMetalico IsNot Nothing Then
-                        oCobroMetalico.aeatErrorCodigo = o2.CodigoErrorRegistro
-                        oCobroMetalico.aeatErrorDescripcion = o2.DescripcionErrorRegistro
-                        oCobroMetalico.aeatEstado = o2.EstadoRegistro.ToString
+                        oCobroMetalico.aeatErrorCodigo = oLinea.CodigoErrorRegistro
+                        oCobroMetalico.aeatErrorDescripcion = oLinea.DescripcionErrorRegistro
+                        oCobroMetalico.aeatEstado = oLinea.EstadoRegistro.ToString
 
                         oCobroMetalico.aeatFechaPresentacion = tsAeatEnvio
-                        aSb.Append(oCobroMetalico.M_GetConsultaRegistroEnvio(Idx, o2.EstadoRegistro, o2.CodigoErrorRegistro & Space(1) & o2.DescripcionErrorRegistro))
+                        aSb.Append(oCobroMetalico.M_GetConsultaRegistroEnvio(Idx, oLinea.EstadoRegistro, oLinea.CodigoErrorRegistro & Space(1) & oLinea.DescripcionErrorRegistro))
                         ' One rejected line is enough to mark the submission "Con errores", while
                         ' errCode stays empty.
-                        If HayError = False AndAlso o2.EstadoRegistro = alvirioServiceOpTributarias.EstadoRegistroType.Incorrecto Then HayError = True
+                        If HayError = False AndAlso oLinea.EstadoRegistro = alvirioServiceOpTributarias.EstadoRegistroType.Incorrecto Then HayError = True
 
                     End If
 

@@ -308,7 +308,7 @@ Namespace Aeat
                 ' holds every page received.
                 oParam.XmlResponse = String.Empty
 
-                Dim ott As alvirioServiceFactRecibidas.RespuestaConsultaLRFacturasRecibidasType
+                Dim oRespuesta As alvirioServiceFactRecibidas.RespuestaConsultaLRFacturasRecibidasType
                 Dim MoreResults As Boolean = True
                 Dim iPage As Integer
                 ' MoreResults is cleared at the top of every pass, so a failed call or a page with
@@ -319,37 +319,37 @@ Namespace Aeat
                     iPage += 1
                     RaiseEvent E_Message(String.Format(ConsultandoFacturasRecibidas, iPage.ToString("N0")), EventLogEntryType.Information)
                     ' A transport or SOAP failure is turned into errCode/errDescription and ends
-                    ' the loop, because ott stays Nothing.
+                    ' the loop, because oRespuesta stays Nothing.
                     Try
-                        ott = p.ConsultaLRFacturasRecibidas(f)
+                        oRespuesta = p.ConsultaLRFacturasRecibidas(f)
 
                     Catch ex As Exception
-                        ott = Nothing
+                        oRespuesta = Nothing
                         GetRespuestaError(ex.Message, oParam.errCode, oParam.errDescription)
                     End Try
 
-                    If ott IsNot Nothing Then
-                        If ott.ResultadoConsulta = alvirioServiceFactRecibidas.ResultadoConsultaType.ConDatos Then
+                    If oRespuesta IsNot Nothing Then
+                        If oRespuesta.ResultadoConsulta = alvirioServiceFactRecibidas.ResultadoConsultaType.ConDatos Then
 
-                            oParam.XmlResponse += Object2Xml(ott)
+                            oParam.XmlResponse += Object2Xml(oRespuesta)
                             'Hay que reconsultar
-                            MoreResults = (ott.RegistroRespuestaConsultaLRFacturasRecibidas.Count = K_MaxFacturas)
+                            MoreResults = (oRespuesta.RegistroRespuestaConsultaLRFacturasRecibidas.Count = K_MaxFacturas)
 
                             oParam.lstFacturasRecibidas = New List(Of CyriNexClass.Facturas.Recibida)
 
                             'Convertimos
                             Dim shrEje As Short
-                            Short.TryParse(ott.PeriodoLiquidacion.Ejercicio, shrEje)
+                            Short.TryParse(oRespuesta.PeriodoLiquidacion.Ejercicio, shrEje)
 
                             Dim bytPer As Byte
                             ' If either TryParse fails, the value stays 0, so the period given to
                             ' each record is 1.
-                            Byte.TryParse(ott.PeriodoLiquidacion.Periodo, bytPer)
+                            Byte.TryParse(oRespuesta.PeriodoLiquidacion.Periodo, bytPer)
                             ' Adds 1 to turn the zero-based value back into the one-based period
                             ' kept in the local records.
                             bytPer += 1
 
-                            For Each r In ott.RegistroRespuestaConsultaLRFacturasRecibidas
+                            For Each r In oRespuesta.RegistroRespuestaConsultaLRFacturasRecibidas
                                 oParam.lstFacturasRecibidas.Add(AeatFactura2FacturaRecibida(r, oParam.acy_id, shrEje, bytPer))
                             Next
 

@@ -342,9 +342,9 @@ Namespace Aeat
 
               ' The fiscal year is read from the response, not from the request, and applied to
               ' every record on the page. CShort throws if it is not numeric.
-              Dim ejercer As Short = CShort(wsResult.PeriodoLiquidacion.Ejercicio)
+              Dim nEjercicio As Short = CShort(wsResult.PeriodoLiquidacion.Ejercicio)
               For Each oRegistro As alvirioArabaServiceOpIntracomunitarias.RegistroRespuestaConsultaDetOperIntracomunitariasType In wsResult.RegistroRespuestaConsultaLRDetOperIntracomunitarias
-                oParam.lstOpIntracom.Add(ArabaOpIntracom2OpIntracom(oRegistro, oParam.acy_id, ejercer))
+                oParam.lstOpIntracom.Add(ArabaOpIntracom2OpIntracom(oRegistro, oParam.acy_id, nEjercicio))
               Next
 
               If continuar Then

@@ -40,15 +40,15 @@ Partial Public Class ETAeat
         If tbPendientes IsNot Nothing Then
             RaiseEvent E_Message("Cargando Inmuebles...", EventLogEntryType.Information)
             For Each dtrPendiente As DataRow In tbPendientes.Rows
-                Dim olnv As New Inmueble(Me.P_Data)
-                olnv.imb_id = dtrPendiente.Field(Of Integer)(0)
-                olnv.M_Load()
+                Dim oInmueble As New Inmueble(Me.P_Data)
+                oInmueble.imb_id = dtrPendiente.Field(Of Integer)(0)
+                oInmueble.M_Load()
                 ' A load failure shows up only through the shared P_ErrorDescription. The first
                 ' failing record stops the loop, but records already added stay in the list and
                 ' are still counted and sent.
                 If String.IsNullOrEmpty(Me.P_Data.P_ErrorDescription) = True Then
-                    RaiseEvent E_Message("Cargando Inmueble " + olnv.imb_inmref, EventLogEntryType.Information)
-                    Me.P_lstInmuebles.Add(olnv)
+                    RaiseEvent E_Message("Cargando Inmueble " + oInmueble.imb_inmref, EventLogEntryType.Information)
+                    Me.P_lstInmuebles.Add(oInmueble)
                 Else
                     RaiseEvent E_Message(Me.P_Data.P_ErrorDescription, EventLogEntryType.Error)
                     Exit For
