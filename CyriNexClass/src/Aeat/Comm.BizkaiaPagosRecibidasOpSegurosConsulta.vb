@@ -279,9 +279,9 @@ Partial Public Class ETAeat
                         ' while 9999 ends the loop.
                         bSigue = oResponse.RegistroRespuestaConsultaPagos.Count = K_MaxFacturas
                         oParam.lstPagosRecibidas = New List(Of CyriNexClass.Facturas.PagoRecibida)
-                        Dim i1 As Int16 = 0
+                        Dim nEjercicio As Int16 = 0
                         For Each oAlvirioFactura In oResponse.RegistroRespuestaConsultaPagos
-                            oParam.lstPagosRecibidas.Add(BizkaiaPagoRecibida2PagoRecibida(oAlvirioFactura, oParam.acy_id, i1))
+                            oParam.lstPagosRecibidas.Add(BizkaiaPagoRecibida2PagoRecibida(oAlvirioFactura, oParam.acy_id, nEjercicio))
                         Next
                         If bSigue Then
                             ' The pagination key is set to the number of pages read so far before
@@ -365,9 +365,9 @@ Partial Public Class ETAeat
                         oParam.lstOpSeguro = New List(Of CyriNexClass.Facturas.OpSeguro)
                         ' The exercise is read from the response and not from oParam. CType throws
                         ' when it is not a number within Int16 range.
-                        Dim i1 As Int16 = CType(oResponse.PeriodoLiquidacion.Ejercicio, Int16)
+                        Dim nEjercicio As Int16 = CType(oResponse.PeriodoLiquidacion.Ejercicio, Int16)
                         For Each oAlvirioFactura In oResponse.RegistroRespuestaConsultaLROperacionesSeguros
-                            oParam.lstOpSeguro.Add(BizkaiaOpSeguro2OpSeguro(oAlvirioFactura, oParam.acy_id, i1))
+                            oParam.lstOpSeguro.Add(BizkaiaOpSeguro2OpSeguro(oAlvirioFactura, oParam.acy_id, nEjercicio))
                         Next
                         If bSigue Then
                             ' The next page is keyed on the counterpart of the last record of this

@@ -295,14 +295,14 @@ Namespace Aeat
                         .Contraparte.Item = oCobroMetalico.icm_recnif
                     Else
                         With .Contraparte
-                            Dim ograf As New alvirioTicketBAIOps.IDOtroType
-                            ograf.CodigoPaisSpecified = True
-                            ograf.CodigoPais = Me.GipuzkoaCobroMetalicoGetPais(oCobroMetalico.icm_ge1_re)
+                            Dim oIdOtro As New alvirioTicketBAIOps.IDOtroType
+                            oIdOtro.CodigoPaisSpecified = True
+                            oIdOtro.CodigoPais = Me.GipuzkoaCobroMetalicoGetPais(oCobroMetalico.icm_ge1_re)
                             ' The stored document type is one higher than the IDType enum value
                             ' sent. For example, a stored 3 sends the member whose value is 2.
-                            ograf.IDType = oCobroMetalico.icm_std_re - 1
-                            ograf.ID = oCobroMetalico.icm_recnif
-                            .Item = ograf
+                            oIdOtro.IDType = oCobroMetalico.icm_std_re - 1
+                            oIdOtro.ID = oCobroMetalico.icm_recnif
+                            .Item = oIdOtro
                         End With
                     End If
 
@@ -324,14 +324,14 @@ Namespace Aeat
                         oCParte.Item = oCobroMetalico.icm_recnif
                     Else
                         With oCParte
-                            Dim ograf As New alvirioTicketBAIOps.IDOtroType
-                            ograf.CodigoPaisSpecified = True
-                            ograf.CodigoPais = Me.GipuzkoaCobroMetalicoGetPais(oCobroMetalico.icm_ge1_re)
+                            Dim oIdOtro As New alvirioTicketBAIOps.IDOtroType
+                            oIdOtro.CodigoPaisSpecified = True
+                            oIdOtro.CodigoPais = Me.GipuzkoaCobroMetalicoGetPais(oCobroMetalico.icm_ge1_re)
                             ' Same offset as in the cancellation: the stored document type minus
                             ' one gives the IDType value.
-                            ograf.IDType = oCobroMetalico.icm_std_re - 1
-                            ograf.ID = oCobroMetalico.icm_recnif
-                            .Item = ograf
+                            oIdOtro.IDType = oCobroMetalico.icm_std_re - 1
+                            oIdOtro.ID = oCobroMetalico.icm_recnif
+                            .Item = oIdOtro
                         End With
                     End If
                     .Contraparte = oCParte

@@ -32,11 +32,11 @@ Namespace Facturas
 
 			' One SQL text serves both loaders. Here {0} becomes "@loifeid" and is bound as a
 			' parameter, while CargaFacturaRow writes the integer id into the text.
-			Dim soloaSqlCommand1 As New SqlCommand(String.Format(sqlFacturaEmitida, chrParam & sqlFacturaEmitidaParam1), oConn)
-			With soloaSqlCommand1.Parameters
+			Dim oCmd As New SqlCommand(String.Format(sqlFacturaEmitida, chrParam & sqlFacturaEmitidaParam1), oConn)
+			With oCmd.Parameters
 				.Add(New SqlParameter(sqlFacturaEmitidaParam1, SqlDbType.Int) With {.Value = ife_id})
 			End With
-			oRes = soloaSqlCommand1.ExecuteReader()
+			oRes = oCmd.ExecuteReader()
 
 			If oRes IsNot Nothing Then
 				' Only the first row is read. When no row is found, the fields keep their earlier
@@ -56,7 +56,7 @@ Namespace Facturas
 				oRes.Close()
 				oRes = Nothing
 			End If
-			soloaSqlCommand1.Dispose()
+			oCmd.Dispose()
 		End Sub
 
 		Public Sub CargaFacturaRow()
