@@ -140,7 +140,7 @@ Public Class Acc_CompanyEdi
         End If
     End Sub
 
-    Private Sub ET_C_Button1_E_Click_1() Handles CmdTextPass.E_Click
+    Private Sub CmdTextPass_E_Click() Handles CmdTextPass.E_Click
         Dim ErrorMessage As String
         ErrorMessage = String.Empty
         ' This only checks that the file opens with the password. Nothing is saved.
