@@ -271,7 +271,7 @@ Public Class Com_EnvioAgenciaViajes
 #End Region
 
 #Region "Eventos barra herramientas form"
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtOpen.Click
+    Private Sub BtOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtOpen.Click
         P_App.M_App_DoForm("Inv_AgenciaViajesEdi", "", Me.GetAgenciaViajesActiva.iav_id, "", "", "", "", "", "", "", "", "", "")
     End Sub
 

@@ -342,7 +342,7 @@ Public Class Com_EnvioMetalico
 
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles BtOpen.Click
+    Private Sub BtOpen_Click(sender As Object, e As EventArgs) Handles BtOpen.Click
 
         Me.P_App.M_App_DoForm("Inv_CobroMetalicoEdi", "", GetCobroMetalicoActiva.icm_id, "", "", "", "", "", "", "", "", "", "")
 

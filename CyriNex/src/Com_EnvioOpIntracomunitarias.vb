@@ -332,7 +332,7 @@ Public Class Com_EnvioOpIntracomunitarias
     End Sub
 
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtOpen.Click
+    Private Sub BtOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtOpen.Click
         P_App.M_App_DoForm("Inv_OpIntracomEdi", "", GetFacturaActiva.iop_id, "", "", "", "", "", "", "", "", "", "")
     End Sub
 

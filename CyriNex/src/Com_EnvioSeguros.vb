@@ -367,7 +367,7 @@ Public Class Com_EnvioSeguros
         End With
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles BtOpen.Click
+    Private Sub BtOpen_Click(sender As Object, e As EventArgs) Handles BtOpen.Click
         ' Opens the insurance operation edit form for the ios_id of the selected row.
         P_App.M_App_DoForm("Inv_OpSeguroEdi", String.Empty, GetOpSeguroActiva.ios_id, String.Empty, String.Empty,
                            String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty, String.Empty)
