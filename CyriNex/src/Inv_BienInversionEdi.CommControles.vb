@@ -178,11 +178,11 @@ Partial Public Class Inv_BienInversionEdi
         CboEmisorTipoDocumentoEx.M_ResetCombo(My.Forms._WinMain.P_SysTipoDoc.M_GetDatatable, 1)
     End Sub
 
-    Private Sub TxtFacturaImporte_E_ControlChange(oValue As Object) Handles TxtBienIdentificacion.E_ControlChange
+    Private Sub TxtBienIdentificacion_E_ControlChange(oValue As Object) Handles TxtBienIdentificacion.E_ControlChange
         P_BienInversion.M_RefreshControls()
     End Sub
 
-    Private Sub CboMedio_E_ControlChange(oValue As Object) Handles TxtBienFechaInicio.E_ControlChange
+    Private Sub TxtBienFechaInicio_E_ControlChange(oValue As Object) Handles TxtBienFechaInicio.E_ControlChange
         P_BienInversion.M_RefreshControls()
     End Sub
 
@@ -190,7 +190,7 @@ Partial Public Class Inv_BienInversionEdi
         P_BienInversion.M_RefreshControls()
     End Sub
 
-    Private Sub TxtCuenta_E_ControlChange(oValue As Object) Handles TxtBienProrrata.E_ControlChange, TxtBienRegularizacionAnual.E_ControlChange, TxtBienRegularizacionEfectuada.E_ControlChange
+    Private Sub TxtBienProrrata_E_ControlChange(oValue As Object) Handles TxtBienProrrata.E_ControlChange, TxtBienRegularizacionAnual.E_ControlChange, TxtBienRegularizacionEfectuada.E_ControlChange
         P_BienInversion.M_RefreshControls()
     End Sub
 
@@ -210,7 +210,7 @@ Partial Public Class Inv_BienInversionEdi
         P_BienInversion.M_RefreshControls()
     End Sub
 
-    Private Sub CboReceptorTipoDocumentoEx_E_ControlChange(oValue As Object) Handles CboEmisorTipoDocumentoEx.E_ControlChange
+    Private Sub CboEmisorTipoDocumentoEx_E_ControlChange(oValue As Object) Handles CboEmisorTipoDocumentoEx.E_ControlChange
         P_BienInversion.M_RefreshControls()
     End Sub
 
