@@ -214,7 +214,7 @@ Public Class Inv_CobroEmitidaEdi
   Private Sub TxtFecha_E_ControlChange(ByVal oValue As Object) Handles TxtCobroFechaOperacion.E_ControlChange
     Me.P_CobroEmitida.M_RefreshControls()
   End Sub
-  Private Sub TxtFacturaImporte_E_ControlChange(ByVal oValue As Object) Handles TxtCobroImporte.E_ControlChange
+  Private Sub TxtCobroImporte_E_ControlChange(ByVal oValue As Object) Handles TxtCobroImporte.E_ControlChange
     Me.P_CobroEmitida.M_RefreshControls()
   End Sub
   Private Sub CboMedio_E_ControlChange(ByVal oValue As Object) Handles CboCobroMedio.E_ControlChange
