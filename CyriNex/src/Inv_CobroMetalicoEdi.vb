@@ -12,7 +12,7 @@ Public Class Inv_CobroMetalicoEdi
     '****************************************************************************'
     'Función que se ejecutará al crear/leer los datos del registro (Data.DataRow)
     '
-    Private Sub Inv_EmitidaEdi_E_LoadAfterDBCreate() Handles Me.E_LoadAfterDBCreate
+    Private Sub Inv_CobroMetalicoEdi_E_LoadAfterDBCreate() Handles Me.E_LoadAfterDBCreate
         ' A new record is assigned to the active company before the object wraps the row.
         If P_IsNew Then
             With P_Data.Tables(P_DbTable).Rows(0)
@@ -25,7 +25,7 @@ Public Class Inv_CobroMetalicoEdi
     End Sub
 
     '-----------------------------------------------------------------------------------------------
-    Private Sub Inv_EmitidaEdi_E_SetUp() Handles Me.E_SetUp
+    Private Sub Inv_CobroMetalicoEdi_E_SetUp() Handles Me.E_SetUp
         CargaRegistroComm()
 
         TxtIncidencias.P_StaticForeColor = System.Drawing.Color.Red
@@ -38,7 +38,7 @@ Public Class Inv_CobroMetalicoEdi
 
     '-----------------------------------------------------------------------------------------------
     'Función de aceptación de edición del registro.
-    Private Sub Inv_EmitidaEdi_E_OkToSave() Handles Me.E_OkToSave
+    Private Sub Inv_CobroMetalicoEdi_E_OkToSave() Handles Me.E_OkToSave
         ' Saving goes ahead only when M_Save returns True.
         P_OkToSave = P_CobroMetalico.M_Save()
     End Sub
