@@ -229,7 +229,7 @@ Public Class Inv_EmitidaBus
         ReceptorNif.Focus()
     End Sub
 
-    Private Sub CmdLoadExcel_E_Click() Handles CmdLoadCsv.E_Click
+    Private Sub CmdLoadCsv_E_Click() Handles CmdLoadCsv.E_Click
         ' Nothing from the file means no search; otherwise the search runs at once with the list.
         aNumerosFacturas = CYRINEX_GetListOfAeatFile()
         If aNumerosFacturas IsNot Nothing Then

@@ -544,7 +544,7 @@ Partial Public Class Inv_EmitidaEdi
 
 #End Region
 
-    Private Sub ET_C_Button1_E_Click() Handles CmdValidaNif.E_Click
+    Private Sub CmdValidaNif_E_Click() Handles CmdValidaNif.E_Click
         ' Trailing spaces are trimmed, and an empty value does nothing.
         Dim cNif As String = TxtReceptorNif.P_CurrentValue.ToString.TrimEnd
         If String.IsNullOrEmpty(cNif) = False Then

@@ -7,7 +7,7 @@ Public Class Inv_EmitidaInmEdi
 
     Dim oInvEmitidaEdi As Inv_EmitidaEdi
 
-    Private Sub Inv_EmitidaRecEdi_E_LoadAfterDBCreate() Handles Me.E_LoadAfterDBCreate
+    Private Sub Inv_EmitidaInmEdi_E_LoadAfterDBCreate() Handles Me.E_LoadAfterDBCreate
 
         ' Nothing when the import review opens the form, which then shows the data read-only.
         oInvEmitidaEdi = TryCast(Me.P_ParentForm, Inv_EmitidaEdi)
