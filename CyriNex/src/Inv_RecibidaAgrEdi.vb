@@ -3,12 +3,12 @@ Imports QuaneDex
 Public Class Inv_RecibidaAgrEdi
     Dim oInvRecibidaEdi As Inv_RecibidaEdi
    
-    Private Sub Inv_RecibidaRecEdi_E_DataHasBeenSavedInParent() Handles Me.E_DataHasBeenSavedInParent
+    Private Sub Inv_RecibidaAgrEdi_E_DataHasBeenSavedInParent() Handles Me.E_DataHasBeenSavedInParent
         oInvRecibidaEdi.M_CargaRegistroAgrupadas(True)
 
     End Sub
 
-    Private Sub Inv_RecibidaRecEdi_E_LoadAfterDBCreate() Handles Me.E_LoadAfterDBCreate
+    Private Sub Inv_RecibidaAgrEdi_E_LoadAfterDBCreate() Handles Me.E_LoadAfterDBCreate
         ' The other handlers read the parent through this field, so the parent must be an
         ' Inv_RecibidaEdi.
         oInvRecibidaEdi = Me.P_ParentForm
@@ -30,7 +30,7 @@ Public Class Inv_RecibidaAgrEdi
 
 
 
-    Private Sub Inv_RecibidaRecEdi_E_SetUp() Handles Me.E_SetUp
+    Private Sub Inv_RecibidaAgrEdi_E_SetUp() Handles Me.E_SetUp
         SetControlsEnabled()
 
     End Sub

@@ -137,7 +137,7 @@ Public Class Inv_RecibidaBus
         TipoFactura.M_ResetCombo(_WinMain.P_SysTipoReci.M_GetDatatable, 1)
     End Sub
 
-    Private Sub CboCboClave_E_ResetCombo() Handles ClaveOperacion.E_ResetCombo
+    Private Sub ClaveOperacion_E_ResetCombo() Handles ClaveOperacion.E_ResetCombo
         ClaveOperacion.M_ResetCombo(_WinMain.P_SysTipoOpRe.M_GetDatatable, 1)
     End Sub
 
@@ -218,7 +218,7 @@ Public Class Inv_RecibidaBus
         EmisorNif.Focus()
     End Sub
 
-    Private Sub CmdLoadExcel_E_Click() Handles CmdLoadCsv.E_Click
+    Private Sub CmdLoadCsv_E_Click() Handles CmdLoadCsv.E_Click
 
         aNumerosFacturas = CYRINEX_GetListOfAeatFile()
 

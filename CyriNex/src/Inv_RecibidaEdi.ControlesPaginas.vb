@@ -398,13 +398,13 @@ Partial Public Class Inv_RecibidaEdi
     End Sub
 #End Region
 
-    Private Sub Inv_EmitidaEdi_E_WndActivated(nWindowState As Integer) Handles Me.E_WndActivated
+    Private Sub Inv_RecibidaEdi_E_WndActivated(nWindowState As Integer) Handles Me.E_WndActivated
         ' Reactivating the window reruns the current tab's loader. Payments and investment goods
         ' are re-queried each time, so changes made in their edit forms show up on return.
         ET_C_PageFrame1_E_PageChanged(Nothing, Nothing)
     End Sub
 
-    Private Sub ET_C_Button1_E_Click() Handles CmdValidaNif.E_Click
+    Private Sub CmdValidaNif_E_Click() Handles CmdValidaNif.E_Click
         ' Trailing blanks are removed. An empty NIF does nothing and shows no message.
         Dim strNif As String = TxtEmisorNif.M_GetValue().ToString.TrimEnd
 

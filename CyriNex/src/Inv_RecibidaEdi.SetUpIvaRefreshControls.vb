@@ -202,15 +202,15 @@ Partial Public Class Inv_RecibidaEdi
         CboFacturaTipo.M_ResetCombo(_WinMain.P_SysTipoReci.M_GetDatatable(), 1)
     End Sub
 
-    Private Sub CboCboClave1_E_ResetCombo() Handles CboClave1.E_ResetCombo
+    Private Sub CboClave1_E_ResetCombo() Handles CboClave1.E_ResetCombo
         CboClave1.M_ResetCombo(_WinMain.P_SysTipoOpRe.M_GetDatatable(), 1)
     End Sub
 
-    Private Sub CboCboClave2_E_ResetCombo() Handles CboClave2.E_ResetCombo
+    Private Sub CboClave2_E_ResetCombo() Handles CboClave2.E_ResetCombo
         CboClave2.M_ResetCombo(_WinMain.P_SysTipoOpRe.M_GetDatatable(), 1)
     End Sub
 
-    Private Sub CboCboClave3_E_ResetCombo() Handles CboClave3.E_ResetCombo
+    Private Sub CboClave3_E_ResetCombo() Handles CboClave3.E_ResetCombo
         CboClave3.M_ResetCombo(_WinMain.P_SysTipoOpRe.M_GetDatatable(), 1)
     End Sub
 

@@ -9,11 +9,11 @@ Public Class Inv_RecibidaRecEdi
 
     Private oInvRecibidaEdi As Inv_RecibidaEdi
 
-    Private Sub Inv_EmitidaRecEdi_E_DataHasBeenSavedInParent() Handles Me.E_DataHasBeenSavedInParent
+    Private Sub Inv_RecibidaRecEdi_E_DataHasBeenSavedInParent() Handles Me.E_DataHasBeenSavedInParent
         oInvRecibidaEdi.M_CargaRegistroRectificativas(True)
     End Sub
 
-    Private Sub Inv_EmitidaRecEdi_E_LoadAfterDBCreate() Handles Me.E_LoadAfterDBCreate
+    Private Sub Inv_RecibidaRecEdi_E_LoadAfterDBCreate() Handles Me.E_LoadAfterDBCreate
         ' P_ParentForm must be an Inv_RecibidaEdi, or this conversion throws.
         oInvRecibidaEdi = Me.P_ParentForm
     End Sub
@@ -35,7 +35,7 @@ Public Class Inv_RecibidaRecEdi
 
     End Sub
 
-    Private Sub Inv_EmitidaRecEdi_E_SetUp() Handles Me.E_SetUp
+    Private Sub Inv_RecibidaRecEdi_E_SetUp() Handles Me.E_SetUp
         Call SetControlsEnabled()
     End Sub
 End Class
