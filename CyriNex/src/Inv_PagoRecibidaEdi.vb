@@ -10,7 +10,7 @@ Public Class Inv_PagoRecibidaEdi
 #Region "CONTROL EVENTS"
     Public WithEvents P_PagoRecibida As CyriNexClass.Facturas.PagoRecibida
 
-    Private Sub Inv_CobroRecibidaEdi_E_LoadAfterDBCreate() Handles Me.E_LoadAfterDBCreate
+    Private Sub Inv_PagoRecibidaEdi_E_LoadAfterDBCreate() Handles Me.E_LoadAfterDBCreate
         '--------------------------------------------------------------
         ' Carga el formulario
         '
@@ -28,7 +28,7 @@ Public Class Inv_PagoRecibidaEdi
         Me.P_PagoRecibida = New CyriNexClass.Facturas.PagoRecibida(Me.P_Data, Me.P_Data.Tables(Me.P_DbTable).Rows(0))
     End Sub
 
-    Private Sub Inv_CobroRecibidaEdi_E_SetUp() Handles Me.E_SetUp
+    Private Sub Inv_PagoRecibidaEdi_E_SetUp() Handles Me.E_SetUp
         '--------------------------------------------------------------
         ' Prepara los controles del formulario
         '
@@ -51,7 +51,7 @@ Public Class Inv_PagoRecibidaEdi
         Me.TxtPagoFechaOperacion.Focus()
     End Sub
 
-    Private Sub Inv_CobroRecibidaEdi_E_OkToSave() Handles Me.E_OkToSave
+    Private Sub Inv_PagoRecibidaEdi_E_OkToSave() Handles Me.E_OkToSave
         '--------------------------------------------------------------
         ' Guarda el pago
         '
@@ -309,7 +309,7 @@ Public Class Inv_PagoRecibidaEdi
         Me.P_PagoRecibida.M_RefreshControls()
 
     End Sub
-    Private Sub TxtFacturaImporte_E_ControlChange(oValue As Object) Handles TxtPagoImporte.E_ControlChange
+    Private Sub TxtPagoImporte_E_ControlChange(oValue As Object) Handles TxtPagoImporte.E_ControlChange
         '----------------------------------------------------------------------
         ' Cambio de valor en el control
         '
