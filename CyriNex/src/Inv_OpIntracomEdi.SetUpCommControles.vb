@@ -334,11 +334,11 @@ Partial Public Class Inv_OpIntracomEdi : Inherits QuaneDex.ET_F_Edit
         Me.P_OpIntracomunitaria.M_RefreshControls()
     End Sub
 
-    Private Sub TxtFacturaImporte_E_ControlChange(oValue As Object) Handles TxtIntracomDireccion.E_ControlChange
+    Private Sub TxtIntracomDireccion_E_ControlChange(oValue As Object) Handles TxtIntracomDireccion.E_ControlChange
         Me.P_OpIntracomunitaria.M_RefreshControls()
     End Sub
 
-    Private Sub CboMedio_E_ControlChange(oValue As Object) Handles TxtIntracomPais.E_ControlChange
+    Private Sub TxtIntracomPais_E_ControlChange(oValue As Object) Handles TxtIntracomPais.E_ControlChange
         Me.P_OpIntracomunitaria.M_RefreshControls()
     End Sub
 
