@@ -60,7 +60,7 @@ Public Class Sys_Update
 
 #End Region
 
-    Private Sub ET_C_Button2_E_Click() Handles CmdClose.E_Click
+    Private Sub CmdClose_E_Click() Handles CmdClose.E_Click
         Me.Close()
     End Sub
 
