@@ -8,7 +8,7 @@ Public Class _Empresa
 
 #Region "Form"
 
-    Private Sub ET_F_DBSettings_E_Load() Handles MyBase.E_Load
+    Private Sub _Empresa_E_Load() Handles MyBase.E_Load
 
         ' One MDI child is tolerated here; with more open, loading is refused and message 112 is
         ' shown.
