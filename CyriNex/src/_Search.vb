@@ -43,7 +43,7 @@ Public Class _Search
 
     End Sub
 
-    Private Sub _Search_E_OkToNew() Handles Me.E_OkToOpen
+    Private Sub _Search_E_OkToOpen() Handles Me.E_OkToOpen
 
         Select Case P_DBId
           Case 1
