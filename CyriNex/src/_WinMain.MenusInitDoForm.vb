@@ -93,10 +93,10 @@ Partial Public Class _WinMain
         M_App_DoForm("Inv_RecibidaEdi")
     End Sub
 
-    Private Sub mn_CobroEmitidaBuscar_Click(sender As Object, e As EventArgs) Handles mn_CobroMetalicoBuscar.Click
+    Private Sub mn_CobroMetalicoBuscar_Click(sender As Object, e As EventArgs) Handles mn_CobroMetalicoBuscar.Click
         M_App_DoForm("Inv_CobroMetalicoBus", "", 1)
     End Sub
-    Private Sub mn_CobroEmitidaNuevo_Click(sender As Object, e As EventArgs) Handles mn_CobroMetalicoNuevo.Click
+    Private Sub mn_CobroMetalicoNuevo_Click(sender As Object, e As EventArgs) Handles mn_CobroMetalicoNuevo.Click
         M_App_DoForm("Inv_CobroMetalicoEdi")
     End Sub
 
