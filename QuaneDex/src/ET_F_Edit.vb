@@ -186,7 +186,7 @@ Partial Public Class ET_F_Edit
         oTable = Nothing
     End Sub
 
-    Private Sub ET_F_BaseClass_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub ET_F_Edit_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' While P_OkToClose is False no close goes through. Otherwise M_OkToClose may still
         ' refuse, and M_FormClosed detaches from the parent only once the close goes ahead.
         If Not Me.P_OkToClose Then
