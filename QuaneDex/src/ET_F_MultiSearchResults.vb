@@ -509,7 +509,7 @@ Public Class ET_F_MultiSearchResults
     Private Sub ET_F_MultiSearchResults_E_WndActivated(ByVal nWindowState As Integer) Handles Me.E_WndActivated
         Me.grd_Datos.Focus()
     End Sub
-    Private Sub ET_F_Search_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ET_F_MultiSearchResults_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         '// Control del Numero de Copias Existentes ( Form en Mem )
         Dim mNumCopies As New Random
         Dim mNumElement As Integer
@@ -570,7 +570,7 @@ Public Class ET_F_MultiSearchResults
         Me._SelectedId = 0  '//Inicializamos a cero
     End Sub
 
-    Private Sub ET_F_Search_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub ET_F_MultiSearchResults_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' bt_Close is the form's CancelButton, so Esc closes the window. Moving it past the right
         ' edge keeps it hidden on every resize while Esc still works.
         Me.bt_Close.Left = Me.Width + 100
