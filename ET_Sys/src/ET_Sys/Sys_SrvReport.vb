@@ -6,7 +6,7 @@ Namespace ET_Sys
 ''' Edits a Sys_SSRS row; each control binds its column through P_DBField.
 ''' </summary>
 Public Class Sys_SrvReport
-    Private Sub ET_C_CboTab1_Load(sender As Object, e As EventArgs) Handles cbo_Categoria.Load
+    Private Sub cbo_Categoria_Load(sender As Object, e As EventArgs) Handles cbo_Categoria.Load
 
     End Sub
 End Class
