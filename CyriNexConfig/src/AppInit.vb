@@ -41,7 +41,7 @@ Public Class AppInit
         [oF].ShowDialog()
     End Sub
 
-    Private Sub MetroTile1_Click(sender As Object, e As EventArgs) Handles BtConfigAppLoad.Click
+    Private Sub BtConfigAppLoad_Click(sender As Object, e As EventArgs) Handles BtConfigAppLoad.Click
         ConfiguraAppLoad()
     End Sub
     ''' <summary>

@@ -8,7 +8,7 @@ Public Class AppNewValue
     ''' </summary>
     Public Property P_DialogResponse As DialogResult
 
-    Private Sub MetroButton1_Click(sender As Object, e As EventArgs) Handles BtAceptar.Click
+    Private Sub BtAceptar_Click(sender As Object, e As EventArgs) Handles BtAceptar.Click
         P_DialogResponse = Windows.Forms.DialogResult.OK
         Close()
     End Sub
