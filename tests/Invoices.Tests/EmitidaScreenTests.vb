@@ -2,7 +2,7 @@ Imports Xunit
 Imports CyriNex
 
 ''' <summary>
-''' Job 1 of the Facturas menu: an issued invoice typed in Inv_EmitidaEdi with two VAT lines
+''' The Facturas menu's issued invoices: one typed in Inv_EmitidaEdi with two VAT lines
 ''' (Inv_EmitidaIvaEdi), saved, found by Inv_EmitidaBus, reopened, changed and deleted from the
 ''' search.
 ''' </summary>

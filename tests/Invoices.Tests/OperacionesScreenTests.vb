@@ -1,7 +1,7 @@
 Imports Xunit
 
 ''' <summary>
-''' Job 4 of the Facturas menu: cash collections, travel agencies, insurance operations,
+''' The Facturas menu's other operations: cash collections, travel agencies, insurance operations,
 ''' intra-community operations and capital goods. A new record with its required fields typed is
 ''' saved, marked as not to send from its notices grid, found by its search, opened from it and,
 ''' where the search offers it, deleted.

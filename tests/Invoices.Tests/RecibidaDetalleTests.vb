@@ -2,7 +2,7 @@ Imports Xunit
 Imports CyriNex
 
 ''' <summary>
-''' Job 2's detail tabs of a received invoice (Inv_RecibidaEdi): the DUA of an import, the
+''' The detail tabs of a received invoice (Inv_RecibidaEdi): the DUA of an import, the
 ''' rectification data with a rectified invoice (Inv_RecibidaRecEdi) and the invoices a summary
 ''' entry groups (Inv_RecibidaAgrEdi); saved, reopened and shown again.
 ''' </summary>

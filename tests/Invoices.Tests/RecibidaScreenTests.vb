@@ -2,7 +2,7 @@ Imports Xunit
 Imports CyriNex
 
 ''' <summary>
-''' Jobs 2 and 3 of the Facturas menu: a received invoice typed in Inv_RecibidaEdi with two VAT
+''' The Facturas menu's received invoices: one typed in Inv_RecibidaEdi with two VAT
 ''' lines (Inv_RecibidaIvaEdi), saved, found by Inv_RecibidaBus and deleted from it; a payment
 ''' added from the invoice (Inv_PagoRecibidaEdi) and found by Inv_PagoRecibidaBus.
 ''' </summary>
