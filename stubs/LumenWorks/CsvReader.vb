@@ -1,6 +1,6 @@
 ' Stand-in for LumenWorks.Framework.IO.Csv.CsvReader (no package serves it), written from the
-' calls of CyriNexClass/src/Interfaces.AeatFileOpIntracomCsvFile.vb and CsvFile.*.vb: reads
-' delimited text through Microsoft.VisualBasic.FileIO.TextFieldParser. Only the members the project uses.
+' calls of CyriNexClass's CSV import (Interfaces.CsvFile): reads delimited text through
+' Microsoft.VisualBasic.FileIO.TextFieldParser. Only the members the project uses.
 Imports System.IO
 Imports Microsoft.VisualBasic.FileIO
 

@@ -79,7 +79,7 @@ Public Class BrisaNexTests
     <Fact>
     Public Sub BracketedNames_RunAsTheUpgradeWritesThem()
         Dim oData = Database.NewData()
-        ' _WinMain.CacheVersiones2.vb, Version_2_8, on the row the schema already holds.
+        ' _WinMain.Version_2_8, on the row the schema already holds.
         Assert.True(oData.M_DBSQLWrite("update Sys_TipoIvaRec set [stq_code] = '0.62', [stq_text] = '0.62%' where [stq_id] = 10"), oData.P_ErrorDescription)
         Assert.Equal("0.62%", CStr(oData.M_DBSQLExecReader("select stq_text from Sys_TipoIvaRec where stq_id = 10")(0)))
     End Sub
@@ -138,7 +138,7 @@ Public Class BrisaNexTests
 
     <Fact>
     Public Sub Save2_CreatesTheCommunicationsRowOfANewCompany()
-        ' _WinMain.MenusInitDoForm.vb, mn_Comunicaciones_Configurar, for a company without a Sys_CommCfg row.
+        ' _WinMain's mn_Comunicaciones_Configurar, for a company without a Sys_CommCfg row.
         Dim oData = Database.NewData()
         Dim aKey = {Database.P("@acy", 910200)}
         oData.M_DBSQLWrite("delete from Sys_CommCfg where scc_acy_id = @acy", aKey)
