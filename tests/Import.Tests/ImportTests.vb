@@ -78,7 +78,7 @@ Public Class ImportTests
     Public Sub CsvRecibidas_SeGuardanConSusIvas()
         Dim oCsv = Csv("FacturasRecibidas.txt")
         ' Without PERIODO/EJERCICIO columns the period comes from the accounting date (FECHA_CONT).
-        Assert.Equal(2026, CInt(oCsv.lstFacturasRecibidas.Single.ifr_ejerci))
+        Assert.Equal(2026, oCsv.lstFacturasRecibidas.Single.ifr_ejerci)
 
         oCsv.M_Save()
         Assert.False(oCsv.P_HayError, String.Join(Environment.NewLine, lstMensajes))
@@ -206,7 +206,7 @@ Public Class ImportTests
             oBus.M_Open(nProceso)
             Dim oEdi = CType(s.Main.ActiveMdiChild, CyriNex.Inx_ProcesoEdi)
             s.Check()
-            Assert.Equal(2, CType(oEdi.P_Data, DataSet).Tables("TMP_EMITIDAS").Rows.Count)
+            Assert.Equal(2, oEdi.P_Data.Tables("TMP_EMITIDAS").Rows.Count)
             Screens.Ctl(Of TormeLio.ET_C_Button)(oEdi, "btNewCancel").PerformClick()
             Application.DoEvents()
             s.Check()

@@ -45,7 +45,7 @@ Public Class EmitidaScreenTests
         Screens.Teclea(oEdi, "TxtReceptorNombre", "Cliente de pruebas")
         NuevaLineaIva(s, oEdi, 100D, 4)     ' 21 %
         NuevaLineaIva(s, oEdi, 50.5D, 3)    ' 10 %: 5.05
-        Assert.Equal(2, CType(oEdi.P_Data, DataSet).Tables("TMP_IVAS").Rows.Count)
+        Assert.Equal(2, oEdi.P_Data.Tables("TMP_IVAS").Rows.Count)
         Assert.True(s.Guarda(), s.Texto)
         Return oEdi
     End Function
@@ -80,7 +80,7 @@ Public Class EmitidaScreenTests
             oBus.M_Open(nId)
             oEdi = CType(s.Main.ActiveMdiChild, Inv_EmitidaEdi)
             Assert.Equal(nId, oEdi.P_DBId)
-            Assert.Equal(2, CType(oEdi.P_Data, DataSet).Tables("TMP_IVAS").Rows.Count)
+            Assert.Equal(2, oEdi.P_Data.Tables("TMP_IVAS").Rows.Count)
             Screens.Teclea(oEdi, "TxtReceptorNombre", "Cliente cambiado")
             Assert.True(s.Guarda(), s.Texto)
             Assert.Equal("Cliente cambiado", CStr(Lee("select ife_recnom from Inv_Emitida where ife_id = @id", nId)(0)).TrimEnd)
@@ -136,7 +136,7 @@ Public Class EmitidaScreenTests
             Application.DoEvents()
             s.Check()
             Dim oGrid = Screens.Ctl(Of TormeLio.ET_C_GridCmd)(oEdi, "GrdComm")
-            Dim oPartes = CType(oEdi.P_Data, DataSet).Tables("TMP_COMM")
+            Dim oPartes = oEdi.P_Data.Tables("TMP_COMM")
             Assert.Equal(1, oPartes.Rows.Count)
 
             s.Messages.Clear()
@@ -264,7 +264,7 @@ Public Class EmitidaScreenTests
             oBien.Close()
             Application.DoEvents()
             s.Check()
-            Assert.Equal("Carretilla elevadora", CStr(CType(oEdi.P_Data, DataSet).Tables("TMP_BIENESINVERSION").Rows.Cast(Of DataRow).Single()("ibi_conbie")).TrimEnd)
+            Assert.Equal("Carretilla elevadora", CStr(oEdi.P_Data.Tables("TMP_BIENESINVERSION").Rows.Cast(Of DataRow).Single()("ibi_conbie")).TrimEnd)
             Assert.False(Screens.Ctl(Of TormeLio.ET_C_GridCmd)(oEdi, "GrdBienInversion").bt_New.Enabled)
         End Using
     End Sub
@@ -294,7 +294,7 @@ Public Class EmitidaScreenTests
             Screens.Teclea(oAgr, "TxtFactura", nTicket)
             Assert.True(s.Guarda(), s.Texto)
             oEdi.Activate()
-            Dim oAgrupadas = CType(oEdi.P_Data, DataSet).Tables("TMP_AGRUPADO")
+            Dim oAgrupadas = oEdi.P_Data.Tables("TMP_AGRUPADO")
             Assert.Equal(cTicket, CStr(oAgrupadas.Rows.Cast(Of DataRow).Single()("ife_eminum")).TrimEnd)
             Assert.True(s.Guarda(), s.Texto)
             Assert.Equal(nTicket, CInt(Lee("select ifg_ife_as from Inv_EmitidaAgr where ifg_ife_id = @id", oEdi.P_DBId)(0)))
