@@ -213,7 +213,6 @@ Public Class ShellTests
     <Fact>
     Public Sub GroupRule_DisablesTheMenuItemOfItsOption()
         Dim oData = Database.NewData()
-        Dim oGroup = {Database.P("@g", nTestGroup), Database.P("@u", nTestUser), Database.P("@name", Environment.UserName)}
         DeleteUser(oData, nTestUser)
         oData.M_DBSQLWrite("delete from Sys_GroupOptions where syp_syg_id = @g", {Database.P("@g", nTestGroup)})
         oData.M_DBSQLWrite("delete from Sys_Group where syg_id = @g", {Database.P("@g", nTestGroup)})
