@@ -83,7 +83,7 @@ Public Class ET_C_CheckBox
         Me.CheckBox.BackColor = Me.BackColor
     End Sub
 
-    Private Sub ET_C_Label_FontChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.FontChanged
+    Private Sub ET_C_CheckBox_FontChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.FontChanged
         Me.CheckBox.Font = Me.Font
     End Sub
 

@@ -322,11 +322,11 @@ Public Class ET_C_DBTextBoxExtended
     '-----------------------------------------
     '               EVENTOS
     '-----------------------------------------
-    Private Sub ET_C_DBTextBox_BackColorChanged(sender As Object, e As EventArgs) Handles MyBase.BackColorChanged
+    Private Sub ET_C_DBTextBoxExtended_BackColorChanged(sender As Object, e As EventArgs) Handles MyBase.BackColorChanged
         Me.TextBox.BackColor = Me.BackColor
         Me.TextBoxExtended.BackColor = Me.BackColor
     End Sub
-    Private Sub ET_C_DBTextBox_ForeColorChanged(sender As Object, e As EventArgs) Handles MyBase.ForeColorChanged
+    Private Sub ET_C_DBTextBoxExtended_ForeColorChanged(sender As Object, e As EventArgs) Handles MyBase.ForeColorChanged
         Me.TextBox.ForeColor = Me.ForeColor
         Me.TextBoxExtended.ForeColor = Me.ForeColor
     End Sub
@@ -741,7 +741,7 @@ Public Class ET_C_DBTextBoxExtended
         Return String.Empty
     End Function
 
-    Private Sub ET_C_DBTextBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ET_C_DBTextBoxExtended_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Taking the parent's back color raises BackColorChanged, which copies the color to both
         ' inner boxes.
         Me.BackColor = Me.Parent.BackColor
@@ -757,7 +757,7 @@ Public Class ET_C_DBTextBoxExtended
     End Sub
 
 
-    Private Sub ET_C_DBTextBox_TabStopChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.TabStopChanged
+    Private Sub ET_C_DBTextBoxExtended_TabStopChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.TabStopChanged
         Me.TextBox.TabStop = Me.TabStop
         Me.TextBoxExtended.TabStop = Me.TabStop
     End Sub

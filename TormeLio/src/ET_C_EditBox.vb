@@ -15,10 +15,10 @@ Public Class ET_C_EditBox
     Public Event E_SetUp()
     Public Event E_ControlValid(ByRef cValue As String)
     Public Event E_TextChange(cValue As String)
-    Private Sub ET_C_TextBox_BackColorChanged(sender As Object, e As EventArgs) Handles Me.BackColorChanged
+    Private Sub ET_C_EditBox_BackColorChanged(sender As Object, e As EventArgs) Handles Me.BackColorChanged
         TextBox.BackColor = Me.BackColor
     End Sub
-    Private Sub ET_C_TextBox_ForeColorChanged(sender As Object, e As EventArgs) Handles Me.ForeColorChanged
+    Private Sub ET_C_EditBox_ForeColorChanged(sender As Object, e As EventArgs) Handles Me.ForeColorChanged
         TextBox.ForeColor = Me.ForeColor
     End Sub
     Private Sub TextBox_TextChanged(sender As Object, e As EventArgs) Handles TextBox.TextChanged
@@ -31,7 +31,7 @@ Public Class ET_C_EditBox
             RaiseEvent E_TextChange(TextBox.Text)
         End If
     End Sub
-    Private Sub ET_C_TextBox_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ET_C_EditBox_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If Me.DesignMode = False Then
             P_CurrentValue = String.Empty
             P_InitialValue = String.Empty
@@ -39,11 +39,11 @@ Public Class ET_C_EditBox
         TextBox.TabStop = Me.TabStop
         RaiseEvent E_SetUp()
     End Sub
-    Private Sub ET_C_TextBox_TabStopChanged(sender As Object, e As EventArgs) Handles Me.TabStopChanged
+    Private Sub ET_C_EditBox_TabStopChanged(sender As Object, e As EventArgs) Handles Me.TabStopChanged
         TextBox.TabStop = Me.TabStop
     End Sub
 
-    Private Sub ET_C_TextBox_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Validating
+    Private Sub ET_C_EditBox_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Validating
         Dim cValue As String = TextBox.Text.Trim()
         ' If only surrounding spaces changed, the trimmed text is written back without raising
         ' E_ControlValid or calling M_ControlValidOk.

@@ -40,10 +40,10 @@ Public Class ET_C_EditBoxXml
             C1Editor1.LoadXml(Value, New Uri("c:\\"))
         End If
     End Sub
-    Private Sub ET_C_TextBox_TabStopChanged(sender As Object, e As EventArgs) Handles Me.TabStopChanged
+    Private Sub ET_C_EditBoxXml_TabStopChanged(sender As Object, e As EventArgs) Handles Me.TabStopChanged
         C1Editor1.TabStop = Me.TabStop
     End Sub
-    Private Sub ET_C_TextBox_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles C1Editor1.Validating
+    Private Sub C1Editor1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles C1Editor1.Validating
         If P_Enabled Then
             Dim cValue As String = C1Editor1.SaveXml()
             M_ControlValidOk(cValue, 0, 2, False)

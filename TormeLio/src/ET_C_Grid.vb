@@ -1118,7 +1118,7 @@ Partial Public Class ET_C_Grid : Inherits ET_C_BaseControl
         Return String.Empty
     End Function
 
-    Private Sub ET_C_GridCmd_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+    Private Sub ET_C_Grid_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         ' In the designer the preview is built from P_GrdFields when any exist, and from the older
         ' parallel arrays otherwise.
         If DesignMode Then

@@ -138,7 +138,7 @@ Public Class ET_C_List
 #End Region
 
 #Region "CLASS MEMBERS - Form Controls"
-    Private Sub ET_C_MultiList_Resize(sender As Object, e As System.EventArgs) Handles Me.Resize
+    Private Sub ET_C_List_Resize(sender As Object, e As System.EventArgs) Handles Me.Resize
         If Me.C1List1 IsNot Nothing Then
             With Me.C1List1
                 .Top = 0
