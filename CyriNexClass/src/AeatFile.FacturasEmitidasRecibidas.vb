@@ -41,7 +41,7 @@ Partial Public Module Interfaces
 
                 .ife_eminum = oAlvirioFactura.IDFactura.NumSerieFacturaEmisor
                 .ife_eminif = oAlvirioFactura.IDFactura.IDEmisorFactura.NIF
-                .ife_ge1_em = 64
+                .ife_ge1_em = SysTipos.GeoCountry.valEspana
 
                 .ife_std_em = SysTipos.SysTipoDoc.valNIFIva
                 .ife_refext = oAlvirioFactura.FacturaExpedida.RefExterna
@@ -289,7 +289,7 @@ Partial Public Module Interfaces
                             otroId = Nothing
                         Else
                             .ife_recnif = oAlvirioFactura.FacturaExpedida.Contraparte.Item
-                            .ife_ge1_re = 64
+                            .ife_ge1_re = SysTipos.GeoCountry.valEspana
                             .ife_std_re = SysTipos.SysTipoDoc.valNIFIva
                         End If
                     End If
@@ -434,7 +434,7 @@ Partial Public Module Interfaces
                 ' The recipient is always the file holder, stored with the fixed 64 code and
                 ' the NIF document type.
                 .ifr_recnif = cNifRec
-                .ifr_ge1_re = 64
+                .ifr_ge1_re = SysTipos.GeoCountry.valEspana
                 .ifr_std_re = SysTipos.SysTipoDoc.valNIFIva
 
                 .ifr_stc_id = oAlvirioFactura.FacturaRecibida.TipoFactura + 1
@@ -465,7 +465,7 @@ Partial Public Module Interfaces
                             otroId = Nothing
                         Else
                             .ifr_eminif = oAlvirioFactura.FacturaRecibida.Contraparte.Item
-                            .ifr_ge1_em = 64
+                            .ifr_ge1_em = SysTipos.GeoCountry.valEspana
                         End If
                     End If
 

@@ -64,7 +64,7 @@ Partial Public Module Interfaces
             ' identifier gets the fixed values 64 and 1.
             If oAlvirioFactura.IDFactura.IDEmisorFactura.Item.GetType() IsNot GetType(alvirioServiceOpIntracomunitarias.IDOtroType) Then
                 iRetorno.iop_eminif = oAlvirioFactura.IDFactura.IDEmisorFactura.Item
-                iRetorno.iop_ge1_em = 64
+                iRetorno.iop_ge1_em = SysTipos.GeoCountry.valEspana
                 iRetorno.iop_std_em = 1
             Else
                 Dim oIdOtro As alvirioServiceOpIntracomunitarias.IDOtroType = CType(oAlvirioFactura.IDFactura.IDEmisorFactura.Item, alvirioServiceOpIntracomunitarias.IDOtroType)
@@ -95,7 +95,7 @@ Partial Public Module Interfaces
                         oIdOtro = Nothing
                     Else
                         iRetorno.iop_recnif = oAlvirioFactura.Contraparte.Item
-                        iRetorno.iop_ge1_re = 64
+                        iRetorno.iop_ge1_re = SysTipos.GeoCountry.valEspana
                         iRetorno.iop_std_re = 1
                     End If
                 End If
@@ -187,7 +187,7 @@ Partial Public Module Interfaces
                 ' intracommunity mapping.
                 If oAlvirioCobro.Contraparte.Item.GetType IsNot GetType(alvirioServiceOpTributarias.IDOtroType) Then
                     iRetorno.icm_recnif = oAlvirioCobro.Contraparte.Item
-                    iRetorno.icm_ge1_re = 64
+                    iRetorno.icm_ge1_re = SysTipos.GeoCountry.valEspana
                     iRetorno.icm_std_re = 1
                 Else
                     Dim oIdOtro As alvirioServiceOpTributarias.IDOtroType = CType(oAlvirioCobro.Contraparte.Item, alvirioServiceOpTributarias.IDOtroType)

@@ -165,7 +165,7 @@ Partial Public Module Interfaces
                         oPago.P_FacturaRecibida = oFactura
 
                         ' Any country value other than 64 switches ifr_std_em to 5.
-                        If oPago.P_FacturaRecibida.ifr_ge1_em <> 64 Then
+                        If oPago.P_FacturaRecibida.ifr_ge1_em <> SysTipos.GeoCountry.valEspana Then
                             oPago.P_FacturaRecibida.ifr_std_em = 5
                         End If
 

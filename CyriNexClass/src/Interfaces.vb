@@ -114,7 +114,7 @@ Partial Public Module Interfaces
             If lstCod.Count > 0 Then
                 ' Trailing spaces returned by the query are removed from the code.
                 oDatosEmp.acy_code = CType(lstCod(0), String).TrimEnd
-                oDatosEmp.acy_ge1_id = 64
+                oDatosEmp.acy_ge1_id = SysTipos.GeoCountry.valEspana
             Else
                 oDatosEmp.acy_code = String.Empty
                 oDatosEmp.acy_ge1_id = 0

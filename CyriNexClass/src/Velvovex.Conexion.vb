@@ -263,7 +263,7 @@ Partial Module Interfaces
         Protected Friend Function GetNifIso(NIF As String, Ge1Id As Integer) As String
             Dim oGeoPais As SysTipos.GeoCountry.Pais
 
-            If Ge1Id = 64 OrElse Ge1Id = 0 Then
+            If Ge1Id = SysTipos.GeoCountry.valEspana OrElse Ge1Id = 0 Then
                 GetNifIso = NIF
                 Exit Function
             End If

@@ -531,7 +531,7 @@ Partial Public Module Interfaces
                         }
 
                         ' Only country id 64 keeps issuer status 1; every other country gets 5.
-                        If oRow.P_FacturaEmitida.ife_ge1_em <> 64 Then
+                        If oRow.P_FacturaEmitida.ife_ge1_em <> SysTipos.GeoCountry.valEspana Then
                             oRow.P_FacturaEmitida.ife_std_em = 5
                         End If
 

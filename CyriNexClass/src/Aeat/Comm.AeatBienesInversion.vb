@@ -142,7 +142,7 @@ Partial Public Class ETAeat
 							nIdType = .IDType + 1
 						End With
 					Else
-						n_ge1_id = 64
+						n_ge1_id = SysTipos.GeoCountry.valEspana
 						DesFra = CStr(oItem.IDFactura.IDEmisorFactura.Item)
 						nIdType = 1
 					End If
@@ -258,7 +258,7 @@ Partial Public Class ETAeat
 							n_ge1_id = AeatBienInversionGetPaisIso(.CodigoPais)
 						End With
 					Else
-						n_ge1_id = 64
+						n_ge1_id = SysTipos.GeoCountry.valEspana
 						DesFra = CStr(oItem.IDFactura.IDEmisorFactura.Item)
 					End If
 					For Each iFra As CyriNexClass.Facturas.BienInversion In oParams.lstBienesInversion.FindAll(Function(f) f.ibi_facdat = FechaExp AndAlso f.ibi_eminif = DesFra)
@@ -307,7 +307,7 @@ Partial Public Class ETAeat
 			With oRegistro.IDFactura.IDEmisorFactura
 				' Country 64 sends the issuer as a bare NIF string. Any other country sends
 				' IDOtroType, and the reply-side code tells the two apart by the Item's type.
-				If (oBienInversion.ibi_ge1_em = 64) Then
+				If (oBienInversion.ibi_ge1_em = SysTipos.GeoCountry.valEspana) Then
 					.Item = oBienInversion.ibi_eminif
 				Else
 					.Item = New alvirioServiceBienesInversion.IDOtroType With {
@@ -344,7 +344,7 @@ Partial Public Class ETAeat
 			oRegistro.IDFactura.IDEmisorFactura = New alvirioServiceBienesInversion.IDFacturaComunitariaTypeIDEmisorFactura
 			With oRegistro.IDFactura.IDEmisorFactura
 				.NombreRazon = oBienInversion.ibi_eminom
-				If (oBienInversion.ibi_ge1_em = 64) Then
+				If (oBienInversion.ibi_ge1_em = SysTipos.GeoCountry.valEspana) Then
 					.Item = oBienInversion.ibi_eminif
 				Else
 					.Item = New alvirioServiceBienesInversion.IDOtroType With {
@@ -411,7 +411,7 @@ Partial Public Class ETAeat
 				sIdentificacion = CStr(oAlvirioFactura.IDFactura.IDEmisorFactura.Item)
 				' This mirrors the send side, where a plain string issuer is country 64 with type
 				' 1.
-				n_ge1_id = 64
+				n_ge1_id = SysTipos.GeoCountry.valEspana
 				nIdType = 1
 			End If
 			With oAlvirioFactura.IDFactura

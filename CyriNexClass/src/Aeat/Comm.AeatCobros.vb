@@ -344,7 +344,7 @@ Partial Public Class ETAeat : Implements IDisposable
             o.icm_eminif = oAlvirioFactura.DatosPresentacion.NIFPresentador
             ' The constant 64 is also used at 330 and 413. Matching in
             ' AeatEnviarCobrosMetalicoAltaModif depends on these staying equal.
-            o.icm_ge1_em = 64
+            o.icm_ge1_em = SysTipos.GeoCountry.valEspana
 
             Dim sTS As String = oAlvirioFactura.DatosPresentacion.TimestampPresentacion
             DateTime.TryParse(sTS, o.aeatFechaPresentacion)
@@ -368,7 +368,7 @@ Partial Public Class ETAeat : Implements IDisposable
                         oIDOtro = Nothing
                     Else
                         o.icm_recnif = oAlvirioFactura.DatosCobroMetalico.Contraparte.Item
-                        o.icm_ge1_re = 64
+                        o.icm_ge1_re = SysTipos.GeoCountry.valEspana
 
                     End If
 
@@ -463,7 +463,7 @@ Partial Public Class ETAeat : Implements IDisposable
                     ' IDOtroType, including Nothing, is treated as a NIF with country 64. If
                     ' Contraparte itself is Nothing, this line throws.
                     If Not TypeOf oLinea.Contraparte.Item Is alvirioServiceOpTributarias.IDOtroType Then
-                        nIdPais = 64
+                        nIdPais = SysTipos.GeoCountry.valEspana
                         sNif = oLinea.Contraparte.Item
                     Else
 

@@ -149,7 +149,7 @@ Namespace Aeat
                                 ' A plain string counterparty maps back to id 64, the reverse of
                                 ' how the request was built, so the lookup below finds the record
                                 ' by NIF.
-                                iPais = 64
+                                iPais = SysTipos.GeoCountry.valEspana
                                 sNif = oRespuestaRegistro.Contraparte.Item
                             End If
 
@@ -223,7 +223,7 @@ Namespace Aeat
                     ' Id 64 sends the counterparty as a plain NIF string; any other id sends an
                     ' IDOtroType with country and ID type. The response handling relies on this
                     ' same split.
-                    If oCobroMetalico.icm_ge1_re = 64 Then
+                    If oCobroMetalico.icm_ge1_re = SysTipos.GeoCountry.valEspana Then
                         .Item = oCobroMetalico.icm_recnif
                     Else
                         .Item = New alvirioServiceOpTributarias.IDOtroType With {
@@ -261,7 +261,7 @@ Namespace Aeat
                 With oContraparte
                     .NombreRazon = oCobroMetalico.icm_recnom
                     If Not String.IsNullOrEmpty(oCobroMetalico.icm_nifrep) Then .NIFRepresentante = oCobroMetalico.icm_nifrep
-                    If oCobroMetalico.icm_ge1_re = 64 Then
+                    If oCobroMetalico.icm_ge1_re = SysTipos.GeoCountry.valEspana Then
                         .Item = oCobroMetalico.icm_recnif
                     Else
                         .Item = New alvirioServiceOpTributarias.IDOtroType With {
@@ -415,7 +415,7 @@ Namespace Aeat
                             sNif = oContraparte.ID
                             iPais = AeatGetPaisIsoRecibidas(oContraparte.CodigoPais)
                         Else
-                            iPais = 64
+                            iPais = SysTipos.GeoCountry.valEspana
                             sNif = oRespuestaRegistro.IDFactura.IDEmisorFactura.Item
                         End If
 
@@ -558,7 +558,7 @@ Namespace Aeat
                                 sNif = oContraparte.ID
                                 iPais = AeatGetPaisIsoRecibidas(oContraparte.CodigoPais)
                             Else
-                                iPais = 64
+                                iPais = SysTipos.GeoCountry.valEspana
                                 sNif = .IDFactura.IDEmisorFactura.Item
                             End If
 

@@ -199,7 +199,7 @@ Namespace Aeat
 
                 ' Issuer country is always set to 64, the same code used below for a counterparty
                 ' identified by a plain NIF.
-                oFacturaEmitida.ife_ge1_em = 64
+                oFacturaEmitida.ife_ge1_em = SysTipos.GeoCountry.valEspana
 
                 DateTime.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion,
                                   oFacturaEmitida.aeatFechaPresentacion)
@@ -444,7 +444,7 @@ Namespace Aeat
                             oIdOtro = Nothing
                         Else
                             oFacturaEmitida.ife_recnif = CStr(oAlvirioFactura.DatosFacturaEmitida.Contraparte.Item)
-                            oFacturaEmitida.ife_ge1_re = 64
+                            oFacturaEmitida.ife_ge1_re = SysTipos.GeoCountry.valEspana
                         End If
                     End If
 

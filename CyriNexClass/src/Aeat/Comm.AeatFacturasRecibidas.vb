@@ -55,7 +55,7 @@ Namespace Aeat
                 f.IDFactura.IDEmisorFactura = New alvirioServiceFactRecibidas.IDFacturaRecibidaTypeIDEmisorFactura
                 ' Country id 64 sends the bare NIF. Any other country sends an IDOtro with its
                 ' country code and ID type instead.
-                If oFacturaRecibida.ifr_ge1_em = 64 Then
+                If oFacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                     f.IDFactura.IDEmisorFactura.Item = oFacturaRecibida.ifr_eminif
                 Else
                     f.IDFactura.IDEmisorFactura.Item = New alvirioServiceFactRecibidas.IDOtroType With {
@@ -117,7 +117,7 @@ Namespace Aeat
 
                 ' The counterparty follows the same rule as IDEmisorFactura: a plain NIF for
                 ' country 64, otherwise IDOtro.
-                If oFacturaRecibida.ifr_ge1_em = 64 Then
+                If oFacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                     Tercero.Item = oFacturaRecibida.ifr_eminif
                 Else
                     Tercero.Item = New alvirioServiceFactRecibidas.IDOtroType With {
@@ -262,7 +262,7 @@ Namespace Aeat
                 f.PeriodoLiquidacion = AeatGetFacturaRecibidaPeriodoImpositivo(oFactura.ifr_ejerci, oFactura.ifr_period, False)
 
                 f.IDFactura.IDEmisorFactura = New alvirioServiceFactRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura With {.NombreRazon = oFactura.ifr_eminom}
-                If oFactura.ifr_ge1_em = 64 Then
+                If oFactura.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                     f.IDFactura.IDEmisorFactura.Item = oFactura.ifr_eminif
                 Else
                     f.IDFactura.IDEmisorFactura.Item = New alvirioServiceFactRecibidas.IDOtroType With {

@@ -47,7 +47,7 @@ Partial Public Class ETAeat
                 oFacturaRecibida.ifr_std_em = 1
             End If
             oFacturaRecibida.ifr_recnif = oAlvirioFactura.DatosPresentacion.NIFPresentador
-            oFacturaRecibida.ifr_ge1_re = 64
+            oFacturaRecibida.ifr_ge1_re = SysTipos.GeoCountry.valEspana
             oFacturaRecibida.ifr_std_re = 1
             DateTime.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, oFacturaRecibida.aeatFechaPresentacion)
             DateTime.TryParse(oAlvirioFactura.EstadoFactura.TimestampUltimaModificacion, oFacturaRecibida.aeatFechaUltimaModificacion)
@@ -90,7 +90,7 @@ Partial Public Class ETAeat
                         oIdOtroEmisor = Nothing
                     Else
                         oFacturaRecibida.ifr_eminif = oAlvirioFactura.DatosFacturaRecibida.Contraparte.Item
-                        oFacturaRecibida.ifr_ge1_em = 64
+                        oFacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana
                     End If
                 End If
                 oFacturaRecibida.ifr_eminom = oAlvirioFactura.DatosFacturaRecibida.Contraparte.NombreRazon

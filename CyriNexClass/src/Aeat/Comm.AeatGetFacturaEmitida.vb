@@ -96,7 +96,7 @@ Partial Public Class ETAeat
                 End If
                 ' Code 64 sends the recipient id as a plain NIF. Any other value sends it as a
                 ' foreign id with a country code and ID type.
-                If oFacturaEmitida.ife_ge1_re = 64 Then
+                If oFacturaEmitida.ife_ge1_re = SysTipos.GeoCountry.valEspana Then
                     oCounter.Item = oFacturaEmitida.ife_recnif
                 Else
                     oCounter.Item = New alvirioServiceFactEmitidas.IDOtroType() With {.CodigoPaisSpecified = True, .CodigoPais = AeatEmitidasGetPais(oFacturaEmitida.ife_ge1_re), .IDType = oFacturaEmitida.ife_std_re - 1, .ID = oFacturaEmitida.ife_recnif}

@@ -164,7 +164,7 @@ Partial Public Class ETAeat
             ' The issuer is either a plain NIF string or an IDOtroType. A plain NIF gets the fixed
             ' pair 64 and type 1, the same values used wherever a plain NIF appears.
             If oAlvirioFactura.IDFactura.IDEmisorFactura.Item.GetType IsNot GetType(alvirioServiceOpIntracomunitarias.IDOtroType) Then
-                nCif = 64
+                nCif = SysTipos.GeoCountry.valEspana
                 sNIF = oAlvirioFactura.IDFactura.IDEmisorFactura.Item
                 bTipo = 1
             Else
@@ -189,7 +189,7 @@ Partial Public Class ETAeat
             ' The counterparty follows the same rule as the issuer: either a plain NIF string or
             ' an IDOtroType.
             If oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.Item.GetType IsNot GetType(alvirioServiceOpIntracomunitarias.IDOtroType) Then
-                nCifRecep = 64
+                nCifRecep = SysTipos.GeoCountry.valEspana
                 sNIFRecep = oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.Item
                 bTipoRecep = 1
             Else
@@ -278,7 +278,7 @@ Partial Public Class ETAeat
                     Dim nCif As Short
                     Dim bTipo As Byte
                     If oRsp.IDFactura.IDEmisorFactura.Item.GetType IsNot GetType(alvirioServiceOpIntracomunitarias.IDOtroType) Then
-                        nCif = 64
+                        nCif = SysTipos.GeoCountry.valEspana
                         sNIF = oRsp.IDFactura.IDEmisorFactura.Item
                         bTipo = 1
                     Else
@@ -375,7 +375,7 @@ Partial Public Class ETAeat
                     Date.TryParse(oRsp.IDFactura.FechaExpedicionFacturaEmisor, oFraDat)
                     Dim nCif As Short
                     If oRsp.IDFactura.IDEmisorFactura.Item.GetType IsNot GetType(alvirioServiceOpIntracomunitarias.IDOtroType) Then
-                        nCif = 64
+                        nCif = SysTipos.GeoCountry.valEspana
                         sNIF = oRsp.IDFactura.IDEmisorFactura.Item
                     Else
                         Dim oIdOtro As alvirioServiceOpIntracomunitarias.IDOtroType = oRsp.IDFactura.IDEmisorFactura.Item

@@ -22,7 +22,7 @@ Partial Public Class ETAeat
       oLRBajaOperacionIntracomunitariaType.IDFactura.NumSerieFacturaEmisor = oOpIntracom.iop_eminum
 
       oLRBajaOperacionIntracomunitariaType.IDFactura.IDEmisorFactura = New alvirioServiceOpIntracomunitarias.IDFacturaComunitariaTypeIDEmisorFactura
-      If oOpIntracom.iop_ge1_em = 64 Then
+      If oOpIntracom.iop_ge1_em = SysTipos.GeoCountry.valEspana Then
         ' 64 ESPAÑA
         oLRBajaOperacionIntracomunitariaType.IDFactura.IDEmisorFactura.Item = oOpIntracom.iop_eminif
       Else
@@ -53,7 +53,7 @@ Partial Public Class ETAeat
 
       oLROperacionIntracomunitariaType.IDFactura.IDEmisorFactura = New alvirioServiceOpIntracomunitarias.IDFacturaComunitariaTypeIDEmisorFactura
       oLROperacionIntracomunitariaType.IDFactura.IDEmisorFactura.NombreRazon = oOpIntracom.iop_eminom
-      If oOpIntracom.iop_ge1_em = 64 Then
+      If oOpIntracom.iop_ge1_em = SysTipos.GeoCountry.valEspana Then
         ' 64 ESPAÑA
         oLROperacionIntracomunitariaType.IDFactura.IDEmisorFactura.Item = oOpIntracom.iop_eminif
       Else
@@ -74,7 +74,7 @@ Partial Public Class ETAeat
         oLROperacionIntracomunitariaType.Contraparte.NIFRepresentante = oOpIntracom.iop_clirep
       End If
 
-      If oOpIntracom.iop_ge1_re = 64 Then
+      If oOpIntracom.iop_ge1_re = SysTipos.GeoCountry.valEspana Then
         ' 64 ESPAÑA
         oLROperacionIntracomunitariaType.Contraparte.Item = oOpIntracom.iop_recnif
       Else
@@ -216,7 +216,7 @@ Partial Public Class ETAeat
             ofr_emipai = AeatPagoRecibidasGetPaisIso(ofr_emitin.CodigoPais)
             ofr_emitin = Nothing
           Else
-            ofr_emipai = 64
+            ofr_emipai = SysTipos.GeoCountry.valEspana
             oRespuestaLinea.oParent.aeatFacturaIdEmisorFactura = CStr(oRespuestaLinea.oRespuestaPagosRecibidasType1.IDFactura.IDEmisorFactura.Item)
           End If
 
@@ -255,7 +255,7 @@ Partial Public Class ETAeat
       Dim ofr_emitin As New alvirioServicePagoRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura With {
         .NombreRazon = oPago.P_FacturaRecibida.ifr_eminom
       }
-      If oPago.P_FacturaRecibida.ifr_ge1_em = 64 Then
+      If oPago.P_FacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
         ' 64 ESPAÑA
         ofr_emitin.Item = oPago.P_FacturaRecibida.ifr_eminif
       Else

@@ -35,7 +35,7 @@ Namespace Aeat
                     .ios_year = nEjercicio
 
                     .ios_eminif = oAlvirioSeguro.DatosPresentacion.NIFPresentador
-                    .ios_ge1_em = 64 'ES
+                    .ios_ge1_em = SysTipos.GeoCountry.valEspana 'ES
 
                     ' When parsing fails, TryParse sets the field to DateTime.MinValue.
                     DateTime.TryParse(oAlvirioSeguro.DatosPresentacion.TimestampPresentacion, .aeatFechaPresentacion)
@@ -59,7 +59,7 @@ Namespace Aeat
                                 End With
                             Else
                                 .ios_recnif = CType(oAlvirioSeguro.DatosOperacionesSeguros.Contraparte.Item, String)
-                                .ios_ge1_re = 64
+                                .ios_ge1_re = SysTipos.GeoCountry.valEspana
                             End If
                         End If
 
@@ -183,7 +183,7 @@ Namespace Aeat
 
                         'contraparte
                         If oRespuesta.Contraparte.GetType IsNot GetType(CyriNexClass.alvirioServiceOpTributarias.IDOtroType) Then
-                            ios_ge1_re = 64
+                            ios_ge1_re = SysTipos.GeoCountry.valEspana
                             If oRespuesta.Contraparte.Item.GetType Is GetType(CyriNexClass.alvirioServiceOpTributarias.PersonaFisicaJuridicaType) Then
                                 With CType(oRespuesta.Contraparte.Item, CyriNexClass.alvirioServiceOpTributarias.PersonaFisicaJuridicaType)
                                     ioNif = .Item.ToString
@@ -341,7 +341,7 @@ Namespace Aeat
 
                         'contraparte
                         If oRespuesta.Contraparte.GetType IsNot GetType(CyriNexClass.alvirioServiceOpTributarias.IDOtroType) Then
-                            ios_ge1_re = 64
+                            ios_ge1_re = SysTipos.GeoCountry.valEspana
                             If oRespuesta.Contraparte.Item.GetType Is GetType(CyriNexClass.alvirioServiceOpTributarias.PersonaFisicaJuridicaType) Then
                                 With CType(oRespuesta.Contraparte.Item, CyriNexClass.alvirioServiceOpTributarias.PersonaFisicaJuridicaType)
                                     ioNif = .Item.ToString
@@ -429,7 +429,7 @@ Namespace Aeat
                         oTipoReceptor.NIFRepresentante = oOpSeguro.ios_nifrep
                     End If
 
-                    If oOpSeguro.ios_ge1_re = 64 Then '(ES)
+                    If oOpSeguro.ios_ge1_re = SysTipos.GeoCountry.valEspana Then '(ES)
                         oTipoReceptor.Item = oOpSeguro.ios_recnif
                     Else
                         With oTipoReceptor
@@ -476,7 +476,7 @@ Namespace Aeat
                         oTipoReceptor.NIFRepresentante = oOpSeguro.ios_nifrep
                     End If
 
-                    If oOpSeguro.ios_ge1_re = 64 Then '(ES)
+                    If oOpSeguro.ios_ge1_re = SysTipos.GeoCountry.valEspana Then '(ES)
                         oTipoReceptor.Item = oOpSeguro.ios_recnif
                     Else
                         With oTipoReceptor

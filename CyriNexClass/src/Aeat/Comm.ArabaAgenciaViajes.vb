@@ -125,7 +125,7 @@ Partial Public Class ETAeat
                 .iav_year = nEjercicio
 
                 .iav_eminif = oAlvirioSeguro.DatosPresentacion.NIFPresentador
-                .iav_ge1_em = 64
+                .iav_ge1_em = SysTipos.GeoCountry.valEspana
                 Dim strFecha As String = oAlvirioSeguro.DatosPresentacion.TimestampPresentacion
                 ' If a timestamp cannot be parsed, TryParse leaves the field at Date.MinValue
                 ' instead of failing the whole page.
@@ -153,7 +153,7 @@ Partial Public Class ETAeat
                             ' A plain NIF arrives as a string Item. Country 64 is the value
                             ' ArabaGetAgenciaViajes tests for when it sends the plain NIF form.
                             .iav_recnif = oAlvirioSeguro.DatosAgenciasViajes.Contraparte.Item
-                            .iav_ge1_re = 64
+                            .iav_ge1_re = SysTipos.GeoCountry.valEspana
                         End If
                     End If
 
@@ -250,7 +250,7 @@ Partial Public Class ETAeat
                                 nPais = ArabaAgenciaViajesGetPaisIso(.CodigoPais)
                             End With
                         Else
-                            nPais = 64
+                            nPais = SysTipos.GeoCountry.valEspana
                             sNif = ars.Contraparte.Item
                         End If
                         ' The search runs in oParams.lstAgenciaViajes, not in aFras. Lines with no
@@ -364,7 +364,7 @@ Partial Public Class ETAeat
                                 nPais = ArabaAgenciaViajesGetPaisIso(.CodigoPais)
                             End With
                         Else
-                            nPais = 64
+                            nPais = SysTipos.GeoCountry.valEspana
                             sNif = ars.Contraparte.Item
                         End If
                         ' Matching uses NIF, country and year against oParams.lstAgenciaViajes.
@@ -428,7 +428,7 @@ Partial Public Class ETAeat
 
             ' Country 64 sends the counterpart as a plain NIF. Any other country sends an
             ' IDOtroType carrying country, document type and ID.
-            If oAgenciaViajes.iav_ge1_re = 64 Then
+            If oAgenciaViajes.iav_ge1_re = SysTipos.GeoCountry.valEspana Then
                 oPersona.Item = oAgenciaViajes.iav_recnif
             Else
                 oPersona.Item = New alvirioArabaServiceOpTributarias.IDOtroType

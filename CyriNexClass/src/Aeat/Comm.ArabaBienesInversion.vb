@@ -128,7 +128,7 @@ Namespace Aeat
                                 std_em = CByte(.IDType + 1)
                             End With
                         Else
-                            Pais = 64
+                            Pais = SysTipos.GeoCountry.valEspana
                             factura_eminif = CType(RespuestaLinea.IDFactura.IDEmisorFactura.Item, String)
                             std_em = 1
                         End If
@@ -247,7 +247,7 @@ Namespace Aeat
                         Date.TryParse(RespuestaLinea.IDFactura.FechaExpedicionFacturaEmisor, factura_fra_fec)
                         Dim Pais As Short
                         If Not RespuestaLinea.IDFactura.IDEmisorFactura.Item.GetType Is GetType(alvirioArabaServiceBienesInversion.IDOtroType) Then
-                            Pais = 64
+                            Pais = SysTipos.GeoCountry.valEspana
                             factura_eminif = CType(RespuestaLinea.IDFactura.IDEmisorFactura.Item, String)
                         Else
                             With CType(RespuestaLinea.IDFactura.IDEmisorFactura.Item, alvirioArabaServiceBienesInversion.IDOtroType)
@@ -306,7 +306,7 @@ Namespace Aeat
                     .FechaExpedicionFacturaEmisor = oBienInversion.ibi_facdat.ToString(alvirioDateFormat)
                     .NumSerieFacturaEmisor = oBienInversion.ibi_eminum
                     .IDEmisorFactura = New alvirioArabaServiceBienesInversion.IDFacturaComunitariaTypeIDEmisorFactura
-                    If oBienInversion.ibi_ge1_em = 64 Then
+                    If oBienInversion.ibi_ge1_em = SysTipos.GeoCountry.valEspana Then
                         .IDEmisorFactura.Item = oBienInversion.ibi_eminif
                     Else
                         ' A cancellation identifies the invoice without the emitter name. A non-64
@@ -341,7 +341,7 @@ Namespace Aeat
                     ' Code 64 sends the emitter as a bare NIF string. Any other code needs a
                     ' mapped country: ArabaBienInversionGetPais must find a matching CountryType2
                     ' member for it.
-                    If oBienInversion.ibi_ge1_em = 64 Then
+                    If oBienInversion.ibi_ge1_em = SysTipos.GeoCountry.valEspana Then
                         .IDEmisorFactura.Item = oBienInversion.ibi_eminif
                     Else
                         .IDEmisorFactura.Item = New alvirioArabaServiceBienesInversion.IDOtroType With {.CodigoPaisSpecified = True, .CodigoPais = ArabaBienInversionGetPais(oBienInversion.ibi_ge1_em), .IDType = CType(oBienInversion.ibi_std_em - 1, alvirioArabaServiceBienesInversion.PersonaFisicaJuridicaIDTypeType), .ID = oBienInversion.ibi_eminif}
@@ -498,7 +498,7 @@ Namespace Aeat
                             ibi_std_em = CType(.IDType + 1, Byte)
                         End With
                     Else
-                        ge1_em = 64
+                        ge1_em = SysTipos.GeoCountry.valEspana
                         eminif = CType(oAlvirioFactura.IDFactura.IDEmisorFactura.Item, String)
                         ibi_std_em = 1
                     End If

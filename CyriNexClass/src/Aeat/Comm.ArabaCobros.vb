@@ -425,7 +425,7 @@ Partial Public Class ETAeat
                         ' the Find below can match icm_ge1_re on records that were loaded by the
                         ' query.
                         If TypeOf row.Contraparte.Item IsNot alvirioArabaServiceOpTributarias.IDOtroType Then
-                            nRecGEC = 64
+                            nRecGEC = SysTipos.GeoCountry.valEspana
                             iContraparte = CStr(row.Contraparte.Item)
                         Else
                             'https://www.agenciatributaria.es/AEAT_docs/Modelos_y_formularios/Suministro_inmediato_de_informacion/Diseno_registro/Registro_llevanza/Cobros-pagos_dinero_efectivo_de_bienes/Diseno_registro_LR_cobros_y_pagos_en_metalico.pdf

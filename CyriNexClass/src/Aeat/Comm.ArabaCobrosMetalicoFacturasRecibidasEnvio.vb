@@ -120,7 +120,7 @@ Partial Public Class ETAeat
                         strAlvirioNif = oRespCobroMetalico.Contraparte.Item
                         ' A bare NIF means a domestic counterpart, mapped back to 64, the value
                         ' the request builders treat as domestic.
-                        shPais = 64
+                        shPais = SysTipos.GeoCountry.valEspana
                     End If
                     ' Buscamos el registro de factura arreglado para editar los errores.
                     osiiCobroMetalico = oParams.lstCobrosMetalico.Find(Function(x) x.aeatNifContraparte = strAlvirioNif And x.aeatCodPaisContraparte = shPais And x.icm_year = strEjercicio)
@@ -190,7 +190,7 @@ Partial Public Class ETAeat
                     If Not String.IsNullOrEmpty(oCobroMetalico.icm_nifrep) Then .NIFRepresentante = oCobroMetalico.icm_nifrep
                     ' 64 sends a plain NIF. Any other country goes as IDOtro with country code and
                     ' ID type.
-                    If oCobroMetalico.icm_ge1_re = 64 Then
+                    If oCobroMetalico.icm_ge1_re = SysTipos.GeoCountry.valEspana Then
                         .Item = oCobroMetalico.icm_recnif
 
                     Else    ' Cliente extranjero
@@ -232,7 +232,7 @@ Partial Public Class ETAeat
                     .NombreRazon = oCobroMetalico.icm_recnom
                 }
                 If Not String.IsNullOrEmpty(oCobroMetalico.icm_nifrep) Then oContraparte.NIFRepresentante = oCobroMetalico.icm_nifrep
-                If oCobroMetalico.icm_ge1_re = 64 Then
+                If oCobroMetalico.icm_ge1_re = SysTipos.GeoCountry.valEspana Then
                     oContraparte.Item = oCobroMetalico.icm_recnif
                 Else    ' Cliente extranjero
                     oContraparte.Item = New alvirioArabaServiceOpTributarias.IDOtroType With {
@@ -375,7 +375,7 @@ Partial Public Class ETAeat
                             oIDOtro = Nothing
                         Else
                             strAlvirioNif = oFactRecibidaRpta.IDFactura.IDEmisorFactura.Item
-                            shPais = 64
+                            shPais = SysTipos.GeoCountry.valEspana
                         End If
 
                         ' The key is trimmed NIF, issuer country and issue date only. Two invoices
@@ -504,7 +504,7 @@ Partial Public Class ETAeat
                             oIDOtro = Nothing
                         Else
                             strAlvirioNif = oFactRecibidaRpta.IDFactura.IDEmisorFactura.Item
-                            shPais = 64
+                            shPais = SysTipos.GeoCountry.valEspana
                         End If
 
                         ' Same matching key as for alta, so same-day invoices from one issuer

@@ -118,7 +118,7 @@ Namespace Aeat
         DateTime.TryParse(oAlvirioFactura.IDFactura.FechaExpedicionFacturaEmisor, Result.ife_facdat)
         Result.ife_eminum = oAlvirioFactura.IDFactura.NumSerieFacturaEmisor
         Result.ife_eminif = oAlvirioFactura.IDFactura.IDEmisorFactura.NIF
-        Result.ife_ge1_em = 64
+        Result.ife_ge1_em = SysTipos.GeoCountry.valEspana
         DateTime.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, Result.aeatFechaPresentacion)
         DateTime.TryParse(oAlvirioFactura.EstadoFactura.TimestampUltimaModificacion, Result.aeatFechaUltimaModificacion)
         Result.aeatErrorCodigo = oAlvirioFactura.EstadoFactura.CodigoErrorRegistro
@@ -262,7 +262,7 @@ Namespace Aeat
               End With
             Else
               Result.ife_recnif = CStr(oAlvirioFactura.DatosFacturaEmitida.Contraparte.Item)
-              Result.ife_ge1_re = 64
+              Result.ife_ge1_re = SysTipos.GeoCountry.valEspana
             End If
           End If
           ' The name is copied whenever a counterparty exists, even if its identifier is Nothing.

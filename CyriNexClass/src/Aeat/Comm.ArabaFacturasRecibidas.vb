@@ -40,7 +40,7 @@ Namespace Aeat
                 oFact.IDFactura.IDEmisorFactura = New alvirioArabaServiceFactRecibidas.IDFacturaRecibidaTypeIDEmisorFactura
                 ' An emitter with ifr_ge1_em 64 is sent as a plain NIF string. Any other value
                 ' sends an IDOtro with country, id type and id.
-                If oFacturaRecibida.ifr_ge1_em = 64 Then
+                If oFacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                     oFact.IDFactura.IDEmisorFactura.Item = oFacturaRecibida.ifr_eminif
                 Else
                     With oFact.IDFactura.IDEmisorFactura
@@ -102,7 +102,7 @@ Namespace Aeat
                 If Not String.IsNullOrEmpty(oFacturaRecibida.ifr_emirep) Then oFact.FacturaRecibida.Contraparte.NIFRepresentante = oFacturaRecibida.ifr_emirep
                 ' The counterparty uses the same rule as the emitter ID above: 64 sends a plain
                 ' NIF, any other value sends an IDOtro.
-                If oFacturaRecibida.ifr_ge1_em = 64 Then
+                If oFacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                     oFact.FacturaRecibida.Contraparte.Item = oFacturaRecibida.ifr_eminif
                 Else
                     With oFact.FacturaRecibida.Contraparte
@@ -239,7 +239,7 @@ Namespace Aeat
                     .IDEmisorFactura = New alvirioArabaServiceFactRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura
                     .IDEmisorFactura.NombreRazon = oFactura.ifr_eminom
                     ' Same rule for identifying the emitter as when registering the invoice.
-                    If oFactura.ifr_ge1_em = 64 Then
+                    If oFactura.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                         .IDEmisorFactura.Item = oFactura.ifr_eminif
                     Else
                         .IDEmisorFactura.Item = New alvirioArabaServiceFactRecibidas.IDOtroType With {

@@ -70,7 +70,7 @@ Partial Public Class ETAeat
             oFldrec.ifr_recnif = oAlvirioFactura.DatosPresentacion.NIFPresentador
             ' The receiver gets the same fixed country code 64 and document type 1 that a
             ' plain-NIF counterparty gets below.
-            oFldrec.ifr_ge1_re = 64
+            oFldrec.ifr_ge1_re = SysTipos.GeoCountry.valEspana
             oFldrec.ifr_std_re = 1
 
             Date.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, oFldrec.aeatFechaPresentacion)
@@ -118,7 +118,7 @@ Partial Public Class ETAeat
                         oAlvirioIDOtroType = Nothing
                     Else
                         oFldrec.ifr_eminif = CType(oAlvirioFactura.DatosFacturaRecibida.Contraparte.Item, String)
-                        oFldrec.ifr_ge1_em = 64
+                        oFldrec.ifr_ge1_em = SysTipos.GeoCountry.valEspana
                     End If
                 End If
                 oFldrec.ifr_eminom = oAlvirioFactura.DatosFacturaRecibida.Contraparte.NombreRazon

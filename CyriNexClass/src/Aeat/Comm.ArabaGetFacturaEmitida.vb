@@ -107,7 +107,7 @@ Partial Public Class ETAeat
                 ' When ife_ge1_re is 64, the recipient NIF is sent as a plain string. Any other
                 ' value sends an IDOtro built from the country code, the ID type (ife_std_re - 1)
                 ' and the same identifier.
-                If oFacturaEmitida.ife_ge1_re = 64 Then
+                If oFacturaEmitida.ife_ge1_re = SysTipos.GeoCountry.valEspana Then
                     oEmitida.FacturaExpedida.Contraparte.Item = oFacturaEmitida.ife_recnif
                 Else
                     oEmitida.FacturaExpedida.Contraparte.Item = New alvirioArabaServiceFactEmitidas.IDOtroType With {.CodigoPaisSpecified = True, .CodigoPais = ArabaEmitidasGetPais(oFacturaEmitida.ife_ge1_re), .IDType = oFacturaEmitida.ife_std_re - 1, .ID = oFacturaEmitida.ife_recnif}

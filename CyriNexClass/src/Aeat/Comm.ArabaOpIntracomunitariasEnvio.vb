@@ -42,7 +42,7 @@ Namespace Aeat
                     ' Anything that is not IDOtroType is stored with country 64 and document type
                     ' 1.
                     If oAlvirioFactura.IDFactura.IDEmisorFactura.Item.GetType IsNot GetType(CyriNexClass.alvirioArabaServiceOpIntracomunitarias.IDOtroType) Then
-                        pais = 64 ' Cod. Pais España
+                        pais = SysTipos.GeoCountry.valEspana ' Cod. Pais España
                         doc = oAlvirioFactura.IDFactura.IDEmisorFactura.Item
                         type = 1 ' ST_NIF
                     Else
@@ -66,7 +66,7 @@ Namespace Aeat
                     ' Receptor
                     .iop_recnom = oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.NombreRazon
                     If oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.Item.GetType IsNot GetType(CyriNexClass.alvirioArabaServiceOpIntracomunitarias.IDOtroType) Then
-                        pais = 64 ' Cod. Pais España
+                        pais = SysTipos.GeoCountry.valEspana ' Cod. Pais España
                         doc = oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.Item
                         type = 1 ' ST_NIF
                     Else
@@ -188,7 +188,7 @@ Namespace Aeat
                         Dim pais As Short
                         Dim type As Byte
                         If oLinea.IDFactura.IDEmisorFactura.Item.GetType IsNot GetType(CyriNexClass.alvirioArabaServiceOpIntracomunitarias.IDOtroType) Then
-                            pais = 64 ' Cod. Pais España
+                            pais = SysTipos.GeoCountry.valEspana ' Cod. Pais España
                             doc = oLinea.IDFactura.IDEmisorFactura.Item
                             type = 1 ' ST_NIF
                         Else
@@ -299,7 +299,7 @@ Namespace Aeat
 
                         Dim pais As Short
                         If oLinea.IDFactura.IDEmisorFactura.Item.GetType IsNot GetType(CyriNexClass.alvirioArabaServiceOpIntracomunitarias.IDOtroType) Then
-                            pais = 64 ' Cod. Pais España
+                            pais = SysTipos.GeoCountry.valEspana ' Cod. Pais España
                             doc = oLinea.IDFactura.IDEmisorFactura.Item
                         Else
                             Dim iDOtroType As CyriNexClass.alvirioArabaServiceOpIntracomunitarias.IDOtroType = CType(oLinea.IDFactura.IDEmisorFactura.Item, CyriNexClass.alvirioArabaServiceOpIntracomunitarias.IDOtroType)
@@ -354,7 +354,7 @@ Namespace Aeat
                     .IDFactura.IDEmisorFactura = New CyriNexClass.alvirioArabaServiceOpIntracomunitarias.IDFacturaComunitariaTypeIDEmisorFactura()
                     ' Country 64 sends the issuer as a plain NIF string. Any other country sends
                     ' IDOtroType with the ISO code and the zero-based IDType.
-                    If oOpIntracom.iop_ge1_em = 64 Then
+                    If oOpIntracom.iop_ge1_em = SysTipos.GeoCountry.valEspana Then
                         .IDFactura.IDEmisorFactura.Item = oOpIntracom.iop_eminif
                     Else
                         With .IDFactura.IDEmisorFactura
@@ -391,7 +391,7 @@ Namespace Aeat
                     .IDFactura.NumSerieFacturaEmisor = oOpIntracom.iop_eminum
                     .IDFactura.IDEmisorFactura = New CyriNexClass.alvirioArabaServiceOpIntracomunitarias.IDFacturaComunitariaTypeIDEmisorFactura()
                     .IDFactura.IDEmisorFactura.NombreRazon = oOpIntracom.iop_eminom
-                    If oOpIntracom.iop_ge1_em = 64 Then
+                    If oOpIntracom.iop_ge1_em = SysTipos.GeoCountry.valEspana Then
                         .IDFactura.IDEmisorFactura.Item = oOpIntracom.iop_eminif
                     Else
                         With .IDFactura.IDEmisorFactura
@@ -414,7 +414,7 @@ Namespace Aeat
                     End If
                     ' The counterparty follows the same rule as the issuer: 64 sends a plain NIF,
                     ' anything else sends IDOtroType.
-                    If oOpIntracom.iop_ge1_re = 64 Then
+                    If oOpIntracom.iop_ge1_re = SysTipos.GeoCountry.valEspana Then
                         .Contraparte.Item = oOpIntracom.iop_recnif
                     Else
                         With .Contraparte

@@ -87,7 +87,7 @@ Namespace Aeat
                         ' a plain NIF item. It changes only when the counterpart carries an
                         ' IDOtroType, which supplies its own CodigoPais.
                         If Not oLinea.Contraparte.GetType Is GetType(alvirioArabaServiceOpTributarias.IDOtroType) Then
-                            nPais = 64
+                            nPais = SysTipos.GeoCountry.valEspana
                             If oLinea.Contraparte.Item.GetType Is GetType(alvirioArabaServiceOpTributarias.PersonaFisicaJuridicaType) Then
                                 With CType(oLinea.Contraparte.Item, alvirioArabaServiceOpTributarias.PersonaFisicaJuridicaType)
                                     sNif = .Item.ToString
@@ -157,7 +157,7 @@ Namespace Aeat
                 Dim oContraparte As New alvirioArabaServiceOpTributarias.PersonaFisicaJuridicaType With {
                     .NombreRazon = oOpSeguro.ios_recnom}
                 If Not String.IsNullOrEmpty(oOpSeguro.ios_nifrep) Then oContraparte.NIFRepresentante = oOpSeguro.ios_nifrep
-                If oOpSeguro.ios_ge1_re = 64 Then
+                If oOpSeguro.ios_ge1_re = SysTipos.GeoCountry.valEspana Then
                     oContraparte.Item = oOpSeguro.ios_recnif
                 Else
                     oContraparte.Item = New alvirioArabaServiceOpTributarias.IDOtroType With {
@@ -316,7 +316,7 @@ Namespace Aeat
                 oFra.iav_factot = alvirioGetValue(oAlvirioSeguro.DatosAgenciasViajes.ImporteTotal)
                 oFra.iav_year = nEjercicio
                 oFra.iav_eminif = oAlvirioSeguro.DatosPresentacion.NIFPresentador
-                oFra.iav_ge1_em = 64
+                oFra.iav_ge1_em = SysTipos.GeoCountry.valEspana
                 ' A timestamp that does not parse leaves DateTime.MinValue in the field.
                 DateTime.TryParse(oAlvirioSeguro.DatosPresentacion.TimestampPresentacion, oFra.aeatFechaPresentacion)
                 DateTime.TryParse(oAlvirioSeguro.EstadoAgenciasViajes.TimestampUltimaModificacion, oFra.aeatFechaUltimaModificacion)
@@ -339,7 +339,7 @@ Namespace Aeat
                             End With
                         Else
                             oFra.iav_recnif = CStr(oAlvirioSeguro.DatosAgenciasViajes.Contraparte.Item)
-                            oFra.iav_ge1_re = 64
+                            oFra.iav_ge1_re = SysTipos.GeoCountry.valEspana
                         End If
                     End If
                     oFra.iav_recnom = oAlvirioSeguro.DatosAgenciasViajes.Contraparte.NombreRazon

@@ -101,7 +101,7 @@ Partial Public Class ETAeat
                     ' same value ArabaGetPagoRecibida checks to send a plain NIF, so the lookup
                     ' below can match.
                     If oRes.IDFactura.IDEmisorFactura.Item.GetType IsNot GetType(alvirioArabaServicePagoRecibidas.IDOtroType) Then
-                        rC_eminom = 64
+                        rC_eminom = SysTipos.GeoCountry.valEspana
                         TaxPayerNIF = CStr(oRes.IDFactura.IDEmisorFactura.Item)
                     Else
                         With DirectCast(oRes.IDFactura.IDEmisorFactura.Item, alvirioArabaServicePagoRecibidas.IDOtroType)
@@ -153,7 +153,7 @@ Partial Public Class ETAeat
                 .NombreRazon = oPago.P_FacturaRecibida.ifr_eminom
             }
 
-            If oPago.P_FacturaRecibida.ifr_ge1_em = 64 Then
+            If oPago.P_FacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                 rEmisor.Item = oPago.P_FacturaRecibida.ifr_eminif
             Else
                 rEmisor.Item = New alvirioArabaServicePagoRecibidas.IDOtroType With {
@@ -375,7 +375,7 @@ Partial Public Class ETAeat
             oSeguro.ios_year = nEjercicio
             oSeguro.ios_eminif = oAlvirioSeguro.DatosPresentacion.NIFPresentador
             ' The presenter's NIF is stored as issuer, always with 64.
-            oSeguro.ios_ge1_em = 64
+            oSeguro.ios_ge1_em = SysTipos.GeoCountry.valEspana
 
             Date.TryParse(oAlvirioSeguro.DatosPresentacion.TimestampPresentacion, oSeguro.aeatFechaPresentacion)
             Date.TryParse(oAlvirioSeguro.EstadoOperacionesSeguros.TimestampUltimaModificacion, oSeguro.aeatFechaUltimaModificacion)
@@ -402,7 +402,7 @@ Partial Public Class ETAeat
 
                     Else
                         oSeguro.ios_recnif = CStr(oAlvirioSeguro.DatosOperacionesSeguros.Contraparte.Item)
-                        oSeguro.ios_ge1_re = 64
+                        oSeguro.ios_ge1_re = SysTipos.GeoCountry.valEspana
                     End If
 
                 End If
@@ -499,7 +499,7 @@ Partial Public Class ETAeat
                     ' Same split as on sending: a non-IDOtroType counterpart is a NIF string with
                     ' 64. Otherwise the country comes from its code.
                     If Not TypeOf oRes.Contraparte.Item Is alvirioArabaServiceOpTributarias.IDOtroType Then
-                        ioh_recgtyp = 64
+                        ioh_recgtyp = SysTipos.GeoCountry.valEspana
                         ioh_recgnum = CStr(oRes.Contraparte.Item)
                     Else
                         With DirectCast(oRes.Contraparte.Item, alvirioArabaServiceOpTributarias.IDOtroType)

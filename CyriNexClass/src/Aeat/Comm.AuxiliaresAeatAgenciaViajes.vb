@@ -269,7 +269,7 @@ Namespace Aeat
                 oAgenciaViajes.iav_year = nEjercicio
                 oAgenciaViajes.iav_eminif = oAlvirioSeguro.DatosPresentacion.NIFPresentador
                 ' Issuer country is always set to 64 for records read back from the service.
-                oAgenciaViajes.iav_ge1_em = 64
+                oAgenciaViajes.iav_ge1_em = SysTipos.GeoCountry.valEspana
                 ' A timestamp that fails to parse leaves the date at DateTime's default value.
                 DateTime.TryParse(oAlvirioSeguro.DatosPresentacion.TimestampPresentacion, oAgenciaViajes.aeatFechaPresentacion)
                 DateTime.TryParse(oAlvirioSeguro.EstadoAgenciasViajes.TimestampUltimaModificacion, oAgenciaViajes.aeatFechaUltimaModificacion)
@@ -290,7 +290,7 @@ Namespace Aeat
                             ' A plain NIF counterpart is given country 64, the same value
                             ' AeatGetAgenciaViajes tests for when choosing a bare NIF.
                             oAgenciaViajes.iav_recnif = oAlvirioSeguro.DatosAgenciasViajes.Contraparte.Item
-                            oAgenciaViajes.iav_ge1_re = 64
+                            oAgenciaViajes.iav_ge1_re = SysTipos.GeoCountry.valEspana
                         End If
                     End If
                     ' The name is read whenever a counterpart exists, even if it carries no
@@ -374,7 +374,7 @@ Namespace Aeat
                         ' Any counterpart that is not an IDOtroType is read as a plain NIF with
                         ' country 64. This mirrors how AeatGetAgenciaViajes builds it.
                         If TypeOf oRespLinea.Contraparte.Item IsNot alvirioServiceOpTributarias.IDOtroType Then
-                            Pais = 64
+                            Pais = SysTipos.GeoCountry.valEspana
                             NumIdent = oRespLinea.Contraparte.Item
                         Else
                             Dim oIdentCnt As alvirioServiceOpTributarias.IDOtroType = CType(oRespLinea.Contraparte.Item, alvirioServiceOpTributarias.IDOtroType)
@@ -477,7 +477,7 @@ Namespace Aeat
                     Dim lModif As Boolean
                     For Each oRespLinea As alvirioServiceOpTributarias.RespuestaAgenciasViajesBajaType In oRespuesta.RespuestaLinea
                         If TypeOf oRespLinea.Contraparte.Item IsNot alvirioServiceOpTributarias.IDOtroType Then
-                            Pais = 64
+                            Pais = SysTipos.GeoCountry.valEspana
                             NumIdent = oRespLinea.Contraparte.Item
                         Else
                             Dim oIdentCnt As alvirioServiceOpTributarias.IDOtroType = CType(oRespLinea.Contraparte.Item, alvirioServiceOpTributarias.IDOtroType)
@@ -535,7 +535,7 @@ Namespace Aeat
                     End If
                     ' Country 64 sends the identifier as a bare NIF; every other country goes as
                     ' an IDOtroType.
-                    If oAgenciaViajes.iav_ge1_re = 64 Then
+                    If oAgenciaViajes.iav_ge1_re = SysTipos.GeoCountry.valEspana Then
                         oReceptor.Item = oAgenciaViajes.iav_recnif
                     Else
                         ' CodigoPaisSpecified must be True, or XmlSerializer omits the country

@@ -109,7 +109,7 @@ Namespace Aeat
 						' mirrors BizkaiaGetAgenciaViajes, which sends a bare NIF only when
 						' iav_ge1_re is 64.
 						If Not TypeOf oRespuestaLn.Contraparte.Item Is alvirioBizkaiaServiceOpTributarias.IDOtroType Then
-							paisIso = 64
+							paisIso = SysTipos.GeoCountry.valEspana
 							nif = oRespuestaLn.Contraparte.Item
 						Else
 							Dim IDOtro As alvirioBizkaiaServiceOpTributarias.IDOtroType = oRespuestaLn.Contraparte.Item
@@ -225,7 +225,7 @@ Namespace Aeat
 						Dim op As CyriNexClass.Facturas.AgenciaViajes
 
 						If Not TypeOf oRespuestaLn.Contraparte.Item Is alvirioBizkaiaServiceOpTributarias.IDOtroType Then
-							paisIso = 64
+							paisIso = SysTipos.GeoCountry.valEspana
 							nif = oRespuestaLn.Contraparte.Item
 						Else
 							Dim IDOtro As alvirioBizkaiaServiceOpTributarias.IDOtroType = oRespuestaLn.Contraparte.Item
@@ -282,7 +282,7 @@ Namespace Aeat
 					' from the request.
 					If Not String.IsNullOrEmpty(oAgenciaViajes.iav_nifrep) Then oIFJ.NIFRepresentante = oAgenciaViajes.iav_nifrep
 
-					If oAgenciaViajes.iav_ge1_re = 64 Then
+					If oAgenciaViajes.iav_ge1_re = SysTipos.GeoCountry.valEspana Then
 						oIFJ.Item = oAgenciaViajes.iav_recnif
 					Else
 						' IDType is one below iav_std_re, so a stored 2 is sent as enum ordinal 1.
@@ -386,7 +386,7 @@ Namespace Aeat
 						DateTime.TryParse(oRespuestaLn.IDFactura.FechaExpedicionFacturaEmisor, fechaExpedicion)
 
 						If oRespuestaLn.IDFactura.IDEmisorFactura.Item.GetType IsNot GetType(alvirioBizkaiaServiceBienesInversion.IDOtroType) Then
-							paisIso = 64
+							paisIso = SysTipos.GeoCountry.valEspana
 							nif = oRespuestaLn.IDFactura.IDEmisorFactura.Item
 							std = 1
 						Else
@@ -493,7 +493,7 @@ Namespace Aeat
 						DateTime.TryParse(oRespuestaLn.IDFactura.FechaExpedicionFacturaEmisor, fechaExpedicion)
 
 						If oRespuestaLn.IDFactura.IDEmisorFactura.Item.GetType IsNot GetType(alvirioBizkaiaServiceBienesInversion.IDOtroType) Then
-							paisIso = 64
+							paisIso = SysTipos.GeoCountry.valEspana
 							nif = oRespuestaLn.IDFactura.IDEmisorFactura.Item
 						Else
 							Dim IDOtro As alvirioBizkaiaServiceBienesInversion.IDOtroType = oRespuestaLn.IDFactura.IDEmisorFactura.Item

@@ -31,7 +31,7 @@ Partial Public Class ETAeat
             oLRFactura.IDFactura.IDEmisorFactura = New alvirioBizkaiaServiceBienesInversion.IDFacturaComunitariaTypeIDEmisorFactura
             ' Country id 64 is sent as a bare NIF string. Any other country goes as IDOtroType,
             ' and BizkaiaBienInversion2BienInversion maps a bare NIF back to 64.
-            If oBienInversion.ibi_ge1_em = 64 Then
+            If oBienInversion.ibi_ge1_em = SysTipos.GeoCountry.valEspana Then
                 oLRFactura.IDFactura.IDEmisorFactura.Item = oBienInversion.ibi_eminif
             Else
                 With oLRFactura.IDFactura.IDEmisorFactura
@@ -64,7 +64,7 @@ Partial Public Class ETAeat
             oLRFactura.IDFactura.NumSerieFacturaEmisor = oBienInversion.ibi_eminum
             oLRFactura.IDFactura.IDEmisorFactura = New alvirioBizkaiaServiceBienesInversion.IDFacturaComunitariaTypeIDEmisorFactura
             oLRFactura.IDFactura.IDEmisorFactura.NombreRazon = oBienInversion.ibi_eminom
-            If oBienInversion.ibi_ge1_em = 64 Then
+            If oBienInversion.ibi_ge1_em = SysTipos.GeoCountry.valEspana Then
                 oLRFactura.IDFactura.IDEmisorFactura.Item = oBienInversion.ibi_eminif
             Else
                 With oLRFactura.IDFactura.IDEmisorFactura
@@ -200,7 +200,7 @@ Partial Public Class ETAeat
             Else
                 ' A bare NIF is stored as country 64 with id type 1, matching what the send side
                 ' treats as a plain NIF.
-                nPais = 64
+                nPais = SysTipos.GeoCountry.valEspana
                 alvirioNif = oAlvirioFactura.IDFactura.IDEmisorFactura.Item
                 nTypeId = 1
             End If

@@ -95,7 +95,7 @@ Partial Public Class ETAeat
             oCobroMetalico.icm_year = nEjercicio
             oCobroMetalico.icm_eminif = oAlvirioFactura.DatosPresentacion.NIFPresentador
             ' The issuer country is always 64 for queried records.
-            oCobroMetalico.icm_ge1_em = 64
+            oCobroMetalico.icm_ge1_em = SysTipos.GeoCountry.valEspana
 
             ' On a failed parse, TryParse leaves the field at Date.MinValue.
             Date.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, oCobroMetalico.aeatFechaPresentacion)
@@ -117,7 +117,7 @@ Partial Public Class ETAeat
                         oContraparte = Nothing
                     Else
                         oCobroMetalico.icm_recnif = oAlvirioFactura.DatosCobroMetalico.Contraparte.Item
-                        oCobroMetalico.icm_ge1_re = 64
+                        oCobroMetalico.icm_ge1_re = SysTipos.GeoCountry.valEspana
                     End If
                 End If
                 ' The name is taken whenever a counterparty exists, even if its Item is empty.
@@ -207,7 +207,7 @@ Partial Public Class ETAeat
                 For Each linea In resp.RespuestaLinea
 
                     If (Not TypeOf linea.Contraparte.Item Is alvirioBizkaiaServiceOpTributarias.IDOtroType) Then
-                        nPais = 64
+                        nPais = SysTipos.GeoCountry.valEspana
                         sNif = linea.Contraparte.Item
                     Else
                         Dim oContraparte As alvirioBizkaiaServiceOpTributarias.IDOtroType = linea.Contraparte.Item
@@ -314,7 +314,7 @@ Partial Public Class ETAeat
                 For Each linea In resp.RespuestaLinea
 
                     If (Not TypeOf linea.Contraparte.Item Is alvirioBizkaiaServiceOpTributarias.IDOtroType) Then
-                        nPais = 64
+                        nPais = SysTipos.GeoCountry.valEspana
                         sNif = linea.Contraparte.Item
                     Else
                         Dim oContraparte As alvirioBizkaiaServiceOpTributarias.IDOtroType = linea.Contraparte.Item
@@ -371,7 +371,7 @@ Partial Public Class ETAeat
 
             ' The value 64 marks a counterparty sent as a plain NIF. It must stay the same value
             ' the query and reply matching assign, or round-tripped records switch to IDOtro.
-            If (oCobroMetalico.icm_ge1_re = 64) Then
+            If (oCobroMetalico.icm_ge1_re = SysTipos.GeoCountry.valEspana) Then
                 oLineaEmitida.Contraparte.Item = oCobroMetalico.icm_recnif
             Else
                 With oLineaEmitida.Contraparte
@@ -407,7 +407,7 @@ Partial Public Class ETAeat
                 oContraparte.NIFRepresentante = oCobroMetalico.icm_nifrep
             End If
 
-            If (oCobroMetalico.icm_ge1_re = 64) Then
+            If (oCobroMetalico.icm_ge1_re = SysTipos.GeoCountry.valEspana) Then
                 'Con nif
                 oContraparte.Item = oCobroMetalico.icm_recnif
             Else

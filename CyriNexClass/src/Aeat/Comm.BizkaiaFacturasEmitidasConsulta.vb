@@ -207,7 +207,7 @@ Namespace Aeat
                 Date.TryParse(oAlvirioFactura.IDFactura.FechaExpedicionFacturaEmisor, oFacturaEmitida.ife_facdat)
                 oFacturaEmitida.ife_eminum = oAlvirioFactura.IDFactura.NumSerieFacturaEmisor
                 oFacturaEmitida.ife_eminif = oAlvirioFactura.IDFactura.IDEmisorFactura.NIF
-                oFacturaEmitida.ife_ge1_em = 64
+                oFacturaEmitida.ife_ge1_em = SysTipos.GeoCountry.valEspana
                 Date.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, oFacturaEmitida.aeatFechaPresentacion)
                 Date.TryParse(oAlvirioFactura.EstadoFactura.TimestampUltimaModificacion, oFacturaEmitida.aeatFechaUltimaModificacion)
                 oFacturaEmitida.aeatErrorCodigo = oAlvirioFactura.EstadoFactura.CodigoErrorRegistro
@@ -390,7 +390,7 @@ Namespace Aeat
                             End With
                         Else
                             oFacturaEmitida.ife_recnif = CType(oAlvirioFactura.DatosFacturaEmitida.Contraparte.Item, String)
-                            oFacturaEmitida.ife_ge1_re = 64
+                            oFacturaEmitida.ife_ge1_re = SysTipos.GeoCountry.valEspana
                         End If
                     End If
                     ' The name is copied even when the counterpart carries no identifier.

@@ -40,7 +40,7 @@ Namespace Aeat
                     }
                 ' A Spanish issuer is sent as a bare NIF string. Any other issuer is sent as
                 ' IDOtro with a country code and a document type.
-                If oFactura.ifr_ge1_em = 64 Then
+                If oFactura.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                     LRBajaRecibidas.IDFactura.IDEmisorFactura.Item = (oFactura.ifr_eminif)
                 Else
                     LRBajaRecibidas.IDFactura.IDEmisorFactura.Item = New alvirioBizkaiaServiceFactRecibidas.IDOtroType With {
@@ -188,7 +188,7 @@ Namespace Aeat
                 End If
                 ' The receiver is always stored as a Spanish NIF, namely the presenter's NIF.
                 oFactura.ifr_recnif = oAlvirioFactura.DatosPresentacion.NIFPresentador
-                oFactura.ifr_ge1_re = 64
+                oFactura.ifr_ge1_re = SysTipos.GeoCountry.valEspana
                 oFactura.ifr_std_re = SysTipos.SysTipoDoc.valNIFIva
 
                 Date.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, oFactura.aeatFechaPresentacion)
@@ -231,7 +231,7 @@ Namespace Aeat
                         Else
                             'Resto de casos sin identificador de pais o con codigo de pais ESPAÑA
                             oFactura.ifr_eminif = oAlvirioFactura.DatosFacturaRecibida.Contraparte.Item
-                            oFactura.ifr_ge1_em = 64
+                            oFactura.ifr_ge1_em = SysTipos.GeoCountry.valEspana
                         End If
                     End If
                     ' The issuer name is set only from the counterparty block.
@@ -365,7 +365,7 @@ Namespace Aeat
                         Dim paisEmisor As Short
                         ' The issuer country is fixed to ES. Lines are matched only against
                         ' invoices whose issuer country is ES.
-                        paisEmisor = 64
+                        paisEmisor = SysTipos.GeoCountry.valEspana
                         ' A response line is matched by invoice number, issue date and issuer
                         ' country. Lines without a match are neither updated nor written.
                         Dim oFra As Facturas.Emitida = oParams.lstFacturas.Find(Function(f As Facturas.Emitida)
@@ -466,7 +466,7 @@ Namespace Aeat
                         Dim paisEmisor As Short
                         ' As with new invoices, only invoices whose issuer country is ES can match
                         ' a response line.
-                        paisEmisor = 64
+                        paisEmisor = SysTipos.GeoCountry.valEspana
                         Dim oFra As Facturas.Emitida = oParams.lstFacturas.Find(Function(f As Facturas.Emitida)
                                                                                     Return f.ife_faccod = oRespuesta.IDFactura.NumSerieFacturaEmisor AndAlso
                                                                                            f.ifr_facdex = fechaSolicitud AndAlso

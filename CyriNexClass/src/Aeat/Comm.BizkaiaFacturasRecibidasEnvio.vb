@@ -106,7 +106,7 @@ Namespace Aeat
                                         nPais = BizkaiaGetPaisIsoRecibidas(.CodigoPais)
                                     End With
                                 Else
-                                    nPais = 64 'Españita.
+                                    nPais = SysTipos.GeoCountry.valEspana 'Españita.
                                     sId = CType(oRespLinea.IDFactura.IDEmisorFactura.Item, String)
                                 End If
                                 ' Only invoices whose ifr_ejerci and ifr_period equal the year and
@@ -212,7 +212,7 @@ Namespace Aeat
                                         nPais = BizkaiaGetPaisIsoRecibidas(.CodigoPais)
                                     End With
                                 Else
-                                    nPais = 64 'Españita.
+                                    nPais = SysTipos.GeoCountry.valEspana 'Españita.
                                     sId = CType(oRespLinea.IDFactura.IDEmisorFactura.Item, String)
                                 End If
                                 ' Cancellations match on issuer country, NIF and invoice number
@@ -269,7 +269,7 @@ Namespace Aeat
                     .NumSerieFacturaEmisor = oFacturaRecibida.ifr_eminum
                 }
                 oFra.IDFactura.IDEmisorFactura = New alvirioBizkaiaServiceFactRecibidas.IDFacturaRecibidaTypeIDEmisorFactura
-                If oFacturaRecibida.ifr_ge1_em = 64 Then
+                If oFacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                     oFra.IDFactura.IDEmisorFactura.Item = oFacturaRecibida.ifr_eminif
                 Else
                     With oFra.IDFactura.IDEmisorFactura
@@ -330,7 +330,7 @@ Namespace Aeat
                 End If
                 ' This must use the same 64 / IDOtroType split as IDEmisorFactura above, so the
                 ' counterparty and the invoice ID identify the issuer the same way.
-                If oFacturaRecibida.ifr_ge1_em = 64 Then
+                If oFacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                     oPers.Item = oFacturaRecibida.ifr_eminif
                 Else
                     With oPers

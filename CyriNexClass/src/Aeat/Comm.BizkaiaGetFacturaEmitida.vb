@@ -163,7 +163,7 @@ Partial Public Class ETAeat
                 }
                 If Not String.IsNullOrEmpty(oFacturaEmitida.ife_clirep) Then mPersonaFisicaJuridica.NIFRepresentante = oFacturaEmitida.ife_clirep
                 ' NIF
-                If oFacturaEmitida.ife_ge1_re = 64 Then
+                If oFacturaEmitida.ife_ge1_re = SysTipos.GeoCountry.valEspana Then
                     ' Country code 64 sends the bare NIF; any other code sends IDOtro with the
                     ' country and a 1-based ID type.
                     mPersonaFisicaJuridica.Item = oFacturaEmitida.ife_recnif

@@ -112,7 +112,7 @@ Partial Public Class ETAeat
             If oAlvirioFactura.IDFactura.IDEmisorFactura.Item.[GetType] IsNot GetType(alvirioBizkaiaServiceOpIntracomunitarias.IDOtroType) Then
                 ' 64 is the country code kept for the plain-identifier form.
                 ' BizkaiaGetOpIntracomBaja tests the same value to choose which form to send.
-                nIdPais = 64
+                nIdPais = SysTipos.GeoCountry.valEspana
                 sIdEmFact = CType(oAlvirioFactura.IDFactura.IDEmisorFactura.Item, String)
                 nIdType = 1
             Else
@@ -133,7 +133,7 @@ Partial Public Class ETAeat
             oOpIntracom.iop_recnom = oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.NombreRazon
             ' Same two identifier forms as for the issuer, applied to the counterparty.
             If oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.Item.[GetType] IsNot GetType(alvirioBizkaiaServiceOpIntracomunitarias.IDOtroType) Then
-                nIdPais = 64
+                nIdPais = SysTipos.GeoCountry.valEspana
                 sIdEmFact = CType(oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.Item, String)
                 nIdType = 1
             Else
@@ -242,7 +242,7 @@ Partial Public Class ETAeat
                     ' BizkaiaOpIntracom2OpIntracom, so response lines can be matched to local
                     ' records.
                     If alvirioResppOpIntrac.IDFactura.IDEmisorFactura.Item.[GetType] IsNot GetType(alvirioBizkaiaServiceOpIntracomunitarias.IDOtroType) Then
-                        nIdPais = 64
+                        nIdPais = SysTipos.GeoCountry.valEspana
                         sIdEmFact = CType(alvirioResppOpIntrac.IDFactura.IDEmisorFactura.Item, String)
                         nIdType = 1
                     Else
@@ -349,7 +349,7 @@ Partial Public Class ETAeat
                     Dim nIdPais As Short
                     DateTime.TryParse(alvirioResppOpIntrac.IDFactura.FechaExpedicionFacturaEmisor, emittDate)
                     If alvirioResppOpIntrac.IDFactura.IDEmisorFactura.Item.[GetType] IsNot GetType(alvirioBizkaiaServiceOpIntracomunitarias.IDOtroType) Then
-                        nIdPais = 64
+                        nIdPais = SysTipos.GeoCountry.valEspana
                         sIdEmFact = CType(alvirioResppOpIntrac.IDFactura.IDEmisorFactura.Item, String)
                     Else
                         With CType(alvirioResppOpIntrac.IDFactura.IDEmisorFactura.Item, alvirioBizkaiaServiceOpIntracomunitarias.IDOtroType)
@@ -403,7 +403,7 @@ Partial Public Class ETAeat
             oLroiBaja.IDFactura.IDEmisorFactura = New alvirioBizkaiaServiceOpIntracomunitarias.IDFacturaComunitariaTypeIDEmisorFactura()
             ' Country 64 sends the bare identifier. Any other country sends an IDOtroType with
             ' country and ID type, the same rule used when reading records.
-            If oOpIntracom.iop_ge1_em = 64 Then
+            If oOpIntracom.iop_ge1_em = SysTipos.GeoCountry.valEspana Then
                 oLroiBaja.IDFactura.IDEmisorFactura.Item = oOpIntracom.iop_eminif
             Else
                 ' CodigoPaisSpecified must be True, or XmlSerializer omits CodigoPais from the

@@ -92,7 +92,7 @@ Namespace Aeat
                             ' A plain NIF carries no country, so 64 is assumed. This mirrors how
                             ' BizkaiaGetOpSeguro chooses the NIF form, and it lets the lookup
                             ' below match.
-                            pais = 64
+                            pais = SysTipos.GeoCountry.valEspana
                         End If
                         'buscar el error con estos parámetros
                         Dim oOpSeguro As OpSeguro = oParams.lstOpSeguro.Find(
@@ -195,7 +195,7 @@ Namespace Aeat
                             If rErr.Contraparte.Item.GetType Is GetType(PersonaFisicaJuridicaType) Then
                                 Dim o As PersonaFisicaJuridicaType = DirectCast(rErr.Contraparte.Item, PersonaFisicaJuridicaType)
                                 id = o.Item.ToString
-                                pais = 64
+                                pais = SysTipos.GeoCountry.valEspana
                                 o = Nothing
 
                             Else
@@ -206,7 +206,7 @@ Namespace Aeat
                                     o = Nothing
                                 Else
                                     id = rErr.Contraparte.Item.ToString
-                                    pais = 64
+                                    pais = SysTipos.GeoCountry.valEspana
                                 End If
                             End If
                         End If
@@ -263,7 +263,7 @@ Namespace Aeat
                 ' A value of 64 means the counterpart is sent as a plain NIF string. Any other
                 ' country is sent as IDOtroType. The response parsing above relies on this split
                 ' and uses 64 as the country for plain IDs.
-                If oOpSeguro.ios_ge1_re = 64 Then
+                If oOpSeguro.ios_ge1_re = SysTipos.GeoCountry.valEspana Then
                     p.Item = oOpSeguro.ios_recnif
                 Else
                     ' The stored ID type is one above the enum's ordinal. For example, an

@@ -37,7 +37,7 @@ Partial Public Class ETAeat
                 ' When ge1 is 64, the NIF is sent as a plain string. Any other value is sent as
                 ' IDOtroType with country, ID type and ID, and the same rule applies to the
                 ' counterpart below.
-                If oOpIntracom.iop_ge1_em = 64 Then
+                If oOpIntracom.iop_ge1_em = SysTipos.GeoCountry.valEspana Then
                     .IDEmisorFactura.Item = oOpIntracom.iop_eminif
                 Else
                     .IDEmisorFactura.Item = New alvirioBizkaiaServiceOpIntracomunitarias.IDOtroType With {
@@ -51,7 +51,7 @@ Partial Public Class ETAeat
             If oOpIntracom.iop_clirep IsNot Nothing AndAlso oOpIntracom.iop_clirep.Length > 0 Then
                 o.Contraparte.NIFRepresentante = oOpIntracom.iop_clirep
             End If
-            If oOpIntracom.iop_ge1_re = 64 Then
+            If oOpIntracom.iop_ge1_re = SysTipos.GeoCountry.valEspana Then
                 o.Contraparte.Item = oOpIntracom.iop_recnif
             Else
                 o.Contraparte.Item = New alvirioBizkaiaServiceOpIntracomunitarias.IDOtroType With {
@@ -174,7 +174,7 @@ Partial Public Class ETAeat
                             ib3_id = BizkaiaPagoRecibidasGetPaisIso(.CodigoPais)
                         End With
                     Else
-                        ib3_id = 64
+                        ib3_id = SysTipos.GeoCountry.valEspana
                         sNifEmisor = CStr(oRes.IDFactura.IDEmisorFactura.Item)
                     End If
                     ' Each response line is tied back to its payment by emitter NIF, invoice
@@ -214,7 +214,7 @@ Partial Public Class ETAeat
             o = New CyriNexClass.alvirioBizkaiaServicePagoRecibidas.LRPagosEmitidasType
             With o
                 Dim oIDFacturaRecibidaNombreBCTypeIDEmisorFactura As New alvirioBizkaiaServicePagoRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura With {.NombreRazon = oPago.P_FacturaRecibida.ifr_eminom}
-                If oPago.P_FacturaRecibida.ifr_ge1_em = 64 Then
+                If oPago.P_FacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                     oIDFacturaRecibidaNombreBCTypeIDEmisorFactura.Item = oPago.P_FacturaRecibida.ifr_eminif
                 Else
                     oIDFacturaRecibidaNombreBCTypeIDEmisorFactura.Item = New CyriNexClass.alvirioBizkaiaServicePagoRecibidas.IDOtroType() With {
@@ -392,7 +392,7 @@ Partial Public Class ETAeat
                 .ios_year = nEjercicio
                 ' The presenter NIF is stored as the emitter, with ge1 fixed at 64.
                 .ios_eminif = oAlvirioSeguro.DatosPresentacion.NIFPresentador
-                .ios_ge1_em = 64
+                .ios_ge1_em = SysTipos.GeoCountry.valEspana
                 sDate = oAlvirioSeguro.DatosPresentacion.TimestampPresentacion
                 ' Unparsable timestamps leave the date at DateTime.MinValue.
                 DateTime.TryParse(sDate, .aeatFechaPresentacion)
@@ -416,7 +416,7 @@ Partial Public Class ETAeat
                             End With
                         Else
                             .ios_recnif = CStr(oAlvirioSeguro.DatosOperacionesSeguros.Contraparte.Item)
-                            .ios_ge1_re = 64
+                            .ios_ge1_re = SysTipos.GeoCountry.valEspana
                         End If
                     End If
                     .ios_recnom = oAlvirioSeguro.DatosOperacionesSeguros.Contraparte.NombreRazon

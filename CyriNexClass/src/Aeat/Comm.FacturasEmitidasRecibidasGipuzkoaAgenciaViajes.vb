@@ -188,7 +188,7 @@ Partial Public Class ETAeat
 
 			' The presenter always gets country 64, which is also the value used for
 			' counterparties identified only by NIF.
-			aFra.iav_ge1_em = 64
+			aFra.iav_ge1_em = SysTipos.GeoCountry.valEspana
 
 			' When a timestamp does not parse, TryParse leaves the date at Date.MinValue.
 			Date.TryParse(oAlvirioSeguro.DatosPresentacion.TimestampPresentacion, aFra.aeatFechaPresentacion)
@@ -210,7 +210,7 @@ Partial Public Class ETAeat
 						End With
 					Else
 						aFra.iav_recnif = CStr(oAlvirioSeguro.DatosAgenciasViajes.Contraparte.Item)
-						aFra.iav_ge1_re = 64
+						aFra.iav_ge1_re = SysTipos.GeoCountry.valEspana
 					End If
 				End If
 				aFra.iav_recnom = oAlvirioSeguro.DatosAgenciasViajes.Contraparte.NombreRazon
@@ -302,7 +302,7 @@ Partial Public Class ETAeat
 					' Counterparty ids are built the same way as in the query mapping (foreign id
 					' and country, or NIF with country 64), so that replies match the stored rows.
 					If Not TypeOf oFra.Contraparte.Item Is alvirioGipuzkoaServiceOpTributarias.IDOtroType Then
-						nPaisRe = 64
+						nPaisRe = SysTipos.GeoCountry.valEspana
 						sRecNif = CStr(oFra.Contraparte.Item)
 					Else
 						With CType(oFra.Contraparte.Item, alvirioGipuzkoaServiceOpTributarias.IDOtroType)

@@ -90,7 +90,7 @@ Partial Public Class ETAeat
                         strNif = oCont.ID
                         intPais = GipuzkoaAgenciaViajesGetPaisIso(oCont.CodigoPais)
                     Else
-                        intPais = 64
+                        intPais = SysTipos.GeoCountry.valEspana
                         strNif = CType(oRespLin.Contraparte.Item, String)
                     End If
                     ' Find returns only the first match on year, country and counterparty NIF.
@@ -149,7 +149,7 @@ Partial Public Class ETAeat
                 If Not String.IsNullOrEmpty(oAgenciaViajes.iav_nifrep) Then
                     oCont.NIFRepresentante = oAgenciaViajes.iav_nifrep
                 End If
-                If oAgenciaViajes.iav_ge1_re = 64 Then
+                If oAgenciaViajes.iav_ge1_re = SysTipos.GeoCountry.valEspana Then
                     oCont.Item = oAgenciaViajes.iav_recnif
                 Else
                     oCont.Item = New alvirioGipuzkoaServiceOpTributarias.IDOtroType With {
@@ -251,7 +251,7 @@ Partial Public Class ETAeat
                         intIDEm = GipuzkoaBienInversionGetPaisIso(oCont.CodigoPais)
                         bytTipEm = oCont.IDType + 1
                     Else
-                        intIDEm = 64 'España
+                        intIDEm = SysTipos.GeoCountry.valEspana 'España
                         strIDEm = CType(oRespLin.IDFactura.IDEmisorFactura.Item, String)
                         bytTipEm = 1
                     End If
@@ -343,7 +343,7 @@ Partial Public Class ETAeat
                         strIDEm = oCont.ID
                         intIDEm = GipuzkoaBienInversionGetPaisIso(oCont.CodigoPais)
                     Else
-                        intIDEm = 64
+                        intIDEm = SysTipos.GeoCountry.valEspana
                         strIDEm = CType(oRespLin.IDFactura.IDEmisorFactura.Item, String)
                     End If
                     For Each oFra As Facturas.BienInversion In oParams.lstBienesInversion.FindAll(Function(oItem) oItem.ibi_eminif = strIDEm AndAlso oItem.ibi_facdat = datFecha AndAlso oItem.ibi_eminum = oRespLin.IDFactura.NumSerieFacturaEmisor)
@@ -389,7 +389,7 @@ Partial Public Class ETAeat
                 .IDFactura.IDEmisorFactura = New alvirioGipuzkoaServiceBienesInversion.IDFacturaComunitariaTypeIDEmisorFactura()
                 ' For the domestic country id, the issuer goes as a bare NIF. Any other country
                 ' goes as IDOtroType with an explicit country code.
-                If oBienInversion.ibi_ge1_em = 64 Then
+                If oBienInversion.ibi_ge1_em = SysTipos.GeoCountry.valEspana Then
                     .IDFactura.IDEmisorFactura.Item = oBienInversion.ibi_eminif
                 Else
                     .IDFactura.IDEmisorFactura.Item = New alvirioGipuzkoaServiceBienesInversion.IDOtroType With {
@@ -424,7 +424,7 @@ Partial Public Class ETAeat
                 .IDFactura.IDEmisorFactura = New alvirioGipuzkoaServiceBienesInversion.IDFacturaComunitariaTypeIDEmisorFactura() With {
                     .NombreRazon = oBienInversion.ibi_eminom
                 }
-                If oBienInversion.ibi_ge1_em = 64 Then
+                If oBienInversion.ibi_ge1_em = SysTipos.GeoCountry.valEspana Then
                     .IDFactura.IDEmisorFactura.Item = oBienInversion.ibi_eminif
                 Else
                     .IDFactura.IDEmisorFactura.Item = New alvirioGipuzkoaServiceBienesInversion.IDOtroType With {

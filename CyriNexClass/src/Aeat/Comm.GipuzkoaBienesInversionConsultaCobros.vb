@@ -124,7 +124,7 @@ Partial Public Class ETAeat
             Else
                 ' A plain NIF gets the fixed country id 64 and type 1, the same type that
                 ' IDOtroType's first member maps to.
-                nPais = 64
+                nPais = SysTipos.GeoCountry.valEspana
                 cNIF = CType(oAlvirioFactura.IDFactura.IDEmisorFactura.Item, String)
                 nTipo = 1
             End If

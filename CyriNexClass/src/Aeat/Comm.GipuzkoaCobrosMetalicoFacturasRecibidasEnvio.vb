@@ -33,7 +33,7 @@ Namespace Aeat
                 oCobroMetalico.icm_factot = alvirioGetValue(oAlvirioFactura.DatosCobroMetalico.ImporteTotal)
                 oCobroMetalico.icm_year = nEjercicio
                 oCobroMetalico.icm_eminif = oAlvirioFactura.DatosPresentacion.NIFPresentador
-                oCobroMetalico.icm_ge1_em = 64
+                oCobroMetalico.icm_ge1_em = SysTipos.GeoCountry.valEspana
 
                 ' TryParse leaves Date.MinValue when a timestamp is missing or unreadable.
                 Date.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, oCobroMetalico.aeatFechaPresentacion)
@@ -52,7 +52,7 @@ Namespace Aeat
                             oIdOtro = Nothing
                         Else
                             oCobroMetalico.icm_recnif = oAlvirioFactura.DatosCobroMetalico.Contraparte.Item
-                            oCobroMetalico.icm_ge1_re = 64
+                            oCobroMetalico.icm_ge1_re = SysTipos.GeoCountry.valEspana
                         End If
                     End If
                     oCobroMetalico.icm_recnom = oAlvirioFactura.DatosCobroMetalico.Contraparte.NombreRazon
@@ -143,7 +143,7 @@ Namespace Aeat
                             ' country 64 and an IDOtroType as its own country, so the lookup keys
                             ' match what was sent.
                             If Not TypeOf RespuestaFras.Contraparte.Item Is alvirioTicketBAIOps.IDOtroType Then
-                                nPais = 64
+                                nPais = SysTipos.GeoCountry.valEspana
                                 sNif = RespuestaFras.Contraparte.Item
                             Else
                                 Dim oIdOtro As alvirioTicketBAIOps.IDOtroType = RespuestaFras.Contraparte.Item
@@ -243,7 +243,7 @@ Namespace Aeat
                         For Each RespuestaFras As alvirioTicketBAIOps.RespuestaMetalicoBajaType In .RespuestaLinea
                             Dim oCobroMetalico As CobroMetalico
                             If Not TypeOf RespuestaFras.Contraparte.Item Is alvirioTicketBAIOps.IDOtroType Then
-                                nPais = 64
+                                nPais = SysTipos.GeoCountry.valEspana
                                 sNif = RespuestaFras.Contraparte.Item
                             Else
                                 Dim oIdOtro As alvirioTicketBAIOps.IDOtroType = RespuestaFras.Contraparte.Item
@@ -291,7 +291,7 @@ Namespace Aeat
                     If Not String.IsNullOrEmpty(oCobroMetalico.icm_nifrep) Then .Contraparte.NIFRepresentante = oCobroMetalico.icm_nifrep
                     ' Country 64 marks a counterpart sent as a plain NIF string. Any other country
                     ' is sent as IDOtroType with country, ID type and ID.
-                    If oCobroMetalico.icm_ge1_re = 64 Then
+                    If oCobroMetalico.icm_ge1_re = SysTipos.GeoCountry.valEspana Then
                         .Contraparte.Item = oCobroMetalico.icm_recnif
                     Else
                         With .Contraparte
@@ -320,7 +320,7 @@ Namespace Aeat
                     .ImporteTotal = alvirioImporte2String(oCobroMetalico.icm_factot, False)
                     Dim oCParte As New alvirioTicketBAIOps.PersonaFisicaJuridicaType With {.NombreRazon = oCobroMetalico.icm_recnom}
                     If Not String.IsNullOrEmpty(oCobroMetalico.icm_nifrep) Then oCParte.NIFRepresentante = oCobroMetalico.icm_nifrep
-                    If oCobroMetalico.icm_ge1_re = 64 Then
+                    If oCobroMetalico.icm_ge1_re = SysTipos.GeoCountry.valEspana Then
                         oCParte.Item = oCobroMetalico.icm_recnif
                     Else
                         With oCParte
@@ -424,7 +424,7 @@ Namespace Aeat
                         ' A plain string issuer is read as country 64, and an IDOtroType as its
                         ' own country, mirroring how the invoice was sent.
                         If Not RespuestaFras.IDFactura.IDEmisorFactura.Item.GetType Is GetType(alvirioTicketBAIFactRecib.IDOtroType) Then
-                            nPais = 64
+                            nPais = SysTipos.GeoCountry.valEspana
                             sNif = RespuestaFras.IDFactura.IDEmisorFactura.Item
                         Else
                             Dim oIdOtro As alvirioTicketBAIFactRecib.IDOtroType = RespuestaFras.IDFactura.IDEmisorFactura.Item

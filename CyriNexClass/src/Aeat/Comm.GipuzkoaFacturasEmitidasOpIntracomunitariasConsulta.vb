@@ -133,7 +133,7 @@ Partial Public Class ETAeat
             DateTime.TryParse(oAlvirioFactura.IDFactura.FechaExpedicionFacturaEmisor, oFactura.ife_facdat)
             oFactura.ife_eminum = oAlvirioFactura.IDFactura.NumSerieFacturaEmisor
             oFactura.ife_eminif = oAlvirioFactura.IDFactura.IDEmisorFactura.NIF
-            oFactura.ife_ge1_em = 64
+            oFactura.ife_ge1_em = SysTipos.GeoCountry.valEspana
             DateTime.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, oFactura.aeatFechaPresentacion)
             DateTime.TryParse(oAlvirioFactura.EstadoFactura.TimestampUltimaModificacion, oFactura.aeatFechaUltimaModificacion)
             oFactura.aeatErrorCodigo = oAlvirioFactura.EstadoFactura.CodigoErrorRegistro
@@ -269,7 +269,7 @@ Partial Public Class ETAeat
                         End With
                     Else
                         oFactura.ife_recnif = CStr(oAlvirioFactura.DatosFacturaEmitida.Contraparte.Item)
-                        oFactura.ife_ge1_re = 64
+                        oFactura.ife_ge1_re = SysTipos.GeoCountry.valEspana
                     End If
                 End If
                 ' The counterpart name is copied even when Item is Nothing.

@@ -96,7 +96,7 @@ Namespace Aeat
                         ' plain string is treated as country 64, which mirrors how the request is
                         ' built when ifr_ge1_em is 64.
                         If oEmisor.Item.GetType IsNot GetType(alvirioGipuzkoaServiceFactRecibidas.IDOtroType) Then
-                            eminif = 64 'España
+                            eminif = SysTipos.GeoCountry.valEspana 'España
                             eminid = CType(oEmisor.Item, String)
                         Else
                             Dim oID As alvirioGipuzkoaServiceFactRecibidas.IDOtroType = CType(oEmisor.Item, alvirioGipuzkoaServiceFactRecibidas.IDOtroType)
@@ -153,7 +153,7 @@ Namespace Aeat
                 .FechaExpedicionFacturaEmisor = oFacturaRecibida.ifr_facdex.ToString(alvirioDateFormat),
                 .NumSerieFacturaEmisor = oFacturaRecibida.ifr_eminum}
                 oLR.IDFactura.IDEmisorFactura = New alvirioGipuzkoaServiceFactRecibidas.IDFacturaRecibidaTypeIDEmisorFactura
-                If oFacturaRecibida.ifr_ge1_em = 64 Then
+                If oFacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                     oLR.IDFactura.IDEmisorFactura.Item = oFacturaRecibida.ifr_eminif
                 Else
                     oLR.IDFactura.IDEmisorFactura.Item = New alvirioGipuzkoaServiceFactRecibidas.IDOtroType With {
@@ -199,7 +199,7 @@ Namespace Aeat
                 Dim oContra As New alvirioGipuzkoaServiceFactRecibidas.PersonaFisicaJuridicaType With {
                 .NombreRazon = oFacturaRecibida.ifr_eminom}
                 If Not String.IsNullOrEmpty(oFacturaRecibida.ifr_emirep) Then oContra.NIFRepresentante = oFacturaRecibida.ifr_emirep
-                If oFacturaRecibida.ifr_ge1_em = 64 Then
+                If oFacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                     oContra.Item = oFacturaRecibida.ifr_eminif
                 Else
                     oContra.Item = New alvirioGipuzkoaServiceFactRecibidas.IDOtroType With {
@@ -317,7 +317,7 @@ Namespace Aeat
                 o.PeriodoLiquidacion = GipuzkoaGetFacturaRecibidaPeriodoLiquidacion(oFactura.ifr_ejerci, oFactura.ifr_period, False)
                 o.IDFactura.IDEmisorFactura = New alvirioGipuzkoaServiceFactRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura With {
                 .NombreRazon = oFactura.ifr_eminom}
-                If oFactura.ifr_ge1_em = 64 Then
+                If oFactura.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                     o.IDFactura.IDEmisorFactura.Item = oFactura.ifr_eminif
                 Else
                     Dim oID As New alvirioGipuzkoaServiceFactRecibidas.IDOtroType With {

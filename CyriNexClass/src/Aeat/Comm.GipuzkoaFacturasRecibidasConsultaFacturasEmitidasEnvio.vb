@@ -61,7 +61,7 @@ Namespace Aeat
                 ' The receiver is taken from the presenter's NIF. Its country and document type
                 ' are fixed values, not read from the reply.
                 oFacturaRecibida.ifr_recnif = oAlvirioFactura.DatosPresentacion.NIFPresentador
-                oFacturaRecibida.ifr_ge1_re = 64
+                oFacturaRecibida.ifr_ge1_re = SysTipos.GeoCountry.valEspana
                 oFacturaRecibida.ifr_std_re = 1
                 '
                 Date.TryParse(oAlvirioFactura.DatosPresentacion.TimestampPresentacion, oFacturaRecibida.aeatFechaPresentacion)
@@ -106,7 +106,7 @@ Namespace Aeat
                             oIDOtroType = Nothing
                         Else
                             oFacturaRecibida.ifr_eminif = CStr(oAlvirioFactura.DatosFacturaRecibida.Contraparte.Item)
-                            oFacturaRecibida.ifr_ge1_em = 64
+                            oFacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana
                         End If
                     End If
                     ' The name is read even when the counterparty has no identifier item.

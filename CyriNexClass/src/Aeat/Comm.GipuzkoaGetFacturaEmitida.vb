@@ -96,7 +96,7 @@ Partial Public Class ETAeat
                 If Not String.IsNullOrEmpty(oFacturaEmitida.ife_clirep) Then oLRfacturasEntity.FacturaExpedida.Contraparte.NIFRepresentante = oFacturaEmitida.ife_clirep
                 ' When ife_ge1_re is 64, the counterpart is identified by the NIF string alone.
                 ' For any other value it is identified by country, ID type and ID.
-                If oFacturaEmitida.ife_ge1_re = 64 Then
+                If oFacturaEmitida.ife_ge1_re = SysTipos.GeoCountry.valEspana Then
                     oLRfacturasEntity.FacturaExpedida.Contraparte.Item = oFacturaEmitida.ife_recnif
                 Else
                     oLRfacturasEntity.FacturaExpedida.Contraparte.Item = New alvirioGipuzkoaServiceFactEmitidas.IDOtroType With {

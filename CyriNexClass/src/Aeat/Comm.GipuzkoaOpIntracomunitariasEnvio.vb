@@ -42,7 +42,7 @@ Namespace Aeat
                 ' Item holds either a plain string, which is taken as a Spanish company NIF, or an
                 ' IDOtroType carrying a foreign country and id type.
                 If Not oAlvirioFactura.IDFactura.IDEmisorFactura.Item.GetType Is GetType(alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType) Then
-                    nPaisNif = 64
+                    nPaisNif = SysTipos.GeoCountry.valEspana
                     sNumFactura = oAlvirioFactura.IDFactura.IDEmisorFactura.Item
                     nTipoNif = SysTipos.SysTipoDoc.valNIFIva
                 Else
@@ -65,7 +65,7 @@ Namespace Aeat
 
                 oFra.iop_recnom = oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.NombreRazon
                 If Not oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.Item.GetType Is GetType(alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType) Then
-                    nPaisNif = 64
+                    nPaisNif = SysTipos.GeoCountry.valEspana
                     sNumFactura = oAlvirioFactura.DatosDetOperIntracomunitarias.Contraparte.Item
                     nTipoNif = SysTipos.SysTipoDoc.valNIFIva
                 Else
@@ -176,7 +176,7 @@ Namespace Aeat
                         ' carries over from the previous line.
                         Date.TryParse(oLinea.IDFactura.FechaExpedicionFacturaEmisor, dtFechaFactura)
                         If Not oLinea.IDFactura.IDEmisorFactura.Item.GetType Is GetType(alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType) Then
-                            nPaisNif = 64
+                            nPaisNif = SysTipos.GeoCountry.valEspana
                             sNumFactura = oLinea.IDFactura.IDEmisorFactura.Item
                             nTipoNif = SysTipos.SysTipoDoc.valNIFIva
                         Else
@@ -284,7 +284,7 @@ Namespace Aeat
 
                         Date.TryParse(oLinea.IDFactura.FechaExpedicionFacturaEmisor, dtFechaFactura)
                         If Not oLinea.IDFactura.IDEmisorFactura.Item.GetType Is GetType(alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType) Then
-                            nPaisNif = 64
+                            nPaisNif = SysTipos.GeoCountry.valEspana
                             sNumFactura = oLinea.IDFactura.IDEmisorFactura.Item
                         Else
                             Dim oNumFactura As alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType
@@ -337,7 +337,7 @@ Namespace Aeat
                 oRegistro.IDFactura.IDEmisorFactura = New alvirioGipuzkoaServiceOpIntracomunitarias.IDFacturaComunitariaTypeIDEmisorFactura
                 ' A Spanish issuer is sent as a plain NIF string. Any other country goes as
                 ' IDOtroType, which needs CodigoPaisSpecified set for the country to be included.
-                If oOpIntracom.iop_ge1_em = 64 Then
+                If oOpIntracom.iop_ge1_em = SysTipos.GeoCountry.valEspana Then
                     oRegistro.IDFactura.IDEmisorFactura.Item = oOpIntracom.iop_eminif
                 Else
                     oRegistro.IDFactura.IDEmisorFactura.Item = New alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType With {
@@ -368,7 +368,7 @@ Namespace Aeat
 
                 oRegistro.IDFactura.IDEmisorFactura = New alvirioGipuzkoaServiceOpIntracomunitarias.IDFacturaComunitariaTypeIDEmisorFactura
                 oRegistro.IDFactura.IDEmisorFactura.NombreRazon = oOpIntracom.iop_eminom
-                If oOpIntracom.iop_ge1_em = 64 Then
+                If oOpIntracom.iop_ge1_em = SysTipos.GeoCountry.valEspana Then
                     oRegistro.IDFactura.IDEmisorFactura.Item = oOpIntracom.iop_eminif
                 Else
                     oRegistro.IDFactura.IDEmisorFactura.Item = New alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType With {
@@ -387,7 +387,7 @@ Namespace Aeat
                 If Not String.IsNullOrEmpty(oOpIntracom.iop_clirep) Then
                     oRegistro.Contraparte.NIFRepresentante = oOpIntracom.iop_clirep
                 End If
-                If oOpIntracom.iop_ge1_re = 64 Then
+                If oOpIntracom.iop_ge1_re = SysTipos.GeoCountry.valEspana Then
                     oRegistro.Contraparte.Item = oOpIntracom.iop_recnif
                 Else
                     oRegistro.Contraparte.Item = New alvirioGipuzkoaServiceOpIntracomunitarias.IDOtroType With {

@@ -92,7 +92,7 @@ Partial Public Class ETAeat
                         ' 64 is the same country id that GipuzkoaGetOpSeguro treats as "recipient
                         ' has a plain NIF". The matching in the Find below depends on both places
                         ' using it.
-                        ifm_pai = 64
+                        ifm_pai = SysTipos.GeoCountry.valEspana
                         If oLinea.Contraparte.Item.GetType Is GetType(alvirioGipuzkoaServiceOpTributarias.PersonaFisicaJuridicaType) Then
                             Dim pfj As alvirioGipuzkoaServiceOpTributarias.PersonaFisicaJuridicaType
                             pfj = DirectCast(oLinea.Contraparte.Item, alvirioGipuzkoaServiceOpTributarias.PersonaFisicaJuridicaType)
@@ -163,7 +163,7 @@ Partial Public Class ETAeat
                 If Not String.IsNullOrEmpty(oOpSeguro.ios_nifrep) Then
                     oCn.NIFRepresentante = oOpSeguro.ios_nifrep
                 End If
-                If oOpSeguro.ios_ge1_re = 64 Then
+                If oOpSeguro.ios_ge1_re = SysTipos.GeoCountry.valEspana Then
                     oCn.Item = oOpSeguro.ios_recnif
                 Else
                     oCn.Item = New alvirioGipuzkoaServiceOpTributarias.IDOtroType With {

@@ -87,7 +87,7 @@ Partial Public Class ETAeat
                         oEmisor = Nothing
                     Else
                         sEmiNif = rLinea.IDFactura.IDEmisorFactura.Item
-                        nGe1Em = 64   ' Pais = España
+                        nGe1Em = SysTipos.GeoCountry.valEspana   ' Pais = España
                     End If
                     ' Lines are matched on issuer NIF, invoice number and issue date, not on
                     ' country. If several payments share these, Find returns the first one.
@@ -121,7 +121,7 @@ Partial Public Class ETAeat
             Dim oEmisor As New alvirioGipuzkoaServicePagoRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura With {
                     .NombreRazon = oPago.P_FacturaRecibida.ifr_eminom
                     }
-            If oPago.P_FacturaRecibida.ifr_ge1_em = 64 Then
+            If oPago.P_FacturaRecibida.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
                 oEmisor.Item = oPago.P_FacturaRecibida.ifr_eminif  ' Si es NIF
             Else
                 oEmisor.Item = New alvirioGipuzkoaServicePagoRecibidas.IDOtroType With {
@@ -300,7 +300,7 @@ Partial Public Class ETAeat
             oFinal.ios_eminif = oAlvirioSeguro.DatosPresentacion.NIFPresentador
             ' The presenter country is always 64 (España), and the NIF is taken from the
             ' presenter.
-            oFinal.ios_ge1_em = 64
+            oFinal.ios_ge1_em = SysTipos.GeoCountry.valEspana
             Date.TryParse(oAlvirioSeguro.DatosPresentacion.TimestampPresentacion, oFinal.aeatFechaPresentacion)
             Date.TryParse(oAlvirioSeguro.EstadoOperacionesSeguros.TimestampUltimaModificacion, oFinal.aeatFechaUltimaModificacion)
             oFinal.aeatErrorCodigo = oAlvirioSeguro.EstadoOperacionesSeguros.CodigoErrorRegistro
@@ -321,7 +321,7 @@ Partial Public Class ETAeat
                         oContra = Nothing
                     Else
                         oFinal.ios_recnif = oAlvirioSeguro.DatosOperacionesSeguros.Contraparte.Item
-                        oFinal.ios_ge1_re = 64   ' Pais = España
+                        oFinal.ios_ge1_re = SysTipos.GeoCountry.valEspana   ' Pais = España
                     End If
                 End If
                 oFinal.ios_recnom = oAlvirioSeguro.DatosOperacionesSeguros.Contraparte.NombreRazon
@@ -386,7 +386,7 @@ Partial Public Class ETAeat
                     ' Contraparte is used without a null check, so each response line is expected
                     ' to carry one.
                     If Not oLinea.Contraparte.Item.GetType Is GetType(alvirioGipuzkoaServiceOpTributarias.IDOtroType) Then
-                        nGe1Re = 64  ' Pais = ESPAÑA
+                        nGe1Re = SysTipos.GeoCountry.valEspana  ' Pais = ESPAÑA
                         sRecNif = oLinea.Contraparte.Item
                     Else
                         Dim oEmisor As alvirioGipuzkoaServiceOpTributarias.IDOtroType = oLinea.Contraparte.Item
