@@ -549,7 +549,7 @@ Partial Public Class Inv_EmitidaEdi
         Dim cNif As String = TxtReceptorNif.P_CurrentValue.ToString.TrimEnd
         If String.IsNullOrEmpty(cNif) = False Then
             ' The second argument is true only when the issuer country value is 64.
-            Dim oVN As New ValidaNif(cNif, TxtEmisorPais.M_GetValue = 64, "")
+            Dim oVN As New ValidaNif(cNif, TxtEmisorPais.M_GetValue = CyriNexClass.SysTipos.GeoCountry.valEspana, "")
             If oVN.ValidaNif Then
                 MessageBox.Show("Nif OK " & System.Environment.NewLine & oVN.Name & System.Environment.NewLine & oVN.Address, Me.P_App.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else

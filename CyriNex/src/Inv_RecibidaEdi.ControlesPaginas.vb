@@ -409,7 +409,7 @@ Partial Public Class Inv_RecibidaEdi
         Dim strNif As String = TxtEmisorNif.M_GetValue().ToString.TrimEnd
 
         If Not String.IsNullOrEmpty(strNif) Then
-            Dim oValidaNif As New ValidaNif(strNif, TxtEmisorPais.M_GetValue() = 64, "")
+            Dim oValidaNif As New ValidaNif(strNif, TxtEmisorPais.M_GetValue() = CyriNexClass.SysTipos.GeoCountry.valEspana, "")
             If oValidaNif.ValidaNif() Then
                 MessageBox.Show("Nif OK" & Environment.NewLine & oValidaNif.Name & Environment.NewLine & oValidaNif.Address, P_App.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
