@@ -168,11 +168,6 @@ Public Class ET_VfpFunc
         Dim cThousands As String
         Dim nAux As Integer = 0
 
-        'Si el número es más grande que el largo requerido entonces...
-        If nLen < FX_Len(cNumber) Then
-            Return FX_Replicate("*", nLen)
-        End If
-
         'De momento asumimos que la parte numérica es todo el número...
         cNumeric = cNumber
 
@@ -196,6 +191,11 @@ Public Class ET_VfpFunc
         End If
         Dim nLenDecimales As Integer
         nLenDecimales = FX_Len(cDecimals)
+
+        'Si el número es más grande que el largo requerido entonces...
+        If nLen < FX_Len(cNumeric) + If(nDecimals > 0 AndAlso nLenDecimales > 0, 1 + Math.Min(nDecimals, nLenDecimales), 0) Then
+            Return FX_Replicate("*", nLen)
+        End If
 
         If nDecimals = 0 Then
             cDecimals = ""
@@ -241,6 +241,7 @@ Public Class ET_VfpFunc
             If FX_SubStr(cNumeric, 1, 1) = "." Then
                 cNumeric = FX_SubStr(cNumeric, 2)
             End If
+            If FX_SubStr(cNumeric, 1, 2) = "-." Then cNumeric = "-" & FX_SubStr(cNumeric, 3)
         End If
 
         'Se ajusta toda la longitud de la parte entera y decimal a la derecha
@@ -468,7 +469,6 @@ Public Class ET_VfpFunc
                                   ByVal cSearchFor As String, _
                                   ByVal cReplaceWith As String) As String
         Dim sb As New System.Text.StringBuilder(cSearchIn)
-        sb.Replace(cSearchFor, cReplaceWith)
         Return sb.Replace(cSearchFor, cReplaceWith).ToString
 
     End Function
@@ -480,7 +480,6 @@ Public Class ET_VfpFunc
                                   ByVal nCount As Integer) As String
 
         Dim sb As New System.Text.StringBuilder(cSearchIn)
-        sb.Replace(cSearchFor, cReplaceWith)
         Return sb.Replace(cSearchFor, cReplaceWith, nStartoccurence, nCount).ToString
 
     End Function
