@@ -302,7 +302,12 @@ Public MustInherit Class ET_C_BaseControl
                         Dim cValue As Boolean = IsDBNull(oRow(nColumnId))
 
                         If cValue Then
-                            oRow(nColumnId) = Me.P_CurrentValue
+                            If P_DBFieldType = 5 AndAlso TypeOf Me.P_CurrentValue Is Date Then
+                                Dim oDefDate As Date = CDate(Me.P_CurrentValue)
+                                oRow(nColumnId) = New TimeSpan(oDefDate.Hour, oDefDate.Minute, oDefDate.Second)
+                            Else
+                                oRow(nColumnId) = Me.P_CurrentValue
+                            End If
                         End If
 
                         ' Only rows flagged in Q_New get the default over a typed "empty" value:
