@@ -135,6 +135,7 @@ Public Partial Class ET_C_CboTab
             .Owner = Me.ParentForm
             .P_ET_CboTab = Me
             .ShowDialog()
+            .Dispose()
         End With
         If Me.P_FrmResultId <> 0 Then
             ' The list is reloaded before M_SetValue so the new code can be found in
