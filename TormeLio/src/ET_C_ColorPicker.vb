@@ -25,7 +25,7 @@ Public Class ET_C_ColorPicker
     ''' The dialog opens on the swatch's current colour. Cancel changes nothing.
     ''' </summary>
     Public Sub SetColors(ByVal oPanel As ET_C_ColorPicker)
-        Dim oColors As New ColorDialog
+        Using oColors As New ColorDialog
         oColors.AllowFullOpen = True
         oColors.AnyColor = True
         oColors.ShowHelp = True
@@ -40,6 +40,7 @@ Public Class ET_C_ColorPicker
             RaiseEvent E_ControlChanged()
             oForm = Nothing
         End If
+        End Using
     End Sub
 #End Region
 
@@ -54,6 +55,7 @@ Public Class ET_C_ColorPicker
         Dim oFrom As ET_C_ColorPicker = DirectCast(e.Data.GetData(GetType(ET_C_ColorPicker)), ET_C_ColorPicker)
         If oFrom Is Nothing Then Exit Sub
         Me.BackColor = oFrom.BackColor
+        RaiseEvent E_ControlChanged()
         Try
             xForm.P_Updated = True
             xForm.RefreshColors()
