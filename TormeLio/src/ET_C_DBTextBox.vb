@@ -344,7 +344,7 @@ Public Class ET_C_DBTextBox
             Case Else
         End Select
         TextBox.Text = vcValue
-        TextBox.SelectionStart = vnPosCursor
+        TextBox.SelectionStart = Math.Max(0, vnPosCursor)
         RefreshContextMenu()
     End Sub
 
@@ -361,8 +361,7 @@ Public Class ET_C_DBTextBox
     End Sub
 
     Private Sub mn_Delete_Click(sender As Object, e As EventArgs) Handles mn_Delete.Click
-        My.Computer.Clipboard.SetText(TextBox.SelectedText)
-        TextBox.Text = TextBox.Text.Replace(TextBox.SelectedText, "")
+        TextBox.SelectedText = ""
     End Sub
 
     Private Sub mn_Paste_Click(sender As Object, e As EventArgs) Handles mn_Paste.Click
@@ -374,12 +373,12 @@ Public Class ET_C_DBTextBox
     End Sub
 
     Private Sub mn_Cut_Click(sender As Object, e As EventArgs) Handles mn_Cut.Click
-        My.Computer.Clipboard.SetText(TextBox.Text)
-        TextBox.Text = ""
+        My.Computer.Clipboard.SetText(TextBox.SelectedText)
+        TextBox.SelectedText = ""
     End Sub
 
     Private Sub mn_Copy_Click(sender As Object, e As EventArgs) Handles mn_Copy.Click
-        My.Computer.Clipboard.SetText(TextBox.Text)
+        My.Computer.Clipboard.SetText(TextBox.SelectedText)
     End Sub
 
     Public Event E_SetUp()
@@ -501,11 +500,11 @@ Public Class ET_C_DBTextBox
 
         Select Case Me.P_Format
             Case 5
-                cValue = M_NumberToString(M_StringToNumber(cValue), 2, 5)
+                cValue = M_NumberToString(M_StringToNumber(cValue), Me.P_Decimals, 5)
             Case 6
                 If Me.P_MaxLength > cValue.Length Then
                     If cValue.Contains(".") Then
-                        cValue = cValue.Replace(".", New String("0"c, 10 - cValue.Length + 1))
+                        cValue = cValue.Replace(".", New String("0"c, Me.P_MaxLength - cValue.Length + 1))
                     End If
                 End If
                 cValue = cValue.Replace("'", "")
@@ -550,8 +549,10 @@ Public Class ET_C_DBTextBox
 
             cSql = cSql & " order by " & Me.P_SourceFields(0)
 
-            Me.P_FrmResultTable.Rows.Clear()
-            Me.P_FrmResultTable.Columns.Clear()
+            If Me.P_FrmResultTable IsNot Nothing Then
+                Me.P_FrmResultTable.Rows.Clear()
+                Me.P_FrmResultTable.Columns.Clear()
+            End If
 
             Me.P_FrmResultTable = oBaseForm.M_DBSQLExec(cSql, Me.Name, False, False, Nothing)
 
@@ -658,9 +659,8 @@ Public Class ET_C_DBTextBox
         With CType(Me.ParentForm, QuaneDex.ET_F_BaseClass)
 
             cValue = String.Empty
-            With .M_DBSQLExec(vcSql, Me.Name, False, False, Nothing)
-                If .Rows.Count = 1 Then cValue = .Rows(0)(0).ToString.Trim
-            End With
+            Dim vtResult As DataTable = .M_DBSQLExec(vcSql, Me.Name, False, False, Nothing)
+            If vtResult IsNot Nothing AndAlso vtResult.Rows.Count = 1 Then cValue = vtResult.Rows(0)(0).ToString.Trim
             If String.IsNullOrEmpty(cValue) Then
                 cValue = String.Empty
                 nId = 0
