@@ -411,7 +411,7 @@ Public Class ET_C_DBTextBoxExtended
         End Select
         'recolocamos el contenido en el textbox
         oTextBox.Text = cString
-        oTextBox.SelectionStart = nSelectionStart
+        oTextBox.SelectionStart = Math.Max(0, nSelectionStart)
     End Sub
     ''' <summary>
     ''' A double-click on either box takes the same path as the "open" menu item.
@@ -434,8 +434,7 @@ Public Class ET_C_DBTextBoxExtended
         TextBox.SelectAll()
     End Sub
     Private Sub mn_Delete_Click(sender As Object, e As EventArgs) Handles mn_Delete.Click
-        My.Computer.Clipboard.SetText(TextBox.SelectedText)
-        TextBox.Text = TextBox.Text.Replace(TextBox.SelectedText, "")
+        TextBox.SelectedText = String.Empty
     End Sub
     Private Sub mn_Paste_Click(sender As Object, e As EventArgs) Handles mn_Paste.Click
         ' Paste replaces the whole text of TextBox when it has focus, and otherwise the whole text
@@ -450,11 +449,11 @@ Public Class ET_C_DBTextBoxExtended
         TextBox.Undo()
     End Sub
     Private Sub mn_Cut_Click(sender As Object, e As EventArgs) Handles mn_Cut.Click
-        My.Computer.Clipboard.SetText(TextBox.Text)
-        TextBox.Text = String.Empty
+        My.Computer.Clipboard.SetText(TextBox.SelectedText)
+        TextBox.SelectedText = String.Empty
     End Sub
     Private Sub mn_Copy_Click(sender As Object, e As EventArgs) Handles mn_Copy.Click
-        My.Computer.Clipboard.SetText(TextBox.Text)
+        My.Computer.Clipboard.SetText(TextBox.SelectedText)
     End Sub
 
     Private Sub mn_AddDbItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mn_AddDbItem.Click
@@ -607,6 +606,7 @@ Public Class ET_C_DBTextBoxExtended
                 Me.P_FrmResultTable.Columns.Clear()
                 Me.P_FrmResultTable = .M_DBSQLExec(cSelFields, Me.Name, False, False, Nothing)
                 nValue = 0
+                Dim nOff As Integer = If(Me.P_MultiSelect, 1, 0)
                 Select Case Me.P_FrmResultTable.Rows.Count
                     Case 0  'no hay opciones por esas condiciones
                         ' With no match, the box returns to the last accepted text and validation
@@ -621,8 +621,8 @@ Public Class ET_C_DBTextBoxExtended
                     Case 1  'encontrado 1
                         With Me.P_FrmResultTable.Rows(0)
                             nValue = .Item(0)
-                            cValue = .Item(1).ToString()
-                            cValExtended = .Item(2).ToString()
+                            cValue = .Item(1 + nOff).ToString()
+                            cValExtended = .Item(2 + nOff).ToString()
                         End With
                     ' With several matches the user picks a row. Only DialogResult.Yes counts, and
                     ' P_DialogResult is used as a row index into P_FrmResultTable.
@@ -640,6 +640,7 @@ Public Class ET_C_DBTextBoxExtended
                                 .Owner = Me.ParentForm
                                 If .ShowDialog() = DialogResult.Yes Then nDialogResult = .P_DialogResult
                             End With
+                            frDBSelection.Dispose()
                         Else
                             Dim frDBSelection As New ET_F_DBTextBox()
                             With frDBSelection
@@ -650,6 +651,7 @@ Public Class ET_C_DBTextBoxExtended
                                 .Owner = Me.ParentForm
                                 If .ShowDialog() = DialogResult.Yes Then nDialogResult = .P_DialogResult
                             End With
+                            frDBSelection.Dispose()
                         End If
                         ' Closing the picker without a choice restores both boxes and keeps focus
                         ' here.
@@ -659,8 +661,8 @@ Public Class ET_C_DBTextBoxExtended
                             Return False
                         End If
                         nValue = Me.P_FrmResultTable.Rows(nDialogResult)(0)
-                        cValue = Me.P_FrmResultTable.Rows(nDialogResult)(1).ToString()
-                        cValExtended = Me.P_FrmResultTable.Rows(nDialogResult)(2).ToString()
+                        cValue = Me.P_FrmResultTable.Rows(nDialogResult)(1 + nOff).ToString()
+                        cValExtended = Me.P_FrmResultTable.Rows(nDialogResult)(2 + nOff).ToString()
                 End Select
             End With
         End If
