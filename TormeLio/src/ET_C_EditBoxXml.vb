@@ -46,6 +46,12 @@ Public Class ET_C_EditBoxXml
     Private Sub C1Editor1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles C1Editor1.Validating
         If P_Enabled Then
             Dim cValue As String = C1Editor1.SaveXml()
+            P_ValidOk = True
+            RaiseEvent E_ControlValid(cValue)
+            If P_ValidOk = False Then
+                e.Cancel = True
+                Exit Sub
+            End If
             M_ControlValidOk(cValue, 0, 2, False)
         End If
     End Sub
