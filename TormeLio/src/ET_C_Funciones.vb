@@ -247,6 +247,8 @@ Module ET_C_Funciones
                 ms = Nothing
                 M_RegisterControl(mo, ms)
                 .o_Control = mo
+                .P_DBTable = mo.P_DbTable
+                .P_DBId = mo.P_DBId
             End If
 
             cTableName = .P_DBTable.ToUpper()
@@ -501,7 +503,7 @@ Module ET_C_Funciones
                 End If
 
                 If _grdFields(j).DataType = ET_C_Grid.GrdField.TiposGrid.TipoRichText Then
-                    If Not dtData.Columns(_grdFields(j).Field).DataType Is GetType(String) Then
+                    If dtData.Columns.Contains(_grdFields(j).Field) AndAlso Not dtData.Columns(_grdFields(j).Field).DataType Is GetType(String) Then
                         ' These warnings do not stop the setup; the column still gets its
                         ' editor.
                         System.Windows.Forms.MessageBox.Show("El tipo de dato de la columna " & _grdFields(j).Field & " debe ser string.", String.Empty, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
@@ -511,7 +513,7 @@ Module ET_C_Funciones
                 End If
 
                 If _grdFields(j).DataType = ET_C_Grid.GrdField.TiposGrid.TipoCombobox Then
-                    If Not dtData.Columns(_grdFields(j).Field).DataType Is GetType(Integer) Then
+                    If dtData.Columns.Contains(_grdFields(j).Field) AndAlso Not dtData.Columns(_grdFields(j).Field).DataType Is GetType(Integer) Then
                         System.Windows.Forms.MessageBox.Show("El tipo de dato de la columna " & _grdFields(j).Field & " debe ser int32.", String.Empty, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
                     End If
 
