@@ -423,7 +423,7 @@ Partial Public Class ET_C_Grid : Inherits ET_C_BaseControl
         Next nNumColumna
 
         If nRow = -1 Then
-            For nNumFila = 0 To grd_Datos.Rows.Count Step 1
+            For nNumFila = 0 To grd_Datos.Rows.Count - 1 Step 1
                 _SetStyle(cStyleName, nNumFila)
             Next
         Else
@@ -679,7 +679,7 @@ Partial Public Class ET_C_Grid : Inherits ET_C_BaseControl
                     ' Image column entries are used as grid column indexes as they are, without
                     ' the offset for the id column.
                     .Cols(P_GrdColumnImages(nCol)).DataType = GetType(System.Int32)
-                    _hsh_Imgs.Clear()
+                    _hsh_Imgs = New Hashtable
                     For o = 0 To P_GrdImageList(nCol).Images.Count - 1 Step 1
                         _hsh_Imgs.Add(o, P_GrdImageList(nCol).Images(o))
                     Next o
@@ -938,7 +938,7 @@ Partial Public Class ET_C_Grid : Inherits ET_C_BaseControl
         Dim oForm As QuaneDex.ET_F_BaseClass = CType(ParentForm, QuaneDex.ET_F_BaseClass)
 
         oRta = grd_Datos.GetData(e.Row, e.Col)
-        If (oRta).Equals(_CurrentValue) Then Return
+        If Object.Equals(oRta, _CurrentValue) Then Return
         ' de urgencia no más
         P_ValidOk = True
         ' While validation handlers run, BeforeEdit must not replace _CurrentValue, because that
@@ -987,8 +987,9 @@ Partial Public Class ET_C_Grid : Inherits ET_C_BaseControl
                             ' and the grid cell shows the cut value; with MaxLength 5, "ABCDEFG"
                             ' becomes "ABCDE".
                             If oTable.Columns(nDataCol).MaxLength > 0 AndAlso
-                                    oValue.ToString.Length > oTable.Columns(nDataCol).MaxLength Then
+                                    Convert.ToString(oValue).Length > oTable.Columns(nDataCol).MaxLength Then
                                 oValue = oValue.ToString.Substring(0, oTable.Columns(nDataCol).MaxLength)
+                                grd_Datos.Item(e.Row, e.Col) = oValue
                                 grd_Datos.SetUserData(e.Row, e.Col, oValue)
                             End If
 
@@ -1020,7 +1021,7 @@ Partial Public Class ET_C_Grid : Inherits ET_C_BaseControl
         RaiseEvent E_GrdAfterEdit()
 
         ' ha cambiado y tras validarlo se han actualizado los datos
-        RaiseEvent E_ControlChange(e.Row, e.Col, oValue.ToString)
+        RaiseEvent E_ControlChange(e.Row, e.Col, Convert.ToString(oValue))
     End Sub
 
     ''' <summary>
@@ -1034,7 +1035,7 @@ Partial Public Class ET_C_Grid : Inherits ET_C_BaseControl
             ' The parent form must be an ET_F_BaseClass for this cast.
             Dim oUsrCgf As ET_SysCfg.ET_UsrCfg = CType(ParentForm, QuaneDex.ET_F_BaseClass).P_UsrCgf
             With grd_Datos
-                .Styles.Normal.ForeColor = oUsrCgf.P_ColorFCLbl
+                If oUsrCgf IsNot Nothing Then .Styles.Normal.ForeColor = oUsrCgf.P_ColorFCLbl
                 With .Styles.Add("ET_HeaderBoldStyle1")
                     .Font = New Font("Verdana", 8, FontStyle.Bold)
                     If oUsrCgf IsNot Nothing Then
@@ -1062,7 +1063,7 @@ Partial Public Class ET_C_Grid : Inherits ET_C_BaseControl
         If DesignMode Then Exit Sub
 
         If P_AutoRefresh Then
-            Dim oParentForm As QuaneDex.ET_F_BaseClass = DirectCast(FindForm, QuaneDex.ET_F_BaseClass)
+            Dim oParentForm As QuaneDex.ET_F_BaseClass = TryCast(FindForm, QuaneDex.ET_F_BaseClass)
             Dim nGrds As Integer = 0
 
             If oParentForm IsNot Nothing Then
