@@ -612,9 +612,9 @@ Public Class ET_C_GridCmd
 
                 'Comprobamos si esta seguro de querer borrarlo
                 If M_WinControlsMsg(24) = DialogResult.Yes Then
-                    ' The table row is passed to M_DBDelete only when the bound table has
-                    ' Q_Deleted. In grid mode, the deletion is recorded only in grid column 2.
-                    If nDeletedColumn > -1 Then
+                    ' The table row is passed to M_DBDelete in grid mode, or when the bound table
+                    ' has Q_Deleted. In grid mode, the flag is also set in grid column 2.
+                    If nDeletedColumn > -1 OrElse Not lDataRowMode Then
                         oParentForm.M_DBDelete(cTableName, Me.P_SelectedId)
                     End If
                     'Si hay tabla auxiliar de transacciones la borramos
@@ -802,7 +802,7 @@ Public Class ET_C_GridCmd
         RaiseEvent E_ControlValid(e.Row, e.Col, cValue)
 
         If Not P_ValidOk Then
-            grd_Datos.Item(e.Row, e.Col) = CType(grd_Datos.GetData(e.Row, e.Col), Object)
+            grd_Datos.Item(e.Row, e.Col) = _CurrentValue
             e.Cancel = True
         Else
             oValue = CType(grd_Datos.GetData(e.Row, e.Col), Object)
@@ -1460,7 +1460,7 @@ Public Class ET_C_GridCmd
             'Parametrize ESTILO NORMAL y cabeceras Bold
             With grd_Datos
                 'Estilo general Normal
-                .Styles.Normal.ForeColor = myUsrCfg.P_ColorFCLbl
+                If Not myUsrCfg Is Nothing Then .Styles.Normal.ForeColor = myUsrCfg.P_ColorFCLbl
                 'Estilo Bold para las cabeceras
                 myGrdStyle = .Styles.Add("ET_HeaderBoldStyle1")
                 myGrdStyle.Font = New Font("Verdana", 8.0!, FontStyle.Bold)
