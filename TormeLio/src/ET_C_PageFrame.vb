@@ -13,7 +13,7 @@ Partial Public Class ET_C_PageFrame
                 End If
             End If
         Finally
-            MyBase.Dispose(Me.Disposing)
+            If Not Me.IsDisposed Then MyBase.Dispose(Me.Disposing)
         End Try
     End Sub
 
@@ -107,6 +107,10 @@ Partial Public Class ET_C_PageFrame
 
     Protected Overrides Sub CreateHandle()
         MyBase.CreateHandle()
+        If Not Me.DesignMode Then
+            Dim AppUsrCfg As ET_UsrCfg = TryCast(Me.FindForm, ET_F_BaseClass)?.P_App?.P_App_UsrCfg
+            If Not (AppUsrCfg Is Nothing) Then Me.BackColor = AppUsrCfg.P_ColorBCFrm
+        End If
 
     End Sub
 
