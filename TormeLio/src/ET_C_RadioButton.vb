@@ -8,7 +8,7 @@ Public Class ET_C_RadioButton
     ''' the button being unchecked.
     ''' </summary>
     Private Sub ET_C_RadioButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.CheckedChanged
-        If Me.Checked Then
+        If Me.Checked AndAlso Me.Parent IsNot Nothing Then
             ' The button must sit directly in an ET_C_Rdo, or the cast fails.
             CType(Me.Parent, TormeLio.ET_C_Rdo).ET_C_Rdo_Validating()
         End If
