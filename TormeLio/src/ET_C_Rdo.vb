@@ -230,6 +230,7 @@ Public Class ET_C_Rdo
             Next
 
         End If
+        NoRaiseUpdated = False
     End Sub
 
 
@@ -421,10 +422,16 @@ Public Class ET_C_Rdo
             If Me.P_ValidOk Then
                 ET_C_Funciones.M_ControlValidOk(Me, iNumero, NoRaiseUpdated)
             Else
-                ' A rejected choice re-checks the option at P_CurrentValue. _Initialize stops that
-                ' re-check from validating again, and P_CurrentValue must be at least 1 here.
+                ' A rejected choice re-checks the option at P_CurrentValue, or clears every option
+                ' when none was selected. _Initialize stops that re-check from validating again.
                 _Initialize = True
-                ctrls(Me.P_CurrentValue - 1).Checked = True
+                If Me.P_CurrentValue > 0 Then
+                    ctrls(Me.P_CurrentValue - 1).Checked = True
+                Else
+                    For Each rbo As ET_C_RadioButton In ctrls
+                        rbo.Checked = False
+                    Next
+                End If
                 _Initialize = False
 
             End If
