@@ -269,14 +269,15 @@ Public Class ET_C_TextBox
 
     ''' <summary>
     ''' Validating can be re-entered if a message box shown during validation moves focus. While
-    ''' this flag is True, the nested call returns at once. It is cleared only on the normal path at
-    ''' the end of the handler.
+    ''' this flag is True, the nested call returns at once. It is cleared when the handler ends,
+    ''' whether normally or through an exception.
     ''' </summary>
     Private lYetValidating As Boolean ' If True indica que esta func ion ya est  ejecutandose, para que en el caso de que se salte de control actual en un mensaje de error del tipo MsgBox no pete por def validar el control en el que nos encontramos
     Private Sub ET_C_TextBox_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Validating
         If lYetValidating Then Exit Sub
 
         lYetValidating = True
+        Try
 
         Dim cActualControlText As String
         Dim nNumber As Decimal = 0
@@ -401,7 +402,9 @@ Public Class ET_C_TextBox
             Me.TextBox.Text = cActualControlText
         End If
 
-        lYetValidating = False
+        Finally
+            lYetValidating = False
+        End Try
 
     End Sub
 
