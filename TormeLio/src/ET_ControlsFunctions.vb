@@ -92,7 +92,7 @@ Public Class ET_ControlsFunctions
 
             Else
                 ' Leave it in the Internet cache to drag and drop from there to anywhere else
-                cPathFile = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.InternetCache), Now.ToString("yyyyMMddHHmmssffff") + ".xls")
+                cPathFile = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.InternetCache), Now.ToString("yyyyMMddHHmmssffff") + ".xlsx")
             End If
 
         End If
