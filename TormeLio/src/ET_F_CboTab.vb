@@ -125,7 +125,11 @@ Partial Public Class ET_F_CboTab
 
                 ' The new code is one above the highest code in this list; for example, a maximum
                 ' of 7 gives 8.
-                J = CInt(_TmpTable.Rows(0).Item(0)) + 1
+                If IsDBNull(_TmpTable.Rows(0).Item(0)) Then
+                    J = 1
+                Else
+                    J = CInt(_TmpTable.Rows(0).Item(0)) + 1
+                End If
 
                 .M_DBAppend("SYS_TAB2", 1, True)
                 With _TmpTable.Rows(0)
