@@ -127,8 +127,14 @@ Public Class ET_F_DBTextBox
         Dim Row As Integer = Me.grd_Datos.RowSel
         ' Row 0 is the header, so it never counts as a pick.
         If Row > 0 AndAlso Row < Me.grd_Datos.Rows.Count Then
-            ' Hands back the zero-based P_Table row index, e.g. grid row 3 gives 2.
-            Me.P_DialogResult = Row - 1
+            ' Hands back the zero-based index of the P_Table row whose id (table column 0) the
+            ' grid row holds in hidden column 1, as a header sort reorders the grid rows.
+            For I As Integer = 0 To P_Table.Rows.Count - 1
+                If Object.Equals(P_Table.Rows(I)(0), Me.grd_Datos(Row, 1)) Then
+                    Me.P_DialogResult = I
+                    Exit For
+                End If
+            Next
             Me.DialogResult = Windows.Forms.DialogResult.Yes
             Me.Dispose()
         End If
