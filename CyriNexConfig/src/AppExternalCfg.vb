@@ -1,6 +1,7 @@
 Imports Microsoft.Win32
 Imports System.Data.SqlClient
 Imports MetroFramework
+Imports System.Security.Principal
 
 Public Class AppExternalCfg
     Public P_AppInnit As AppInit
@@ -28,7 +29,7 @@ Public Class AppExternalCfg
             Exit Sub
         End If
 
-        If Not Environment.UserName.ToUpper.Contains("ADMIN") Then
+        If Not New WindowsPrincipal(WindowsIdentity.GetCurrent()).IsInRole(WindowsBuiltInRole.Administrator) Then
             If MetroMessageBox.Show(Me, "No está ejecutando como administrador. Si continua es posible que no se instalen los componentes correctamente. ¿Desea continua?", "Error", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                 Exit Sub
             End If
@@ -111,7 +112,11 @@ Public Class AppExternalCfg
                 End If
             End If
 
-            ObjSubKey.SetValue(ValueName, Value)
+            Try
+                ObjSubKey.SetValue(ValueName, Value)
+            Finally
+                If ObjSubKey IsNot Nothing Then ObjSubKey.Close()
+            End Try
             Return True
         Catch ex As Exception
             MetroMessageBox.Show(Me, ex.ToString, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
