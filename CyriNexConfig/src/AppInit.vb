@@ -129,6 +129,7 @@ Public Class AppInit
             shortcut = wsh.CreateShortcut(DesktopShortCuts & "\" & ShortCutDescription.Replace("-", "") & ".lnk")
             shortcut.TargetPath = ShortCutTarget 'full path of the exe  
             shortcut.WindowStyle = 2
+            shortcut.IconLocation = iconpath
             shortcut.Description = ShortCutDescription
             shortcut.WorkingDirectory = WorkingDir
             shortcut.Save()
