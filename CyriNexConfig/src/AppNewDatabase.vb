@@ -101,14 +101,14 @@ Public Class AppNewDatabase
 												MessageBoxButtons.OK, _
 												MessageBoxIcon.Exclamation)
 
-			Dim oFileDialog As OpenFileDialog = New OpenFileDialog()
+			Using oFileDialog As OpenFileDialog = New OpenFileDialog()
 			If oFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
 				cFileName = oFileDialog.FileName
 			Else
 				oEtSqlServer.P_ScriptNewDatabase = String.Empty
 				Return
 			End If
-			oFileDialog = Nothing
+			End Using
 
 		End If
 
@@ -117,9 +117,9 @@ Public Class AppNewDatabase
 		oEtSqlServer.P_ScriptNewDatabase = String.Empty
 		If Not String.IsNullOrEmpty(cFileName) Then
 			Dim cScript As String
-			' The check is case-sensitive, so a chosen file ending in ".SQL" gives an empty script
-			' and nothing runs.
-			If cFileName.EndsWith(".sql") Then
+			' The check ignores case, so a chosen file ending in ".SQL" is read as well; any other
+			' extension gives an empty script and nothing runs.
+			If cFileName.EndsWith(".sql", StringComparison.OrdinalIgnoreCase) Then
 				Try
 					' Encoding.Default is the system ANSI code page, so the file is read as ANSI
 					' rather than UTF-8.
@@ -151,7 +151,7 @@ Public Class AppNewDatabase
 
 		Dim cNewServer As String = String.Empty
 
-		Dim oNewValue As New AppNewValue
+		Using oNewValue As New AppNewValue
 		With oNewValue
 			.Text = "Nuevo servidor Sql server"
 			.ShowDialog()
@@ -159,7 +159,7 @@ Public Class AppNewDatabase
 				cNewServer = .MetroTextBox1.Text.TrimEnd
 			End If
 		End With
-		oNewValue = Nothing
+		End Using
 
 		If Not String.IsNullOrEmpty(cNewServer) Then
 			If Not MetroComboBox1.Items.Contains(cNewServer) Then
@@ -172,7 +172,7 @@ Public Class AppNewDatabase
 
 	Private Sub MetroComboBox1_DropDown(sender As Object, e As EventArgs) Handles MetroComboBox1.DropDown
 
-		' Network discovery runs only once per form, on the first drop-down. Servers found later
+		' Network discovery runs only once per form, on the first drop-down while no job is running. Servers found later
 		' are added with "+".
 		If lSearched Then
 			Return
@@ -188,6 +188,7 @@ Public Class AppNewDatabase
 		End If
 
 		If oEtSqlServer.M_IsBusy Then
+			lSearched = False
 			Return
 		End If
 
