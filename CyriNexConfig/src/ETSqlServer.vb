@@ -98,7 +98,7 @@ Public Class ETSqlServer
         Dim cServer As String
         If Not String.IsNullOrEmpty(P_DDBB) Then
             ' Needs the table filled by a previous FindServers job.
-            If dtInstances.Rows.Count > 0 Then
+            If dtInstances IsNot Nothing AndAlso dtInstances.Rows.Count > 0 Then
                 ' Success only means there were servers to try. P_Server changes only when a match
                 ' is found.
                 lWorkAccomplished = True
@@ -154,7 +154,7 @@ Public Class ETSqlServer
                     Catch ex As Exception
                         RaiseEvent E_Error(ex.Message)
                     End Try
-                    If Not oConn Is Nothing Then
+                    If oConn.State = ConnectionState.Open Then
                         RaiseEvent E_Message("Creando base de datos " & P_DDBB, EventLogEntryType.Information)
                         ' Doubling "]" keeps the name inside the bracketed identifier, so "a]b"
                         ' becomes [a]]b].
@@ -310,8 +310,11 @@ Public Class ETSqlServer
     Private Sub oBackGround_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles oBackGround.RunWorkerCompleted
         Dim lCorrect As Boolean
 
-        ' True only when the job was not cancelled and the job itself set lWorkAccomplished.
-        lCorrect = Not e.Cancelled AndAlso lWorkAccomplished
+        If e.Error IsNot Nothing Then
+            RaiseEvent E_Error(e.Error.Message)
+        End If
+        ' True only when the job was not cancelled, did not throw, and the job itself set lWorkAccomplished.
+        lCorrect = Not e.Cancelled AndAlso e.Error Is Nothing AndAlso lWorkAccomplished
         RaiseEvent E_WorkFinished(nOption, lCorrect)
     End Sub
 #End Region
