@@ -707,7 +707,7 @@ Partial Public Class BrisaNex
         Dim nColType As Integer
 
         cCursorName.ToUpper()
-        cCursorName.Trim()
+        cCursorName = cCursorName.Trim()
 
         Dim nIndex As Integer = Me.Tables.IndexOf(cCursorName)
 
@@ -804,7 +804,7 @@ Partial Public Class BrisaNex
 
         pTable = Me.Tables(nIndex)
 
-        If pTable.Columns.IndexOf(strFldDeleted) = 0 Then
+        If pTable.Columns.IndexOf(strFldDeleted) < 0 Then
             BrisaNexMsg.M_DataMsg(8, _SilentMode, Me.P_ErrorDescription, "M_DBDelete()", cCursorName)
 
 
@@ -858,7 +858,7 @@ Partial Public Class BrisaNex
 
         pTable = Me.Tables(nIndex)
 
-        If pTable.Columns.IndexOf(strFldDeleted) = 0 Then
+        If pTable.Columns.IndexOf(strFldDeleted) < 0 Then
             BrisaNexMsg.M_DataMsg(8, _SilentMode, Me.P_ErrorDescription, "M_DBRecall()", cCursorName)
 
             Return -1
@@ -917,7 +917,10 @@ Partial Public Class BrisaNex
         Dim Conn As System.Data.SqlClient.SqlConnection = Nothing
 
         If P_AppCfg.P_DBType.Equals(ET_AppCfg.dbType.SQL) Then
-            Conn = CType(_DBConnect(lLecturasSucias), ET_SQL.ET_SQLConnection).GetSQLConnection
+            Dim oDBConn As ET_DBConnection = _DBConnect(lLecturasSucias)
+            If oDBConn IsNot Nothing Then
+                Conn = CType(oDBConn, ET_SQL.ET_SQLConnection).GetSQLConnection
+            End If
         End If
 
         Return Conn
@@ -1108,7 +1111,9 @@ Partial Public Class BrisaNex
             If Not lDuplicated Then
 
                 i = 0
-                For Each t In oDataSet.Tables
+                Dim aTables(oDataSet.Tables.Count - 1) As Data.DataTable
+                oDataSet.Tables.CopyTo(aTables, 0)
+                For Each t In aTables
                     If Me.Tables.IndexOf(aCursorName(i)) > -1 Then
                         lDuplicated = True
                         Exit For
@@ -1132,6 +1137,7 @@ Partial Public Class BrisaNex
 
                     End If
 
+                    oDataSet.Tables.Remove(t)
                     Me.Tables.Add(t)
                 Next
 
@@ -1427,6 +1433,8 @@ Partial Public Class BrisaNex
                 pReader.Close()
 
             Catch oExc As Exception
+                WriteErrLog("M_DBGetId: " & oExc.ToString())
+                Me.P_ErrorDescription = oExc.Message
                 UpdaterValue = 0
             End Try
 
@@ -1438,6 +1446,8 @@ Partial Public Class BrisaNex
                     oComm.ExecuteNonQuery()
                     oTransaction.Commit()
                 Catch oExc As Exception
+                    WriteErrLog("M_DBGetId: " & oExc.ToString())
+                    Me.P_ErrorDescription = oExc.Message
                     UpdaterValue = 0
                 End Try
 
@@ -1536,6 +1546,7 @@ Partial Public Class BrisaNex
         Dim pTable As System.Data.DataTable
         Dim dActualDateTime As Date
         Dim oOpParam() As ET_DBParameter
+        Dim oSavedRows As New List(Of System.Data.DataRow)
 
         If Not String.IsNullOrEmpty(cCursorName) Then
             cCursorName = cCursorName.ToUpper
@@ -1671,8 +1682,7 @@ Partial Public Class BrisaNex
 
                         Try
                             oComm.ExecuteNonQuery()
-                            oRow(strFldNew) = False
-                            oRow(strFldUpdated) = False
+                            oSavedRows.Add(oRow)
                         Catch oExc As Exception
                             WriteErrLog("M_DBSave: " & oExc.ToString() & Environment.NewLine & oComm.CommandText)
 
@@ -1691,6 +1701,10 @@ Partial Public Class BrisaNex
 
         If lOk Then
             oTransac.Commit()
+            For Each oSavedRow As System.Data.DataRow In oSavedRows
+                oSavedRow(strFldNew) = False
+                oSavedRow(strFldUpdated) = False
+            Next
         Else
             oTransac.Rollback()
         End If
@@ -1743,6 +1757,7 @@ Partial Public Class BrisaNex
         Dim pTable As System.Data.DataTable
         Dim dActualDateTime As Date
         Dim TipoColumna As Type
+        Dim oSavedRows As New List(Of System.Data.DataRow)
 
         Dim oParam() As ET_DBParameter = Me.GetET_DB().DBGetArrayParameter(0)
 
@@ -1929,12 +1944,11 @@ Partial Public Class BrisaNex
                                             oParam(campo).Value = Me.P_EmptyDate
                                         ElseIf TipoColumna Is GetType(Boolean) Then
                                             oParam(campo).Value = False
+                                        ElseIf TipoColumna Is typeArray Then
+                                            oParam(campo).Value = DBNull.Value
                                         Else
                                             oParam(campo).Value = 0
                                         End If
-
-                                    ElseIf TipoColumna Is typeArray Then
-                                        oParam(campo).Value = DBNull.Value
 
                                     End If
 
@@ -1989,8 +2003,7 @@ Partial Public Class BrisaNex
 
                         Try
                             oComm.ExecuteNonQuery()
-                            oRow(nColumnaNew) = False
-                            oRow(nColumnaUpdated) = False
+                            oSavedRows.Add(oRow)
                         Catch oExc As Exception
                             WriteErrLog("M_DBSave2: " & oExc.ToString() & Environment.NewLine & oComm.CommandText)
 
@@ -2014,6 +2027,10 @@ Partial Public Class BrisaNex
 
         If lOk Then
             oTransac.Commit()
+            For Each oSavedRow As System.Data.DataRow In oSavedRows
+                oSavedRow(strFldNew) = False
+                oSavedRow(strFldUpdated) = False
+            Next
         Else
             oTransac.Rollback()
         End If
@@ -2098,7 +2115,9 @@ Partial Public Class BrisaNex
             oTable.ImportRow(oRow)
         Next
 
-        Me.Tables.Add(oTable)
+        If Not Me.Tables.Contains(oTable.TableName) Then
+            Me.Tables.Add(oTable)
+        End If
 
         Return oTable
     End Function
@@ -2227,7 +2246,7 @@ Partial Public Class BrisaNex
                 If dataType Is GetType(String) Then
                     fields = fields & "'" & r(s).ToString() & "'"
                 ElseIf dataType Is GetType(Date) Then
-                    fields = fields & "#" & CDate(r(s)).ToString() & "#"
+                    fields = fields & "#" & CDate(r(s)).ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#"
                 Else
                     fields = fields & r(s).ToString()
                 End If
