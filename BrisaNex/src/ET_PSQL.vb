@@ -998,7 +998,7 @@ Friend Class ET_PSQL
         Protected Overridable Sub Dispose(disposing As Boolean)
             If Not Me.disposedValue Then
                 If disposing Then
-                    Me.sqlTransaction.Rollback()
+                    Me.sqlTransaction.Dispose()
                 End If
             End If
             Me.disposedValue = True
