@@ -932,7 +932,7 @@ Implements ET_DB
         Protected Overridable Sub Dispose(disposing As Boolean)
             If Not Me.disposedValue Then
                 If disposing Then
-                    sqlTransaction.Rollback()
+                    sqlTransaction.Dispose()
                 End If
             End If
 
