@@ -70,9 +70,9 @@ Public Class CboNumberTable
         oRows = dtTableValues.Select("id = " & id)
         If oRows.Length = 1 Then
             ' Example: id 3, Field "t.qty", Value 12.5, Decimals 2 gives " and t.qty >= 12.50"
-            ' under a culture with a dot decimal; "N" formatting follows the current culture. An
+            ' under any culture; "F" formatting uses the invariant culture. An
             ' unknown id gives an empty string, adding no condition.
-            Return String.Format(CStr(oRows(0).Item(3)).TrimEnd, Field, Value.ToString("N" & Decimals.ToString))
+            Return String.Format(CStr(oRows(0).Item(3)).TrimEnd, Field, Value.ToString("F" & Decimals.ToString, System.Globalization.CultureInfo.InvariantCulture))
         End If
         Return String.Empty
     End Function
