@@ -105,6 +105,7 @@ Public Class ETConenctionsCfg
 
         If WriteFileEncoded Then
             DestFile = System.IO.Path.GetFileName(Fichero)
+            If String.Equals(System.IO.Path.GetFullPath(DestFile), System.IO.Path.GetFullPath(Fichero), StringComparison.OrdinalIgnoreCase) Then Exit Function
             Try
                 ' When the working folder is the file's own folder the copy would delete the file.
                 If System.IO.Path.GetFullPath(DestFile) <> System.IO.Path.GetFullPath(Fichero) Then
