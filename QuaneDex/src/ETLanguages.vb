@@ -94,9 +94,11 @@ Public Class ETLanguages
     Public Function M_GetTexto(ByVal _syl_id As Integer, Optional Idioma As String = "") As String
 
         Dim lng = lstTextos.Find(Function(x) x.syl_id = _syl_id)
+        Dim iCol As Integer = If(Idioma = "", -1, Array.IndexOf(aCols, Idioma))
+        If iCol < 0 Then iCol = P_Idioma - 1
         ' Unknown message numbers give an empty string. With duplicate ids, the first loaded row
         ' wins.
-        If lng IsNot Nothing Then Return lng.syl_text(P_Idioma - 1) Else Return String.Empty
+        If lng IsNot Nothing Then Return lng.syl_text(iCol) Else Return String.Empty
 
     End Function
 
