@@ -425,6 +425,7 @@ Partial Public Class ET_F_BaseClass
         frmtmp.P_Owner = Me
         frmtmp.ShowDialog()
         frmtmp.Close()
+        frmtmp.Dispose()
         P_TmpTable = Nothing
 
     End Sub
@@ -1010,9 +1011,9 @@ Partial Public Class ET_F_BaseClass
         If P_App.P_App_HasUserControl AndAlso Not P_App.P_App_Security Is Nothing Then
             P_SecurityRule = P_App.P_App_Security.M_GetRule(P_SecurityId)
 
-            ' With a rule and a nonzero P_SecurityId, missing read access stops the load, and
-            ' missing write access disables every matching control.
-            If Not P_SecurityRule Is Nothing AndAlso P_SecurityId <> 0 Then
+            ' With a nonzero P_SecurityId, a missing rule or missing read access stops the load, and
+            ' a missing rule or missing write access disables every matching control.
+            If P_SecurityId <> 0 Then
                 If P_SecurityRule Is Nothing Then
                     MessageBox.Show("La opción no está configurada." & Environment.NewLine & " Por favor, contacte con el administrador", P_App.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     P_OkToLoad = False
@@ -1099,6 +1100,7 @@ Partial Public Class ET_F_BaseClass
             frmNoSave.txt_Controls.Text = cControlsMsg
             frmNoSave.ShowDialog()
             frmNoSave.Close()
+            frmNoSave.Dispose()
             Return False
         End If
 
@@ -1286,10 +1288,10 @@ Partial Public Class ET_F_BaseClass
                 ' this level.
                 OrdenarTabulacionAutoRecursivo(oControl, Orden)
             End If
-            ' Looked up by Name in the container. A nested container's children are numbered from
+            ' Set on the control itself. A nested container's children are numbered from
             ' the same starting value, which is fine because TabIndex only orders siblings inside
             ' one container.
-            oControlContenedor.Controls(oControl.Name).TabIndex = Orden
+            oControl.TabIndex = Orden
             Orden += 1
         Next
     End Sub
