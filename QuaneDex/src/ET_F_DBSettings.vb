@@ -165,7 +165,7 @@ Public Class ET_F_DBSettings
             CboBaseDatos.SelectedIndex = 0
         End If
 
-        txt_Error.M_SetValue(String.Empty, False)
+        txt_Error.M_SetValue(P_ErrMsg, False)
 
         'Cargamos las conexiones disponibles
         oETConex = New ETConenctionsCfg()
@@ -236,8 +236,10 @@ Public Class ET_F_DBSettings
             Try
                 If oData.M_PruebaConexion(SqlTest) = False Then 'Intentamos realizar la conexión
                     bFailConnect = True
+                    QuaneDexMsg.M_WinFormsMsg(14, "", "")
+                Else
+                    QuaneDexMsg.M_WinFormsMsg(13, "", "")
                 End If
-                QuaneDexMsg.M_WinFormsMsg(13, "", "")
             Catch ex As Exception
                 bFailConnect = True
                 ' The exception text replaces the contents of the error box so the user sees the
