@@ -182,7 +182,6 @@ Partial Public Class ET_F_Edit
                 End If
             End If
         End If
-        Me.M_OkToClose()
         oTable = Nothing
     End Sub
 
