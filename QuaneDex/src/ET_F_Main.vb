@@ -470,6 +470,7 @@ Public Class ET_F_Main
         '  Add here the new params
         ' =================================================================
         M_App_LoadParams()
+        If Me.IsDisposed Then Exit Sub
         ' =================================================================
 
         'lanzamos el evento de inicialización
@@ -539,6 +540,7 @@ Public Class ET_F_Main
 
         'Version
         Me.M_App_LoadVersion()
+        If Me.P_App_HasDataBase Then Me.M_SetAppCaption()
 
         RaiseEvent E_App_SetUp()
 
@@ -931,7 +933,7 @@ Public Class ET_F_Main
             Me.P_App_Security.M_LoadSecurityRules(Me)
         End If
         'ahora tenemos que cargar los avisos interno.
-        If Me.P_App_HasUserControl Then
+        If Me.P_App_HasUserControl AndAlso Me.M_IsTableRegistered(cSysOptionTableName) Then
             ' hay control de usuarios cargamos las opciones restringidas que tenemos para el usuario en el menu
             Me.P_App_Security.M_LoadSecurityRulesByUSer(Me)
         End If
@@ -1085,8 +1087,9 @@ Public Class ET_F_Main
                 If dt.Count = 0 OrElse CInt(dt(0)) = 0 Then
                     MessageBox.Show("La empresa seleccionada no está permitida.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     M_App_Close()
-                    ' Leaving here keeps the previous company name while _EmpresaActiva already
-                    ' holds the new id.
+                    ' Leaving here clears the company, so the denied id does not stay active.
+                    _EmpresaActiva = 0
+                    _EmpresaActivaNombre = String.Empty
                     Exit Sub
                 End If
                 dt = Nothing
@@ -1198,11 +1201,12 @@ Public Class ET_F_Main
             cCadena = cCadena & " Plataf: " & _FrameWork.ET_ProperCase(_PlataformaActivaNombre)
         End If
 
-        ' Me.Text is rebuilt from _oldCaption only when user, company or platform adds text.
-        ' Otherwise the version and test-mode texts below are added to the current caption as it
-        ' stands.
+        ' Me.Text is always rebuilt from _oldCaption, adding user, company or platform text when
+        ' present. The version and test-mode texts below are then added to it.
         If Not String.IsNullOrEmpty(cCadena) Then
             Me.Text = _oldCaption.TrimEnd & " [" & cCadena & " ]"
+        Else
+            Me.Text = _oldCaption
         End If
 
         If Me.P_App_HasVersion Then
@@ -1563,8 +1567,8 @@ Public Class ET_F_Main
         'Si en las propiedades del formulario ponemos App_HasBlockParam a True y no se recibe el parámetro 'N',
         'no se permite el acceso a la aplicación y se muestra un aviso.
         If Me._App_HasBlockParam Then
-            ' M_App_Close does not stop this method or Load. It also leaves the form open while
-            ' any MDI child exists.
+            ' M_App_Close does not stop this method; Load stops once the form is disposed. It also
+            ' leaves the form open while any MDI child exists.
             If Not lNParam Then
                 MsgBox("La aplicación no se está iniciando correctamente." & Environment.NewLine & Environment.NewLine &
                        "Por favor, revise si está bien configurada.", MsgBoxStyle.Critical, Me.Text)
