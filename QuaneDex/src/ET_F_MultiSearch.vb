@@ -232,8 +232,8 @@ Public Class ET_F_MultiSearch
     RaiseEvent E_GetSQL()
 
     If String.IsNullOrEmpty(P_SQL) = False Then
-      ' Every search creates a new result form and replaces the stored reference, so M_Delete
-      ' always refreshes the form from the latest search.
+      ' Every search creates a new result form and replaces the stored reference; M_Delete
+      ' falls back to it when the delete does not come from an active result form of this search.
       P_ResultForm = New ET_F_MultiSearchResults
       P_ResultForm.P_App = Me.P_App
       P_ResultForm.P_Data = Me.P_Data
@@ -329,6 +329,11 @@ Public Class ET_F_MultiSearch
 
   Public Sub M_Delete(ByVal nId As Integer)
 
+    ' The result form the delete comes from is the active one; otherwise the last search's form.
+    Dim oActive As Form = If(Me.MdiParent IsNot Nothing, Me.MdiParent.ActiveMdiChild, Form.ActiveForm)
+    Dim oResultForm As ET_F_MultiSearchResults = TryCast(oActive, ET_F_MultiSearchResults)
+    If oResultForm Is Nothing OrElse oResultForm.P_ParentForm IsNot Me Then oResultForm = _ResultForm
+
     ' Set before the event so a handler can refuse the delete by setting P_OkToDelete to False.
     P_OkToDelete = True
     RaiseEvent E_OkToDelete(nId)
@@ -340,9 +345,9 @@ Public Class ET_F_MultiSearch
 
         RaiseEvent E_Delete(nId)
 
-        ' Reloads the grid of the result form stored by the last search, so the deleted row
+        ' Reloads the grid of the originating result form, if still open, so the deleted row
         ' disappears.
-        _ResultForm.M_GrdReset()
+        If Not oResultForm.IsDisposed Then oResultForm.M_GrdReset()
       End If
 
     End If
