@@ -296,6 +296,7 @@ Public Class ET_F_MultiSearchResults
             If Me.P_TmpTable Is Nothing Then
                 Call QuaneDexMsg.M_WinFormsMsg(9, Me._SQL, Me.P_Data.P_ErrorDescription)
                 If _FromStatus Then frmParent.M_BarMessage(String.Empty)
+                .Redraw = True
                 Exit Sub
             End If
         End With
@@ -546,7 +547,7 @@ Public Class ET_F_MultiSearchResults
         Me.P_SecurityId = _ParentSearchForm.P_SecurityId
         Me.P_SecurityRule = _ParentSearchForm.P_SecurityRule      '// Objeto con la fila de Seguridad
         If Me.P_SecurityRule IsNot Nothing Then
-            If Me._Open AndAlso Me.P_SecurityRule.read Then Me._Open = True
+            Me._Open = Me._Open AndAlso Me.P_SecurityRule.read
             If Me._New AndAlso Me.P_SecurityRule.create Then Me._New = True
             If Me._Delete AndAlso Me.P_SecurityRule.delete Then Me._Delete = True
         End If
