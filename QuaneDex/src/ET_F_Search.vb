@@ -198,11 +198,12 @@ Public Class ET_F_Search
             retCode = True
             If lapsoTxt <> "" Then
                 ' The match is a case-insensitive substring: "ana" matches "MARIANA".
-                If Not (grd_Datos(n, selectedColIndex).ToString.Trim.ToUpper.IndexOf(lapsoTxt) >= 0) Then
+                If Not (Convert.ToString(grd_Datos(n, selectedColIndex)).Trim.ToUpper.IndexOf(lapsoTxt) >= 0) Then
                     retCode = False
                 End If
             End If
             grd_Datos.Rows(n).Visible = retCode
+            If Not retCode AndAlso _SelectedId <> 0 AndAlso CInt(grd_Datos(n, 1)) = _SelectedId Then _SelectedId = 0
             If retCode Then
                 reccount = reccount + 1
             End If
@@ -231,6 +232,7 @@ Public Class ET_F_Search
                 _SelectedId = grd_Datos.GetData(RowSel, 1)
                 bt_Open_Click(Me, EventArgs.Empty)
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub
@@ -252,6 +254,8 @@ Public Class ET_F_Search
             SqlDt = P_Data.M_DBSQLExec(_SQL, "SQLRESULT", False, False, Nothing)
             If SqlDt Is Nothing Then
                 MsgBox(P_Data.P_ErrorDescription)
+                .Redraw = True
+                _SelectedId = 0
                 Exit Sub
             End If
         End With
@@ -339,7 +343,7 @@ Public Class ET_F_Search
             Else
                 ' Without configured widths, the data columns share the grid width less 60.
                 ' Example: width 600 and 7 grid columns gives CInt(540 / 5) = 108 each.
-                columnwidth = CInt((.Width - 60) / (.Cols.Count - 2))
+                If .Cols.Count > 2 Then columnwidth = CInt((.Width - 60) / (.Cols.Count - 2))
                 For x As Integer = 2 To .Cols.Count - 1
                     .Cols(x).Width = columnwidth
                 Next
