@@ -122,7 +122,7 @@ Public Class ET_Security
         If CompanyIds.Length > 0 Then
             CompanyIds = CompanyIds.Substring(1)
         Else
-            MessageBox.Show("No se encontraron empresas disponibles para el usuario activo. Pongase en contacto con el administrador." + Environment.NewLine + "Usuario: " & P_UsrCfg.P_UsrId & Space(1) & P_Data.P_ConnString,
+            MessageBox.Show("No se encontraron empresas disponibles para el usuario activo. Pongase en contacto con el administrador." + Environment.NewLine + "Usuario: " & P_UsrCfg.P_UsrId,
                             String.Empty,
                             MessageBoxButtons.OK,
                             MessageBoxIcon.Exclamation)
