@@ -205,7 +205,7 @@ Partial Public Class Sys_ParamEdi
         ' comma leaves "name,descr" as the shown fields. spe_data must list at least one field
         ' after the key, or Substring(1) fails on the empty string.
         sDBField = sSourceFields.Split(New String() {"", ","}, StringSplitOptions.RemoveEmptyEntries)(0)
-        sSourceFields = sSourceFields.Replace(sDBField, "")
+        sSourceFields = sSourceFields.Remove(sSourceFields.IndexOf(sDBField), sDBField.Length)
         sSourceFields = sSourceFields.Substring(1)
 
         ' Se obtienen los campos restantes de la tabla origen de datos
@@ -409,7 +409,7 @@ Partial Public Class Sys_ParamEdi
         Next
 
         'Quita el primer caracter ",", si es que existe
-        If Not String.IsNullOrEmpty(Condition) Then
+        If Not String.IsNullOrEmpty(Condition) AndAlso Condition.StartsWith(",") Then
             Condition = Condition.Substring(1)
         End If
 
