@@ -705,6 +705,7 @@ Public Class Sys_Grp_Edi
     Private Sub grd_PrvInformes_AfterEdit(sender As Object, e As C1.Win.C1FlexGrid.RowColEventArgs) Handles grd_PrvInformes.AfterEdit
         Me.P_Updated = True
         Dim ssrId As Integer = CInt(grd_PrvInformes.Rows(e.Row)("n_id"))
+        If ssrId = 0 Then Return
         ' The hidden n_id column links the grid row to the ssr_id data row.
         Dim rRow As DataRow = Me.P_Data.Tables("GRD_SRVREPORTPRIV").Select("ssr_id=" & ssrId.ToString)(0)
         rRow(grd_PrvInformes.Cols(e.Col).Name) = (grd_PrvInformes.GetCellCheck(e.Row, e.Col) = C1.Win.C1FlexGrid.CheckEnum.Checked)
