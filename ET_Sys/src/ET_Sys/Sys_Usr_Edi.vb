@@ -467,7 +467,7 @@ Partial Public Class Sys_Usr_Edi
 
         cmd_Default.ForeColor = ctn_fcbut.BackColor
         cmd_OtroUsuario.ForeColor = ctn_fcbut.BackColor
-        cbo_OtroUsuario.ForeColor = ctn_bctxt.ForeColor
+        cbo_OtroUsuario.ForeColor = ctn_fctxt.BackColor
     End Sub
 
     Private Sub cmd_Default_E_Click() Handles cmd_Default.E_Click
