@@ -45,6 +45,7 @@ Public Class Acc_CompanyEdi
                 ' certificate as changed.
                 lCambioCertificado = False
             End If
+            store.Close()
         End With
         TxtContrasena.TextBox.PasswordChar = "*"
 
