@@ -139,10 +139,10 @@ Public Class Com_ConfigEdi : Inherits QuaneDex.ET_F_Edit
                     ' A type with no saved endpoint gets two placeholder rows, sep_demo 0 and 1,
                     ' so it appears in both modes.
                     dtr_Total = dta_Tabla.NewRow
-                    ' The placeholder id is the current row count: with three rows already in the
-                    ' table, the pair gets sep_id 3 and 4. sep_id is the primary key, so every id
-                    ' added must be distinct.
-                    dtr_Total(0) = dta_Tabla.Rows.Count
+                    ' The placeholder id is the negated current row count plus one: with three rows
+                    ' already in the table, the pair gets sep_id -4 and -5. sep_id is the primary
+                    ' key, so every id added must be distinct.
+                    dtr_Total(0) = -(dta_Tabla.Rows.Count + 1)
                     dtr_Total(1) = dtr_Row(0)
                     dtr_Total(2) = dtr_Row(1)
                     dtr_Total(3) = 0
@@ -154,7 +154,7 @@ Public Class Com_ConfigEdi : Inherits QuaneDex.ET_F_Edit
                     dtr_Total("Q_Deleted") = True
                     dta_Tabla.Rows.Add(dtr_Total)
                     dtr_Total = dta_Tabla.NewRow
-                    dtr_Total(0) = dta_Tabla.Rows.Count
+                    dtr_Total(0) = -(dta_Tabla.Rows.Count + 1)
                     dtr_Total(1) = dtr_Row(0)
                     dtr_Total(2) = dtr_Row(1)
                     dtr_Total(3) = 1
