@@ -78,7 +78,7 @@ Public Class Com_EnvioAgenciaViajes
                     Case 92
                         lstViajes = oComEnvio.oComm.P_lstAgenciaViajes.FindAll(Function(x) x.P_StatusComm = Comm.StatusComm.Delete)
                 End Select
-                If lstViajes.Count > 0 Then
+                If Not IsNothing(lstViajes) AndAlso lstViajes.Count > 0 Then
                     ' The first item's status decides for the whole list. The filtered lists for
                     ' 90, 91 and 92 hold only their own status, so only the 900 list can start
                     ' with a Source item.
