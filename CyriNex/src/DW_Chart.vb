@@ -70,8 +70,8 @@ Class DW_Chart
                 val_ += 1
             Next
             Dim nserie = C1Chart1.ChartGroups(0).ChartData.SeriesList.AddNewSeries
-            nserie.Y.CopyDataIn(ProductNames)
-            nserie.X.CopyDataIn(PriceX)
+            nserie.X.CopyDataIn(ProductNames)
+            nserie.Y.CopyDataIn(PriceX)
 
             Exit Sub
         End If
