@@ -332,6 +332,7 @@ Public Class DW_Cube : Inherits ET_F_BaseClass
 
         oSFD = New SaveFileDialog
         oSFD.Filter = "Archivos Excel (*.xls)|*.xls"
+        oSFD.FileName = sTitle
         If oSFD.ShowDialog = DialogResult.OK Then
             sFileName = oSFD.FileName
         End If
@@ -378,6 +379,7 @@ Public Class DW_Cube : Inherits ET_F_BaseClass
 
         oSFD = New SaveFileDialog
         oSFD.Filter = "Archivos Texto (*.txt)|*.txt|Todos los archivos (*.*)|*.*"
+        oSFD.FileName = sTitle
         If oSFD.ShowDialog = DialogResult.OK Then
             sFileName = oSFD.FileName
         End If
@@ -1042,6 +1044,8 @@ Public Class DW_Cube : Inherits ET_F_BaseClass
         If oKey Is Nothing Then
             MessageBox.Show("No se encuentra registrado el componente encargado de mostrar los cubos. Por favor, consulte con el administrador.", DirectCast(Me.P_App, System.Windows.Forms.Form).Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Me.P_OkToLoad = False
+        Else
+            oKey.Close()
         End If
     End Sub
 
