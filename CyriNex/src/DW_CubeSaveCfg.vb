@@ -27,12 +27,10 @@ Public Class DW_CubeSaveCfg
         End If
         Dim N_Cuantos As Integer
         If rdo_1.Checked Then
-            ' Names must be unique per current user and cube. The loaded configuration is left out
-            ' of the count, and quotes are doubled.
+            ' Names must be unique per current user and cube, and quotes are doubled.
             S_Q = "select count(*) as cuantos from DW_CUBECFG where dwc_syu_id=" & P_App.P_App_UsrCfg.P_UsrId.ToString _
                 & " and dwc_dwo_id=" & _CubeId.ToString _
-                & " and dwc_name='" & S_Nombre.Replace("'", "''") & "'" _
-                & " and dwc_id<>" & _CubeCfg.ToString
+                & " and dwc_name='" & S_Nombre.Replace("'", "''") & "'"
             N_Cuantos = CInt(P_Data.M_DBSQLExec(S_Q, "SQLRESULT", False, True, Nothing).Rows(0)(0))
             M_DBClose("SQLRESULT")
             If N_Cuantos > 0 Then
@@ -78,7 +76,7 @@ Public Class DW_CubeSaveCfg
         S_Sql = S_Sql.Replace("'", "|")
         With Dt.Rows(0)
             .Item("dwc_dwo_id") = _CubeId
-            .Item("dwc_syu_id") = _UserId
+            .Item("dwc_syu_id") = If(rdo_1.Checked, P_App.P_App_UsrCfg.P_UsrId, _UserId)
             .Item("dwc_name") = S_Nombre
             .Item("dwc_gen") = chk_General.M_GetValue()
             .Item("dwc_data") = S_Datos
@@ -114,15 +112,16 @@ Public Class DW_CubeSaveCfg
             If Dt.Rows.Count > 0 Then
                 S_Nombre = Dt.Rows(0)(0).ToString
                 ' The owner is kept from the loaded row, and _UserId is written as dwc_syu_id on
-                ' save.
+                ' update.
                 N_User = CInt(Dt.Rows(0)(1))
+                N_Gen = CInt(Dt.Rows(0)(2))
             End If
             Dt = Nothing
             M_DBClose("SQLRESULT")
         End If
         _UserId = N_User
         txt_Nombre.M_SetValue(S_Nombre, False)
-        ' The shared box always starts unchecked.
+        ' The shared box starts with the loaded configuration's flag, unchecked otherwise.
         chk_General.M_SetValue(N_Gen, False)
 
     End Sub
