@@ -82,6 +82,7 @@ Public Class ETSqlServer
             oConn.Close()
             oConn.Dispose()
         End If
+        oData.Dispose()
         Return bReturn
     End Function
 
@@ -127,8 +128,8 @@ Public Class ETSqlServer
                 bResult = True
             Else
                 ' P_Error is set before reporting so that ProgressChanged routes the message to
-                ' E_Error. Nothing here resets it, so later messages from this instance also go to
-                ' E_Error.
+                ' E_Error. It stays set until the next job starts, so later messages from this job
+                ' also go to E_Error.
                 Me.P_Error = True
                 oBackGround.ReportProgress(0, oData.P_ErrorDescription)
             End If
@@ -147,6 +148,7 @@ Public Class ETSqlServer
                         cSql0 = IO.File.ReadAllText("Script0.sql", System.Text.Encoding.Default)
                     Catch ex As Exception
                         cSql0 = String.Empty
+                        Me.P_Error = True
                         System.Windows.Forms.MessageBox.Show(ex.ToString, "Error", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
                     End Try
                 Else
@@ -168,7 +170,7 @@ Public Class ETSqlServer
                 Me.P_Error = True
                 oBackGround.ReportProgress(0, "No se encuentra el fichero de script de creación")
             End If
-        Else
+        ElseIf Not Me.P_Error Then
             Me.P_Error = True
             Me.oBackGround.ReportProgress(0, oData.P_ErrorDescription)
         End If
@@ -201,6 +203,7 @@ Public Class ETSqlServer
     Private nOption As Integer
     Private Sub oBackGround_DoWork(sender As Object, e As DoWorkEventArgs) Handles oBackGround.DoWork
         nOption = CInt(e.Argument)
+        Me.P_Error = False
         Select Case nOption
             Case 1
                 FindServers()
@@ -224,7 +227,11 @@ Public Class ETSqlServer
     End Sub
 
     Private Sub oBackGround_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles oBackGround.RunWorkerCompleted
-        ' Raised even if DoWork threw; e.Error is not passed on.
+        ' Raised even if DoWork threw; e.Error is passed on through E_Error first.
+        If e.Error IsNot Nothing Then
+            Me.P_Error = True
+            RaiseEvent E_Error(e.Error.Message)
+        End If
         RaiseEvent E_WorkFinished(nOption)
     End Sub
 
