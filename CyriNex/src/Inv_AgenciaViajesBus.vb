@@ -63,9 +63,9 @@ Public Class Inv_AgenciaViajesBus
              " and Inv_Comm.ifm_ifx_id = Inv_AgenciaViajes.iav_id" &
              " order by ifm_dat_cr desc) as estado," &
              " isnull((select top 1 tb2_name" &
-             " from Inv_Comm inner join Sys_Tab2 as Status " &
+             " from Inv_Comm left join Sys_Tab2 as Status " &
              " on Inv_Comm.ifm_01001r = Status.tb2_code and Status.tb2_tb1_id = 1001 and Status.tb2_code in (1,2,3)" &
-             " and Inv_Comm.ifm_ifx_id = Inv_AgenciaViajes.iav_id" &
+             " where Inv_Comm.ifm_ifx_id = Inv_AgenciaViajes.iav_id" &
              " order by ifm_dat_cr desc),'') as estadoAEAT," &
              " iav_pencom, iav_errfor" &
              " from Inv_AgenciaViajes" &
