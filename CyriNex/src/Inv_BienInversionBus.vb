@@ -54,8 +54,8 @@ Public Class Inv_BienInversionBus
                 "Inv_BienInversion.ibi_eminif, Inv_BienInversion.ibi_eminom, Inv_BienInversion.ibi_conbie, " &
                 "(select top 1 tb2_name from Inv_Comm inner join Sys_Tab2 as Status on Inv_Comm.ifm_001001 = Status.tb2_code " &
                 "and Status.tb2_tb1_id = 1001 and Inv_Comm.ifm_ifx_id = Inv_BienInversion.ibi_id order by ifm_dat_cr desc) as estado, " &
-                "isnull((select top 1 tb2_name from Inv_Comm inner join Sys_Tab2 as Status on Inv_Comm.ifm_01001r = Status.tb2_code " &
-                "and Status.tb2_tb1_id = 1001 and Status.tb2_code in (1,2,3) and Inv_Comm.ifm_ifx_id = Inv_BienInversion.ibi_id order by ifm_dat_cr desc),'') as estadoAEAT, " &
+                "isnull((select top 1 case when Status.tb2_code in (1,2,3) then tb2_name end from Inv_Comm left join Sys_Tab2 as Status on Inv_Comm.ifm_01001r = Status.tb2_code " &
+                "and Status.tb2_tb1_id = 1001 where Inv_Comm.ifm_ifx_id = Inv_BienInversion.ibi_id order by ifm_dat_cr desc),'') as estadoAEAT, " &
                 "Inv_BienInversion.ibi_pencom, Inv_BienInversion.ibi_errfor " &
                 "from Inv_BienInversion where Inv_BienInversion.ibi_acy_id = " & P_App.P_EmpresaActiva.ToString
 
