@@ -34,12 +34,15 @@ Partial Public Class Inv_EmitidaEdi
 
     Private Sub Inv_EmitidaEdi_E_OkToSave() Handles Me.E_OkToSave
         If P_Emitida.ife_stf_id = 2 Then    ' Facturas sin identificar
-            ' Empty recipient fields must not block saving these invoices. This handler never sets
-            ' the flags back to True.
+            ' Empty recipient fields must not block saving these invoices. Other invoice types set
+            ' the flags back to their designer values.
             Me.CboReceptorTipoDocumentoEx.P_NoSaveIfEmpty = False
             Me.TxtReceptorNif.P_NoSaveIfEmpty = False
             Me.TxtReceptorNombre.P_NoSaveIfEmpty = False
             Me.TxtReceptorPais.P_NoSaveIfEmpty = False
+        Else
+            Me.CboReceptorTipoDocumentoEx.P_NoSaveIfEmpty = True
+            Me.TxtReceptorNombre.P_NoSaveIfEmpty = True
 
         End If
         ' The result of M_Save decides whether the save goes ahead.
