@@ -164,11 +164,11 @@ Partial Public Class Inv_EmitidaEdi
         If CDbl(TxtFacturaImporte.P_CurrentValue) <> P_Emitida.ife_factot Then
             TxtFacturaImporte.M_InitializeControl()
         End If
-        ' Only ife_stf_id 9 allows an end number.
-        TxtFacturaNumeroFin.P_Enabled = P_Emitida.ife_stf_id = 9
         M_CargaRegistroIva(False)
         RefreshControlsRectificativa()
         RefreshControls()
+        ' Only ife_stf_id 9 allows an end number.
+        TxtFacturaNumeroFin.P_Enabled = P_Emitida.ife_stf_id = 9 AndAlso P_Emitida.ife_pencom
     End Sub
 
     Private Sub CalculaTotal()
