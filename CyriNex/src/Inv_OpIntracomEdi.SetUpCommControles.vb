@@ -44,7 +44,7 @@ Partial Public Class Inv_OpIntracomEdi : Inherits QuaneDex.ET_F_Edit
                             .Item("iop_std_re") = oData(9)
                             .Item("iop_stl_id") = CByte(1) 'Emitida
                         End If
-                    ElseIf CInt(Me.P_Parameters(2)) = 2 Then 'Recibidas
+                    ElseIf CInt(Me.P_Parameters(1)) = 2 Then 'Recibidas
                         oData = Me.P_Data.M_DBSQLExecReader("select ifr_eminum, ifr_eminif, ifr_eminom, ifr_ge1_em, ifr_std_em, ifr_facdat, ifr_recnif, acy_name, ifr_ge1_re, ifr_std_re  from Inv_Recibida Inner join Acc_Company on ifr_acy_id = acy_id and ifr_id = " & CInt(Me.P_Parameters(0)), Nothing)
                         If oData.Count > 0 Then
                             .Item("iop_ifx_id") = CInt(Me.P_Parameters(0))
