@@ -1793,7 +1793,11 @@ Public Class Inx_Importa1
                 .WidthDisplay = 250
             End With
 
-            .SetDataBinding(lstOpIntracom, "", True)
+            .SetDataBinding(dtOpIntracom, "", True)
+
+            Dim style As CellStyle = .Styles.Add("StyleInc", .Styles("Normal"))
+            style.ForeColor = Color.Red
+
             ' Column index 2 is iop_recnif, so the rows start sorted by receiver NIF, descending.
             .Sort(SortFlags.Descending, 2)
 
