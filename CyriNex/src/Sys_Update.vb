@@ -129,7 +129,9 @@ Public Class Sys_Update
             End If
 
             cArchivo = cDir & "appload.xml"
-            If File.Exists(cArchivo) Then
+            If Not lPermisoWrite Then
+                ValidaCarpetaInstalacion = False
+            ElseIf File.Exists(cArchivo) Then
                 ValidaCarpetaInstalacion = True
             Else
                 MessageBox.Show(Etiquetas(1010008, New String() {cArchivo}, P_App.P_ETLanguage), _
@@ -244,7 +246,7 @@ Public Class Sys_Update
     Private Sub CompruebaUltimaVersion_DownloadCompleted(sender As Object, e As AsyncCompletedEventArgs)
         Dim lFileNameLocal As String = CYRINEX_RemoteVersionFile()
         lFileNameLocal = Path.GetFileName(lFileNameLocal)
-        If File.Exists(lFileNameLocal) Then
+        If e.Error Is Nothing AndAlso Not e.Cancelled AndAlso File.Exists(lFileNameLocal) Then
             Dim cValorVersion As String
             Try
                 cValorVersion = File.ReadAllText(lFileNameLocal)
