@@ -35,7 +35,7 @@ Public Class _DB_Setting
             cDDBB = String.Empty
         End If
         ' Both server and database are required; otherwise nothing happens.
-        If Not String.IsNullOrEmpty(cDDBB) AndAlso Not String.IsNullOrEmpty(cServer) Then
+        If Not String.IsNullOrEmpty(cDDBB) AndAlso Not String.IsNullOrEmpty(cServer) AndAlso Not oEtSqlServer.M_IsBusy Then
             Dim cFile As String = _WinMain.P_ExecutePath
             ' Strips the file name if the path has one, for example "C:\App\prog.exe" becomes
             ' "C:\App\" and then "C:\App\Script0.sql".
@@ -84,6 +84,7 @@ Public Class _DB_Setting
             If oEtSqlServer.dtInstances IsNot Nothing AndAlso oEtSqlServer.dtInstances.Rows.Count > 0 Then
                 oEtSqlServer.M_FindDatabase()
             Else
+                SetEnabled(False)
                 Call Pregunta(1010002, Nothing, P_App.P_ETLanguage)
             End If
         End If
