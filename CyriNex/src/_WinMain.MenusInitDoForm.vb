@@ -247,7 +247,7 @@ Partial Public Class _WinMain
     Public Sub RegistraVentana(ByRef oForm As ET_F_BaseClass)
         ' New entries take the form's caption as their text. Their name carries the "mn_ventana_"
         ' prefix that EventActivateWindow strips again.
-        If VentanaToolStripMenuItem.DropDownItems.Find(oForm.Name, True).Length = 0 Then
+        If VentanaToolStripMenuItem.DropDownItems.Find("mn_ventana_" & oForm.Name, True).Length = 0 Then
             Dim mnWin As ToolStripItem = VentanaToolStripMenuItem.DropDownItems.Add(oForm.Text, Nothing, New EventHandler(AddressOf EventActivateWindow))
             mnWin.Name = "mn_ventana_" & oForm.Name
             mnWin = Nothing
@@ -375,15 +375,15 @@ Partial Public Class _WinMain
             Dim oInx As Interfaces.InxFacturas = New Interfaces.Velvovex(P_App_Data)
             Dim cCnn As String = oInx.GetConnectionStringCyriNex
             If Not String.IsNullOrEmpty(cCnn) Then
-                ' Only the server and catalog are taken from this string. An element containing
-                ' "DATA", such as "Data Source=SRV01", gives "SRV01": the text after its first
-                ' "=". An element containing "CATALOG", such as "Initial Catalog=ALVIRIO", gives
-                ' "ALVIRIO".
+                ' Only the server and catalog are taken from this string. An element whose key
+                ' contains "DATA", such as "Data Source=SRV01", gives "SRV01": the text after its
+                ' first "=". An element whose key contains "CATALOG", such as
+                ' "Initial Catalog=ALVIRIO", gives "ALVIRIO".
                 Dim aCnn() As String = cCnn.Split(";")
                 For Each sEl As String In aCnn
-                    If sEl.ToUpper.Contains("DATA") Then
+                    If sEl.Split("="c)(0).ToUpper.Contains("DATA") Then
                         P_App_AppCfg.P_DBServerName = sEl.Substring(sEl.IndexOf("="c) + 1)
-                    ElseIf sEl.ToUpper.Contains("CATALOG") Then
+                    ElseIf sEl.Split("="c)(0).ToUpper.Contains("CATALOG") Then
                         P_App_AppCfg.P_DBCatalog = sEl.Substring(sEl.IndexOf("="c) + 1)
                     End If
                 Next
