@@ -292,7 +292,9 @@ Partial Public Class _WinMain
 
         ' actualiza version 1 si esta reseteada
         If nVersion < 1 Then
-            Me.P_App_Data.M_DBSQLWrite("Insert into Sys_Cfg values (1.0),getdate()")
+            If Me.P_App_Data.M_DBSQLWrite("Insert into Sys_Cfg values (1.0,getdate())") Then
+                nVersion = 1.0
+            End If
         End If
 
         Me.P_App_Data.P_SilentMode = False
@@ -336,9 +338,9 @@ Partial Public Class _WinMain
         If nNewVersion <> 0 Then nNewVersion = Version_2_6(nNewVersion)
         If nNewVersion <> 0 Then nNewVersion = Version_2_7(nNewVersion)
         If nNewVersion <> 0 Then nNewVersion = Version_2_8(nNewVersion)
-        ' The version is 0 here only if it was 0 from the start: either a stored 0, or a Sys_Cfg
-        ' table just created at 266 and left without a row. In that case no step runs and the
-        ' application closes.
+        ' The version is 0 here only if it was 0 from the start (a stored 0, or a Sys_Cfg table
+        ' just created) and the version row above could not be written. In that case no step runs
+        ' and the application closes.
         If nNewVersion = 0 Then Application.Exit()
 
     End Sub
