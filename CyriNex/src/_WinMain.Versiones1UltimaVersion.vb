@@ -279,16 +279,16 @@ Partial Public Class _WinMain
             ' not null.
             sql = "alter table Inv_Emitida add ife_numend varchar(60)" &
               " alter table Inv_Recibida add ifr_numend varchar(60) "
-            P_App_Data.M_DBSQLWrite(sql, Nothing)
+            lRet = P_App_Data.M_DBSQLWrite(sql, Nothing)
 
             sql = "update Inv_Emitida set ife_numend = ''" &
               " update Inv_Recibida set ifr_numend = '' "
-            P_App_Data.M_DBSQLWrite(sql, Nothing)
+            If lRet Then lRet = P_App_Data.M_DBSQLWrite(sql, Nothing)
 
 
             sql = "alter table Inv_Emitida alter column ife_numend varchar(60) not null" &
               " alter table Inv_Recibida alter column ifr_numend varchar(60) not null"
-            P_App_Data.M_DBSQLWrite(sql, Nothing)
+            If lRet Then lRet = P_App_Data.M_DBSQLWrite(sql, Nothing)
 
             If lRet Then
                 nVersion = ndb
@@ -303,6 +303,8 @@ Partial Public Class _WinMain
 
 
     '-----------------------------------------------------------------------------------------------------
+    Private lEndpointsOk As Boolean
+
     Private Function Version_1_6(ByRef nVersion As Single) As Single
         Dim ndb As Single = 1.6
         Dim sql As String
@@ -328,32 +330,34 @@ Partial Public Class _WinMain
 
                 nScc_id = CInt(xReader(0))
                 sql = "alter table Sys_EndPoint add sep_scc_id int"
-                P_App_Data.M_DBSQLWrite(sql, Nothing)
+                lRet = P_App_Data.M_DBSQLWrite(sql, Nothing)
 
                 ' Every existing endpoint row is assigned to that config before the column is made
                 ' not null; otherwise the alter would fail on the null rows.
                 sql = " update Sys_EndPoint set sep_scc_id = " & nScc_id.ToString & " where sep_scc_id is null"
-                P_App_Data.M_DBSQLWrite(sql, Nothing)
+                If lRet Then lRet = P_App_Data.M_DBSQLWrite(sql, Nothing)
 
                 sql = " alter table Sys_EndPoint alter column sep_scc_id int not null"
-                P_App_Data.M_DBSQLWrite(sql, Nothing)
+                If lRet Then lRet = P_App_Data.M_DBSQLWrite(sql, Nothing)
 
                 'Cojo todas las empresas que no sean la actual y les calculo los endpoints con las cuentas actuales en función de si son demo o no...
                 'En algunos casos a lo mejor estaba vacío y acción vacía
                 xTab = P_App_Data.M_DBSQLExec("select scc_id from Sys_CommCfg where scc_id <> " & nScc_id.ToString, "TMP_EMPERSAS", False, False, Nothing)
-                If xTab IsNot Nothing AndAlso xTab.Rows.Count > 0 Then
+                If lRet AndAlso xTab IsNot Nothing AndAlso xTab.Rows.Count > 0 Then
                     Dim xMuestra As DataTable
 
                     ' The sample is read once, before the loop, so rows inserted for one company
                     ' never end up in the sample used for the next one.
                     xMuestra = P_App_Data.M_DBSQLExec("select * from Sys_EndPoint where sep_scc_id = " & nScc_id.ToString, "TMP_MUESTRA", False, False, Nothing)
                     'Quitamos de la tabla los scc_acy_id = 1 que han sido añadidos con lo cual en la tabla están los scc_acy_id <> 1, para no repetir un mismo endpoint
+                    lEndpointsOk = True
                     For Each xRow In xTab.Rows
                         ' Each other company gets a full set of endpoints for both the non-demo
                         ' and the demo environment, copied from the company 1 config.
                         RevisaEndpoints(CInt(xRow(0)), False, xMuestra)
                         RevisaEndpoints(CInt(xRow(0)), True, xMuestra)
                     Next
+                    lRet = lEndpointsOk
 
                 End If
 
@@ -450,10 +454,10 @@ Partial Public Class _WinMain
 
             If lRet Then
                 'sep_demo, sep_002001, sep_endpoi
-                sql = "Insert into Sys_EndPoint (sep_id, sep_002001, sep_demo, sep_endpoi, sep_scc_id) values (1000, 100, 1, '', 0)"
+                sql = "Insert into Sys_EndPoint (sep_id, sep_002001, sep_demo, sep_endpoi) values (1000, 100, 1, '')"
                 lRet = P_App_Data.M_DBSQLWrite(sql, Nothing)
                 If lRet Then
-                    sql = "Insert into Sys_EndPoint (sep_id, sep_002001, sep_demo, sep_endpoi, sep_scc_id) values (1001, 100, 0, '', 0)"
+                    sql = "Insert into Sys_EndPoint (sep_id, sep_002001, sep_demo, sep_endpoi) values (1001, 100, 0, '')"
                     lRet = P_App_Data.M_DBSQLWrite(sql, Nothing)
                 End If
             End If
@@ -650,7 +654,7 @@ Partial Public Class _WinMain
                                          New SqlParameter("@ep7", tb2_02001_07), New SqlParameter("@ep8", tb2_02001_08),
                                          New SqlParameter("@ep9", tb2_02001_09), New SqlParameter("@ep100", tb2_02001_100)}
 
-        P_App_Data.M_DBSQLWrite(sql, xParams)
+        If Not P_App_Data.M_DBSQLWrite(sql, xParams) Then lEndpointsOk = False
 
     End Sub
     '-----------------------------------------------------------------------------------------------------
@@ -793,7 +797,7 @@ Partial Public Class _WinMain
         ' Parameter 1254 set to 2 means user accounts are enabled; any other value, or no result,
         ' is treated as disabled.
         xReader = P_App_Data.M_DBSQLExecReader("select spr_int from Sys_Parameters where spr_id = 1254", Nothing)
-        If xReader IsNot Nothing Then
+        If xReader IsNot Nothing AndAlso xReader.Count > 0 Then
 
             Dim nOpcion As Integer
             nOpcion = CInt(xReader(0))
