@@ -157,7 +157,7 @@ Partial Class _WinMain
         Me.mn_File_Print.Image = CType(resources.GetObject("mn_File_Print.Image"), System.Drawing.Image)
         Me.mn_File_Print.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.mn_File_Print.Name = "mn_File_Print"
-        Me.mn_File_Print.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.I), System.Windows.Forms.Keys)
+        Me.mn_File_Print.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
         Me.mn_File_Print.Size = New System.Drawing.Size(198, 22)
         Me.mn_File_Print.Tag = "104"
         Me.mn_File_Print.Text = "&Imprimir"
