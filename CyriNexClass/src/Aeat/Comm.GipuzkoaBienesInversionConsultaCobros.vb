@@ -68,7 +68,7 @@ Partial Public Class ETAeat
                         ' one single XML document once there are two or more pages.
                         oParam.XmlResponse &= Me.Object2Xml(oResp)
                         seguir = oResp.RegistroRespuestaConsultaLRBienesInversion.Count = K_MaxFacturas
-                        oParam.lstBienesInversion = New List(Of Facturas.BienInversion)
+                        If nPagina = 1 Then oParam.lstBienesInversion = New List(Of Facturas.BienInversion)
                         Dim nEjercicio As Short = oResp.PeriodoLiquidacion.Ejercicio
                         For Each oAlvirioFactura In oResp.RegistroRespuestaConsultaLRBienesInversion
                             oParam.lstBienesInversion.Add(GipuzkoaBienInversion2BienInversion(oAlvirioFactura, oParam.acy_id, nEjercicio))
@@ -315,7 +315,7 @@ Partial Public Class ETAeat
                     If oResp.ResultadoConsulta = alvirioGipuzkoaServiceCobroEmitidas.ResultadoConsultaType.ConDatos Then
                         oParam.XmlResponse &= Me.Object2Xml(oResp)
                         seguir = oResp.RegistroRespuestaConsultaCobros.Count = K_MaxFacturas
-                        oParam.lstCobrosEmitidas = New List(Of Facturas.CobroEmitida)
+                        If nPagina = 1 Then oParam.lstCobrosEmitidas = New List(Of Facturas.CobroEmitida)
                         ' The exercise passed to the mapper is always 0 here, because this reply
                         ' is not read for one.
                         Dim nEjercicio As Short = 0
@@ -390,7 +390,7 @@ Partial Public Class ETAeat
                     If oResp.ResultadoConsulta = alvirioGipuzkoaServiceOpTributarias.ResultadoConsultaType.ConDatos Then
                         oParam.XmlResponse &= Me.Object2Xml(oResp)
                         seguir = oResp.RegistroRespuestaConsultaLRCobrosMetalico.Count = K_MaxFacturas
-                        oParam.lstCobrosMetalico = New List(Of Facturas.CobroMetalico)
+                        If nPagina = 1 Then oParam.lstCobrosMetalico = New List(Of Facturas.CobroMetalico)
                         Dim nEjercicio As Short = oResp.PeriodoLiquidacion.Ejercicio
                         For Each oAlvirioCobro In oResp.RegistroRespuestaConsultaLRCobrosMetalico
                             oParam.lstCobrosMetalico.Add(GipuzkoaCobroMetalico2CobroMetalico(oAlvirioCobro, oParam.acy_id, nEjercicio))
