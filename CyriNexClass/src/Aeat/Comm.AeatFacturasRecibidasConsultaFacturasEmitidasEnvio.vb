@@ -66,12 +66,12 @@ Partial Public Class ETAeat
             End If
             If oAlvirioFactura.DatosDescuadreContraparte IsNot Nothing Then
                 ' Discrepancy amounts are filled only when the service returns counterparty
-                ' mismatch data. A failed parse sets the field to 0.
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal, oFacturaRecibida.aeatContrasteImporte)
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible, oFacturaRecibida.aeatContrasteBase)
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP, oFacturaRecibida.aeatContrasteBaseIsp)
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuota, oFacturaRecibida.aeatContrasteCuota)
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia, oFacturaRecibida.aeatContrasteCuotaRecargo)
+                ' mismatch data. Amounts are converted with alvirioGetValue.
+                oFacturaRecibida.aeatContrasteImporte = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal)
+                oFacturaRecibida.aeatContrasteBase = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible)
+                oFacturaRecibida.aeatContrasteBaseIsp = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP)
+                oFacturaRecibida.aeatContrasteCuota = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumCuota)
+                oFacturaRecibida.aeatContrasteCuotaRecargo = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia)
             End If
             oFacturaRecibida.ifr_stc_id = oAlvirioFactura.DatosFacturaRecibida.TipoFactura + 1
             oFacturaRecibida.ifr_stp_1 = oAlvirioFactura.DatosFacturaRecibida.ClaveRegimenEspecialOTrascendencia + 1
