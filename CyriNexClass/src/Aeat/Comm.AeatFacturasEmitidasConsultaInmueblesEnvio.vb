@@ -163,7 +163,7 @@ Namespace Aeat
                                 With oParam.lstFacturasEmitidas(oParam.lstFacturasEmitidas.Count - 1)
                                     Dim ifeId = .ife_eminif
                                     alvirioConsulta.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = _
-                                        .ife_facope.ToString(alvirioDateFormat)
+                                        .ife_facdat.ToString(alvirioDateFormat)
                                     alvirioConsulta.FiltroConsulta.ClavePaginacion.NumSerieFacturaEmisor = .ife_eminum
                                     alvirioConsulta.FiltroConsulta.ClavePaginacion.IDEmisorFactura = _
                                         New alvirioServiceFactEmitidas.IDFacturaExpedidaBCTypeIDEmisorFactura With _
