@@ -42,7 +42,9 @@ Partial Public Class ETAeat
                     If oResp.ResultadoConsulta = alvirioServiceInmuebles.ResultadoConsultaType.ConDatos Then
                         oParam.XmlResponse &= Object2Xml(oResp)
                         bMasInbuebles = oResp.RegistroRespuestaConsultaInmueblesAdicionales.Count = K_MaxFacturas
-                        oParam.lstInmuebles = New List(Of Facturas.Inmueble)
+                        If nPage = 1 OrElse oParam.lstInmuebles Is Nothing Then
+                            oParam.lstInmuebles = New List(Of Facturas.Inmueble)
+                        End If
                         For Each oAlvirioFactura As alvirioServiceInmuebles.RegistroRespuestaConsultaInmueblesAdicionalesType In oResp.RegistroRespuestaConsultaInmueblesAdicionales
                             oParam.lstInmuebles.Add(AeatFactura2Inmueble(oAlvirioFactura, oParam.acy_id))
                         Next
