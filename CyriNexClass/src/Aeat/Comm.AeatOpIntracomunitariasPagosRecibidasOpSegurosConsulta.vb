@@ -14,7 +14,7 @@ Partial Public Class ETAeat
       Dim oLRBajaOperacionIntracomunitariaType As New alvirioServiceOpIntracomunitarias.LRBajaOperacionIntracomunitariaType()
       oLRBajaOperacionIntracomunitariaType.PeriodoLiquidacion = New alvirioServiceOpIntracomunitarias.RegistroAlvirioPeriodoLiquidacion With {
         .Ejercicio = oOpIntracom.iop_facdat.Year.ToString,
-        .Periodo = alvirioServiceOpIntracomunitarias.TipoPeriodoType.Item0A
+        .Periodo = oOpIntracom.iop_facdat.Month - 1
       }
 
       oLRBajaOperacionIntracomunitariaType.IDFactura = New alvirioServiceOpIntracomunitarias.IDFacturaComunitariaType()
@@ -325,8 +325,10 @@ Partial Public Class ETAeat
             ' Every page's response XML is appended to the same string.
             oParam.XmlResponse = oParam.XmlResponse & Object2Xml(oRespuesta)
             bPagination = oRespuesta.RegistroRespuestaConsultaPagos.Count = K_MaxFacturas
-            ' The list is recreated for every page that has data.
-            oParam.lstPagosRecibidas = New List(Of Facturas.PagoRecibida)
+            ' The list is created on the first page, and later pages are added to it.
+            If iPagina = 1 Then
+              oParam.lstPagosRecibidas = New List(Of Facturas.PagoRecibida)
+            End If
             Dim nEjercicio As Short = 0
             For Each oRegistroRespuestaConsultaFacturasRecibidasType As alvirioServicePagoRecibidas.RegistroRespuestaConsultaPagosType In oRespuesta.RegistroRespuestaConsultaPagos
               oParam.lstPagosRecibidas.Add(AeatPagoRecibida2PagoRecibida(oRegistroRespuestaConsultaFacturasRecibidasType, oParam.acy_id, nEjercicio))
@@ -410,7 +412,9 @@ Partial Public Class ETAeat
           If oRespuesta.ResultadoConsulta = alvirioServiceOpTributarias.ResultadoConsultaType.ConDatos Then
             oParam.XmlResponse = oParam.XmlResponse & Object2Xml(oRespuesta)
             bPagination = oRespuesta.RegistroRespuestaConsultaLROperacionesSeguros.Count = K_MaxFacturas
-            oParam.lstOpSeguro = New List(Of Facturas.OpSeguro)
+            If iPagina = 1 Then
+              oParam.lstOpSeguro = New List(Of Facturas.OpSeguro)
+            End If
             ' CShort throws if the returned Ejercicio is not numeric.
             Dim nEjercicio As Short = CShort(oRespuesta.PeriodoLiquidacion.Ejercicio)
             For Each oRegistroRespuestaConsultaLROperacionesSeguros As alvirioServiceOpTributarias.RegistroRespuestaConsultaOperacionesSegurosType In oRespuesta.RegistroRespuestaConsultaLROperacionesSeguros
