@@ -90,7 +90,7 @@ Partial Public Class ETAeat
                         ' Only a page holding exactly K_MaxFacturas (10000) rows asks for another
                         ' page. A page of 9999 rows ends the loop.
                         bTerminado = (oResp.RegistroRespuestaConsultaLRAgenciasViajes.Count = K_MaxFacturas)
-                        oParam.lstAgenciaViajes = New List(Of Facturas.AgenciaViajes)
+                        If nPagCount = 1 Then oParam.lstAgenciaViajes = New List(Of Facturas.AgenciaViajes)
 
                         Dim nEjercicio As Int16 = oResp.PeriodoLiquidacion.Ejercicio
                         For Each oLinea As alvirioArabaServiceOpTributarias.RegistroRespuestaConsultaAgenciasViajesType In oResp.RegistroRespuestaConsultaLRAgenciasViajes
