@@ -427,7 +427,9 @@ Namespace Aeat
                             ' size, this costs one extra request, which comes back without data.
                             vuelta = oRespuestaConsulta.RegistroRespuestaConsultaLRBienesInversion.Count = K_MaxFacturas
                             ' Facturas
-                            oParam.lstBienesInversion = New List(Of Facturas.BienInversion)
+                            If vueltas = 1 Then
+                                oParam.lstBienesInversion = New List(Of Facturas.BienInversion)
+                            End If
                             ' The year is taken from the response, not from the request. CShort
                             ' throws if it is not numeric.
                             Dim T_nEjercicio As Short = CShort(oRespuestaConsulta.PeriodoLiquidacion.Ejercicio)
