@@ -203,7 +203,7 @@ Partial Public Class ETAeat
                         ' More pages are asked for only when this page holds exactly K_MaxFacturas
                         ' records. A page of 9,999 ends the loop.
                         bMore = response.RegistroRespuestaConsultaCobros.Count = K_MaxFacturas
-                        oParam.lstCobrosEmitidas = New List(Of Facturas.CobroEmitida)
+                        If nPag = 1 Then oParam.lstCobrosEmitidas = New List(Of Facturas.CobroEmitida)
                         Dim nEjercicio As Short = 0I
                         For Each cobro As alvirioArabaServiceCobroEmitidas.RegistroRespuestaConsultaCobrosType In response.RegistroRespuestaConsultaCobros
                             oParam.lstCobrosEmitidas.Add(ArabaCobroEmitida2CobroEmitida(cobro, oParam.acy_id, nEjercicio))
@@ -286,7 +286,7 @@ Partial Public Class ETAeat
                     If response.ResultadoConsulta = CyriNexClass.alvirioArabaServiceOpTributarias.ResultadoConsultaType.ConDatos Then
                         oParam.XmlResponse += Object2Xml(response)
                         bMore = response.RegistroRespuestaConsultaLRCobrosMetalico.Count = K_MaxFacturas
-                        oParam.lstCobrosMetalico = New List(Of Facturas.CobroMetalico)
+                        If nPag = 1 Then oParam.lstCobrosMetalico = New List(Of Facturas.CobroMetalico)
                         ' CShort throws if the returned exercise is not a number that fits a
                         ' Short.
                         Dim nEjercicio As Short = CShort(response.PeriodoLiquidacion.Ejercicio)
