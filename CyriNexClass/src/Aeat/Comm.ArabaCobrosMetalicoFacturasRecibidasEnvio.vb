@@ -111,7 +111,7 @@ Partial Public Class ETAeat
 
                 For Each oRespCobroMetalico In oRespuesta.RespuestaLinea
 
-                    If oRespCobroMetalico.Contraparte.GetType Is GetType(alvirioArabaServiceOpTributarias.IDOtroType) Then
+                    If oRespCobroMetalico.Contraparte.Item.GetType Is GetType(alvirioArabaServiceOpTributarias.IDOtroType) Then
                         Dim oIDOtro As alvirioArabaServiceOpTributarias.IDOtroType = oRespCobroMetalico.Contraparte.Item
                         strAlvirioNif = oIDOtro.ID
                         shPais = ArabaCobroMetalicoGetPaisIso(oIDOtro.CodigoPais)
