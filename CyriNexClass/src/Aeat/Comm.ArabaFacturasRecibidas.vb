@@ -347,7 +347,7 @@ Namespace Aeat
 
                                     'Clave de paginacion
                                     If oReq.FiltroConsulta.ClavePaginacion Is Nothing Then oReq.FiltroConsulta.ClavePaginacion = New alvirioArabaServiceFactRecibidas.IDFacturaRecibidaNombreBCType
-                                    oReq.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = .ifr_facope.ToString(alvirioDateFormat)
+                                    oReq.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = .ifr_facdex.ToString(alvirioDateFormat)
                                     oReq.FiltroConsulta.ClavePaginacion.NumSerieFacturaEmisor = .ifr_eminum
 
                                     With oReq.FiltroConsulta.ClavePaginacion
