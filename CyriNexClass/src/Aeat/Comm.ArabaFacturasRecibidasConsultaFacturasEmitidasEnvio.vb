@@ -43,7 +43,7 @@ Partial Public Class ETAeat
 
             Date.TryParse(oAlvirioFactura.IDFactura.FechaExpedicionFacturaEmisor, oFldrec.ifr_facdex)
 
-            If String.IsNullOrEmpty(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion) Then
+            If Not String.IsNullOrEmpty(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion) Then
                 Date.TryParse(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion, oFldrec.ifr_facope)
             Else
                 oFldrec.ifr_facope = oFldrec.ifr_facdex
@@ -100,7 +100,7 @@ Partial Public Class ETAeat
             ' 1.
             oFldrec.ifr_stp_1 = oAlvirioFactura.DatosFacturaRecibida.ClaveRegimenEspecialOTrascendencia + 1
             oFldrec.ifr_faccon = oAlvirioFactura.DatosFacturaRecibida.DescripcionOperacion
-            Date.TryParse(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion, oFldrec.ifr_facope)
+            If Not String.IsNullOrEmpty(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion) Then Date.TryParse(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion, oFldrec.ifr_facope)
 
             ' When a counterparty is present, its identifier replaces the issuer identifier taken
             ' from IDFactura above. In the plain-NIF branch ifr_std_em is not reassigned, so it
