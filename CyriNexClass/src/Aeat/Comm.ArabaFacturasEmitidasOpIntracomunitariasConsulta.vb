@@ -93,6 +93,7 @@ Namespace Aeat
                 ' The next page starts after the last converted invoice, keyed by its issue date,
                 ' series and number, and issuer NIF. The key uses the parsed ife_facdat, so a date
                 ' that failed to parse is sent as 01-01-0001.
+                peticion.FiltroConsulta.ClavePaginacion = New alvirioArabaServiceFactEmitidas.IDFacturaExpedidaBCType
                 With oParam.lstFacturasEmitidas(oParam.lstFacturasEmitidas.Count - 1)
                   Dim emisorNif As String = .ife_eminif
                   peticion.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = .ife_facdat.ToString(alvirioDateFormat)
@@ -159,6 +160,7 @@ Namespace Aeat
                   itemDesgloseIVAEmitidaType = itemsDesgloseIVAEmitidaType(i)
                   Dim addIva As New Facturas.Emitida.EmitidaIva
                   Decimal.TryParse(itemDesgloseIVAEmitidaType.BaseImponible, addIva.ifv_base)
+                  Decimal.TryParse(itemDesgloseIVAEmitidaType.CuotaRepercutida, addIva.ifv_cuota)
                   Decimal.TryParse(itemDesgloseIVAEmitidaType.CuotaRecargoEquivalencia, addIva.ifv_reccuo)
                   addIva.ifv_sts_id = GetTipoIva(itemDesgloseIVAEmitidaType.TipoImpositivo)
                   addIva.ifv_stq_id = GetTipoIvaRecargo(itemDesgloseIVAEmitidaType.TipoRecargoEquivalencia)
