@@ -180,10 +180,9 @@ Namespace Aeat
                     End If
 
                     For Each oLinea As CyriNexClass.alvirioArabaServiceOpIntracomunitarias.RespuestaComunitariaType In oResp.RespuestaLinea
-                        ' The date was sent as dd-MM-yyyy but is parsed here with the current
-                        ' culture. If that culture reads month first, any day of 12 or less swaps
-                        ' with the month, and the match below finds nothing.
-                        Date.TryParse(oLinea.IDFactura.FechaExpedicionFacturaEmisor, dt)
+                        ' The date was sent as dd-MM-yyyy and is parsed back with the same
+                        ' format, whatever the current culture, so the match below can find it.
+                        Date.TryParseExact(oLinea.IDFactura.FechaExpedicionFacturaEmisor, alvirioDateFormat, System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, dt)
 
                         Dim pais As Short
                         Dim type As Byte
