@@ -244,7 +244,7 @@ Partial Public Class ETAeat
                     bMoreData = oAlvirioRes.RegistroRespuestaConsultaPagos.Count() = K_MaxFacturas
 
                     '--------------------------------------------------------------------------
-                    oParam.lstPagosRecibidas = New Generic.List(Of CyriNexClass.Facturas.PagoRecibida)
+                    If nItemCount = 1 Then oParam.lstPagosRecibidas = New Generic.List(Of CyriNexClass.Facturas.PagoRecibida)
                     Dim i As Short
                     For Each oFra In oAlvirioRes.RegistroRespuestaConsultaPagos
                         oParam.lstPagosRecibidas.Add(ArabaPagoRecibida2PagoRecibida(oFra, oParam.acy_id, i))
@@ -352,7 +352,7 @@ Partial Public Class ETAeat
                     bMoreData = oAlvirioRes.RegistroRespuestaConsultaLROperacionesSeguros.Count() = K_MaxFacturas
 
                     '--------------------------------------------------------------------------
-                    oParam.lstOpSeguro = New Generic.List(Of CyriNexClass.Facturas.OpSeguro)
+                    If nItemCount = 1 Then oParam.lstOpSeguro = New Generic.List(Of CyriNexClass.Facturas.OpSeguro)
                     ' The year comes from the response, not from oParam, and is stamped on every
                     ' record of the page as ios_year.
                     Dim i As Short = CShort(oAlvirioRes.PeriodoLiquidacion.Ejercicio)
