@@ -285,7 +285,7 @@ Namespace Aeat
                                 ' 9999 stop the loop.
                                 bMore = oAlvirioResponse.RegistroRespuestaConsultaLRAgenciasViajes.Count = K_MaxFacturas
 
-                                oParam.lstAgenciaViajes = New List(Of AgenciaViajes)
+                                If nPagina = 1 Then oParam.lstAgenciaViajes = New List(Of AgenciaViajes)
                                 ' CShort throws if the reply's year is not numeric.
                                 Dim nEjerc As Short = CShort(oAlvirioResponse.PeriodoLiquidacion.Ejercicio)
                                 For Each oAgenciaViajes As alvirioBizkaiaServiceOpTributarias.RegistroRespuestaConsultaAgenciasViajesType In oAlvirioResponse.RegistroRespuestaConsultaLRAgenciasViajes
