@@ -61,8 +61,8 @@ Partial Public Class ETAeat
                         ' K_MaxFacturas records. For example, 10,000 records fetch another page
                         ' and 9,999 stop the loop.
                         bConsultar = (ws_result.RegistroRespuestaConsultaLRCobrosMetalico.Count = K_MaxFacturas)
-                        ' The list is replaced on every page.
-                        oParam.lstCobrosMetalico = New List(Of Facturas.CobroMetalico)
+                        ' The list is created on the first page and later pages are appended to it.
+                        If (nContador = 1) Then oParam.lstCobrosMetalico = New List(Of Facturas.CobroMetalico)
 
                         Dim shEjercicio As Short = ws_result.PeriodoLiquidacion.Ejercicio
                         For Each oAlvirioFactura In ws_result.RegistroRespuestaConsultaLRCobrosMetalico
