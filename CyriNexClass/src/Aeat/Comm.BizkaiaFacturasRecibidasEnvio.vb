@@ -109,12 +109,11 @@ Namespace Aeat
                                     nPais = SysTipos.GeoCountry.valEspana 'Españita.
                                     sId = CType(oRespLinea.IDFactura.IDEmisorFactura.Item, String)
                                 End If
-                                ' Only invoices whose ifr_ejerci and ifr_period equal the year and
-                                ' month of the returned issue date are matched. Other invoices get
+                                ' Only invoices whose ifr_facdex equals the returned issue date
+                                ' are matched. Other invoices get
                                 ' no status row and keep their earlier error fields. Find returns
                                 ' the first match only.
-                                Dim oFact As Facturas.Recibida = oParams.lstFacturas.Find(Function(x) x.ifr_ejerci = dFechaExpedicion.Year AndAlso
-                                                                                                      x.ifr_period = dFechaExpedicion.Month AndAlso
+                                Dim oFact As Facturas.Recibida = oParams.lstFacturas.Find(Function(x) x.ifr_facdex.Date = dFechaExpedicion.Date AndAlso
                                                                                                       x.ifr_ge1_em = nPais AndAlso
                                                                                                       x.ifr_eminif = sId AndAlso
                                                                                                       x.ifr_eminum = oRespLinea.IDFactura.NumSerieFacturaEmisor)
