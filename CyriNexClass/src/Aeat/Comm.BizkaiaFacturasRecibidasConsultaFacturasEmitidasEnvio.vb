@@ -116,8 +116,8 @@ Namespace Aeat
                             oParam.XmlResponse &= Object2Xml(oRespuestaConsultaLRFacturasRecibidas)
                             'si se han recuperado MaxFacturas puede haber mas registros y habrá que repetir la consulta
                             HayFacturas = oRespuestaConsultaLRFacturasRecibidas.RegistroRespuestaConsultaLRFacturasRecibidas.Count = K_MaxFacturas
-                            ' A new list is created for every data page.
-                            oParam.lstFacturasRecibidas = New List(Of Facturas.Recibida)  'para las distintas facturas del envio
+                            ' The list is created on the first data page, and later pages add to it.
+                            If PaginaActual = 1 Then oParam.lstFacturasRecibidas = New List(Of Facturas.Recibida)  'para las distintas facturas del envio
                             Dim eEjercicio As Short
                             Dim eperiodo As Byte
                             '--> traspasamos los datos del Ejercicio y Período
@@ -138,7 +138,8 @@ Namespace Aeat
                                     ' The last record of the page becomes the pagination key, so
                                     ' the next request continues after it.
                                     Dim PaginaNifEmisor As String = .ifr_eminif
-                                    oLRConsultaRecibidas.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = .ifr_facope.ToString(alvirioDateFormat)
+                                    oLRConsultaRecibidas.FiltroConsulta.ClavePaginacion = New alvirioBizkaiaServiceFactRecibidas.IDFacturaRecibidaNombreBCType
+                                    oLRConsultaRecibidas.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = .ifr_facdex.ToString(alvirioDateFormat)
                                     oLRConsultaRecibidas.FiltroConsulta.ClavePaginacion.NumSerieFacturaEmisor = .ifr_eminum
                                     oLRConsultaRecibidas.FiltroConsulta.ClavePaginacion.IDEmisorFactura = New alvirioBizkaiaServiceFactRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura() With {
                                         .Item = PaginaNifEmisor
@@ -146,11 +147,12 @@ Namespace Aeat
                                 End With
                             End If
                         Else
-                            ' An empty page is reported as code "0" with "Sin datos". This also
-                            ' happens on the empty page that follows an exact multiple of the page
-                            ' size.
-                            oParam.errCode = "0"
-                            oParam.errDescription = "Sin datos"
+                            ' An empty first page is reported as code "0" with "Sin datos". An
+                            ' empty later page only ends the loop.
+                            If PaginaActual = 1 Then
+                                oParam.errCode = "0"
+                                oParam.errDescription = "Sin datos"
+                            End If
                         End If
                     End If
                 End While
@@ -169,7 +171,7 @@ Namespace Aeat
                 }
 
                 Date.TryParse(oAlvirioFactura.IDFactura.FechaExpedicionFacturaEmisor, oFactura.ifr_facdex)
-                If String.IsNullOrEmpty(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion) Then Date.TryParse(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion, oFactura.ifr_facope) Else oFactura.ifr_facope = oFactura.ifr_facdex
+                If Not String.IsNullOrEmpty(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion) Then Date.TryParse(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion, oFactura.ifr_facope) Else oFactura.ifr_facope = oFactura.ifr_facdex
                 Date.TryParse(oAlvirioFactura.DatosFacturaRecibida.FechaRegContable, oFactura.ifr_facdat)
                 oFactura.ifr_eminum = oAlvirioFactura.IDFactura.NumSerieFacturaEmisor
                 'verificamos si el emisor es extranjero o no
@@ -177,9 +179,8 @@ Namespace Aeat
                     'EXTRANJEROS
                     With CType(oAlvirioFactura.IDFactura.IDEmisorFactura.Item, alvirioBizkaiaServiceFactRecibidas.IDOtroType)
                         oFactura.ifr_eminif = .ID
-                        ' The service IDType is stored as it is here, without the +1 offset used
-                        ' elsewhere.
-                        oFactura.ifr_std_em = .IDType
+                        ' The service IDType is stored with the +1 offset used elsewhere.
+                        oFactura.ifr_std_em = .IDType + 1
                     End With
                 Else
                     'Resto de casos sin identificador de pais o con codigo de pais ESPAÑA
@@ -215,7 +216,7 @@ Namespace Aeat
                 oFactura.ifr_stc_id = oAlvirioFactura.DatosFacturaRecibida.TipoFactura + 1
                 oFactura.ifr_stp_1 = oAlvirioFactura.DatosFacturaRecibida.ClaveRegimenEspecialOTrascendencia + 1
                 oFactura.ifr_faccon = oAlvirioFactura.DatosFacturaRecibida.DescripcionOperacion
-                Date.TryParse(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion, oFactura.ifr_facope)
+                If Not String.IsNullOrEmpty(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion) Then Date.TryParse(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion, oFactura.ifr_facope)
                 ' This runs after the IDFactura mapping, so counterparty data replaces the issuer
                 ' id and type set above whenever it is present.
                 If Not oAlvirioFactura.DatosFacturaRecibida.Contraparte Is Nothing Then
