@@ -1,5 +1,6 @@
 Imports CyriNexClass.Facturas
 Imports System.Security.Cryptography
+Imports System.Globalization
 
 Namespace Aeat
 
@@ -47,7 +48,7 @@ Namespace Aeat
                     If oIvasNoExenta.Count > 0 Then
                         oSujeta.NoExenta = New alvirioBizkaiaServiceFactEmitidas.SujetaTypeNoExenta
                         oSujeta.NoExenta.TipoNoExenta = oIvasNoExenta(0).ifv_sts_id - 1
-                        oSujeta.NoExenta.DesgloseIVA = New alvirioBizkaiaServiceFactEmitidas.DetalleIVAEmitidaType(oIvasNoExenta.Count) {}
+                        oSujeta.NoExenta.DesgloseIVA = New alvirioBizkaiaServiceFactEmitidas.DetalleIVAEmitidaType(oIvasNoExenta.Count - 1) {}
                         For i As Integer = 0 To oIvasNoExenta.Count - 1
                             ' True only for invoice types 4 and 5. It depends on the invoice, not
                             ' on the line, so every base in the breakdown gets the same flag.
@@ -169,7 +170,7 @@ Namespace Aeat
                             ' more may follow: 10000 records request another page, 9999 end the
                             ' loop.
                             lMasFacturas = (respuesta.RegistroRespuestaConsultaLRFacturasEmitidas.Count = K_MaxFacturas)
-                            oParam.lstFacturasEmitidas = New List(Of Emitida)
+                            If lPagina = 1 Then oParam.lstFacturasEmitidas = New List(Of Emitida)
                             For Each factura In respuesta.RegistroRespuestaConsultaLRFacturasEmitidas
                                 oParam.lstFacturasEmitidas.Add(BizkaiaFactura2FacturaEmitida(factura, oParam.acy_id))
                             Next
@@ -178,8 +179,9 @@ Namespace Aeat
                                 ' next request: its date in dd-MM-yyyy, its number and its issuer
                                 ' NIF.
                                 With oParam.lstFacturasEmitidas(oParam.lstFacturasEmitidas.Count - 1)
+                                    oReqFacturasEmitidas.FiltroConsulta.ClavePaginacion = New alvirioBizkaiaServiceFactEmitidas.IDFacturaExpedidaBCType
                                     Dim nif As String = .ife_eminif
-                                    oReqFacturasEmitidas.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = .ife_facope.ToString(alvirioDateFormat)
+                                    oReqFacturasEmitidas.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = .ife_facdat.ToString(alvirioDateFormat)
                                     oReqFacturasEmitidas.FiltroConsulta.ClavePaginacion.NumSerieFacturaEmisor = .ife_eminum
                                     oReqFacturasEmitidas.FiltroConsulta.ClavePaginacion.IDEmisorFactura = New alvirioBizkaiaServiceFactEmitidas.IDFacturaExpedidaBCTypeIDEmisorFactura
                                     oReqFacturasEmitidas.FiltroConsulta.ClavePaginacion.IDEmisorFactura.NIF = nif
@@ -224,13 +226,13 @@ Namespace Aeat
                 Date.TryParse(oAlvirioFactura.DatosFacturaEmitida.FechaOperacion, oFacturaEmitida.ife_facope)
 
                 If oAlvirioFactura.DatosDescuadreContraparte IsNot Nothing Then
-                    ' Decimal.TryParse uses the current culture and leaves 0 when the text cannot
+                    ' Decimal.TryParse uses the invariant culture and leaves 0 when the text cannot
                     ' be parsed.
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal, oFacturaEmitida.aeatContrasteImporte)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible, oFacturaEmitida.aeatContrasteBase)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP, oFacturaEmitida.aeatContrasteBaseIsp)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuota, oFacturaEmitida.aeatContrasteCuota)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia, oFacturaEmitida.aeatContrasteCuotaRecargo)
+                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal, NumberStyles.Number, CultureInfo.InvariantCulture, oFacturaEmitida.aeatContrasteImporte)
+                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible, NumberStyles.Number, CultureInfo.InvariantCulture, oFacturaEmitida.aeatContrasteBase)
+                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP, NumberStyles.Number, CultureInfo.InvariantCulture, oFacturaEmitida.aeatContrasteBaseIsp)
+                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuota, NumberStyles.Number, CultureInfo.InvariantCulture, oFacturaEmitida.aeatContrasteCuota)
+                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia, NumberStyles.Number, CultureInfo.InvariantCulture, oFacturaEmitida.aeatContrasteCuotaRecargo)
                 End If
 
                 oFacturaEmitida.P_Ivas = New List(Of Emitida.EmitidaIva)
@@ -253,9 +255,9 @@ Namespace Aeat
                                 ' record with stv_id 0.
                                 For Each desgloseIva In alvirioSinDesglose.Sujeta.NoExenta.DesgloseIVA
                                     oFactEmitidaIva = New Emitida.EmitidaIva
-                                    Decimal.TryParse(desgloseIva.BaseImponible, oFactEmitidaIva.ifv_base)
-                                    Decimal.TryParse(desgloseIva.CuotaRecargoEquivalencia, oFactEmitidaIva.ifv_reccuo)
-                                    oFactEmitidaIva.ifv_sts_id = GetTipoIva(desgloseIva.TipoImpositivo)
+                                    Decimal.TryParse(desgloseIva.BaseImponible, NumberStyles.Number, CultureInfo.InvariantCulture, oFactEmitidaIva.ifv_base)
+                                    Decimal.TryParse(desgloseIva.CuotaRecargoEquivalencia, NumberStyles.Number, CultureInfo.InvariantCulture, oFactEmitidaIva.ifv_reccuo)
+                                    oFactEmitidaIva.ifv_stt_id = GetTipoIva(desgloseIva.TipoImpositivo)
                                     oFactEmitidaIva.ifv_stq_id = GetTipoIvaRecargo(desgloseIva.TipoRecargoEquivalencia)
                                     oFactEmitidaIva.ifv_sujeta = True
                                     oFactEmitidaIva.ifv_stv_id = 0
