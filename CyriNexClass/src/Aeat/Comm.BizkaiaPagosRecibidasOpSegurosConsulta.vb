@@ -278,7 +278,7 @@ Partial Public Class ETAeat
                         ' another page is requested. For example, 10000 records asks for page 2,
                         ' while 9999 ends the loop.
                         bSigue = oResponse.RegistroRespuestaConsultaPagos.Count = K_MaxFacturas
-                        oParam.lstPagosRecibidas = New List(Of CyriNexClass.Facturas.PagoRecibida)
+                        If nPage = 1 Then oParam.lstPagosRecibidas = New List(Of CyriNexClass.Facturas.PagoRecibida)
                         Dim nEjercicio As Int16 = 0
                         For Each oAlvirioFactura In oResponse.RegistroRespuestaConsultaPagos
                             oParam.lstPagosRecibidas.Add(BizkaiaPagoRecibida2PagoRecibida(oAlvirioFactura, oParam.acy_id, nEjercicio))
@@ -362,7 +362,7 @@ Partial Public Class ETAeat
                     If oResponse.ResultadoConsulta = alvirioBizkaiaServiceOpTributarias.ResultadoConsultaType.ConDatos Then
                         oParam.XmlResponse &= Object2Xml(oResponse)
                         bSigue = oResponse.RegistroRespuestaConsultaLROperacionesSeguros.Count = K_MaxFacturas
-                        oParam.lstOpSeguro = New List(Of CyriNexClass.Facturas.OpSeguro)
+                        If nPage = 1 Then oParam.lstOpSeguro = New List(Of CyriNexClass.Facturas.OpSeguro)
                         ' The exercise is read from the response and not from oParam. CType throws
                         ' when it is not a number within Int16 range.
                         Dim nEjercicio As Int16 = CType(oResponse.PeriodoLiquidacion.Ejercicio, Int16)
