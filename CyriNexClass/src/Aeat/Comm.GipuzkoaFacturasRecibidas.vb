@@ -305,8 +305,8 @@ Namespace Aeat
             End Function
 
             ''' <summary>
-            ''' Builds the cancellation key for one invoice. It always passes False for the annual
-            ''' flag, so cancellations use the per-period value even when the declaration is annual.
+            ''' Builds the cancellation key for one invoice. It passes the holder's annual declaration
+            ''' flag, so cancellations use the same period value as the registration.
             ''' </summary>
             Private Function GipuzkoaGetFacturaRecibidaBaja(ByRef oParams As EnviarFacturasRecibidasParams, ByRef oFactura As Facturas.Recibida) As alvirioGipuzkoaServiceFactRecibidas.LRBajaRecibidasType
                 Dim o As New alvirioGipuzkoaServiceFactRecibidas.LRBajaRecibidasType
@@ -314,7 +314,7 @@ Namespace Aeat
                 .NumSerieFacturaEmisor = oFactura.ifr_eminum,
                 .FechaExpedicionFacturaEmisor = oFactura.ifr_facdex.ToString(alvirioDateFormat)
 }
-                o.PeriodoLiquidacion = GipuzkoaGetFacturaRecibidaPeriodoLiquidacion(oFactura.ifr_ejerci, oFactura.ifr_period, False)
+                o.PeriodoLiquidacion = GipuzkoaGetFacturaRecibidaPeriodoLiquidacion(oFactura.ifr_ejerci, oFactura.ifr_period, oParams.DeclaracionAnual)
                 o.IDFactura.IDEmisorFactura = New alvirioGipuzkoaServiceFactRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura With {
                 .NombreRazon = oFactura.ifr_eminom}
                 If oFactura.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
@@ -403,7 +403,7 @@ Namespace Aeat
                                 Dim oLastFactura As Facturas.Recibida = oParam.lstFacturasRecibidas(oParam.lstFacturasRecibidas.Count - 1)
                                 Dim eminif As String = oLastFactura.ifr_eminif
                                 If oEnvio.FiltroConsulta.ClavePaginacion Is Nothing Then oEnvio.FiltroConsulta.ClavePaginacion = New alvirioGipuzkoaServiceFactRecibidas.IDFacturaRecibidaNombreBCType
-                                oEnvio.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = oLastFactura.ifr_facope.ToString(alvirioDateFormat)
+                                oEnvio.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = oLastFactura.ifr_facdex.ToString(alvirioDateFormat)
                                 oEnvio.FiltroConsulta.ClavePaginacion.NumSerieFacturaEmisor = oLastFactura.ifr_eminum
                                 oEnvio.FiltroConsulta.ClavePaginacion.IDEmisorFactura = New alvirioGipuzkoaServiceFactRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura With {
                                         .Item = eminif
