@@ -37,7 +37,7 @@ Namespace Aeat
                 '
                 Date.TryParse(oAlvirioFactura.IDFactura.FechaExpedicionFacturaEmisor, oFacturaRecibida.ifr_facdex)
                 '
-                If String.IsNullOrEmpty(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion) Then
+                If Not String.IsNullOrEmpty(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion) Then
                     Date.TryParse(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion, oFacturaRecibida.ifr_facope)
                 Else
                     oFacturaRecibida.ifr_facope = oFacturaRecibida.ifr_facdex
@@ -90,7 +90,8 @@ Namespace Aeat
                 '
                 oFacturaRecibida.ifr_faccon = oAlvirioFactura.DatosFacturaRecibida.DescripcionOperacion
                 '
-                Date.TryParse(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion, oFacturaRecibida.ifr_facope)
+                Dim tmpFechaOpe As Date
+                If Date.TryParse(oAlvirioFactura.DatosFacturaRecibida.FechaOperacion, tmpFechaOpe) Then oFacturaRecibida.ifr_facope = tmpFechaOpe
                 '
                 If Not oAlvirioFactura.DatosFacturaRecibida.Contraparte Is Nothing Then
                     ' When a counterparty is present, its identifier replaces the issuer NIF and
@@ -215,6 +216,8 @@ Namespace Aeat
                     GetRespuestaError(ex.Message, oDatosEnvio.errCode, oDatosEnvio.errDescription)
                     oDatosEnvio.Csv = String.Empty
                     oDatosEnvio.XmlResponse = WebService.Url & Environment.NewLine & ex.ToString 'Guardamos la excepción por si hay que comprobar que ha pasado.
+                Finally
+                    WebService.Dispose()
                 End Try
                 '
                 'Esta parte generica:
