@@ -109,7 +109,7 @@ Partial Public Class ETAeat
                             ' alvirioDateFormat.
                             With oParam.lstFacturasEmitidas(oParam.lstFacturasEmitidas.Count - 1)
                                 Dim nifEmisor As String = .ife_eminif
-                                oConsulta.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = .ife_facope.ToString(alvirioDateFormat)
+                                oConsulta.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = .ife_facdat.ToString(alvirioDateFormat)
                                 oConsulta.FiltroConsulta.ClavePaginacion.NumSerieFacturaEmisor = .ife_eminum
                                 oConsulta.FiltroConsulta.ClavePaginacion.IDEmisorFactura = New GipEmitidas.IDFacturaExpedidaBCTypeIDEmisorFactura With {.NIF = nifEmisor}
                             End With
