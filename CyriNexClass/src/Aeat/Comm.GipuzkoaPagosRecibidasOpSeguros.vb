@@ -185,8 +185,8 @@ Partial Public Class ETAeat
                         oParam.XmlResponse &= Object2Xml(oResp)
                         ' Pueden haber más paginas?
                         fMore = oResp.RegistroRespuestaConsultaPagos.Count = K_MaxFacturas
-                        ' The list is created anew on each page that has data.
-                        oParam.lstPagosRecibidas = New List(Of PagoRecibida)
+                        ' The list is created on the first page; later pages are appended to it.
+                        If nPagina = 1 Then oParam.lstPagosRecibidas = New List(Of PagoRecibida)
                         Dim alvirioPago As PagoRecibida
                         For Each alvirioEmitida In oResp.RegistroRespuestaConsultaPagos
                             alvirioPago = GipuzkoaPagoRecibida2PagoRecibida(alvirioEmitida, oParam.acy_id, nEjercicio:=0)
@@ -270,7 +270,7 @@ Partial Public Class ETAeat
                         oParam.XmlResponse &= Object2Xml(oResp)
                         ' Pueden haber más paginas?
                         fMore = oResp.RegistroRespuestaConsultaLROperacionesSeguros.Count = K_MaxFacturas
-                        oParam.lstOpSeguro = New List(Of OpSeguro)
+                        If nPagina = 1 Then oParam.lstOpSeguro = New List(Of OpSeguro)
                         Dim AlvirioOpSeg As OpSeguro
                         ' CShort throws if the returned year is not numeric or does not fit in a
                         ' Short.
