@@ -137,7 +137,7 @@ Partial Public Class ETAeat
         ''' <summary>
         ''' {0} receives the page number when formatted, and the result is sent through E_Message.
         ''' </summary>
-        Private Const ConsultandoAgenciaViajes As String = "Consultado cobros metalico... (Página {0})"
+        Private Const ConsultandoAgenciaViajes As String = "Consultado agencias de viajes... (Página {0})"
         Private Const ConsultandoBienesInversions As String = "Consultado bienes de inversión... (Página {0})"
         Private Const ConsultandoCobrosEmitidas As String = "Consultado cobros facturas emitidas... (Página {0})"
         Private Const ConsultandoCobrosMetalicos As String = "Consultado cobros metalico... (Página {0})"
