@@ -241,7 +241,7 @@ Namespace Aeat
                             ' remain. A shorter page, an error or a reply without data leaves
                             ' lMore False and ends the loop.
                             lMore = oRespuesta.RegistroRespuestaConsultaLRAgenciasViajes.Count = K_MaxFacturas
-                            oParam.lstAgenciaViajes = New List(Of AgenciaViajes)
+                            If nPagina = 1 Then oParam.lstAgenciaViajes = New List(Of AgenciaViajes)
                             Dim anoFiscal As Short = oRespuesta.PeriodoLiquidacion.Ejercicio
                             For Each oAlvirioSeguro As alvirioServiceOpTributarias.RegistroRespuestaConsultaAgenciasViajesType In oRespuesta.RegistroRespuestaConsultaLRAgenciasViajes
                                 oParam.lstAgenciaViajes.Add(Me.AeatAgenciaViajes2AgenciaViajes(oAlvirioSeguro, oParam.acy_id, anoFiscal))
