@@ -218,7 +218,7 @@ Partial Public Class ETAeat : Implements IDisposable
                         ' XmlResponse is a sequence of XML documents rather than one document.
                         oParam.XmlResponse &= Object2Xml(oAlvirioRespuesta)
                         bMasDatos = oAlvirioRespuesta.RegistroRespuestaConsultaCobros.Count = K_MaxFacturas
-                        oParam.lstCobrosEmitidas = New List(Of Facturas.CobroEmitida)
+                        If registro = 1 Then oParam.lstCobrosEmitidas = New List(Of Facturas.CobroEmitida)
                         Dim nEjercicio As Short
                         For Each item As alvirioServiceCobroEmitidas.RegistroRespuestaConsultaCobrosType In oAlvirioRespuesta.RegistroRespuestaConsultaCobros
                             oParam.lstCobrosEmitidas.Add(AeatCobroEmitida2CobroEmitida(item, oParam.acy_id, nEjercicio))
@@ -309,7 +309,7 @@ Partial Public Class ETAeat : Implements IDisposable
                     If oAlvirioRespuesta.ResultadoConsulta = alvirioServiceOpTributarias.ResultadoConsultaType.ConDatos Then
                         oParam.XmlResponse &= Object2Xml(oAlvirioRespuesta)
                         bMasDatos = oAlvirioRespuesta.RegistroRespuestaConsultaLRCobrosMetalico.Count = K_MaxFacturas
-                        oParam.lstCobrosMetalico = New List(Of Facturas.CobroMetalico)
+                        If registro = 1 Then oParam.lstCobrosMetalico = New List(Of Facturas.CobroMetalico)
                         ' The year comes from the response, not from oParam. A non-numeric
                         ' Ejercicio makes the conversion throw.
                         Dim nEjercicio As Short = CType(oAlvirioRespuesta.PeriodoLiquidacion.Ejercicio, Short)
