@@ -257,9 +257,9 @@ Namespace Aeat
                     .FechaExpedicionFacturaEmisor = oFactura.ifr_facdex.ToString(alvirioDateFormat)
                     }
 
-                ' Cancellations always pass False, so they take the monthly period even when the
-                ' send parameters ask for an annual declaration.
-                f.PeriodoLiquidacion = AeatGetFacturaRecibidaPeriodoImpositivo(oFactura.ifr_ejerci, oFactura.ifr_period, False)
+                ' Cancellations take the annual period when the send parameters ask for an
+                ' annual declaration, as the registered record does.
+                f.PeriodoLiquidacion = AeatGetFacturaRecibidaPeriodoImpositivo(oFactura.ifr_ejerci, oFactura.ifr_period, oParams.DeclaracionAnual)
 
                 f.IDFactura.IDEmisorFactura = New alvirioServiceFactRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura With {.NombreRazon = oFactura.ifr_eminom}
                 If oFactura.ifr_ge1_em = SysTipos.GeoCountry.valEspana Then
@@ -335,7 +335,7 @@ Namespace Aeat
                             'Hay que reconsultar
                             MoreResults = (oRespuesta.RegistroRespuestaConsultaLRFacturasRecibidas.Count = K_MaxFacturas)
 
-                            oParam.lstFacturasRecibidas = New List(Of CyriNexClass.Facturas.Recibida)
+                            If iPage = 1 Then oParam.lstFacturasRecibidas = New List(Of CyriNexClass.Facturas.Recibida)
 
                             'Convertimos
                             Dim shrEje As Short
@@ -365,7 +365,8 @@ Namespace Aeat
                                     ' The paging key is taken from the last record converted on
                                     ' this page.
                                     Dim strNif As String = .ifr_eminif
-                                    f.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = .ifr_facope.ToString(alvirioDateFormat)
+                                    f.FiltroConsulta.ClavePaginacion = New alvirioServiceFactRecibidas.IDFacturaRecibidaNombreBCType
+                                    f.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = .ifr_facdex.ToString(alvirioDateFormat)
                                     f.FiltroConsulta.ClavePaginacion.NumSerieFacturaEmisor = .ifr_eminum
                                     f.FiltroConsulta.ClavePaginacion.IDEmisorFactura = New alvirioServiceFactRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura With {
                                         .Item = strNif
