@@ -156,7 +156,7 @@ Partial Public Class ETAeat
 						' 10000 records, one extra request returns no data.
 						aMore = apiResponse.RegistroRespuestaConsultaLRAgenciasViajes.Count = K_MaxFacturas
 
-						oParam.lstAgenciaViajes = New List(Of Facturas.AgenciaViajes)
+						If nPage = 1 Then oParam.lstAgenciaViajes = New List(Of Facturas.AgenciaViajes)
 						Dim nEjercicio As Short = CShort(apiResponse.PeriodoLiquidacion.Ejercicio)
 						For Each oAlvirioSeguro As alvirioGipuzkoaServiceOpTributarias.RegistroRespuestaConsultaAgenciasViajesType In apiResponse.RegistroRespuestaConsultaLRAgenciasViajes
 							oParam.lstAgenciaViajes.Add(GipuzkoaAgenciaViajes2AgenciaViajes(oAlvirioSeguro, oParam.acy_id, nEjercicio))
