@@ -136,7 +136,7 @@ Partial Public Class ETAeat
 
                         sigSeguir = oAlvirioResponse.RegistroRespuestaConsultaLRBienesInversion.Count = K_MaxFacturas
 
-                        oParam.lstBienesInversion = New List(Of Facturas.BienInversion)
+                        If nPage = 1 Then oParam.lstBienesInversion = New List(Of Facturas.BienInversion)
                         ' CShort throws if the returned year is not numeric.
                         Dim nEjercicio As Short = CShort(oAlvirioResponse.PeriodoLiquidacion.Ejercicio)
                         For Each oAlvirioFactura As alvirioBizkaiaServiceBienesInversion.RegistroRespuestaConsultaBienesType In oAlvirioResponse.RegistroRespuestaConsultaLRBienesInversion
@@ -382,7 +382,7 @@ Partial Public Class ETAeat
 
                         ' A full page means another request follows.
                         sigSeguir = oAlvirioResponse.RegistroRespuestaConsultaCobros.Count = K_MaxFacturas
-                        oParam.lstCobrosEmitidas = New List(Of Facturas.CobroEmitida)
+                        If nPage = 1 Then oParam.lstCobrosEmitidas = New List(Of Facturas.CobroEmitida)
                         Dim nEjercicio As Short
                         For Each oAlvirioFactura As alvirioBizkaiaServiceCobroEmitidas.RegistroRespuestaConsultaCobrosType In oAlvirioResponse.RegistroRespuestaConsultaCobros
                             oParam.lstCobrosEmitidas.Add(BizkaiaCobroEmitida2CobroEmitida(oAlvirioFactura, oParam.acy_id, nEjercicio))
