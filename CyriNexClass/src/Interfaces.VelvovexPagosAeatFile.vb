@@ -96,6 +96,7 @@ Partial Public Module Interfaces
             Dim oFactura As Facturas.FacturaRecibidaCab
 
 
+            Try
             If dr IsNot Nothing Then
                 If dr.HasRows Then
                     ' Column positions are resolved by lower-cased name, so SELECT columns may be
@@ -181,10 +182,13 @@ Partial Public Module Interfaces
                 dr = Nothing
             End If
 
+            Finally
+            If dr IsNot Nothing Then dr.Close()
             ' The command is disposed whether or not the query succeeded; the reader is closed
             ' only if it was opened.
             oCmdPagosRecibidas.Dispose()
             oCmdPagosRecibidas = Nothing
+            End Try
 
         End Sub
 
@@ -278,6 +282,7 @@ Partial Public Module Interfaces
                 ' P_ErrorDescription.
                 Dim oCnx As OdbcConnection = M_DBConnect()
                 Dim _da As New OdbcDataAdapter(cSql, oCnx)
+                If aParams IsNot Nothing Then _da.SelectCommand.Parameters.Add(aParams)
                 Dim oDataSet As New DataSet
 
                 Try
