@@ -440,7 +440,7 @@ Partial Public Module Interfaces
                 .ifr_stc_id = oAlvirioFactura.FacturaRecibida.TipoFactura + 1
                 .ifr_stp_1 = oAlvirioFactura.FacturaRecibida.ClaveRegimenEspecialOTrascendencia + 1
                 .ifr_faccon = oAlvirioFactura.FacturaRecibida.DescripcionOperacion
-                Date.TryParse(oAlvirioFactura.FacturaRecibida.FechaOperacion, .ifr_facope)
+                If Not String.IsNullOrEmpty(oAlvirioFactura.FacturaRecibida.FechaOperacion) Then Date.TryParse(oAlvirioFactura.FacturaRecibida.FechaOperacion, .ifr_facope)
                 If .ifr_stc_id = 9 Then .ifr_numend = oAlvirioFactura.IDFactura.NumSerieFacturaEmisorResumenFin
                 .ifr_refext = oAlvirioFactura.FacturaRecibida.RefExterna
 
