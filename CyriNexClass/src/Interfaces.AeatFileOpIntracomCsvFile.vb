@@ -351,8 +351,8 @@ Partial Public Module Interfaces
         Private Function RemoveSoapEnv(ByVal cXml As String) As String
             Dim iPosIni As Integer = cXml.IndexOf(tagSoapEnvIni)
             Dim iPosEnd As Integer = cXml.IndexOf(tagSoapEnvEnd)
-            ' The + 1 also drops the single character that follows "<soapenv:Body>".
-            If iPosIni > -1 AndAlso iPosEnd > iPosIni Then cXml = cXml.Substring(0, iPosIni) & cXml.Substring(iPosEnd + tagSoapEnvEnd.Length + 1)
+            ' The payload is kept from the character right after "<soapenv:Body>".
+            If iPosIni > -1 AndAlso iPosEnd > iPosIni Then cXml = cXml.Substring(0, iPosIni) & cXml.Substring(iPosEnd + tagSoapEnvEnd.Length)
             iPosIni = cXml.IndexOf(tagSoapEnvLast)
             If iPosIni > -1 Then cXml = cXml.Substring(0, iPosIni)
             Return cXml
@@ -463,6 +463,7 @@ Partial Public Module Interfaces
                     End Try
 
                 Else
+                    P_HayError = True
                     NewMessage("El nombre del fichero no tiene un nombre reconocido que se pueda procesar. No se importará.", EventLogEntryType.Error)
                 End If
             End If
