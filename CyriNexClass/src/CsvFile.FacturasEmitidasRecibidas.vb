@@ -152,10 +152,10 @@ Partial Public Module Interfaces
         objFacIva = New FACTEMITIVA
         objFacIvaD = GetNewReader(Of FACTEMITIVA)(strIvaCAB, objFacIva)
         If Not RevisaColumnasObligatorias(objFacCabD, objFacCab.GetType) Then
-          P_HayError = False
+          P_HayError = True
         End If
         If Not RevisaColumnasObligatorias(objFacIvaD, objFacIva.GetType) Then
-          P_HayError = False
+          P_HayError = True
         End If
       Else
         objFacCab = Nothing
@@ -377,6 +377,10 @@ Partial Public Module Interfaces
         objEmitRD.Dispose()
         objEmitRD = Nothing
       End If
+      If Not objEmitAgrD Is Nothing Then
+        objEmitAgrD.Dispose()
+        objEmitAgrD = Nothing
+      End If
 
     End Sub
 
@@ -500,10 +504,10 @@ Partial Public Module Interfaces
         objFacIva = New FACTRECIIVA
         objFacIvaD = GetNewReader(Of FACTRECIIVA)(strIvaCAB, objFacIva)
         If Not RevisaColumnasObligatorias(objFacCabD, objFacCab.GetType) Then
-          P_HayError = False
+          P_HayError = True
         End If
         If Not RevisaColumnasObligatorias(objFacIvaD, objFacIva.GetType) Then
-          P_HayError = False
+          P_HayError = True
         End If
       Else
         objFacCab = Nothing
