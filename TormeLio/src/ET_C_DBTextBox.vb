@@ -595,6 +595,7 @@ Public Class ET_C_DBTextBox
                             .P_GrdColumnWidths = Me.P_GrdColumnWidths.Clone
                             .Owner = Me.ParentForm
                             If .ShowDialog() = DialogResult.Yes Then r = .P_DialogResult
+                            .Dispose()
                         End With
                     Else
                         Dim Frm As New ET_F_DBTextBox
@@ -605,6 +606,7 @@ Public Class ET_C_DBTextBox
                             .P_GrdColumnWidths = Me.P_GrdColumnWidths.Clone
                             .Owner = Me.ParentForm
                             If .ShowDialog() = DialogResult.Yes Then r = .P_DialogResult
+                            .Dispose()
                         End With
                     End If
                     If r = -1 Then
