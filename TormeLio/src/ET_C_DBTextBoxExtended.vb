@@ -602,9 +602,16 @@ Public Class ET_C_DBTextBoxExtended
                 ' Clearing empties the previous table object in place. Any reference obtained
                 ' earlier through P_FrmResultTable sees it emptied before the new result replaces
                 ' it.
-                Me.P_FrmResultTable.Rows.Clear()
-                Me.P_FrmResultTable.Columns.Clear()
+                If Me.P_FrmResultTable IsNot Nothing Then
+                    Me.P_FrmResultTable.Rows.Clear()
+                    Me.P_FrmResultTable.Columns.Clear()
+                End If
                 Me.P_FrmResultTable = .M_DBSQLExec(cSelFields, Me.Name, False, False, Nothing)
+                If Me.P_FrmResultTable Is Nothing Then
+                    TextBox.Text = Me.P_CurrentText
+                    TextBoxExtended.Text = Me.P_CurrentTextExtended
+                    Return False
+                End If
                 nValue = 0
                 Dim nOff As Integer = If(Me.P_MultiSelect, 1, 0)
                 Select Case Me.P_FrmResultTable.Rows.Count
@@ -719,7 +726,7 @@ Public Class ET_C_DBTextBoxExtended
             End If
             dResult = .M_DBSQLExec(cSql, Me.Name, False, False, Nothing)
             ' Any row count other than exactly one leaves the boxes and P_CurrentText unchanged.
-            If dResult.Rows.Count = 1 Then
+            If dResult IsNot Nothing AndAlso dResult.Rows.Count = 1 Then
                 cValue = dResult.Rows(0)(0).ToString.Trim()
                 cValExtended = dResult.Rows(0)(1).ToString.Trim()
                 Me.TextBox.Text = cValue
@@ -787,7 +794,7 @@ Public Class ET_C_DBTextBoxExtended
                 cSql += " and " + Me.P_SourceFilter
             End If
             dResult = DirectCast(Me.ParentForm, ET_F_BaseClass).M_DBSQLExec(cSql, "MYREAD", False, False, Nothing)
-            If dResult.Rows.Count > 0 Then
+            If dResult IsNot Nothing AndAlso dResult.Rows.Count > 0 Then
                 cTextValue = dResult.Rows(0)(0).ToString()
                 cExtendedValue = dResult.Rows(0)(1).ToString()
             Else
