@@ -36,4 +36,10 @@ Public Class ETSystemTests
         Assert.False(oVfp.FX_IsAlpha("5a"))
     End Sub
 
+    <Fact>
+    Public Sub VfpStrTran_ReplacesEachMatchOnce()
+        Dim oVfp As New ET_VfpFunc.ET_VfpFunc
+        Assert.Equal("aab", oVfp.FX_StrTran("ab", "a", "aa"))
+    End Sub
+
 End Class
