@@ -227,4 +227,24 @@ Public Class GridTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A time control on an empty TimeSpan column starts with the time of day of its Date default.
+    ''' </summary>
+    <Fact>
+    Public Sub Control_EmptyTimeColumnTakesTheDefaultsTime()
+        Using oForm As New QuaneDex.ET_F_BaseClass With {.P_Data = oData}
+            Dim dtHoras = oData.Tables.Add("HORAS")
+            dtHoras.Columns.Add("id", GetType(Integer))
+            dtHoras.Columns.Add("Q_New", GetType(Boolean))
+            dtHoras.Columns.Add("hora", GetType(TimeSpan))
+            dtHoras.Rows.Add(5, False, DBNull.Value)
+            Dim oHora As ET_C_BaseControl = New ET_C_Date With {.P_DbTable = "HORAS", .P_DBField = "hora", .P_DBId = 5}
+            oHora.P_DefaultValue = #1/1/1900 14:05:30#
+            oForm.Controls.Add(oHora)
+
+            Assert.Equal(New TimeSpan(14, 5, 30), oHora.M_GetMyInitialValue())
+            Assert.Equal(New TimeSpan(14, 5, 30), dtHoras.Rows(0)("hora"))
+        End Using
+    End Sub
+
 End Class
