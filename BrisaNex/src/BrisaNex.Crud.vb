@@ -791,7 +791,7 @@ Partial Public Class BrisaNex
         Dim i As Integer
 
         cCursorName.ToUpper()
-        cCursorName.Trim()
+        cCursorName = cCursorName.Trim()
 
         Dim nIndex As Integer = Me.Tables.IndexOf(cCursorName)
 
@@ -847,7 +847,7 @@ Partial Public Class BrisaNex
         Dim t As Integer
 
         cCursorName.ToUpper()
-        cCursorName.Trim()
+        cCursorName = cCursorName.Trim()
 
         Dim nIndex As Integer = Me.Tables.IndexOf(cCursorName)
 
@@ -1490,7 +1490,7 @@ Partial Public Class BrisaNex
         Dim nIndex As Integer
 
         cCursorName.ToUpper()
-        cCursorName.Trim()
+        cCursorName = cCursorName.Trim()
 
         cCondition.Trim()
 
