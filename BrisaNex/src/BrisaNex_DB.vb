@@ -78,7 +78,7 @@ Partial Public Class BrisaNex
                 If IsDBNull(oValue) Then Return False
                 Return CBool(oValue)
             Case typeArray
-                Return DBNull.Value
+                Return oValue
             Case Else
                 If IsDBNull(oValue) Then Return 0
                 Return oValue
