@@ -209,7 +209,7 @@ Public Class ETSqlServer
                 Catch ex As Exception
                     RaiseEvent E_Error(ex.Message)
                 End Try
-                If Not oConn Is Nothing Then
+                If oConn.State = ConnectionState.Open Then
                     If nReturn = 0 AndAlso Not String.IsNullOrEmpty(cScript) Then
                         RaiseEvent E_Message("Ejecutando script en la base de datos " & P_DDBB, EventLogEntryType.Information)
                         If Not SqlWrite(oConn, "use [" & P_DDBB.Replace("]", "]]") & "]" & Environment.NewLine & cScript) Then
