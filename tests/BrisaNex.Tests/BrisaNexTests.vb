@@ -157,4 +157,39 @@ Public Class BrisaNexTests
         End Try
     End Sub
 
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub Save_KeepsTheRowsNewWhenAnotherRowFails(lSave2 As Boolean)
+        Dim oData = Database.NewData()
+        oData.M_DBCreate("Sys_Tab2", "tb2_tb1_id = @lotab", {Database.P("lotab", 23)})
+        Dim oRow As DataRow = oData.M_DBAppend("Sys_Tab2", False)
+        oRow("tb2_id") = 910301
+        oRow("tb2_tb1_id") = 23
+        Dim oDup As DataRow = oData.M_DBAppend("Sys_Tab2", False)
+        ' Id 1 (Enero) exists, so this insert fails and the save is rolled back.
+        oDup("tb2_id") = 1
+        oDup("tb2_tb1_id") = 23
+        Try
+            Assert.False(If(lSave2, oData.M_DBSave2("Sys_Tab2"), oData.M_DBSave("Sys_Tab2")))
+            Assert.True(CBool(oRow("Q_New")))
+        Finally
+            oData.M_DBSQLWrite("delete from Sys_Tab2 where tb2_id = 910301")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SQLExecMulti_AddsEachResultAsATable()
+        Dim oData = Database.NewData()
+        Assert.True(oData.M_DBSQLExecMulti("select tb2_name from Sys_Tab2 where tb2_id = 1; select tb2_name from Sys_Tab2 where tb2_id = 2", {"TMP_ENE", "TMP_FEB"}))
+        Assert.Equal("Febrero", oData.Tables("TMP_FEB").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub Delete_ReportsATableWithoutTheDeletedFlag()
+        Dim oData = Database.NewData()
+        oData.M_DBSQLExec("select tb2_id from Sys_Tab2 where tb2_id = 1", "TMP_DEL")
+        Assert.Equal(-1, oData.M_DBDelete("TMP_DEL", 1))
+    End Sub
+
 End Class
