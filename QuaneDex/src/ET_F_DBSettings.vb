@@ -293,6 +293,7 @@ Public Class ET_F_DBSettings
             oFrm.P_DBId = 1 'Esto sirve como parámetro para que no cargue el botón de comprobar conexión.
 
             oFrm.ShowDialog()
+            oFrm.Dispose()
         End If
     End Sub
 
