@@ -165,6 +165,39 @@ Public Class ShellTests
             End Sub)
     End Sub
 
+    ''' <summary>The search Configuración > Usuarios filtered as the user filters it: the text
+    ''' Arg typed into the search box, searched in the first data column.</summary>
+    Private Shared Sub FilterUsers()
+        Program.OnMain(
+            Sub()
+                Dim oForm = CType(Program.Main.M_App_DoForm("_Search", String.Empty, 2), QuaneDex.ET_F_Search)
+                Program.Wait(500)
+                Program.Ctl(Of ToolStripComboBox)(oForm, "cbo_Cols").Text = oForm.grd_Datos.Cols(2).Caption
+                Program.Ctl(Of ToolStripTextBox)(oForm, "txt_Buscar").Text = Program.Arg
+                Program.Ctl(Of ToolStripButton)(oForm, "bt_Find").PerformClick()
+                Program.Result = oForm._SelectedId & "|" & oForm.Text
+                oForm.Close()
+            End Sub)
+    End Sub
+
+    ''' <summary>The own company edited, then the form double-clicked to see its audit data.</summary>
+    Private Shared Sub DoubleClickEditedCompany()
+        Program.OnMain(
+            Sub()
+                Dim oForm = Program.Main.M_App_DoForm("Acc_CompanyEdi", String.Empty, 1)
+                Program.Wait(500)
+                Type(Program.Ctl(Of TormeLio.ET_C_TextBox)(oForm, "TxtDireccion"), "Calle de pruebas")
+                Program.Messages.Clear()
+                Program.Answer = DialogResult.No
+                GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oForm,
+                    {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+                Program.Wait(300)
+                Program.Result = String.Join(" ", Program.Messages)
+                oForm.P_Updated = False
+                oForm.Close()
+            End Sub)
+    End Sub
+
 #End Region
 
     Private Shared Sub DeleteUser(oData As BrisaNex.BrisaNex, nUsrId As Integer)
@@ -270,6 +303,22 @@ Public Class ShellTests
             Dim aResult = oProgram.Run(AddressOf ReadUpdateScreen).Split("|"c)
             Assert.EndsWith(nServed.ToString("N1", CultureInfo.InvariantCulture), aResult(0))
             Assert.Equal(If(nServed = Single.Parse(aResult(2), CultureInfo.InvariantCulture), "Green", "Red"), aResult(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UserSearch_FilterThatHidesEveryRowLeavesNoRecordSelected()
+        Using oProgram As New Program
+            Dim aResult = oProgram.Run(AddressOf FilterUsers, "ZZZZ").Split("|"c)
+            Assert.Equal("0", aResult(0))
+            Assert.EndsWith("(0)", aResult(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditForm_DoubleClickShowsAuditDataWithoutAskingToSave()
+        Using oProgram As New Program
+            Assert.DoesNotContain("modificaciones", oProgram.Run(AddressOf DoubleClickEditedCompany))
         End Using
     End Sub
 
