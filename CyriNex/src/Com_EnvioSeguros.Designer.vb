@@ -78,7 +78,7 @@ Partial Class Com_EnvioSeguros
         Me.BtOpen.Name = "BtOpen"
         Me.BtOpen.Size = New System.Drawing.Size(23, 22)
         Me.BtOpen.Text = "Abrir factura"
-        Me.BtOpen.Visible = False
+        Me.BtOpen.Visible = True
         '
         'GrdResultados
         '
