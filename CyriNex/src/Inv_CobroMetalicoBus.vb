@@ -58,7 +58,7 @@ Public Class Inv_CobroMetalicoBus
         '---------------------------------------------------------------------------
         P_SQL = "select Inv_CobroMetalico.icm_id, Inv_CobroMetalico.icm_year, Inv_CobroMetalico.icm_factot, Inv_CobroMetalico.icm_recnif, Inv_CobroMetalico.icm_recnom, " _
               & "(select top 1 tb2_name from Inv_Comm inner join Sys_Tab2 as Status on Inv_Comm.ifm_001001 = Status.tb2_code and Status.tb2_tb1_id = 1001 and Inv_Comm.ifm_ifx_id = Inv_CobroMetalico.icm_id order by ifm_dat_cr desc) as estado, " _
-              & "isnull((select top 1 tb2_name from Inv_Comm inner join Sys_Tab2 as Status on Inv_Comm.ifm_01001r = Status.tb2_code and Status.tb2_tb1_id = 1001 and Status.tb2_code in (1,2,3) and Inv_Comm.ifm_ifx_id = Inv_CobroMetalico.icm_id order by ifm_dat_cr desc),'') as estadoAEAT, icm_pencom, icm_errfor " _
+              & "isnull((select top 1 tb2_name from Inv_Comm left join Sys_Tab2 as Status on Inv_Comm.ifm_01001r = Status.tb2_code and Status.tb2_tb1_id = 1001 and Status.tb2_code in (1,2,3) where Inv_Comm.ifm_ifx_id = Inv_CobroMetalico.icm_id order by ifm_dat_cr desc),'') as estadoAEAT, icm_pencom, icm_errfor " _
               & "from Inv_CobroMetalico " _
               & "where Inv_CobroMetalico.icm_acy_id = " & P_App.P_EmpresaActiva.ToString
 
