@@ -60,7 +60,7 @@ Public Class Inv_CobroEmitidaBus
             "Sys_TipoEmit.stf_text, " +
             "Sys_TipoMedio.stm_text, " +
             "(select top 1 tb2_name from Inv_Comm inner join Sys_Tab2 as Status on Inv_Comm.ifm_001001 = Status.tb2_code and Status.tb2_tb1_id = 1001 and Inv_Comm.ifm_ifx_id = Inv_CobroEmitida.ice_id order by ifm_dat_cr desc) as estado, " +
-            "isnull((select top 1 tb2_name from Inv_Comm inner join Sys_Tab2 as Status on Inv_Comm.ifm_01001r = Status.tb2_code and Status.tb2_tb1_id = 1001 and Status.tb2_code in (1,2,3) and Inv_Comm.ifm_ifx_id = Inv_CobroEmitida.ice_id order by ifm_dat_cr desc),'') as estadoAEAT, " +
+            "isnull((select top 1 tb2_name from Inv_Comm left join Sys_Tab2 as Status on Inv_Comm.ifm_01001r = Status.tb2_code and Status.tb2_tb1_id = 1001 and Status.tb2_code in (1,2,3) where Inv_Comm.ifm_ifx_id = Inv_CobroEmitida.ice_id order by ifm_dat_cr desc),'') as estadoAEAT, " +
             "Inv_Emitida.ife_faccon, " +
             "Inv_CobroEmitida.ice_pencom, " +
             "Inv_CobroEmitida.ice_errfor " +
