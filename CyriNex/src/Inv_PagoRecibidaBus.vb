@@ -85,8 +85,8 @@ Public Class Inv_PagoRecibidaBus
                           "Inv_Recibida.ifr_factot, Inv_Recibida.ifr_facdat, Inv_Recibida.ifr_eminum, Inv_Recibida.ifr_eminif, Inv_Recibida.ifr_eminom, " &
                           "Sys_TipoReci.stc_text, Sys_TipoMedio.stm_text, (select top 1 tb2_name from Inv_Comm inner join Sys_Tab2 as Status on " &
                               "Inv_Comm.ifm_001001 = Status.tb2_code and Status.tb2_tb1_id = 1001 and Inv_Comm.ifm_ifx_id = Inv_PagoRecibida.icr_id " &
-                              "order by ifm_dat_cr desc) as estado, isnull((select top 1 tb2_name from Inv_Comm inner join Sys_Tab2 as Status on " &
-                              "Inv_Comm.ifm_01001r = Status.tb2_code and Status.tb2_tb1_id = 1001 and Status.tb2_code in (1,2,3) and Inv_Comm.ifm_ifx_id = " &
+                              "order by ifm_dat_cr desc) as estado, isnull((select top 1 tb2_name from Inv_Comm left join Sys_Tab2 as Status on " &
+                              "Inv_Comm.ifm_01001r = Status.tb2_code and Status.tb2_tb1_id = 1001 and Status.tb2_code in (1,2,3) where Inv_Comm.ifm_ifx_id = " &
                               "Inv_PagoRecibida.icr_id order by ifm_dat_cr desc),'') as estadoAEAT, Inv_Recibida.ifr_faccon, " &
                               "Inv_PagoRecibida.icr_pencom, Inv_PagoRecibida.icr_errfor from Inv_PagoRecibida Inner join Inv_Recibida on " &
                               "Inv_PagoRecibida.icr_ifr_id = Inv_Recibida.ifr_id Inner join Sys_TipoReci on " &
