@@ -44,7 +44,7 @@ Public Class Inv_OpIntracomBus
         P_SQL = "select Inv_OpIntracom.iop_id, Inv_OpIntracom.iop_eminum, Inv_OpIntracom.iop_eminum, Inv_OpIntracom.iop_facdat, " +
                     "Inv_OpIntracom.iop_recnif, Inv_OpIntracom.iop_recnom, Inv_OpIntracom.iop_descri, " +
                     "(select top 1 tb2_name from Inv_Comm inner join Sys_Tab2 as Status on Inv_Comm.ifm_001001 = Status.tb2_code and Status.tb2_tb1_id = 1001 and Inv_Comm.ifm_ifx_id = Inv_OpIntracom.iop_id order by ifm_dat_cr desc) as estado, " +
-                    "isnull((select top 1 tb2_name from Inv_Comm inner join Sys_Tab2 as Status on Inv_Comm.ifm_01001r = Status.tb2_code and Status.tb2_tb1_id = 1001 and Status.tb2_code in (1,2,3) and Inv_Comm.ifm_ifx_id = Inv_OpIntracom.iop_id order by ifm_dat_cr desc),'') as estadoAEAT, " +
+                    "isnull((select top 1 tb2_name from Inv_Comm left join Sys_Tab2 as Status on Inv_Comm.ifm_01001r = Status.tb2_code and Status.tb2_tb1_id = 1001 and Status.tb2_code in (1,2,3) where Inv_Comm.ifm_ifx_id = Inv_OpIntracom.iop_id order by ifm_dat_cr desc),'') as estadoAEAT, " +
                     "Inv_OpIntracom.iop_pencom, Inv_OpIntracom.iop_errfor " +
                     "from Inv_OpIntracom " +
                     "where Inv_OpIntracom.iop_acy_id = " + P_App.P_EmpresaActiva.ToString
