@@ -97,7 +97,7 @@ Public Class Inv_OpSeguroBus
                     "Inv_OpSeguro.ios_recnif, " &
                     "Inv_OpSeguro.ios_recnom, " &
                     "(select top 1 tb2_name from Inv_Comm inner join Sys_Tab2 as Status on Inv_Comm.ifm_001001 = Status.tb2_code and Status.tb2_tb1_id = 1001 and Inv_Comm.ifm_ifx_id = Inv_OpSeguro.ios_id order by ifm_dat_cr desc) as estado, " &
-                    "isnull((select top 1 tb2_name from Inv_Comm inner join Sys_Tab2 as Status on Inv_Comm.ifm_01001r = Status.tb2_code and Status.tb2_tb1_id = 1001 and Status.tb2_code in (1,2,3) and Inv_Comm.ifm_ifx_id = Inv_OpSeguro.ios_id order by ifm_dat_cr desc),'') as estadoAEAT, " &
+                    "isnull((select top 1 tb2_name from Inv_Comm left join Sys_Tab2 as Status on Inv_Comm.ifm_01001r = Status.tb2_code and Status.tb2_tb1_id = 1001 and Status.tb2_code in (1,2,3) where Inv_Comm.ifm_ifx_id = Inv_OpSeguro.ios_id order by ifm_dat_cr desc),'') as estadoAEAT, " &
                     "ios_pencom, " &
                     "ios_errfor " &
                     "from Inv_OpSeguro " &
