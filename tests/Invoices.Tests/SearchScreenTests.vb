@@ -46,4 +46,40 @@ Public Class SearchScreenTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The agency's state shown is that of the newest communication: an older "Correcto" does not
+    ''' show once a newer communication has no answer yet.
+    ''' </summary>
+    <Theory>
+    <InlineData("Inv_AgenciaViajesBus", "Inv_AgenciaViajes", "iav_")>
+    <InlineData("Inv_BienInversionBus", "Inv_BienInversion", "ibi_")>
+    <InlineData("Inv_CobroMetalicoBus", "Inv_CobroMetalico", "icm_")>
+    <InlineData("Inv_OpSeguroBus", "Inv_OpSeguro", "ios_")>
+    <InlineData("Inv_OpIntracomBus", "Inv_OpIntracom", "iop_")>
+    Public Sub Busqueda_EstadoAeat_EsElDeLaUltimaComunicacion(cForm As String, cTabla As String, cPfx As String)
+        Using s As New Screens
+            Dim oData = Database.NewData()
+            Dim nId = oData.M_DBGetId()
+            Dim aPar = {Database.P("@id", nId), Database.P("@acy", CInt(s.Main.P_EmpresaActiva))}
+            Assert.True(oData.M_DBSQLWrite("insert into " & cTabla & " (" & cPfx & "id, " & cPfx & "acy_id) values (@id, @acy)", aPar), oData.P_ErrorDescription)
+            ' Answered "Correcto" (1) on 1 June; sent again on 2 June, not answered yet (0).
+            For Each oCom In {(1, New Date(2024, 6, 1)), (0, New Date(2024, 6, 2))}
+                Assert.True(oData.M_DBSQLWrite("insert into Inv_Comm (ifm_id, ifm_ifx_id, ifm_01001r, ifm_dat_cr) values (@ifm, @id, @r, @d)",
+                    {Database.P("@ifm", oData.M_DBGetId()), Database.P("@id", nId), Database.P("@r", oCom.Item1), Database.P("@d", oCom.Item2)}), oData.P_ErrorDescription)
+            Next
+            Try
+                Dim oBus = CType(s.Main.M_App_DoForm(cForm, "CyriNex", 1), QuaneDex.ET_F_MultiSearch)
+                Application.DoEvents()
+                oBus.bt_Search.PerformClick()
+                Application.DoEvents()
+                s.Check()
+                Dim oRow = oBus.P_ResultForm.P_TmpTable.Rows.Cast(Of DataRow).Single(Function(r) CInt(r(0)) = nId)
+                Assert.Equal("", CStr(oRow("estadoAEAT")).TrimEnd)
+            Finally
+                oData.M_DBSQLWrite("delete from Inv_Comm where ifm_ifx_id = @id", {Database.P("@id", nId)})
+                oData.M_DBSQLWrite("delete from " & cTabla & " where " & cPfx & "id = @id", {Database.P("@id", nId)})
+            End Try
+        End Using
+    End Sub
+
 End Class
