@@ -301,4 +301,41 @@ Public Class EmitidaScreenTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Saved once as type 2, whose receiver may be empty, the invoice turned back into type 1
+    ''' needs its receiver's name again.
+    ''' </summary>
+    <Fact>
+    Public Sub Emitida_DeTipo2ATipo1_PideDeNuevoElNombreDelReceptor()
+        Using s As New Screens
+            Dim oEdi = NuevaFactura(s, "N" & Guid.NewGuid.ToString("N").Substring(0, 12))
+            Screens.Teclea(oEdi, "CboFacturaTipo", 2)
+            Assert.True(s.Guarda(), s.Texto)
+            Screens.Teclea(oEdi, "CboFacturaTipo", 1)
+            Screens.Teclea(oEdi, "TxtReceptorNombre", "")
+            s.Messages.Clear()
+            Assert.False(s.Guarda())
+            Assert.Contains("Nombre receptor", s.Texto)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Marked as not to send and then to be sent again, an invoice of type 1 still takes no end
+    ''' number (only type 9 does).
+    ''' </summary>
+    <Fact>
+    Public Sub Emitida_NoEnviarYEnviarDeNuevo_SigueSinNumeroFinal()
+        Using s As New Screens
+            Dim oEdi = NuevaFactura(s, "E" & Guid.NewGuid.ToString("N").Substring(0, 12))
+            Dim oPaginas = Screens.Ctl(Of TormeLio.ET_C_PageFrame)(oEdi, "ET_C_PageFrame1")
+            oPaginas.SelectedIndex = oPaginas.TabCount - 1
+            Application.DoEvents()
+            Dim oGrid = Screens.Ctl(Of TormeLio.ET_C_GridCmd)(oEdi, "GrdComm")
+            Boton(oGrid, "btNewCancel")
+            Boton(oGrid, "btNewParte")
+            s.Check()
+            Assert.False(Screens.Ctl(Of TormeLio.ET_C_TextBox)(oEdi, "TxtFacturaNumeroFin").P_Enabled)
+        End Using
+    End Sub
+
 End Class
