@@ -181,6 +181,28 @@ Public Class ImportTests
         End Try
     End Sub
 
+    ''' <summary>The same document with its payload right after the Body tag, on the same line.</summary>
+    <Fact>
+    Public Sub AeatXml_CuerpoSinSaltoDeLinea()
+        Dim cDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "aeatxml" & IdEmpresa)
+        IO.Directory.CreateDirectory(cDir)
+        Dim cFile As String = IO.Path.Combine(cDir, "SuministroFacturasEmitidas.xml")
+        IO.File.WriteAllText(cFile, IO.File.ReadAllText(Fichero("SuministroFacturasEmitidas.xml")).Replace("<soapenv:Body>" & vbLf, "<soapenv:Body>"))
+        Dim oAeat As New Interfaces.AeatFile(oData) With {.P_File = cFile}
+        AddHandler oAeat.E_Message, AddressOf Mensaje
+        oAeat.M_Start(IdEmpresa)
+        Assert.False(oAeat.P_HayError, String.Join(Environment.NewLine, lstMensajes))
+        Assert.Equal(2, oAeat.lstFacturasEmitidas.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Csv_NombreNoReconocido_EsError()
+        Dim oCsv As New Interfaces.CsvFile(oData) With {.P_File = Fichero("Otros.txt")}
+        AddHandler oCsv.E_Message, AddressOf Mensaje
+        oCsv.M_Start(IdEmpresa)
+        Assert.True(oCsv.P_HayError)
+    End Sub
+
     ''' <summary>
     ''' Interfaces > Buscar proceso de importación, in the company of the import: the saved CSV process
     ''' is listed, opens with its invoices, "No enviar" takes them out of the pending sends, and
