@@ -198,6 +198,18 @@ Public Class ShellTests
             End Sub)
     End Sub
 
+    Private Shared Sub RegisterOpenWindowAgain()
+        Program.OnMain(
+            Sub()
+                Dim oForm = Program.Main.M_App_DoForm("Acc_CompanyEdi", String.Empty, 1)
+                Program.Wait(500)
+                Program.Main.RegistraVentana(oForm)
+                Program.Result = Program.Ctl(Of ToolStripMenuItem)(Program.Main, "VentanaToolStripMenuItem").DropDownItems.Find("mn_ventana_" & oForm.Name, True).Length.ToString
+                oForm.P_Updated = False
+                oForm.Close()
+            End Sub)
+    End Sub
+
 #End Region
 
     Private Shared Sub DeleteUser(oData As BrisaNex.BrisaNex, nUsrId As Integer)
@@ -210,6 +222,13 @@ Public Class ShellTests
     Public Sub EditMenu_CopiesAndPastesInTheActiveWindowsTextBox()
         Using oProgram As New Program
             Assert.Equal("EMPRESA DE PRUEBAS, S.L.", oProgram.Run(AddressOf CopyNameIntoAddress).ToUpper)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WindowMenu_ListsAnOpenWindowOnce()
+        Using oProgram As New Program
+            Assert.Equal("1", oProgram.Run(AddressOf RegisterOpenWindowAgain))
         End Using
     End Sub
 
