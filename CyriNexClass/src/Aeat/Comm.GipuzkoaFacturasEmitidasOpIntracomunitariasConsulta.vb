@@ -107,6 +107,7 @@ Partial Public Class ETAeat
                             ' The next request resumes after the last invoice converted on this
                             ' page, keyed by its issuer NIF, its number and a date formatted with
                             ' alvirioDateFormat.
+                            If oConsulta.FiltroConsulta.ClavePaginacion Is Nothing Then oConsulta.FiltroConsulta.ClavePaginacion = New GipEmitidas.IDFacturaExpedidaBCType
                             With oParam.lstFacturasEmitidas(oParam.lstFacturasEmitidas.Count - 1)
                                 Dim nifEmisor As String = .ife_eminif
                                 oConsulta.FiltroConsulta.ClavePaginacion.FechaExpedicionFacturaEmisor = .ife_facdat.ToString(alvirioDateFormat)
