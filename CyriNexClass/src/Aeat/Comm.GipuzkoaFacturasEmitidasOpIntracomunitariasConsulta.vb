@@ -151,11 +151,11 @@ Partial Public Class ETAeat
             ' The counterpart mismatch amounts are filled only when this block is present.
             ' Otherwise they keep their defaults.
             If oAlvirioFactura.DatosDescuadreContraparte IsNot Nothing Then
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal, oFactura.aeatContrasteImporte)
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible, oFactura.aeatContrasteBase)
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP, oFactura.aeatContrasteBaseIsp)
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuota, oFactura.aeatContrasteCuota)
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia, oFactura.aeatContrasteCuotaRecargo)
+                oFactura.aeatContrasteImporte = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal)
+                oFactura.aeatContrasteBase = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible)
+                oFactura.aeatContrasteBaseIsp = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP)
+                oFactura.aeatContrasteCuota = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumCuota)
+                oFactura.aeatContrasteCuotaRecargo = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia)
             End If
 
             oFactura.P_Ivas = New List(Of CyriNexClass.Facturas.Emitida.EmitidaIva)
@@ -171,8 +171,8 @@ Partial Public Class ETAeat
                             ' quota is left unset.
                             For Each oDetalle As GipEmitidas.DetalleIVAEmitidaType In oSinDesglose.Sujeta.NoExenta.DesgloseIVA
                                 Dim oIva As New CyriNexClass.Facturas.Emitida.EmitidaIva
-                                Decimal.TryParse(oDetalle.BaseImponible, oIva.ifv_base)
-                                Decimal.TryParse(oDetalle.CuotaRecargoEquivalencia, oIva.ifv_reccuo)
+                                oIva.ifv_base = alvirioGetValue(oDetalle.BaseImponible)
+                                oIva.ifv_reccuo = alvirioGetValue(oDetalle.CuotaRecargoEquivalencia)
                                 oIva.ifv_sts_id = GetTipoIva(oDetalle.TipoImpositivo)
                                 oIva.ifv_stq_id = GetTipoIvaRecargo(oDetalle.TipoRecargoEquivalencia)
                                 oIva.ifv_sujeta = True
