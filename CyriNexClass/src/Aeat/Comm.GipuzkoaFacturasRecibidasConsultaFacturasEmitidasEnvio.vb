@@ -78,11 +78,11 @@ Namespace Aeat
                 oFacturaRecibida.aeatCSV = oAlvirioFactura.DatosPresentacion.CSV
                 '
                 If Not oAlvirioFactura.DatosDescuadreContraparte Is Nothing Then
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal, oFacturaRecibida.aeatContrasteImporte)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible, oFacturaRecibida.aeatContrasteBase)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP, oFacturaRecibida.aeatContrasteBaseIsp)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuota, oFacturaRecibida.aeatContrasteCuota)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia, oFacturaRecibida.aeatContrasteCuotaRecargo)
+                    oFacturaRecibida.aeatContrasteImporte = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal)
+                    oFacturaRecibida.aeatContrasteBase = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible)
+                    oFacturaRecibida.aeatContrasteBaseIsp = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP)
+                    oFacturaRecibida.aeatContrasteCuota = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumCuota)
+                    oFacturaRecibida.aeatContrasteCuotaRecargo = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia)
                 End If
                 '
                 oFacturaRecibida.ifr_stc_id = oAlvirioFactura.DatosFacturaRecibida.TipoFactura + 1
