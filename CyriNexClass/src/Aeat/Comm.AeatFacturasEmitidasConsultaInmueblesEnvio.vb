@@ -227,15 +227,11 @@ Namespace Aeat
                     oFacturaEmitida.ife_refext = oAlvirioFactura.DatosFacturaEmitida.RefExterna.TrimEnd
 
                 If Not oAlvirioFactura.DatosDescuadreContraparte Is Nothing Then
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal,
-                                     oFacturaEmitida.aeatContrasteImporte)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible,
-                                     oFacturaEmitida.aeatContrasteBase)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP,
-                                     oFacturaEmitida.aeatContrasteBaseIsp)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuota, oFacturaEmitida.aeatContrasteCuota)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia,
-                                     oFacturaEmitida.aeatContrasteCuotaRecargo)
+                    oFacturaEmitida.aeatContrasteImporte = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal)
+                    oFacturaEmitida.aeatContrasteBase = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible)
+                    oFacturaEmitida.aeatContrasteBaseIsp = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP)
+                    oFacturaEmitida.aeatContrasteCuota = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumCuota)
+                    oFacturaEmitida.aeatContrasteCuotaRecargo = alvirioGetValue(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia)
                 End If
                 ' P_Ivas starts empty and each VAT branch below appends lines. An invoice with no
                 ' TipoDesglose ends with an empty list.
