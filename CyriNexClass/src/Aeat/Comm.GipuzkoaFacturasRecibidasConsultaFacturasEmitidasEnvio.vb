@@ -323,6 +323,8 @@ Namespace Aeat
                     GetRespuestaError(ex.Message, oDatosEnvio.errCode, oDatosEnvio.errDescription)
                     oDatosEnvio.Csv = String.Empty
                     oDatosEnvio.XmlResponse = ex.ToString 'Guardamos la excepción por si hay que comprobar que ha pasado.
+                Finally
+                    WebService.Dispose()
                 End Try
                 'Esta parte generica:
                 'Comun con el WS de madrid.
