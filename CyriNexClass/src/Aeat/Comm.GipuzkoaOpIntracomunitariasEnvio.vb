@@ -321,11 +321,10 @@ Namespace Aeat
 
                 Dim oRegistro As New alvirioGipuzkoaServiceOpIntracomunitarias.LRBajaOperacionIntracomunitariaType
 
-                ' Cancellations use the invoice year with the fixed Item0A period, not the invoice
-                ' month.
+                ' Cancellations use the invoice year and month, as the registration does.
                 oRegistro.PeriodoLiquidacion = New alvirioGipuzkoaServiceOpIntracomunitarias.RegistroAlvirioPeriodoLiquidacion With {
                   .Ejercicio = oOpIntracom.iop_facdat.Year.ToString,
-                  .Periodo = alvirioGipuzkoaServiceOpIntracomunitarias.TipoPeriodoType.Item0A
+                  .Periodo = oOpIntracom.iop_facdat.Month - 1
                             }
 
 
