@@ -92,6 +92,25 @@ Public Class EnvioTests
     End Sub
 
     ''' <summary>
+    ''' Com_Consultar on Gipuzkoa (5): the invoice sent with a base of 100 comes back with that
+    ''' base, read from the agency's dot-decimal amount in the program's culture.
+    ''' </summary>
+    <Fact>
+    Public Sub Consulta_EmitidasGipuzkoa_DevuelveLaBase()
+        Assert.True(oData.M_DBSQLWrite("update Sys_CommCfg set scc_agenci = 5 where scc_acy_id = @acy", aKey))
+        Dim cSerie = "G" & Guid.NewGuid.ToString("N").Substring(0, 10)
+        EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-1", New Date(2024, 5, 3), "A00000000")
+        EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-2", New Date(2024, 5, 4), "A00000000")
+        Envia()
+
+        Dim oConsulta = New ETAeat(Database.NewData(), IdEmpresa, IntPtr.Zero).M_ConsultaFacturasEmitidas(IdEmpresa, 2024, 5)
+        Assert.True(String.IsNullOrEmpty(oConsulta.errCode), oConsulta.errDescription)
+        Dim oFactura = oConsulta.lstFacturasEmitidas.Find(Function(f) f.ife_eminum = cSerie & "-1")
+        Assert.NotNull(oFactura)
+        Assert.Equal(100D, oFactura.P_Ivas.Sum(Function(i) i.ifv_base))
+    End Sub
+
+    ''' <summary>
     ''' Inv_EmitidaEdi's "Nuevo parte de anulación" on an accepted invoice, saved, then Com_Envio:
     ''' the cancellation's answer reaches its part with the send, the invoice is no longer pending
     ''' and a later send finds nothing to cancel.
