@@ -162,7 +162,7 @@ Namespace Aeat
                   Decimal.TryParse(itemDesgloseIVAEmitidaType.BaseImponible, addIva.ifv_base)
                   Decimal.TryParse(itemDesgloseIVAEmitidaType.CuotaRepercutida, addIva.ifv_cuota)
                   Decimal.TryParse(itemDesgloseIVAEmitidaType.CuotaRecargoEquivalencia, addIva.ifv_reccuo)
-                  addIva.ifv_sts_id = GetTipoIva(itemDesgloseIVAEmitidaType.TipoImpositivo)
+                  addIva.ifv_stt_id = GetTipoIva(itemDesgloseIVAEmitidaType.TipoImpositivo)
                   addIva.ifv_stq_id = GetTipoIvaRecargo(itemDesgloseIVAEmitidaType.TipoRecargoEquivalencia)
                   addIva.ifv_sujeta = True
                   ' Lines from the breakdown without operation type all carry stv_id 0.
