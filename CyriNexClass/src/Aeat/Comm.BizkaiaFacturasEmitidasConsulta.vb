@@ -256,6 +256,7 @@ Namespace Aeat
                                 For Each desgloseIva In alvirioSinDesglose.Sujeta.NoExenta.DesgloseIVA
                                     oFactEmitidaIva = New Emitida.EmitidaIva
                                     Decimal.TryParse(desgloseIva.BaseImponible, NumberStyles.Number, CultureInfo.InvariantCulture, oFactEmitidaIva.ifv_base)
+                                    Decimal.TryParse(desgloseIva.CuotaRepercutida, NumberStyles.Number, CultureInfo.InvariantCulture, oFactEmitidaIva.ifv_cuota)
                                     Decimal.TryParse(desgloseIva.CuotaRecargoEquivalencia, NumberStyles.Number, CultureInfo.InvariantCulture, oFactEmitidaIva.ifv_reccuo)
                                     oFactEmitidaIva.ifv_stt_id = GetTipoIva(desgloseIva.TipoImpositivo)
                                     oFactEmitidaIva.ifv_stq_id = GetTipoIvaRecargo(desgloseIva.TipoRecargoEquivalencia)
