@@ -59,7 +59,7 @@ Partial Public Class ETAeat
 
                 Dim oAlvirioIDOtroType As alvirioArabaServiceFactRecibidas.IDOtroType = DirectCast(oAlvirioFactura.IDFactura.IDEmisorFactura.Item, alvirioArabaServiceFactRecibidas.IDOtroType)
                 oFldrec.ifr_eminif = oAlvirioIDOtroType.ID
-                oFldrec.ifr_std_em = oAlvirioIDOtroType.IDType
+                oFldrec.ifr_std_em = oAlvirioIDOtroType.IDType + 1
 
             Else
 
@@ -113,7 +113,7 @@ Partial Public Class ETAeat
                         oFldrec.ifr_eminif = oAlvirioIDOtroType.ID
                         oFldrec.ifr_ge1_em = ArabaGetPaisIsoRecibidas(oAlvirioIDOtroType.CodigoPais)
                         ' The document type is resolved here by the enum member name through
-                        ' P_SysTipoDoc. Above, the raw IDType is assigned directly.
+                        ' P_SysTipoDoc. Above, the IDType gets the +1 offset.
                         oFldrec.ifr_std_em = P_SysTipoDoc.M_GetValue(oAlvirioIDOtroType.IDType.ToString())
                         oAlvirioIDOtroType = Nothing
                     Else
