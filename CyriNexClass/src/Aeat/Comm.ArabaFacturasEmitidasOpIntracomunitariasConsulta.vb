@@ -136,11 +136,11 @@ Namespace Aeat
         DateTime.TryParse(oAlvirioFactura.DatosFacturaEmitida.FechaOperacion, Result.ife_facope)
         If oAlvirioFactura.DatosDescuadreContraparte IsNot Nothing Then
           ' Each amount that fails to parse becomes zero, and parsing continues with the rest.
-          Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal, Result.aeatContrasteImporte)
-          Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible, Result.aeatContrasteBase)
-          Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP, Result.aeatContrasteBaseIsp)
-          Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuota, Result.aeatContrasteCuota)
-          Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia, Result.aeatContrasteCuotaRecargo)
+          Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, Result.aeatContrasteImporte)
+          Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, Result.aeatContrasteBase)
+          Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, Result.aeatContrasteBaseIsp)
+          Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuota, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, Result.aeatContrasteCuota)
+          Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, Result.aeatContrasteCuotaRecargo)
         End If
 
         Result.P_Ivas = New System.Collections.Generic.List(Of Facturas.Emitida.EmitidaIva)
@@ -159,9 +159,9 @@ Namespace Aeat
                 While i < itemsDesgloseIVAEmitidaType.Length
                   itemDesgloseIVAEmitidaType = itemsDesgloseIVAEmitidaType(i)
                   Dim addIva As New Facturas.Emitida.EmitidaIva
-                  Decimal.TryParse(itemDesgloseIVAEmitidaType.BaseImponible, addIva.ifv_base)
-                  Decimal.TryParse(itemDesgloseIVAEmitidaType.CuotaRepercutida, addIva.ifv_cuota)
-                  Decimal.TryParse(itemDesgloseIVAEmitidaType.CuotaRecargoEquivalencia, addIva.ifv_reccuo)
+                  Decimal.TryParse(itemDesgloseIVAEmitidaType.BaseImponible, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, addIva.ifv_base)
+                  Decimal.TryParse(itemDesgloseIVAEmitidaType.CuotaRepercutida, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, addIva.ifv_cuota)
+                  Decimal.TryParse(itemDesgloseIVAEmitidaType.CuotaRecargoEquivalencia, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, addIva.ifv_reccuo)
                   addIva.ifv_stt_id = GetTipoIva(itemDesgloseIVAEmitidaType.TipoImpositivo)
                   addIva.ifv_stq_id = GetTipoIvaRecargo(itemDesgloseIVAEmitidaType.TipoRecargoEquivalencia)
                   addIva.ifv_sujeta = True
