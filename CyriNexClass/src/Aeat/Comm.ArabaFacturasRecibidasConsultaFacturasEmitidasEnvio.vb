@@ -86,11 +86,11 @@ Partial Public Class ETAeat
             ' The contrast amounts are only filled when the service returns a mismatch block.
             ' Otherwise they keep their default values.
             If (Not oAlvirioFactura.DatosDescuadreContraparte Is Nothing) Then
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal, oFldrec.aeatContrasteImporte)
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible, oFldrec.aeatContrasteBase)
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP, oFldrec.aeatContrasteBaseIsp)
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuota, oFldrec.aeatContrasteCuota)
-                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia, oFldrec.aeatContrasteCuotaRecargo)
+                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, oFldrec.aeatContrasteImporte)
+                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, oFldrec.aeatContrasteBase)
+                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, oFldrec.aeatContrasteBaseIsp)
+                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuota, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, oFldrec.aeatContrasteCuota)
+                Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, oFldrec.aeatContrasteCuotaRecargo)
             End If
 
             'Tipos de factura recibida
