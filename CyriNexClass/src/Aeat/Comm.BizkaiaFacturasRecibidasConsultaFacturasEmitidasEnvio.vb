@@ -205,11 +205,11 @@ Namespace Aeat
                 ' these fields keep their defaults, and a value that fails to parse stays 0.
                 If Not oAlvirioFactura.DatosDescuadreContraparte Is Nothing Then
                     '--> Específico Bizkaia
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal, oFactura.aeatContrasteImporte)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible, oFactura.aeatContrasteBase)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP, oFactura.aeatContrasteBaseIsp)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuota, oFactura.aeatContrasteCuota)
-                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia, oFactura.aeatContrasteCuotaRecargo)
+                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.ImporteTotal, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, oFactura.aeatContrasteImporte)
+                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponible, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, oFactura.aeatContrasteBase)
+                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumBaseImponibleISP, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, oFactura.aeatContrasteBaseIsp)
+                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuota, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, oFactura.aeatContrasteCuota)
+                    Decimal.TryParse(oAlvirioFactura.DatosDescuadreContraparte.SumCuotaRecargoEquivalencia, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, oFactura.aeatContrasteCuotaRecargo)
                 End If
                 ' Service enums are zero-based and internal ids start at 1, so index 0 is stored
                 ' as id 1.
