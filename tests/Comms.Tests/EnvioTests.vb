@@ -92,22 +92,21 @@ Public Class EnvioTests
     End Sub
 
     ''' <summary>
-    ''' Com_Consultar on Gipuzkoa (5): the invoice sent with a base of 100 comes back with that
-    ''' base, read from the agency's dot-decimal amount in the program's culture.
+    ''' Com_Consultar on the regional agencies: the accepted invoice comes back with its VAT line,
+    ''' base, output VAT and rate as it was sent, the agency's dot-decimal amounts read in the
+    ''' program's culture.
     ''' </summary>
-    <Fact>
-    Public Sub Consulta_EmitidasGipuzkoa_DevuelveLaBase()
-        Assert.True(oData.M_DBSQLWrite("update Sys_CommCfg set scc_agenci = 5 where scc_acy_id = @acy", aKey))
-        Dim cSerie = "G" & Guid.NewGuid.ToString("N").Substring(0, 10)
-        EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-1", New Date(2024, 5, 3), "A00000000")
-        EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-2", New Date(2024, 5, 4), "A00000000")
-        Envia()
+    <Theory, InlineData(3), InlineData(4), InlineData(5)>
+    Public Sub Consulta_EmitidasForales_DevuelveSuIva(nAgencia As Integer)
+        Assert.True(oData.M_DBSQLWrite("update Sys_CommCfg set scc_agenci = @agencia where scc_acy_id = @acy", {Database.P("@agencia", nAgencia), Database.P("@acy", IdEmpresa)}))
+        Dim cSerie = "I" & Guid.NewGuid.ToString("N").Substring(0, 10)
+        EmpresaDeEnvios.Emitida(IdEmpresa, cSerie & "-1", New Date(2024, 7, 3), "A00000000")
+        Envia(1)
 
-        Dim oConsulta = New ETAeat(Database.NewData(), IdEmpresa, IntPtr.Zero).M_ConsultaFacturasEmitidas(IdEmpresa, 2024, 5)
-        Assert.True(String.IsNullOrEmpty(oConsulta.errCode), oConsulta.errDescription)
-        Dim oFactura = oConsulta.lstFacturasEmitidas.Find(Function(f) f.ife_eminum = cSerie & "-1")
-        Assert.NotNull(oFactura)
-        Assert.Equal(100D, oFactura.P_Ivas.Sum(Function(i) i.ifv_base))
+        Dim oConsulta = New ETAeat(Database.NewData(), IdEmpresa, IntPtr.Zero).M_ConsultaFacturasEmitidas(IdEmpresa, 2024, 7)
+        Dim oIva = oConsulta.lstFacturasEmitidas.Single(Function(f) f.ife_eminum = cSerie & "-1").P_Ivas.Single()
+        Assert.Equal({100D, 21D}, {oIva.ifv_base, oIva.ifv_cuota})
+        Assert.Equal(4, CInt(oIva.ifv_stt_id))
     End Sub
 
     ''' <summary>
