@@ -320,7 +320,8 @@ Partial Public Class ETAeat : Implements IDisposable
                         If bMasDatos Then
                             ' The key for the next page is the counterpart of the last record on
                             ' this page.
-                            oAlvirioParam.FiltroConsulta.ClavePaginacion.Contraparte.Item = oAlvirioRespuesta.RegistroRespuestaConsultaLRCobrosMetalico(oAlvirioRespuesta.RegistroRespuestaConsultaLRCobrosMetalico.Count - 1).DatosCobroMetalico.Contraparte
+                            oAlvirioParam.FiltroConsulta.ClavePaginacion = New alvirioServiceOpTributarias.LRFiltroCobrosMetalicoTypeClavePaginacion
+                            oAlvirioParam.FiltroConsulta.ClavePaginacion.Contraparte = oAlvirioRespuesta.RegistroRespuestaConsultaLRCobrosMetalico(oAlvirioRespuesta.RegistroRespuestaConsultaLRCobrosMetalico.Count - 1).DatosCobroMetalico.Contraparte
 
                         End If
                     Else
