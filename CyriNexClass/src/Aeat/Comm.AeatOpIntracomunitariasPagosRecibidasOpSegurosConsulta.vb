@@ -422,7 +422,9 @@ Partial Public Class ETAeat
             Next
             If bPagination Then
               ' The key for the next page is the counterparty of the last record on this page.
-              oLRConsultaLROperacionesSegurosType.FiltroConsulta.ClavePaginacion.Contraparte.Item = oRespuesta.RegistroRespuestaConsultaLROperacionesSeguros(oRespuesta.RegistroRespuestaConsultaLROperacionesSeguros.Count - 1).DatosOperacionesSeguros.Contraparte
+              oLRConsultaLROperacionesSegurosType.FiltroConsulta.ClavePaginacion = New alvirioServiceOpTributarias.LRFiltroOperacionesSegurosTypeClavePaginacion
+              oLRConsultaLROperacionesSegurosType.FiltroConsulta.ClavePaginacion.Contraparte = oRespuesta.RegistroRespuestaConsultaLROperacionesSeguros(oRespuesta.RegistroRespuestaConsultaLROperacionesSeguros.Count - 1).DatosOperacionesSeguros.Contraparte
+              oLRConsultaLROperacionesSegurosType.FiltroConsulta.ClavePaginacion.ClaveOperacion = oRespuesta.RegistroRespuestaConsultaLROperacionesSeguros(oRespuesta.RegistroRespuestaConsultaLROperacionesSeguros.Count - 1).DatosOperacionesSeguros.ClaveOperacion
             End If
           Else
             oParam.errCode = "0"
