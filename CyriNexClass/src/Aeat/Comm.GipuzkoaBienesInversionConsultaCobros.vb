@@ -398,7 +398,8 @@ Partial Public Class ETAeat
                         If seguir Then
                             ' Paging continues from the counterparty of the last cash receipt on
                             ' the page.
-                            oReq.FiltroConsulta.ClavePaginacion.Contraparte.Item = oResp.RegistroRespuestaConsultaLRCobrosMetalico(oResp.RegistroRespuestaConsultaLRCobrosMetalico.Count - 1).DatosCobroMetalico.Contraparte
+                            oReq.FiltroConsulta.ClavePaginacion = New alvirioGipuzkoaServiceOpTributarias.LRFiltroCobrosMetalicoTypeClavePaginacion
+                            oReq.FiltroConsulta.ClavePaginacion.Contraparte = oResp.RegistroRespuestaConsultaLRCobrosMetalico(oResp.RegistroRespuestaConsultaLRCobrosMetalico.Count - 1).DatosCobroMetalico.Contraparte
                         End If
                     Else
                         oParam.errCode = "0"
