@@ -282,7 +282,9 @@ Partial Public Class ETAeat
                         If fMore Then ' Pasar a la siguiente página
                             ' Here the pagination key is the counterparty of the last record on
                             ' the page, not a page number.
-                            oConsulta.FiltroConsulta.ClavePaginacion.Contraparte.Item = oResp.RegistroRespuestaConsultaLROperacionesSeguros(oResp.RegistroRespuestaConsultaLROperacionesSeguros.Count - 1).DatosOperacionesSeguros.Contraparte
+                            oConsulta.FiltroConsulta.ClavePaginacion = New alvirioGipuzkoaServiceOpTributarias.LRFiltroOperacionesSegurosTypeClavePaginacion
+                            oConsulta.FiltroConsulta.ClavePaginacion.Contraparte = oResp.RegistroRespuestaConsultaLROperacionesSeguros(oResp.RegistroRespuestaConsultaLROperacionesSeguros.Count - 1).DatosOperacionesSeguros.Contraparte
+                            oConsulta.FiltroConsulta.ClavePaginacion.ClaveOperacion = oResp.RegistroRespuestaConsultaLROperacionesSeguros(oResp.RegistroRespuestaConsultaLROperacionesSeguros.Count - 1).DatosOperacionesSeguros.ClaveOperacion
                         End If
                     Else
                         oParam.errCode = "0"
