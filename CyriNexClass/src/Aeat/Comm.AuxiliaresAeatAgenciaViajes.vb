@@ -249,7 +249,8 @@ Namespace Aeat
                             If lMore Then
                                 ' The next page starts after the last counterpart returned, so the
                                 ' server needs the records of each page in a stable order.
-                                oTransmision.FiltroConsulta.ClavePaginacion.Contraparte.Item = oRespuesta.RegistroRespuestaConsultaLRAgenciasViajes(oRespuesta.RegistroRespuestaConsultaLRAgenciasViajes.Count - 1).DatosAgenciasViajes.Contraparte
+                                oTransmision.FiltroConsulta.ClavePaginacion = New alvirioServiceOpTributarias.LRFiltroAgenciasViajesTypeClavePaginacion
+                                oTransmision.FiltroConsulta.ClavePaginacion.Contraparte = oRespuesta.RegistroRespuestaConsultaLRAgenciasViajes(oRespuesta.RegistroRespuestaConsultaLRAgenciasViajes.Count - 1).DatosAgenciasViajes.Contraparte
                             End If
                         Else
                             ' An answer without data is reported as code 0 with "Sin datos" rather
