@@ -163,7 +163,7 @@ Partial Public Class ETAeat
 						Next
 						' The last record's counterparty becomes the paging key, so the next
 						' request resumes after it.
-						If aMore Then GipuzkoaInFacturas.FiltroConsulta.ClavePaginacion.Contraparte.Item = apiResponse.RegistroRespuestaConsultaLRAgenciasViajes(apiResponse.RegistroRespuestaConsultaLRAgenciasViajes.Count - 1).DatosAgenciasViajes.Contraparte
+						If aMore Then GipuzkoaInFacturas.FiltroConsulta.ClavePaginacion = New alvirioGipuzkoaServiceOpTributarias.LRFiltroAgenciasViajesTypeClavePaginacion With {.Contraparte = apiResponse.RegistroRespuestaConsultaLRAgenciasViajes(apiResponse.RegistroRespuestaConsultaLRAgenciasViajes.Count - 1).DatosAgenciasViajes.Contraparte}
 					Else
 						' An empty result is reported as code "0" rather than as a failure.
 						oParam.errCode = "0"
