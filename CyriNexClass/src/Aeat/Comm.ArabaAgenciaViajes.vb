@@ -99,7 +99,8 @@ Partial Public Class ETAeat
                         If bTerminado Then
                             ' The counterpart of the last row on this page becomes the paging key
                             ' for the next request.
-                            oReq.FiltroConsulta.ClavePaginacion.Contraparte.Item = oResp.RegistroRespuestaConsultaLRAgenciasViajes(oResp.RegistroRespuestaConsultaLRAgenciasViajes.Count - 1).DatosAgenciasViajes.Contraparte
+                            oReq.FiltroConsulta.ClavePaginacion = New alvirioArabaServiceOpTributarias.LRFiltroAgenciasViajesTypeClavePaginacion
+                            oReq.FiltroConsulta.ClavePaginacion.Contraparte = oResp.RegistroRespuestaConsultaLRAgenciasViajes(oResp.RegistroRespuestaConsultaLRAgenciasViajes.Count - 1).DatosAgenciasViajes.Contraparte
                         End If
                     Else
                         ' This path is also taken when a later page returns no data after a full
