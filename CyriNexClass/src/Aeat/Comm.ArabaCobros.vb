@@ -295,7 +295,8 @@ Partial Public Class ETAeat
                         Next
                         If bMore Then
                             'Debemos utilizar estos datos para filtrar la siguiente consulta:
-                            oConsulta.FiltroConsulta.ClavePaginacion.Contraparte.Item = response.RegistroRespuestaConsultaLRCobrosMetalico(response.RegistroRespuestaConsultaLRCobrosMetalico.Count - 1).DatosCobroMetalico.Contraparte
+                            oConsulta.FiltroConsulta.ClavePaginacion = New alvirioArabaServiceOpTributarias.LRFiltroCobrosMetalicoTypeClavePaginacion
+                            oConsulta.FiltroConsulta.ClavePaginacion.Contraparte = response.RegistroRespuestaConsultaLRCobrosMetalico(response.RegistroRespuestaConsultaLRCobrosMetalico.Count - 1).DatosCobroMetalico.Contraparte
                         End If
                     Else
                         oParam.errCode = "0"
