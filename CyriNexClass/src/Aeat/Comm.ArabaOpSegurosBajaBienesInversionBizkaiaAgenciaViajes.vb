@@ -295,7 +295,8 @@ Namespace Aeat
                                 If bMore Then
                                     ' The next request resumes after the counterpart of the last
                                     ' record on this page.
-                                    oAlvirioRequest.FiltroConsulta.ClavePaginacion.Contraparte.Item = oAlvirioResponse.RegistroRespuestaConsultaLRAgenciasViajes(oAlvirioResponse.RegistroRespuestaConsultaLRAgenciasViajes.Count - 1).DatosAgenciasViajes.Contraparte
+                                    oAlvirioRequest.FiltroConsulta.ClavePaginacion = New alvirioBizkaiaServiceOpTributarias.LRFiltroAgenciasViajesTypeClavePaginacion
+                                    oAlvirioRequest.FiltroConsulta.ClavePaginacion.Contraparte = oAlvirioResponse.RegistroRespuestaConsultaLRAgenciasViajes(oAlvirioResponse.RegistroRespuestaConsultaLRAgenciasViajes.Count - 1).DatosAgenciasViajes.Contraparte
                                 End If
                             Case Else
                                 oParam.errCode = "0"
