@@ -361,7 +361,11 @@ Partial Public Class ETAeat
                     Next
 
                     ' The next page starts from the counterpart of the last record on this page.
-                    If bMoreData = True Then oAlvirioRef.FiltroConsulta.ClavePaginacion.Contraparte.Item = oAlvirioRes.RegistroRespuestaConsultaLROperacionesSeguros(oAlvirioRes.RegistroRespuestaConsultaLROperacionesSeguros.Count() - 1).DatosOperacionesSeguros.Contraparte
+                    If bMoreData = True Then
+                        oAlvirioRef.FiltroConsulta.ClavePaginacion = New alvirioArabaServiceOpTributarias.LRFiltroOperacionesSegurosTypeClavePaginacion
+                        oAlvirioRef.FiltroConsulta.ClavePaginacion.Contraparte = oAlvirioRes.RegistroRespuestaConsultaLROperacionesSeguros(oAlvirioRes.RegistroRespuestaConsultaLROperacionesSeguros.Count() - 1).DatosOperacionesSeguros.Contraparte
+                        oAlvirioRef.FiltroConsulta.ClavePaginacion.ClaveOperacion = oAlvirioRes.RegistroRespuestaConsultaLROperacionesSeguros(oAlvirioRes.RegistroRespuestaConsultaLROperacionesSeguros.Count() - 1).DatosOperacionesSeguros.ClaveOperacion
+                    End If
                 End With
 
             End While
