@@ -72,7 +72,8 @@ Partial Public Class ETAeat
                             ' The last record's counterparty becomes the paging key, so the next
                             ' request continues after it. This only works while the service
                             ' returns records in key order.
-                            oParamsModel.FiltroConsulta.ClavePaginacion.Contraparte.Item =
+                            oParamsModel.FiltroConsulta.ClavePaginacion = New alvirioBizkaiaServiceOpTributarias.LRFiltroCobrosMetalicoTypeClavePaginacion
+                            oParamsModel.FiltroConsulta.ClavePaginacion.Contraparte =
                                 ws_result.RegistroRespuestaConsultaLRCobrosMetalico(ws_result.RegistroRespuestaConsultaLRCobrosMetalico.Count - 1).DatosCobroMetalico.Contraparte
                         End If
                     Else
