@@ -372,7 +372,9 @@ Partial Public Class ETAeat
                         If bSigue Then
                             ' The next page is keyed on the counterpart of the last record of this
                             ' page.
-                            oPeticion.FiltroConsulta.ClavePaginacion.Contraparte.Item = oResponse.RegistroRespuestaConsultaLROperacionesSeguros(oResponse.RegistroRespuestaConsultaLROperacionesSeguros.Count - 1).DatosOperacionesSeguros.Contraparte
+                            oPeticion.FiltroConsulta.ClavePaginacion = New alvirioBizkaiaServiceOpTributarias.LRFiltroOperacionesSegurosTypeClavePaginacion
+                            oPeticion.FiltroConsulta.ClavePaginacion.Contraparte = oResponse.RegistroRespuestaConsultaLROperacionesSeguros(oResponse.RegistroRespuestaConsultaLROperacionesSeguros.Count - 1).DatosOperacionesSeguros.Contraparte
+                            oPeticion.FiltroConsulta.ClavePaginacion.ClaveOperacion = oResponse.RegistroRespuestaConsultaLROperacionesSeguros(oResponse.RegistroRespuestaConsultaLROperacionesSeguros.Count - 1).DatosOperacionesSeguros.ClaveOperacion
                         End If
                     Else
                         oParam.errCode = "0"
