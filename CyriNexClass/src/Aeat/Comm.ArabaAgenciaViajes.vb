@@ -73,7 +73,7 @@ Partial Public Class ETAeat
                 ' The counter starts at 0, so the first message shows page 1.
                 nPagCount += 1
 
-                RaiseEvent E_Message(String.Format("Consultado cobros metalico... (Página {0})", nPagCount.ToString("N0")), EventLogEntryType.Information)
+                RaiseEvent E_Message(String.Format(ConsultandoAgenciaViajes, nPagCount.ToString("N0")), EventLogEntryType.Information)
 
                 Dim oResp As alvirioArabaServiceOpTributarias.RespuestaConsultaLRAgenciasViajesType
                 Try
