@@ -225,7 +225,7 @@ Namespace Aeat
                 Do While lMore
                     lMore = False
                     nPagina += 1
-                    RaiseEvent E_Message(String.Format("Consultado cobros metalico... (Página {0})", nPagina.ToString("N0")), EventLogEntryType.Information)
+                    RaiseEvent E_Message(String.Format(ConsultandoAgenciaViajes, nPagina.ToString("N0")), EventLogEntryType.Information)
                     Try
                         oRespuesta = oAlvirioService.ConsultaLRAgenciasViajes(oTransmision)
                     Catch ex As Exception
