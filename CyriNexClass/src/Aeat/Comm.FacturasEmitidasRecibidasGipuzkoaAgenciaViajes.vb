@@ -137,7 +137,7 @@ Partial Public Class ETAeat
 				' the loop.
 				aMore = False
 				nPage += 1
-				RaiseEvent E_Message(String.Format("Consultado cobros metalico... (Página {0})", nPage.ToString("N0")), EventLogEntryType.Information)
+				RaiseEvent E_Message(String.Format(ConsultandoAgenciaViajes, nPage.ToString("N0")), EventLogEntryType.Information)
 
 				Dim apiResponse As alvirioGipuzkoaServiceOpTributarias.RespuestaConsultaLRAgenciasViajesType
 				Try
