@@ -265,7 +265,7 @@ Namespace Aeat
                     bMore = False
                     nPagina += 1
 
-                    RaiseEvent E_Message(String.Format("Consultado cobros metalico... (Página {0})", nPagina.ToString("N0")), EventLogEntryType.Information)
+                    RaiseEvent E_Message(String.Format(ConsultandoAgenciaViajes, nPagina.ToString("N0")), EventLogEntryType.Information)
 
                     Try
                         oAlvirioResponse = oService.ConsultaLRAgenciasViajes(oAlvirioRequest)
