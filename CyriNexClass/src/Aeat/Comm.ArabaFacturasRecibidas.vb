@@ -232,8 +232,9 @@ Namespace Aeat
                         .FechaExpedicionFacturaEmisor = oFactura.ifr_facdex.ToString(alvirioDateFormat)}
                 End With
 
-                ' Cancellations always use the periodic form, even when the filing was annual.
-                xmlFactBaja.PeriodoLiquidacion = ArabaGetFacturaRecibidaPeriodoLiquidacion(oFactura.ifr_ejerci, oFactura.ifr_period, False)
+                ' Cancellations take the annual period when the send parameters ask for an
+                ' annual declaration, as the registered record does.
+                xmlFactBaja.PeriodoLiquidacion = ArabaGetFacturaRecibidaPeriodoLiquidacion(oFactura.ifr_ejerci, oFactura.ifr_period, oParams.DeclaracionAnual)
 
                 With xmlFactBaja.IDFactura
                     .IDEmisorFactura = New alvirioArabaServiceFactRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura
