@@ -33,7 +33,7 @@ Namespace Aeat
                     .FechaExpedicionFacturaEmisor = oFactura.ifr_facdex.ToString(alvirioDateFormat)
                     }
                 ' The settlement period is taken from the invoice's own fiscal year and period.
-                LRBajaRecibidas.PeriodoLiquidacion = BizkaiaGetFacturaRecibidaPeriodoLiquidacion(oFactura.ifr_ejerci, oFactura.ifr_period, False)
+                LRBajaRecibidas.PeriodoLiquidacion = BizkaiaGetFacturaRecibidaPeriodoLiquidacion(oFactura.ifr_ejerci, oFactura.ifr_period, oParams.DeclaracionAnual)
                 '-------- datos necesarios para identificar univocamente la factura a anular -----------  
                 LRBajaRecibidas.IDFactura.IDEmisorFactura = New alvirioBizkaiaServiceFactRecibidas.IDFacturaRecibidaNombreBCTypeIDEmisorFactura With {
                     .NombreRazon = oFactura.ifr_eminom
