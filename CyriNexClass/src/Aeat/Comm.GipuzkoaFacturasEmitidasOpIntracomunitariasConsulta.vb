@@ -167,13 +167,13 @@ Partial Public Class ETAeat
                 If oSinDesglose IsNot Nothing Then
                     If oSinDesglose.Sujeta IsNot Nothing Then
                         If oSinDesglose.Sujeta.NoExenta IsNot Nothing Then
-                            ' Lines from an invoice without breakdown get ifv_stv_id 0, and their
-                            ' quota is left unset.
+                            ' Lines from an invoice without breakdown get ifv_stv_id 0.
                             For Each oDetalle As GipEmitidas.DetalleIVAEmitidaType In oSinDesglose.Sujeta.NoExenta.DesgloseIVA
                                 Dim oIva As New CyriNexClass.Facturas.Emitida.EmitidaIva
                                 oIva.ifv_base = alvirioGetValue(oDetalle.BaseImponible)
+                                oIva.ifv_cuota = alvirioGetValue(oDetalle.CuotaRepercutida)
                                 oIva.ifv_reccuo = alvirioGetValue(oDetalle.CuotaRecargoEquivalencia)
-                                oIva.ifv_sts_id = GetTipoIva(oDetalle.TipoImpositivo)
+                                oIva.ifv_stt_id = GetTipoIva(oDetalle.TipoImpositivo)
                                 oIva.ifv_stq_id = GetTipoIvaRecargo(oDetalle.TipoRecargoEquivalencia)
                                 oIva.ifv_sujeta = True
                                 oIva.ifv_stv_id = 0
