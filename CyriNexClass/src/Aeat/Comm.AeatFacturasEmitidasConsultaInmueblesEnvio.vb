@@ -251,8 +251,9 @@ Namespace Aeat
                                     ' (services) or 2 (goods) set in the detailed branches.
                                     Dim oIva = New Emitida.EmitidaIva
                                     oIva.ifv_base = alvirioGetValue(itemNoExenta.BaseImponible)
+                                    oIva.ifv_cuota = alvirioGetValue(itemNoExenta.CuotaRepercutida)
                                     oIva.ifv_reccuo = alvirioGetValue(itemNoExenta.CuotaRecargoEquivalencia)
-                                    oIva.ifv_sts_id = GetTipoIva(itemNoExenta.TipoImpositivo)
+                                    oIva.ifv_stt_id = GetTipoIva(itemNoExenta.TipoImpositivo)
                                     oIva.ifv_stq_id = GetTipoIvaRecargo(itemNoExenta.TipoRecargoEquivalencia)
                                     oIva.ifv_sujeta = True
                                     oIva.ifv_stv_id = Nothing
