@@ -247,4 +247,51 @@ Public Class GridTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Text longer than the field, typed in an ET_C_Grid filled from the form's table, is cut to the
+    ''' field's length in the table and in the cell the user sees.
+    ''' </summary>
+    <Fact>
+    Public Sub Grid_CutsTextLongerThanTheFieldInTheTableAndTheCell()
+        Using oForm As New QuaneDex.ET_F_BaseClass With {.P_Data = oData}
+            Dim dtData As New DataTable("GRD_CORTA")
+            dtData.Columns.Add("id", GetType(Integer))
+            dtData.Columns.Add("nombre", GetType(String)).MaxLength = 5
+            dtData.Rows.Add(1, "Alfa")
+            oData.Tables.Add(dtData)
+            Dim oGrid As New ET_C_Grid With {.P_GrdIdColumn = "id", .P_GrdColumns = {"nombre"}, .P_GrdColumnStyles = {"T"}, .Dock = DockStyle.Fill}
+            oForm.Controls.Add(oGrid)
+            oForm.Show()
+            oGrid.M_GrdReset("GRD_CORTA")
+            Dim oFlex = oGrid.grd_Datos
+
+            oFlex.Controls.OfType(Of DataGridView).Single.Rows(0).Cells(2).Value = "ABCDEFG"
+            Assert.Equal("ABCDE", dtData.Rows(0)("nombre"))
+            Assert.Equal("ABCDE", oFlex(1, 2))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The picker of ET_C_DBTextBox hands back the table row of the chosen grid row also after a
+    ''' click on a header has sorted the grid.
+    ''' </summary>
+    <Fact>
+    Public Sub DBTextBoxPicker_AfterASortGivesTheChosenTableRow()
+        Dim dtData As New DataTable("Resultado")
+        dtData.Columns.Add("id", GetType(Integer))
+        dtData.Columns.Add("nombre", GetType(String))
+        dtData.Rows.Add(7, "Beta")
+        dtData.Rows.Add(3, "Alfa")
+        Using oForm As New ET_F_DBTextBox With {.P_Table = dtData}
+            oForm.Show()
+            Application.DoEvents()
+            Dim oFlex = oForm.grd_Datos
+            Pulsa(oFlex, 0, 2)
+            Assert.Equal("Beta", oFlex(2, 2))
+            oFlex.Select(2, 2)
+            Ctl(Of Button)(oForm, "bt_Select").PerformClick()
+            Assert.Equal(0, oForm.P_DialogResult)
+        End Using
+    End Sub
+
 End Class
