@@ -163,8 +163,14 @@ Public Class ET_F_DBTextBoxMulti
         'comprobamos que hay una fila seleccionada
         If nRow <= 0 OrElse nRow >= Me.grd_Datos2.Rows.Count Then Exit Sub
 
-        'guardo la posición del registro
-        P_DialogResult = nRow - 1
+        'guardo la posición del registro: la fila de P_Table con el Id de la columna 1, pues una
+        'ordenación por cabecera cambia el orden de las filas del grid
+        For iRow As Integer = 0 To P_Table.Rows.Count - 1
+            If Object.Equals(P_Table.Rows(iRow)(0), Me.grd_Datos2(nRow, 1)) Then
+                P_DialogResult = iRow
+                Exit For
+            End If
+        Next
 
         'al estar elegido un nuevo elemento actualizamos DialogResult
         Me.DialogResult = System.Windows.Forms.DialogResult.Yes
