@@ -1491,7 +1491,7 @@ Public Class ET_C_GridCmd
         ' Only grids with P_AutoRefresh are added to the parent's list of grids refreshed on
         ' record change.
         If P_AutoRefresh Then
-            oParentForm = DirectCast(ParentForm, QuaneDex.ET_F_BaseClass)
+            oParentForm = TryCast(ParentForm, QuaneDex.ET_F_BaseClass)
             If Not oParentForm Is Nothing Then
                 'Solo registramos grids que queramos refrescar automaticamente al cambiar de registro
                 iLen = 0
