@@ -380,7 +380,7 @@ Partial Public Class Sys_Usr_Edi
     End Sub
 
     Public Sub SetColors(ByVal oPanel As TormeLio.ET_C_ColorPicker)
-        Dim oDialog As New ColorDialog
+        Using oDialog As New ColorDialog
 
         oDialog.AllowFullOpen = True
         oDialog.AnyColor = True
@@ -393,6 +393,7 @@ Partial Public Class Sys_Usr_Edi
             RefreshColors()
             P_Updated = True
         End If
+        End Using
     End Sub
 
     Public Sub RefreshColors()
