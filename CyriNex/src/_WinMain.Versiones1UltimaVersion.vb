@@ -303,8 +303,6 @@ Partial Public Class _WinMain
 
 
     '-----------------------------------------------------------------------------------------------------
-    Private lEndpointsOk As Boolean
-
     Private Function Version_1_6(ByRef nVersion As Single) As Single
         Dim ndb As Single = 1.6
         Dim sql As String
@@ -350,14 +348,12 @@ Partial Public Class _WinMain
                     ' never end up in the sample used for the next one.
                     xMuestra = P_App_Data.M_DBSQLExec("select * from Sys_EndPoint where sep_scc_id = " & nScc_id.ToString, "TMP_MUESTRA", False, False, Nothing)
                     'Quitamos de la tabla los scc_acy_id = 1 que han sido añadidos con lo cual en la tabla están los scc_acy_id <> 1, para no repetir un mismo endpoint
-                    lEndpointsOk = True
                     For Each xRow In xTab.Rows
                         ' Each other company gets a full set of endpoints for both the non-demo
                         ' and the demo environment, copied from the company 1 config.
-                        RevisaEndpoints(CInt(xRow(0)), False, xMuestra)
-                        RevisaEndpoints(CInt(xRow(0)), True, xMuestra)
+                        If Not RevisaEndpoints(CInt(xRow(0)), False, xMuestra) Then lRet = False
+                        If Not RevisaEndpoints(CInt(xRow(0)), True, xMuestra) Then lRet = False
                     Next
-                    lRet = lEndpointsOk
 
                 End If
 
@@ -577,7 +573,7 @@ Partial Public Class _WinMain
     End Function
 
     '-----------------------------------------------------------------------------------------------------
-    Private Sub RevisaEndpoints(ByVal scc_id As Integer, ByVal lDemo As Boolean, ByRef dtMuestra As DataTable)
+    Private Function RevisaEndpoints(ByVal scc_id As Integer, ByVal lDemo As Boolean, ByRef dtMuestra As DataTable) As Boolean
         Dim sql As String
         Dim sqlInsert As String = "Insert into Sys_EndPoint (sep_id, sep_scc_id, sep_002001, sep_demo, sep_endpoi) values ({0}, {1}, {2}, {3}, @ep{2})"
 
@@ -654,9 +650,9 @@ Partial Public Class _WinMain
                                          New SqlParameter("@ep7", tb2_02001_07), New SqlParameter("@ep8", tb2_02001_08),
                                          New SqlParameter("@ep9", tb2_02001_09), New SqlParameter("@ep100", tb2_02001_100)}
 
-        If Not P_App_Data.M_DBSQLWrite(sql, xParams) Then lEndpointsOk = False
+        Return P_App_Data.M_DBSQLWrite(sql, xParams)
 
-    End Sub
+    End Function
     '-----------------------------------------------------------------------------------------------------
     Private Function GetNewSqlTab1(ByVal tb1_id As Integer, ByVal tb1_tb0_id As Integer, ByVal tb1_name As String, ByVal tb1_edit As Byte) As String
         Return String.Format(sqlNewTab1, tb1_id, tb1_tb0_id, tb1_name, tb1_edit)
