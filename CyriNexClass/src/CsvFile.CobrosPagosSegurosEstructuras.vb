@@ -136,11 +136,16 @@ Partial Public Module Interfaces
                 lstCobrosEmitidas = New List(Of CobroEmitida)
                 While oReader.ReadNextRecord()
                     Dim dFechaOpe As DateTime
-                    ' The result of TryParseExact is ignored. A date that is empty or does not
-                    ' match strDateFormat becomes DateTime.MinValue instead of an error.
+                    ' An operation date that is empty or does not match strDateFormat becomes
+                    ' DateTime.MinValue, which the review flags as a missing date. The invoice date
+                    ' finds the invoice, so one that does not parse stops the load.
                     DateTime.TryParseExact(oReader(oCab.FECHA_OPER), strDateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, dFechaOpe)
                     Dim dFechaExp As DateTime
-                    DateTime.TryParseExact(oReader(oCab.FECHA_EXP), strDateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, dFechaExp)
+                    If Not DateTime.TryParseExact(oReader(oCab.FECHA_EXP), strDateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, dFechaExp) Then
+                        P_HayError = True
+                        NewMessage("La línea " & oReader(oCab.ID_CAB) & " de cobro de factura emitida no tiene una fecha de factura válida, No se puede continuar.", EventLogEntryType.Error)
+                        Exit While
+                    End If
                     ' ice_ife_id is 0 because the file carries no invoice id. The invoice is
                     ' described only by the fields set in P_FacturaEmitida below.
                     Dim oCobro As New CobroEmitida With {
@@ -221,7 +226,11 @@ Partial Public Module Interfaces
                     Dim dFechaOpe As DateTime
                     DateTime.TryParseExact(oReader(oCab.FECHA_OPER), strDateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, dFechaOpe)
                     Dim dFechaExp As DateTime
-                    DateTime.TryParseExact(oReader(oCab.FECHA_EXP), strDateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, dFechaExp)
+                    If Not DateTime.TryParseExact(oReader(oCab.FECHA_EXP), strDateFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, dFechaExp) Then
+                        P_HayError = True
+                        NewMessage("La línea " & oReader(oCab.ID_CAB) & " de pago de factura recibida no tiene una fecha de factura válida, No se puede continuar.", EventLogEntryType.Error)
+                        Exit While
+                    End If
                     ' icr_ifr_id is 0 because the received invoice is known here only by the
                     ' fields set in P_FacturaRecibida.
                     Dim oPago As New PagoRecibida With {

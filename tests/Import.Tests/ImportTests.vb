@@ -195,6 +195,26 @@ Public Class ImportTests
         Assert.Equal(2, oAeat.lstFacturasEmitidas.Count)
     End Sub
 
+    ''' <summary>
+    ''' A collection or payment whose invoice date is not yyyyMMdd finds no invoice, and was left out of
+    ''' the save without a word: the file is refused instead.
+    ''' </summary>
+    <Theory>
+    <InlineData("Cobros.txt", "COBRO")>
+    <InlineData("Pagos.txt", "PAGO")>
+    Public Sub Csv_CobroOPagoConFechaDeFacturaNoValida_EsError(cNombre As String, cTipo As String)
+        Dim cDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "csvfecha" & IdEmpresa)
+        IO.Directory.CreateDirectory(cDir)
+        Dim cFile As String = IO.Path.Combine(cDir, cNombre)
+        IO.File.WriteAllText(cFile, String.Join(vbTab, {"ID_CAB", "NIF_FACT_EMI", "ID_PAIS_EMI", "TIPO_DOC_EMI", "NUM_FACT", "FECHA_EXP", "FECHA_OPER", "IMPT_TOT", "MEDIO_" & cTipo, "CUENTA_" & cTipo, "NUM_" & cTipo}) & vbCrLf &
+                                    String.Join(vbTab, {"1", "B00000000", "ES", "02", "CSV-E-1", "10/01/2026", "20260120", "121.00", "01", "", "C-1"}) & vbCrLf)
+        Dim oCsv As New Interfaces.CsvFile(oData) With {.P_File = cFile}
+        AddHandler oCsv.E_Message, AddressOf Mensaje
+        oCsv.M_Start(IdEmpresa)
+        Assert.True(oCsv.P_HayError, String.Join(Environment.NewLine, lstMensajes))
+        Assert.Contains(lstMensajes, Function(m) m.StartsWith("Error: La línea 1 "))
+    End Sub
+
     <Fact>
     Public Sub Csv_NombreNoReconocido_EsError()
         Dim oCsv As New Interfaces.CsvFile(oData) With {.P_File = Fichero("Otros.txt")}
