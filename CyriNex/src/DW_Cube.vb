@@ -401,7 +401,7 @@ Public Class DW_Cube : Inherits ET_F_BaseClass
                 lTtlRows = Me.RowHasTotal(nI)
                 ' Heading levels are 1-based, running from 1 to the row's depth.
                 For nJ = 1 To .GetRowDepth(nI)
-                    If .RowHeading(nI, nJ) IsNot Nothing Then
+                    If TypeOf .RowHeading(nI, nJ) Is DataDynamics.DynamiCube.Interop.DataItem Then
                         sTmp = DirectCast(.RowHeading(nI, nJ), DataDynamics.DynamiCube.Interop.DataItem).Caption.ToString
                         If Not lTtlRows Then
                             sData = sData & sTmp.Trim & "|"
@@ -820,7 +820,7 @@ Public Class DW_Cube : Inherits ET_F_BaseClass
     End Function
 
     ''' <summary>
-    ''' Returns True as soon as any heading level of the row gives a non-empty string. Headings that
+    ''' Returns True as soon as any heading level of the row is a non-empty string. Headings that
     ''' throw are skipped, and a row with depth 0 gives False.
     ''' </summary>
     Private Function RowHasTotal(ByVal nRow As Integer) As Boolean
@@ -831,7 +831,7 @@ Public Class DW_Cube : Inherits ET_F_BaseClass
         lTotal = False
         For i = 1 To Me.AxDCube1.GetRowDepth(nRow)
             Try
-                sTmp = Me.AxDCube1.RowHeading(nRow, i).ToString
+                sTmp = TryCast(Me.AxDCube1.RowHeading(nRow, i), String)
                 If Not String.IsNullOrEmpty(sTmp) Then
                     lTotal = True
                     Exit For

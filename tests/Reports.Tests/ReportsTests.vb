@@ -139,4 +139,39 @@ Public Class ReportsTests
         End Using
     End Sub
 
+    ' A heading item of the cube, as RowHeading gives it for an invoice number.
+    Private Class Elemento : Implements DataDynamics.DynamiCube.Interop.DataItem
+        Public Function get_Picture() As stdole.StdPicture Implements DataDynamics.DynamiCube.Interop.IDataItem.get_Picture
+            Return Nothing
+        End Function
+        Public Sub let_Picture(retval As stdole.StdPicture) Implements DataDynamics.DynamiCube.Interop.IDataItem.let_Picture
+        End Sub
+        Public Sub set_Picture(ByRef retval As stdole.StdPicture) Implements DataDynamics.DynamiCube.Interop.IDataItem.set_Picture
+        End Sub
+        Public ReadOnly Property Name As String = "E-1" Implements DataDynamics.DynamiCube.Interop.IDataItem.Name
+        Public Property Caption As String = "E-1" Implements DataDynamics.DynamiCube.Interop.IDataItem.Caption
+        Public Property Visible As Boolean = True Implements DataDynamics.DynamiCube.Interop.IDataItem.Visible
+    End Class
+
+    ' A cube whose rows have one heading level, an item.
+    Private Class Cubo : Inherits AxDataDynamics.DynamiCube.Interop.AxDCube
+        Public Overrides Function GetRowDepth(row As Integer) As Integer
+            Return 1
+        End Function
+        Public Overrides Function RowHeading(row As Integer, depth As Integer) As Object
+            Return New Elemento
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' The text export stops at the first total row, so a row headed by an item is no total.
+    ''' </summary>
+    <Fact>
+    Public Sub CubeRowHasTotal_IsFalseForARowHeadedByAnItem()
+        Using oCube As New DW_Cube With {.AxDCube1 = New Cubo}
+            Dim oRowHasTotal = GetType(DW_Cube).GetMethod("RowHasTotal", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.False(CBool(oRowHasTotal.Invoke(oCube, {0})))
+        End Using
+    End Sub
+
 End Class
