@@ -12,7 +12,7 @@ Imports QuaneDex.ET_F_BaseClass
     Private _DbComboTable As DataTable
     Private _SourceOkToAdd As Boolean
     Private _ManualReset As Boolean
-    Private _AddEmptyValue As Boolean
+    Private _AddEmptyValue As Boolean = True
 
 
     Public Property P_ManualReset As Boolean

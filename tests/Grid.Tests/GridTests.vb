@@ -294,4 +294,16 @@ Public Class GridTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' P_AddEmptyValue set to True in the designer, which writes no line for it, is True when the
+    ''' form runs.
+    ''' </summary>
+    <Fact>
+    Public Sub CboDb_AddEmptyValueTrueInTheDesignerHoldsAtRunTime()
+        Using oCbo As New ET_C_CboDb With {.P_AddEmptyValue = True}, oNew As New ET_C_CboDb
+            Assert.False(ComponentModel.TypeDescriptor.GetProperties(oCbo)("P_AddEmptyValue").ShouldSerializeValue(oCbo))
+            Assert.True(oNew.P_AddEmptyValue)
+        End Using
+    End Sub
+
 End Class
