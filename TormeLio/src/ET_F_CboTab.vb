@@ -43,9 +43,9 @@ Partial Public Class ET_F_CboTab
         Dim _UsrCfg As ET_UsrCfg
         Dim _Frm As ET_F_BaseClass
 
-        ' FindForm is skipped in the designer, and default colours from a new ET_UsrCfg are used.
+        ' The owner is skipped in the designer, and default colours from a new ET_UsrCfg are used.
         If Not Me.DesignMode Then
-            _Frm = CType(Me.FindForm(), ET_F_BaseClass)
+            _Frm = CType(Me.Owner, ET_F_BaseClass)
         Else
             _Frm = Nothing
         End If
@@ -110,7 +110,7 @@ Partial Public Class ET_F_CboTab
             Exit Sub
         End If
 
-        With CType(Me.FindForm(), ET_F_BaseClass)
+        With CType(Me.Owner, ET_F_BaseClass)
             With .P_Data
                 'Obtenemos el máximo
                 _Params(0) = New SqlParameter("lotb2tb1id", I)
@@ -131,8 +131,8 @@ Partial Public Class ET_F_CboTab
                     J = CInt(_TmpTable.Rows(0).Item(0)) + 1
                 End If
 
-                .M_DBAppend("SYS_TAB2", 1, True)
-                With _TmpTable.Rows(0)
+                .M_DBCreate("SYS_TAB2")
+                With .M_DBAppend("SYS_TAB2", True)
                     .Item("tb2_tb1_id") = I
                     .Item("tb2_code") = J
                     .Item("tb2_name") = H

@@ -306,4 +306,29 @@ Public Class GridTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The dialog of an ET_C_CboTab's "add item" saves the confirmed text in the combo's list
+    ''' (SYS_TAB2) with the next code and hands that code back to the combo.
+    ''' </summary>
+    <Fact>
+    Public Sub CboTabDialog_SavesTheNewItemInTheList()
+        Const nTab As Integer = 910802
+        Try
+            Using oScreens As New Screens, oForm As New QuaneDex.ET_F_BaseClass With {.P_Data = oData}
+                oForm.Show()
+                Dim oCbo As New ET_C_CboTab With {.P_SourceTab = nTab, .P_TmpTable = New DataTable}
+                oForm.Controls.Add(oCbo)
+                Dim oDlg As New ET_F_CboTab With {.Owner = oForm, .P_ET_CboTab = oCbo}
+                oDlg.Show()
+                Ctl(Of TextBox)(oDlg, "txt_NewItem").Text = "Elemento nuevo"
+                Ctl(Of ET_C_Button)(oDlg, "cmd_Add").PerformClick()
+                oScreens.Check()
+                Assert.Equal(1, oCbo.P_FrmResultId)
+                Assert.Equal({"Elemento nuevo", "1"}, oData.M_DBSQLExecReader("select tb2_name, tb2_code from Sys_Tab2 where tb2_tb1_id = @tab", {Database.P("@tab", nTab)}).Select(Function(o) CStr(o)))
+            End Using
+        Finally
+            oData.M_DBSQLWrite("delete from Sys_Tab2 where tb2_tb1_id = @tab", {Database.P("@tab", nTab)})
+        End Try
+    End Sub
+
 End Class
