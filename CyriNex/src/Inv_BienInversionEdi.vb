@@ -84,7 +84,7 @@ Partial Public Class Inv_BienInversionEdi
                 ElseIf CInt(P_Parameters(1)) = 2 Then   ' recibidas
                     ' Same positions as the issued query above, so both select lists must keep the
                     ' same column order.
-                    Dim lst = P_Data.M_DBSQLExecReader("select ifr_eminum, ifr_eminif, acy_name, ifr_ge1_em, ifr_std_em, ifr_facdat from Inv_Recibida Inner join Acc_Company on ifr_acy_id = acy_id and ifr_id = @ifr_id", New SqlParameter() {New SqlParameter("@ifr_id", P_Parameters(0))})
+                    Dim lst = P_Data.M_DBSQLExecReader("select ifr_eminum, ifr_eminif, ifr_eminom, ifr_ge1_em, ifr_std_em, ifr_facdat from Inv_Recibida Inner join Acc_Company on ifr_acy_id = acy_id and ifr_id = @ifr_id", New SqlParameter() {New SqlParameter("@ifr_id", P_Parameters(0))})
                     If lst.Count > 0 Then
                         row.Item("ibi_ifx_id") = CInt(P_Parameters(0))
                         row.Item("ibi_eminum") = lst.Item(0)

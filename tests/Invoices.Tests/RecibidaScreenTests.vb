@@ -124,4 +124,17 @@ Public Class RecibidaScreenTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A capital good opened from a received invoice's tab takes the supplier's name as issuer.
+    ''' </summary>
+    <Fact>
+    Public Sub Recibida_BienDeInversion_TomaElNombreDelProveedor()
+        Using s As New Screens
+            Dim oEdi = NuevaFactura(s, "I" & Guid.NewGuid.ToString("N").Substring(0, 12), 1)
+            Dim oBien = s.Open(Of Inv_BienInversionEdi)(0, oEdi.P_DBId.ToString, "2")
+            s.Check()
+            Assert.Equal("Proveedor de pruebas", CStr(oBien.P_Data.Tables(oBien.P_DbTable).Rows(0)("ibi_eminom")).TrimEnd)
+        End Using
+    End Sub
+
 End Class
