@@ -1611,8 +1611,8 @@ Public Class Inx_Importa1
         End With
 
     End Sub
-    Public Function M_GetCobroMetalicoActiva() As CyriNexClass.Facturas.CobroEmitida
-        Return lstCobros.Find(Function(x) x.ice_id = CInt(GrdMetalico.Rows(GrdMetalico.RowSel)(0)))
+    Public Function M_GetCobroMetalicoActiva() As CyriNexClass.Facturas.CobroMetalico
+        Return lstCobrosMetalico.Find(Function(x) x.icm_id = CInt(GrdMetalico.Rows(GrdMetalico.RowSel)(0)))
     End Function
 
     Private Sub GrdMetalico_DoubleClick(sender As Object, e As EventArgs) Handles GrdMetalico.DoubleClick

@@ -266,4 +266,27 @@ Public Class ImportTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' The review of a CSV import of cash collections (Inx_Importa1, opened over Inx_Importa0): with a
+    ''' row of its cash collections grid selected, the active record is that cash collection.
+    ''' </summary>
+    <Fact>
+    Public Sub RevisionImportacion_CobroMetalicoActivo()
+        Dim oCsv = Csv("CobrosMetalico.txt")
+        Dim oCfg As New QuaneDex.ETConenctionsCfg
+        oCfg.dtGrdConexiones.Rows.Add(1, Environment.GetCommandLineArgs()(1), "127.0.0.1:55432", "cyrinex", False, "cyrinex", "cyrinex", "")
+        oCfg.SaveFile(AppContext.BaseDirectory)
+        Using s As New Screens
+            s.Main.M_CompanyChanged(IdEmpresa)
+            Dim oImporta0 = s.Open(Of CyriNex.Inx_Importa0)(0)
+            oImporta0.oCsv = oCsv
+            Screens.Ctl(Of TormeLio.ET_C_Rdo)(oImporta0, "RdoInterfaz").M_SetValue(CShort(3), False)
+            Dim oImporta1 = s.Open(Of CyriNex.Inx_Importa1)(0)
+            s.Check()
+            Screens.Ctl(Of Object)(oImporta1, "GrdMetalico").Select(1, 0)
+            Dim oActivo As Object = oImporta1.M_GetCobroMetalicoActiva()
+            Assert.Equal("A11111111", CType(oActivo, CobroMetalico).icm_recnif)
+        End Using
+    End Sub
+
 End Class
