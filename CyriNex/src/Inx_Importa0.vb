@@ -217,7 +217,7 @@ Public Class Inx_Importa0
         If MessageType = EventLogEntryType.Information Then
             ' ReportProgress passes the text to ProgressChanged on the form's thread. When no run
             ' is active, as in the connection test, the label is set directly.
-            If oBackGround.IsBusy Then
+            If oBackGround IsNot Nothing AndAlso oBackGround.IsBusy Then
                 oBackGround.ReportProgress(0, cMessage)
             Else
                 StatusLabel1.Text = cMessage
