@@ -107,15 +107,15 @@ Public Class Inx_ProcesoBus
 
         ' Each detail table is deleted before Inv_Emitida, the table its rows refer to by the ife
         ' id.
-        sSQL = "delete from Inv_EmitidaIva where ifv_ife_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)" _
+        sSQL = "delete from Inv_EmitidaIva where ifv_ife_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 1)" _
                 & System.Environment.NewLine _
-                & " delete from Inv_EmitidaRec where ifr_ife_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)" _
+                & " delete from Inv_EmitidaRec where ifr_ife_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 1)" _
                 & System.Environment.NewLine _
-                & " delete from Inv_EmitidaRecNum where irt_ife_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)" _
+                & " delete from Inv_EmitidaRecNum where irt_ife_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 1)" _
                 & System.Environment.NewLine _
-                & " delete from Inv_EmitidaInm where ifi_ife_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)" _
+                & " delete from Inv_EmitidaInm where ifi_ife_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 1)" _
                 & System.Environment.NewLine _
-                & " delete from Inv_Emitida where ife_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)" _
+                & " delete from Inv_Emitida where ife_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 1)" _
                 & System.Environment.NewLine
 
         Return P_Data.M_DBSQLWrite(sSQL, daSqlParam)
@@ -133,15 +133,15 @@ Public Class Inx_ProcesoBus
         daSqlParam(0).Value = ixp_id
 
         ' As with issued invoices, the detail tables go first and Inv_Recibida goes last.
-        sSQL = "delete from Inv_RecibidaIva where irv_ifr_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)" _
+        sSQL = "delete from Inv_RecibidaIva where irv_ifr_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 2)" _
                 & System.Environment.NewLine _
-                & " delete from Inv_RecibidaRec where irr_ifr_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)" _
+                & " delete from Inv_RecibidaRec where irr_ifr_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 2)" _
                 & System.Environment.NewLine _
-                & " delete from Inv_RecibidaRecNum where irn_ifr_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)" _
+                & " delete from Inv_RecibidaRecNum where irn_ifr_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 2)" _
                 & System.Environment.NewLine _
-                & " delete from Inv_RecibidaDua where iru_ifr_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)" _
+                & " delete from Inv_RecibidaDua where iru_ifr_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 2)" _
                 & System.Environment.NewLine _
-                & " delete from Inv_Recibida where ifr_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)"
+                & " delete from Inv_Recibida where ifr_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 2)"
 
         Return P_Data.M_DBSQLWrite(sSQL, daSqlParam)
 
@@ -157,7 +157,7 @@ Public Class Inx_ProcesoBus
         daSqlParam(0) = New SqlClient.SqlParameter("loixpid", SqlDbType.Int)
         daSqlParam(0).Value = ixp_id
 
-        sSQL = "delete from Inv_CobroEmitida where ice_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)"
+        sSQL = "delete from Inv_CobroEmitida where ice_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 3)"
 
         Return P_Data.M_DBSQLWrite(sSQL, daSqlParam)
 
@@ -173,7 +173,7 @@ Public Class Inx_ProcesoBus
         daSqlParam(0) = New SqlClient.SqlParameter("loixpid", SqlDbType.Int)
         daSqlParam(0).Value = ixp_id
 
-        sSQL = "delete from Inv_PagoRecibida where icr_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)"
+        sSQL = "delete from Inv_PagoRecibida where icr_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 4)"
 
         Return P_Data.M_DBSQLWrite(sSQL, daSqlParam)
 
@@ -189,7 +189,7 @@ Public Class Inx_ProcesoBus
         daSqlParam(0) = New SqlClient.SqlParameter("loixpid", SqlDbType.Int)
         daSqlParam(0).Value = ixp_id
 
-        sSQL = "delete from Inv_OpSeguro where ios_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid)"
+        sSQL = "delete from Inv_OpSeguro where ios_id in (select ixx_ifx_id from Inx_X where ixx_ixp_id = @loixpid and ixx_001001 = 7)"
 
         Return P_Data.M_DBSQLWrite(sSQL, daSqlParam)
 
