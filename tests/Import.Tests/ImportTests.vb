@@ -50,6 +50,13 @@ Public Class ImportTests
         Return oCsv
     End Function
 
+    ' The stored connection that the import screens read from the working folder.
+    Private Sub GuardaConexiones()
+        Dim oCfg As New QuaneDex.ETConenctionsCfg
+        oCfg.dtGrdConexiones.Rows.Add(1, Environment.GetCommandLineArgs()(1), "127.0.0.1:55432", "cyrinex", False, "cyrinex", "cyrinex", "")
+        oCfg.SaveFile(AppContext.BaseDirectory)
+    End Sub
+
     Private Function Valor(cSql As String) As Object
         Dim lst = oData.M_DBSQLExecReader(cSql, {Database.P("@acy", IdEmpresa)})
         Assert.True(lst IsNot Nothing AndAlso lst.Count > 0, cSql & " " & oData.P_ErrorDescription)
@@ -233,9 +240,7 @@ Public Class ImportTests
         Csv("FacturasEmitidas.txt").M_Save()
         Dim nProceso As Integer = CInt(Valor("select ixp_id from Inx_Proc where ixp_acy_id = @acy"))
         Dim aFacturas = oData.M_DBSQLExec("select ixx_ifx_id from Inx_X where ixx_ixp_id = @ixp", "T_FACTURAS", False, False, {Database.P("@ixp", nProceso)}).Rows.Cast(Of DataRow).Select(Function(r) Database.P("@ifx", r(0))).ToArray
-        Dim oCfg As New QuaneDex.ETConenctionsCfg
-        oCfg.dtGrdConexiones.Rows.Add(1, Environment.GetCommandLineArgs()(1), "127.0.0.1:55432", "cyrinex", False, "cyrinex", "cyrinex", "")
-        oCfg.SaveFile(AppContext.BaseDirectory)
+        GuardaConexiones()
         Using s As New Screens
             s.Main.M_CompanyChanged(IdEmpresa)
             Dim oBus = s.Open(Of CyriNex.Inx_ProcesoBus)(0)
@@ -273,9 +278,7 @@ Public Class ImportTests
     <Fact>
     Public Sub RevisionImportacion_CobroMetalicoActivo()
         Dim oCsv = Csv("CobrosMetalico.txt")
-        Dim oCfg As New QuaneDex.ETConenctionsCfg
-        oCfg.dtGrdConexiones.Rows.Add(1, Environment.GetCommandLineArgs()(1), "127.0.0.1:55432", "cyrinex", False, "cyrinex", "cyrinex", "")
-        oCfg.SaveFile(AppContext.BaseDirectory)
+        GuardaConexiones()
         Using s As New Screens
             s.Main.M_CompanyChanged(IdEmpresa)
             Dim oImporta0 = s.Open(Of CyriNex.Inx_Importa0)(0)
