@@ -8,6 +8,7 @@ Public Class ShellTests
 
     Private Const nTestGroup As Integer = 910201
     Private Const nTestUser As Integer = 910202
+    Private Const nTestRecibida As Integer = 910203
 
 #Region "Steps, in the program's domain"
 
@@ -210,6 +211,22 @@ Public Class ShellTests
             End Sub)
     End Sub
 
+    ''' <summary>An intra-community operation made from a received invoice, and its invoice button.</summary>
+    Private Shared Sub OpenInvoiceOfIntracomOperation()
+        Program.OnMain(
+            Sub()
+                Dim oForm = Program.Main.M_App_DoForm("Inv_OpIntracomEdi", String.Empty, 0, Program.Arg, "2")
+                Program.Wait(500)
+                Program.Ctl(Of TormeLio.ET_C_Button)(oForm, "CmdFacturaOpen").Button.PerformClick()
+                Program.Wait(500)
+                Dim oOpened = CType(Program.Main.ActiveMdiChild, QuaneDex.ET_F_BaseClass)
+                Program.Result = oOpened.GetType.Name & " " & oOpened.P_DBId
+                oOpened.Close()
+                oForm.P_Updated = False
+                oForm.Close()
+            End Sub)
+    End Sub
+
 #End Region
 
     Private Shared Sub DeleteUser(oData As BrisaNex.BrisaNex, nUsrId As Integer)
@@ -332,6 +349,20 @@ Public Class ShellTests
             Assert.Equal("0", aResult(0))
             Assert.EndsWith("(0)", aResult(1))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub IntracomOperation_FromAReceivedInvoice_OpensThatReceivedInvoice()
+        Dim oData = Database.NewData()
+        oData.M_DBSQLWrite("delete from Inv_Recibida where ifr_id = @id", {Database.P("@id", nTestRecibida)})
+        Assert.True(oData.M_DBSQLWrite("insert into Inv_Recibida (ifr_id, ifr_acy_id, ifr_eminum) values (@id, 1, 'R-OPINTRA')", {Database.P("@id", nTestRecibida)}))
+        Try
+            Using oProgram As New Program
+                Assert.Equal("Inv_RecibidaEdi " & nTestRecibida, oProgram.Run(AddressOf OpenInvoiceOfIntracomOperation, nTestRecibida.ToString))
+            End Using
+        Finally
+            oData.M_DBSQLWrite("delete from Inv_Recibida where ifr_id = @id", {Database.P("@id", nTestRecibida)})
+        End Try
     End Sub
 
     <Fact>
