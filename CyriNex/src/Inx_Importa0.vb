@@ -180,6 +180,11 @@ Public Class Inx_Importa0
             Pregunta(1010008, New String() {}, P_App.P_ETLanguage)
             Exit Sub
         End If
+        ' An exception outside the routines' own Try blocks ends the run as an error.
+        If e.Error IsNot Nothing Then
+            E_MuestraMensaje(New BackGroundShowMessage With {.MensajeTexto = e.Error.ToString, .MensajeTipo = EventLogEntryType.Error})
+            lHayError = True
+        End If
         ContinuaProceso()
     End Sub
 
