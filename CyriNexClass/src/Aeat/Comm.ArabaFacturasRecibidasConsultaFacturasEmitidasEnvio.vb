@@ -267,14 +267,15 @@ Partial Public Class ETAeat
                         End If
                     End If
                 Next
-                ' The call itself succeeded, so errCode stays empty. errDescription only signals
-                ' that at least one line came back Incorrecto.
+                ' The call itself succeeded, so errCode stays empty. errDescription signals that
+                ' at least one line came back Incorrecto, or that the statuses were not saved.
                 If bErrores Then
                     oDatosEnvio.errDescription = "Con errores"
                 End If
                 RaiseEvent E_Message("Escribiendo respuesta facturas emitidas... ", EventLogEntryType.Information)
                 If sSql.Length > 0 Then
                     If Not P_Data.M_DBSQLWrite(sSql.ToString(), Nothing) Then
+                        oDatosEnvio.errDescription = "Error al actualizar los datos"
                     End If
                 End If
             End If
@@ -352,6 +353,7 @@ Partial Public Class ETAeat
                 End If
                 If sSql.Length > 0 Then
                     If Not P_Data.M_DBSQLWrite(sSql.ToString(), Nothing) Then
+                        oDatosEnvio.errDescription = "Error al actualizar los datos"
                     End If
                 End If
             End If

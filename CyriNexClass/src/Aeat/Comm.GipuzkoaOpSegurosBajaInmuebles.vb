@@ -133,6 +133,7 @@ Partial Public Class ETAeat
                 End If
                 If sqlB.Length > 0 AndAlso Not P_Data.M_DBSQLWrite(sqlB.ToString, Nothing) Then
                     ' error al actualizar los datos
+                    oDatosEnvio.errDescription = "Error al actualizar los datos"
                 End If
             End If
         End Sub
