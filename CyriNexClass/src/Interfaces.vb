@@ -111,7 +111,7 @@ Partial Public Module Interfaces
         Protected Friend Function GetDatosEmpresa(ByVal acy_id As Integer) As DatosEmpresa
             Dim oDatosEmp As New DatosEmpresa With {.acy_id = acy_id}
             Dim lstCod As List(Of Object) = P_Data.M_DBSQLExecReader("select acy_code from Acc_Company where acy_id = " & acy_id.ToString, Nothing)
-            If lstCod.Count > 0 Then
+            If lstCod IsNot Nothing AndAlso lstCod.Count > 0 Then
                 ' Trailing spaces returned by the query are removed from the code.
                 oDatosEmp.acy_code = CType(lstCod(0), String).TrimEnd
                 oDatosEmp.acy_ge1_id = SysTipos.GeoCountry.valEspana
