@@ -371,8 +371,9 @@ Partial Public Class Inv_OpIntracomEdi : Inherits QuaneDex.ET_F_Edit
     End Sub
 
     Private Sub CmdFacturaOpen_E_Click() Handles CmdFacturaOpen.E_Click
+        Dim oRow As DataRow = DirectCast(Me.P_Data, DataSet).Tables(Me.P_DbTable).Rows(0)
         ' iop_stl_id 2 marks a record made from a received invoice (see the setup above).
-        Me.P_App.M_App_DoForm(If(CInt(DirectCast(Me.P_Data, DataSet).Tables(Me.P_DbTable).Rows(0).Item("iop_stl_id")) = 2, "Inv_RecibidaEdi", "Inv_EmitidaEdi"), String.Empty, CInt(DirectCast(Me.P_Data, DataSet).Tables(Me.P_DbTable).Rows(0).Item("iop_ifx_id")), "", "", "", "", "", "", "", "", "", "")
+        Me.P_App.M_App_DoForm(If(CInt(oRow.Item("iop_stl_id")) = 2, "Inv_RecibidaEdi", "Inv_EmitidaEdi"), String.Empty, CInt(oRow.Item("iop_ifx_id")), "", "", "", "", "", "", "", "", "", "")
     End Sub
 #End Region
 
