@@ -16,6 +16,7 @@ Public Class Inx_Importa0
     Public WithEvents oAeat As CyriNexClass.Interfaces.AeatFile
     Public WithEvents oCsv As CyriNexClass.Interfaces.CsvFile
     Private nProceso As Integer
+    Private nInterfaz As Short
     Delegate Sub MuestraMensaje(oParam As BackGroundShowMessage)
 #End Region
 #Region "Set up"
@@ -80,7 +81,9 @@ Public Class Inx_Importa0
         End If
 
         ' The selected option (1 Velvovex, 2 XML, 3 text file) is the run code that DoWork reads.
-        oBackGround.RunWorkerAsync(RdoInterfaz.P_CurrentValue)
+        ' It is kept in nInterfaz, so that the save uses the component of this import.
+        nInterfaz = RdoInterfaz.P_CurrentValue
+        oBackGround.RunWorkerAsync(nInterfaz)
     End Sub
 
 #End Region
@@ -364,9 +367,9 @@ Public Class Inx_Importa0
     End Sub
     Private Sub GuardaResultados()
         Dim oFile As CyriNexClass.Interfaces.InxFacturas
-        ' The source is read again from the option group, so saving uses the component of the
-        ' option that is selected now. Any other value saves nothing.
-        Select Case RdoInterfaz.P_CurrentValue
+        ' The source is the option of the last import, kept by Continuar, so a later change of
+        ' the option group does not change what is saved. Any other value saves nothing.
+        Select Case nInterfaz
             Case 1
                 oFile = oVelvovex
             Case 2

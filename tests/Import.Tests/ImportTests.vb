@@ -292,4 +292,37 @@ Public Class ImportTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Interfaces > Importar Datos: a CSV file imported with Continuar, then the XML option picked
+    ''' (as choosing an XML file does) before the review's Guardar. The CSV import is what is saved.
+    ''' </summary>
+    <Fact>
+    Public Sub Importacion_OtraOpcionAntesDeGuardar_GuardaLaImportada()
+        GuardaConexiones()
+        Using s As New Screens
+            s.Main.M_CompanyChanged(IdEmpresa)
+            Dim oImporta0 = s.Open(Of CyriNex.Inx_Importa0)(0)
+            Dim oRdo = Screens.Ctl(Of TormeLio.ET_C_Rdo)(oImporta0, "RdoInterfaz")
+            oRdo.M_SetValue(CShort(3), False)
+            Screens.Ctl(Of TormeLio.ET_C_TextBox)(oImporta0, "TxtCsvSelectedFile").M_SetValue(Fichero("FacturasEmitidas.txt"), False)
+            Dim oContinuar = Screens.Ctl(Of TormeLio.ET_C_Button)(oImporta0, "CmdContinuar")
+            oContinuar.Button.PerformClick()
+            Dim dFin = Date.Now.AddSeconds(60)
+            Do While Not oContinuar.P_Enabled AndAlso Date.Now < dFin
+                Application.DoEvents()
+            Loop
+            ' The review, which the program opens when the import ends (the test host names its assembly).
+            Dim oImporta1 = s.Open(Of CyriNex.Inx_Importa1)(0)
+            s.Check()
+            oRdo.M_SetValue(CShort(2), False)
+            Screens.Ctl(Of ToolStripButton)(oImporta1, "btSave").PerformClick()
+            Do While Not oImporta0.IsDisposed AndAlso Date.Now < dFin
+                Application.DoEvents()
+            Loop
+            s.Check()
+            Assert.True(oImporta0.IsDisposed, s.Texto)
+        End Using
+        Assert.Equal(2L, CLng(Valor("select count(*) from Inv_Emitida where ife_acy_id = @acy")))
+    End Sub
+
 End Class

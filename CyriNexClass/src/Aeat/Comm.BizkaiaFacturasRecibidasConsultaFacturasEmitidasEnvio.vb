@@ -393,7 +393,7 @@ Namespace Aeat
                     ' All per-invoice statements go to the database in one call, and only when at
                     ' least one line matched.
                     If miStringBuilder.Length > 0 AndAlso Not P_Data.M_DBSQLWrite(miStringBuilder.ToString, Nothing) Then
-                        'error
+                        oDatosEnvio.errDescription = "Error al actualizar los datos"
                     End If
                 End If
             End Sub 'BizkaiaEnviarFacturasEmitidasAltaModif
@@ -487,6 +487,7 @@ Namespace Aeat
                     Next
                     If hayError Then oDatosEnvio.errDescription = "Con errores"
                     If miStringBuilder.Length > 0 AndAlso Not P_Data.M_DBSQLWrite(miStringBuilder.ToString, Nothing) Then
+                        oDatosEnvio.errDescription = "Error al actualizar los datos"
                     End If
                 End If
             End Sub 'BizkaiaEnviarFacturasEmitidasBaja
